@@ -46,19 +46,16 @@ Partial Public Class FRM_Pagamento
             If C_decCampo(txtDesconto.Text) <> 0 Then
                 Dim Ds_Posicao_Movimento As New DataSet
                 Ds_Posicao_Movimento = ComCLS.RetornaDataSet(Config.ConexaoDados, "SELECT [Abateu Ponto], [Preço], [Contador Inteiros] FROM [Movimentação] WHERE [Mesa] = " & Util.Conversoes.Converters.C_numCampo(Mesa, False) & " AND [Abateu Ponto] <> 0 ORDER BY [Contador Inteiros]", False, True)
-                ' Undoes the points applied earlier. Each unit marked in [Abateu Ponto] adds its
-                ' price to SomaPontos and lowers the mark by one. Example: a row marked 2 at 10,00
-                ' adds 20,00 and ends at 0.
+                ' Undoes the points applied earlier. Each unit marked in [Abateu Ponto] lowers the
+                ' mark by one and, when that succeeds, adds its price to SomaPontos. Example: a row
+                ' marked 2 at 10,00 adds 20,00 and ends at 0.
                 For i = 0 To Ds_Posicao_Movimento.Tables(0).Rows.Count - 1
                     For j = 1 To CInt(Ds_Posicao_Movimento.Tables(0).Rows(i)("Abateu Ponto"))
                         If Not IsDBNull(Ds_Posicao_Movimento.Tables(0).Rows(i)("Abateu Ponto")) And Not IsDBNull(Ds_Posicao_Movimento.Tables(0).Rows(i)("Preço")) Then
                             Try
-                                SomaPontos = C_decCampo(SomaPontos) + C_decCampo(Ds_Posicao_Movimento.Tables(0).Rows(i)("Preço"))
-                            Catch ex As Exception
-                            End Try
-
-                            Try
-                                ClassesDraveDex.ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoDados, "UPDATE [Movimentação] SET [Abateu Ponto] = [Abateu Ponto] - 1 WHERE [Mesa] = " & Util.Conversoes.Converters.C_numCampo(Mesa, False) & " AND [Contador Inteiros] = " & Ds_Posicao_Movimento.Tables(0).Rows(i)("Contador Inteiros"), False)
+                                If ClassesDraveDex.ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoDados, "UPDATE [Movimentação] SET [Abateu Ponto] = [Abateu Ponto] - 1 WHERE [Mesa] = " & Util.Conversoes.Converters.C_numCampo(Mesa, False) & " AND [Contador Inteiros] = " & Ds_Posicao_Movimento.Tables(0).Rows(i)("Contador Inteiros"), False) Then
+                                    SomaPontos = C_decCampo(SomaPontos) + C_decCampo(Ds_Posicao_Movimento.Tables(0).Rows(i)("Preço"))
+                                End If
                             Catch ex As Exception
                             End Try
 
@@ -202,22 +199,22 @@ Partial Public Class FRM_Pagamento
                     If C_decCampo(DsUsandoPontos.Tables(0).Rows(i)("Pontos Para Troca")) <= C_decCampo(Ponto) And _
                         C_decCampo(C_decCampo(ValorPonto) + C_decCampo(DsUsandoPontos.Tables(0).Rows(i)("Preço"))) <= C_decCampo(txtTotal.Text) Then
                         Try
-                            ValorPonto = C_decCampo(ValorPonto) + C_decCampo(DsUsandoPontos.Tables(0).Rows(i)("Preço"))
-                        Catch ex As Exception
-                        End Try
+                            If ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoDados, "UPDATE [Movimentação] SET [Abateu Ponto] = [Abateu Ponto] + 1 WHERE [Mesa] = " & Util.Conversoes.Converters.C_numCampo(Mesa, False) & " AND [Contador Inteiros] = " & DsUsandoPontos.Tables(0).Rows(i)("Contador Inteiros"), False) Then
+                                Try
+                                    ValorPonto = C_decCampo(ValorPonto) + C_decCampo(DsUsandoPontos.Tables(0).Rows(i)("Preço"))
+                                Catch ex As Exception
+                                End Try
 
-                        Try
-                            clFldUsado = C_decCampo(clFldUsado) + C_decCampo(DsUsandoPontos.Tables(0).Rows(i)("Pontos Para Troca"))
-                        Catch ex As Exception
-                        End Try
+                                Try
+                                    clFldUsado = C_decCampo(clFldUsado) + C_decCampo(DsUsandoPontos.Tables(0).Rows(i)("Pontos Para Troca"))
+                                Catch ex As Exception
+                                End Try
 
-                        Try
-                            Ponto = C_decCampo(Ponto) - C_decCampo(DsUsandoPontos.Tables(0).Rows(i)("Pontos Para Troca"))
-                        Catch ex As Exception
-                        End Try
-
-                        Try
-                            ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoDados, "UPDATE [Movimentação] SET [Abateu Ponto] = [Abateu Ponto] + 1 WHERE [Mesa] = " & Util.Conversoes.Converters.C_numCampo(Mesa, False) & " AND [Contador Inteiros] = " & DsUsandoPontos.Tables(0).Rows(i)("Contador Inteiros"), False)
+                                Try
+                                    Ponto = C_decCampo(Ponto) - C_decCampo(DsUsandoPontos.Tables(0).Rows(i)("Pontos Para Troca"))
+                                Catch ex As Exception
+                                End Try
+                            End If
                         Catch ex As Exception
                         End Try
 
