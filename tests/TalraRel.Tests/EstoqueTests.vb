@@ -133,6 +133,36 @@ Public Class EstoqueTests
         Assert.Equal(vencimento, CDate(conta.Rows(0)("Data Vencimento")).Date)
     End Sub
 
+    ' Produtos ▸ Entrada de Mercadoria ▸ pending orders: a pending order deleted from the list is
+    ' gone, with no return invoice offered for goods never delivered
+    <Fact>
+    Public Sub PedidoPendenteExcluidoSemNotaDeDevolucao()
+        Ambiente.Consulta("INSERT INTO [Pedidos Compras] ([Nº Pedido], [Data Pedido], [Data Entrega], [Código Produto], [Produto], [Quantidade Pedido], [Quantidade Entregue], [Fornecedor], [Código Fornecedor], [Preço], [Valor], [Valor IPI], [Loja], [Grupo], [Subgrupo]) " &
+                          "VALUES (" & Pedido & ", GETDATE(), GETDATE(), " & Produto1 & ", 'TESTE I31', 10, 0, '" & Fornecedor & "', " & CodigoFornecedor & ", 3, 30, 0, 1, 'TESTE I31 GRUPO', 'TESTE I31 SUBGRUPO')")
+        If FuncoesDados.FRM_Compras.IsDisposed Then FuncoesDados.FRM_Compras = New FRM_Entrada_Compras
+        Dim exclui As New Timer With {.Interval = 150}
+        AddHandler exclui.Tick, Sub()
+                                    Dim lista = Application.OpenForms.OfType(Of FRM_Lista_Pedidos_Compras)().FirstOrDefault()
+                                    If lista Is Nothing OrElse Not lista.Visible Then Return
+                                    exclui.Stop()
+                                    Dim grade = CType(Tela.Membro(lista, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                                    For i = 0 To grade.DataRowCount - 1
+                                        If CInt(grade.GetRowCellValue(i, "Nº Pedido")) = CInt(Pedido) Then grade.FocusedRowHandle = i
+                                    Next
+                                    Tela.Clica(lista, "btnMenuEliminar")
+                                    If lista.Visible Then lista.Close()
+                                End Sub
+        Dim mensagens = Tela.Abre(Of FRM_Entrada_Compras)(
+            Sub() FuncoesDados.FRM_Compras.ShowDialog(),
+            Sub(t)
+                exclui.Start()
+                Tela.Clica(t, "btnMenuOperacoesPedidosPendentes")
+            End Sub)
+        exclui.Dispose()
+        Assert.Equal({"Excluir pedido " & Pedido & " ?", "Pedido eliminado com sucesso !"}, mensagens.ToArray())
+        Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Pedidos Compras] WHERE [Nº Pedido] = " & Pedido).Rows.Count)
+    End Sub
+
     ' Produtos ▸ Inventário: the count of a group lists its products; the counted
     ' quantities become their stock and the differences are stored under a new count number
     <Fact>
