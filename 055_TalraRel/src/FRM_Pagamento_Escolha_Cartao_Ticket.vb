@@ -13,6 +13,7 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
     Public NomeCampo As String
     Public NomeCampo2 As String
     Public ValorCupom As String
+    Private ErroPosicionaObjetos As Boolean
 
     Public Sub New()
         MyBase.New()
@@ -24,7 +25,7 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
         ' before Load fills the list.
         If Not PosicionaObjetos() Then
             Call FuncoesDados.MontaMsgBox("Erro ao carregar Tela!", 2, FuncoesDados.UsarCLS.paf_nome)
-            Me.Close()
+            ErroPosicionaObjetos = True
             Exit Sub
         End If
 
@@ -37,7 +38,7 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
 
     Private Sub FRM_Observacao_Produto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            If Not PageLoad() Then
+            If ErroPosicionaObjetos OrElse Not PageLoad() Then
                 Me.Close()
                 Exit Sub
             End If
@@ -385,7 +386,7 @@ IniciaMais:
                 Resposta = UsarCLS.RespostaInputBox
             End If
 
-            Dim Frm As New FRM_Pagamento_Mais_de_Um_Cartao_Ticket
+            Using Frm As New FRM_Pagamento_Mais_de_Um_Cartao_Ticket
 
             With Frm
                 .linhas = Resposta
@@ -405,6 +406,7 @@ IniciaMais:
                     End If
                 End If
             End With
+            End Using
 
             TelaVariosCartoesTickets = True
 
