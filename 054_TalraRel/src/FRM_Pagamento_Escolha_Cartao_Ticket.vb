@@ -16,6 +16,7 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
     Public NomeCampo2 As String
     Public ValorCupom As String
     Public ValorDinheiro As String
+    Private ErroPosicionaObjetos As Boolean
     Public Sub New()
         InitializeComponent()
         ' Layout is fixed in the constructor, before Load, so the touch or keyboard size applies
@@ -23,7 +24,7 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
         If PosicionaObjetos() = False Then
 
             MontaMsgBox("Erro ao carregar Tela!", 2, Config.paf_nome)
-            Me.Close()
+            ErroPosicionaObjetos = True
         End If
     End Sub
 
@@ -33,7 +34,7 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
         Try
             ' Registers the assembly for the skin named on the buttons and dlfMenu.
             DevExpress.Skins.SkinManager.Default.RegisterAssembly(GetType(DevExpress.UserSkins.TaldaviaMisterChefSkindefault).Assembly)
-            If PageLoad() = False Then
+            If ErroPosicionaObjetos OrElse PageLoad() = False Then
                 Me.Close()
                 Exit Sub
             End If
