@@ -393,6 +393,7 @@ Public Class FRM_Pagamento_Escolha_Cartao_Ticket
             frmDesdobra.valorAcrescimo = Me.ValorAcrescimo
             frmDesdobra.ValorDinheiro = Me.ValorDinheiro
             frmDesdobra.ShowDialog()
+            frmDesdobra.Dispose()
 
             ' Success is judged only by the shared collections the child form fills; if they are
             ' empty, this form stays open for another choice.
