@@ -213,7 +213,7 @@ Partial Public Class FRM_Producao_Compostos
                 Else
                     .ShowPreviewDialog()
                 End If
-                Status = False
+                Status = True
             End With
             Dim PS As DevExpress.XtraPrinting.PrintingSystem = PcLink.PrintingSystem
             PcLink.Dispose()
