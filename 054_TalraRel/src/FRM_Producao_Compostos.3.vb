@@ -228,7 +228,7 @@ Partial Public Class FRM_Producao_Compostos
             PCL.Dispose()
             PS.Dispose()
 
-            PrintProducaoProduto = False
+            PrintProducaoProduto = True
 
         Catch Excecao As Exception
 
