@@ -366,6 +366,7 @@ Public Class FRM_Recebimento_Motoqueiro
                 Finaliza = True
                 Exit Function
             Else
+                TotalFormaPgto()
                 GridControl1.Focus()
             End If
 
