@@ -376,6 +376,7 @@ Public Class FRM_Recebimento_Motoqueiro
                 Retorno = True
                 Exit Try
             Else
+                TotalFormaPgto()
                 Me.GridControl1.Focus()
                 Retorno = True
                 Exit Try
