@@ -18,7 +18,7 @@ Partial Public Class FRM_RelatorioCardapio
 
     ''' <summary>
     ''' Exports the listing to a text file named after the stored date and store values. Any
-    ''' exception is swallowed, so a failed export shows nothing to the user.
+    ''' exception message is shown to the user.
     ''' </summary>
     Private Sub PbMenuExportaTXT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportaTXT.Click
         Try
