@@ -145,6 +145,7 @@ Partial Public Class FRM_RelatorioComissoes
             arzDataDoisRelatorio = Formata_Data_Dados_ST(txtDataFim.Text)
 
             arzDataUm = ""
+            SetorComissao = ""
             If ChkSalao.Checked = True Then
                 ' Dining room excludes both delivery and counter sales. The C.-prefixed copy is
                 ' for the outer query; the plain copy is for the subqueries, which read their own
