@@ -85,8 +85,8 @@ Partial Public Class FRM_RelatorioComissoes
 
 
     ''' <summary>
-    ''' This runs on every repaint, so focus returns to the start date each time the form is
-    ''' redrawn. Errors are ignored.
+    ''' This runs on the first repaint only, so focus goes to the start date when the form is
+    ''' first drawn. Errors are ignored.
     ''' </summary>
     Private Sub FRM_RelatorioComissoes_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
