@@ -322,12 +322,12 @@ Public Class FRM_Pagamento_Escolha_Cliente
                     CodigoExterno = txtBusca.Text
                 End If
 
-                ' A failed lookup offers to register a new client. ConfirmaPt then returns False
+                ' A client not found offers to register a new client. ConfirmaPt then returns False
                 ' either way.
                 If ClienteSelectFRM(Codigo, CodigoExterno) Then
                     ConfirmaPt = True
                 Else
-                    ClienteNovoInsert()
+                    If lblCliente.Text = "" Then ClienteNovoInsert()
                     Exit Function
                 End If
             End If
