@@ -349,6 +349,7 @@ Public Class FRM_Pagamento_Escolha_Cliente
                 ProcuraCliente.LojaInicioArz = cboLoja.Text
                 ProcuraCliente.ShowDialog()
             End If
+            ProcuraCliente.Dispose()
             ' An empty ClienteNumeroCFG after the dialog means nothing was chosen. That case
             ' returns True without loading a client.
             If Configuracoes.Config.ClienteNumeroCFG = "" Then
