@@ -893,6 +893,7 @@ Public Class FRM_Pagamento_Escolha_Cliente
             RachaFRM.QtdeClientes = FuncoesDados.RespostaInputBoxTouch
             RachaFRM.txtValorAssinada.Text = txtValorPendura.Text
             RachaFRM.ShowDialog()
+            RachaFRM.Dispose()
             ' An empty slot 1 after the split dialog means it was cancelled, so this dialog stays
             ' open.
             If FuncoesDados.ArrayFiado(1).Codigo <> "" Then
