@@ -50,8 +50,8 @@ Public Class FRM_Pagamento_Mais_de_Um_Cartao_Ticket
             Call limpa()
             Me.ControleTeclado1.ExibeDigitais(False)
             Select Case tela
-                Case "Cartão" : Call montaCard()
-                Case "Ticket" : Call montaTicket()
+                Case "Cartão" : If Not montaCard() Then Return False
+                Case "Ticket" : If Not montaTicket() Then Return False
             End Select
             If Not montaColuna() Then Return False
             If Not valorColuna() Then Return False
