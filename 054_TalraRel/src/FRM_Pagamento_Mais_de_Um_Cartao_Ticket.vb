@@ -395,13 +395,14 @@ Public Class FRM_Pagamento_Mais_de_Um_Cartao_Ticket
                     valorTotal += c_double(ds_Pagamento.Tables(0).Rows(n)("Valor"))
                     valorAcrescimoTotal += c_double(ds_Pagamento.Tables(0).Rows(n)("ValorAcrescimo"))
                 Next n
-                ' Only a shortfall is corrected, and it always goes to row 0. For example, if each
-                ' of three shares of a 100,00 bill comes back as 33,33, the sum 99,99 is 0,01
-                ' short and row 0 ends at 33,34. A sum above the total is left as it is.
-                If c_double(valorTotal) < c_double(valorConta) Then
+                ' A shortfall or an excess is corrected, and it always goes to row 0. For example, if
+                ' each of three shares of a 100,00 bill comes back as 33,33, the sum 99,99 is 0,01
+                ' short and row 0 ends at 33,34; three shares of 66,67 for 200,00 are 0,01 over and
+                ' row 0 ends at 66,66.
+                If c_double(valorTotal) <> c_double(valorConta) Then
                     ds_Pagamento.Tables(0).Rows(0)("Valor") = c_double(moeda(ds_Pagamento.Tables(0).Rows(0)("Valor") + c_double(moeda(c_double(valorConta) - c_double(valorTotal)))))
                 End If
-                If c_double(valorAcrescimoTotal) < c_double(valorAcrescimo) Then
+                If c_double(valorAcrescimoTotal) <> c_double(valorAcrescimo) Then
                     ds_Pagamento.Tables(0).Rows(0)("ValorAcrescimo") = c_double(moeda(ds_Pagamento.Tables(0).Rows(0)("ValorAcrescimo") + c_double(moeda(c_double(valorAcrescimo) - c_double(valorAcrescimoTotal)))))
                 End If
                 Me.GridControl1.DataSource = Me.ds_Pagamento.Tables(0)
