@@ -1250,7 +1250,8 @@ Public Class FRM_Pagamento_Varios_Cartoes_Tickets
     Private Sub txtValor12_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor12.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
-                If cboCartaoTicket12.Visible = False Then
+                ' Row 12 is the last row, so Enter finishes the split whenever it is shown.
+                If cboCartaoTicket12.Visible = True Then
                     FinalizaParcelamento()
                     e.Handled = False
                     Exit Sub
