@@ -115,8 +115,8 @@ Public Class FRM_PesquisaMarketing
             Exit Function
         End If
 
-        ' Only the upper bound is checked here, and a score of exactly 10 passes.
-        If Util.Conversoes.Converters.CDblMister(txtNota.Text) > 10 Then
+        ' Scores from 0 to 10 pass; a negative score or one above 10 is refused.
+        If Util.Conversoes.Converters.CDblMister(txtNota.Text) > 10 OrElse Util.Conversoes.Converters.CDblMister(txtNota.Text) < 0 Then
 
             MsgBox("Notas até 10 !", MsgBoxStyle.Information, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
             txtNota.Focus()
