@@ -552,8 +552,8 @@ Partial Public Class FRM_Procura_Cartoes_Portaria
 
                     'Traz os campos[Nome Cliente].[Valor Consumação],[Preço]  referente ao cartao  que esta sendo gerado            
                     If FuncoesDados.ComCLS.ProcuraCampoBD5("Nome Cliente", "Valor Consumação", "Preço", "", "", Configuracoes.Config.ConexaoDados, "SELECT G.[Nome Cliente], G.[Valor Consumação], M.[Preço] " & _
-                       "FROM [Cartoes Gerados] G LEFT OUTER JOIN [Movimentação] M ON G.[Cartão] = M.[Mesa] " & _
-                       "WHERE G.[Cartão] = " + FuncoesDados.crtNumero(arzCartao) + " AND M.[Preço] <> 0 " & _
+                       "FROM [Cartoes Gerados] G LEFT OUTER JOIN [Movimentação] M ON G.[Cartão] = M.[Mesa] AND M.[Preço] <> 0 " & _
+                       "WHERE G.[Cartão] = " + FuncoesDados.crtNumero(arzCartao) + " " & _
                        "ORDER BY M.[Data/Hora]", False) = False Then
                         Exit Function
                     End If
