@@ -1404,7 +1404,7 @@ Partial Class FRM_RelatorioCardapio
         Me.ColIPI.AppearanceHeader.Options.UseTextOptions = True
         Me.ColIPI.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
         Me.ColIPI.Caption = "IPI"
-        Me.ColIPI.DisplayFormat.FormatString = "{0;n2}"
+        Me.ColIPI.DisplayFormat.FormatString = "{0:n2}"
         Me.ColIPI.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ColIPI.FieldName = "IPI"
         Me.ColIPI.Name = "ColIPI"
@@ -1430,7 +1430,7 @@ Partial Class FRM_RelatorioCardapio
         Me.ColReducaoICMS.AppearanceHeader.Options.UseTextOptions = True
         Me.ColReducaoICMS.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
         Me.ColReducaoICMS.Caption = "ICMS"
-        Me.ColReducaoICMS.DisplayFormat.FormatString = "{0;n2}"
+        Me.ColReducaoICMS.DisplayFormat.FormatString = "{0:n2}"
         Me.ColReducaoICMS.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ColReducaoICMS.FieldName = "Redução ICMS"
         Me.ColReducaoICMS.Name = "ColReducaoICMS"
