@@ -143,6 +143,26 @@ Public Class Vendas2Tests
         Assert.Equal(101D, parcelas.Sum())
     End Sub
 
+    ' Several cards (the payment's several-types option): 200,00 over three cards is shared out
+    ' in cents, the shares adding up to the account, not one cent over it
+    <Fact>
+    Public Sub TresCartoesSomamOTotal()
+        Dim valores As New List(Of Decimal)
+        Dim mensagens = Tela.Abre(Of FRM_Pagamento_Mais_de_Um_Cartao_Ticket)(
+            Sub()
+                Dim divide As New FRM_Pagamento_Mais_de_Um_Cartao_Ticket
+                divide.linhas = "3" : divide.tela = "Cartão" : divide.valorConta = "200,00" : divide.valorCupom = "200,00"
+                divide.valorAcrescimo = "0" : divide.ValorDinheiro = "0"
+                divide.ShowDialog()
+            End Sub,
+            Sub(t)
+                Dim pagamentos = CType(Membro(t, "ds_Pagamento"), DataSet).Tables(0)
+                valores.AddRange(pagamentos.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Valor"))))
+            End Sub)
+        Assert.True(valores.Count = 3, String.Join(" / ", mensagens))
+        Assert.Equal(200D, valores.Sum())
+    End Sub
+
     ' The online sales view (Manutenção ▸ Vendas On Line ▸ Balcão) lists the terminal
     ' with a counter sale open and, chosen, its items' total
     <Fact>
