@@ -338,7 +338,7 @@ Partial Public Class FRM_RelatorioComposicoes
                 footerArea.LineAlignment = BrickAlignment.Near
                 headerFooter = New PageHeaderFooter(Nothing, footerArea)
                 FuncoesDados.Figura = CType(PictureBox1.Image, Bitmap)
-                pcl.PageHeaderFooter = gr
+                pcl.PageHeaderFooter = headerFooter
 
                 pcl.Margins.Bottom = 70
                 pcl.Margins.Top = 110
@@ -377,7 +377,7 @@ Partial Public Class FRM_RelatorioComposicoes
                 footerArea.LineAlignment = BrickAlignment.Near
                 headerFooter = New PageHeaderFooter(Nothing, footerArea)
                 FuncoesDados.Figura = CType(PictureBox1.Image, Bitmap)
-                pcl.PageHeaderFooter = gr
+                pcl.PageHeaderFooter = headerFooter
 
                 pcl.Margins.Bottom = 70
                 pcl.Margins.Top = 100
