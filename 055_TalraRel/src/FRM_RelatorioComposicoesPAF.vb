@@ -192,6 +192,8 @@ Public Class FRM_RelatorioComposicoesPAF
             printableLink.CreateDocument()
 
             printableLink.ShowPreviewDialog()
+            printableLink.PrintingSystem.Dispose()
+            printableLink.Dispose()
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
