@@ -144,6 +144,7 @@ Partial Public Class FRM_RelatorioComprasProdutosDiarias
             ' On a failed load, Filtrar returns False and the previous grid content is not
             ' restored.
             If CarregaGridTotalLocal(ConexaoFuncoesDados, GridControl1, Comando, UsarCLS.TemWEB) = False Then
+                PbAguarde.Visible = False
                 Me.Cursor = Cursors.Default
                 Exit Function
             End If
