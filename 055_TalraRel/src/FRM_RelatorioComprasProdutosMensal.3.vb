@@ -276,7 +276,7 @@ Partial Public Class FRM_RelatorioComprasProdutosMensal
                 Figura = PictureBox1.Image
 
 
-                Link.PageHeaderFooter = tabe
+                Link.PageHeaderFooter = Hard
                 Link.Margins.Bottom = 70
                 Link.Margins.Top = 110
                 Link.Margins.Left = 10
@@ -496,6 +496,7 @@ Partial Public Class FRM_RelatorioComprasProdutosMensal
 
         ' If the grid load fails, the method stops here without showing the "no records" message.
         If Not CarregaGridTotalLocal(ConexaoFuncoesDados, GridControl2, Seleciona, UsarCLS.TemWEB) Then
+            PbAguarde.Visible = False
             Me.Cursor = Cursors.Default
             Exit Function
         End If
