@@ -153,6 +153,7 @@ Public Class FRM_RelatorioComprasProdutosDiarias
             FuncoesDados.Grava_Arquivo_Texto("c:\ms\misterchefnet\comando.txt", Seleciona)
 
             If Not FuncoesDados.CarregaGridTotalLocal(FuncoesDados.ConexaoFuncoesDados, GridControl1, Seleciona, ClassesMisterChefNet.Configuracoes.Config.TemWEB) Then
+                lblAguarde.Visible = False
                 Me.Cursor = Cursors.Default
                 Exit Function
 
