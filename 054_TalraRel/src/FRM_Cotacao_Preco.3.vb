@@ -298,7 +298,7 @@ Partial Public Class FRM_Cotacao_Preco
                 ' Figura and TituloRelatorio are set before CreateDocument, which raises the
                 ' header-area event.
                 FuncoesDados.Figura = PictureBox1.Image
-                objLink.PageHeaderFooter = objGraphics
+                objLink.PageHeaderFooter = pageHeader
                 ' Margins are in hundredths of an inch. The larger top margin leaves room for the
                 ' inner page header.
                 objLink.Margins.Bottom = 70
