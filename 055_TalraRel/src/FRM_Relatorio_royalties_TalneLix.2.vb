@@ -297,7 +297,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
             Dim phf As DevExpress.XtraPrinting.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, footer)
             Dim phfheader As DevExpress.XtraPrinting.BrickGraphics
             Figura = PictureBox1.Image
-            link.PageHeaderFooter = phfheader
+            link.PageHeaderFooter = phf
             link.Margins.Bottom = 70 : link.Margins.Top = 110
             link.CreateDocument() : link.ShowPreviewDialog()
             PrintRelatorio = True
