@@ -612,7 +612,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             FuncoesDados.Figura = PictureBox1.Image
 
             Dim pg As DevExpress.XtraPrinting.BrickGraphics
-            RelatoriosTodos.PageHeaderFooter = pg
+            RelatoriosTodos.PageHeaderFooter = PageHeaderFooter1
             RelatoriosTodos.Margins.Bottom = 70
             RelatoriosTodos.Margins.Top = 100
             RelatoriosTodos.CreateDocument()
