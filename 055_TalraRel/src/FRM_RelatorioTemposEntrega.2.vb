@@ -367,7 +367,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
             PF.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             PGH = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PF)
             Figura = PictureBox1.Image
-            Link1.PageHeaderFooter = brick
+            Link1.PageHeaderFooter = PGH
             ' The top margin leaves room for the header area that Link_CreatePageHeaderArea draws.
             Link1.Margins.Bottom = 70
             Link1.Margins.Top = 110
@@ -406,7 +406,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
             PF.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             PGH = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PF)
             Figura = PictureBox1.Image
-            Link1.PageHeaderFooter = brick
+            Link1.PageHeaderFooter = PGH
             Link1.Margins.Bottom = 70
             Link1.Margins.Top = 100
             Link1.CreateDocument()
