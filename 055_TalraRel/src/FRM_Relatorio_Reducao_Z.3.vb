@@ -309,7 +309,7 @@ Partial Public Class FRM_Relatorio_Reducao_Z
             pageHF = New PageHeaderFooter(Nothing, pfaTemp)
 
             FuncoesDados.Figura = PictureBox1.Image
-            link1.PageHeaderFooter = Imp
+            link1.PageHeaderFooter = pageHF
             link1.Margins.Bottom = 70
             link1.Margins.Top = 110
             '------------------------------
