@@ -456,7 +456,7 @@ Partial Public Class FRM_RelatorioContasaPagar
             Dim phf As PageHeaderFooter = New PageHeaderFooter(Nothing, pageFooterArea1)
             Figura = PictureBox1.Image
 
-            link.PageHeaderFooter = Grafico
+            link.PageHeaderFooter = phf
             link.Margins.Bottom = 70
             link.Margins.Top = 110
             link.Margins.Left = 10
