@@ -42,7 +42,7 @@ Partial Public Class FRM_Visualiza_Cupons
             Figura = CType(PictureBox1.Image, Bitmap)
 
             'Definição do Cabeçalho do Relatório
-            printLink.PageHeaderFooter = graficos
+            printLink.PageHeaderFooter = footer
             printLink.Margins.Left = 27
             printLink.Margins.Right = 27
             printLink.Margins.Bottom = 70
