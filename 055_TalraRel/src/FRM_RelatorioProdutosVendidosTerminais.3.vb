@@ -401,7 +401,7 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
 
             Dim PageHeaderFooter1 As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PageFooterArea1)
             Figura = Me.PictureBox1.Image
-            Link1.PageHeaderFooter = headerFooter
+            Link1.PageHeaderFooter = PageHeaderFooter1
             ' The top margin is larger than the bottom one to leave room for the page header area.
             Link1.Margins.Bottom = 70
             Link1.Margins.Top = 110
