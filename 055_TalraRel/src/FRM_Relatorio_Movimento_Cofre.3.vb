@@ -370,7 +370,7 @@ Partial Public Class FRM_Relatorio_Movimento_Cofre
             Figura = PictureBox1.Image
 
             Dim Grafico As BrickGraphics = Nothing
-            link.PageHeaderFooter = Grafico
+            link.PageHeaderFooter = myPageHeaderFooter
 
             ' XtraPrinting margins are in hundredths of an inch, so the top is 1.1 in and each
             ' side 0.27 in.
