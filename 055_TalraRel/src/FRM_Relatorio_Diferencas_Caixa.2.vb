@@ -404,7 +404,7 @@ Partial Public Class FRM_Relatorio_Diferencas_Caixa
             pageFooterArea1.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
             pageHeaderFooter1 = New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, pageFooterArea1)
             Figura = PictureBox1.Image
-            PrintableComponentLink1.PageHeaderFooter = ImageControl1
+            PrintableComponentLink1.PageHeaderFooter = pageHeaderFooter1
             ' Margins are in hundredths of an inch. The top margin is larger to leave room for the
             ' page header.
             PrintableComponentLink1.Margins.Bottom = 70
