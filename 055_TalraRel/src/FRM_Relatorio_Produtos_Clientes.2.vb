@@ -359,7 +359,7 @@ Partial Public Class FRM_Relatorio_Produtos_Clientes
 
             Dim hf As PageHeaderFooter = New PageHeaderFooter(Nothing, pfHF)
             Figura = CType(PictureBox1.Image, System.Drawing.Bitmap)
-            link1.PageHeaderFooter = header
+            link1.PageHeaderFooter = hf
             link1.Margins.Bottom = 70
             ' The top margin is larger than the bottom one to leave room for that header.
             link1.Margins.Top = 110
