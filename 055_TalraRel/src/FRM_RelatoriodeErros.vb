@@ -281,7 +281,7 @@ Public Class FRM_RelatoriodeErros
 
             Figura = PictureBox1.Image
 
-            pcl.PageHeaderFooter = newHeaderArea
+            pcl.PageHeaderFooter = myHeaderFooter
 
             ' Margins are in hundredths of an inch, so 110 top and 70 bottom give 1.1 in and 0.7
             ' in.
