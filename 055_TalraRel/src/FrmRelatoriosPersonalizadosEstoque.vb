@@ -168,7 +168,7 @@ Public Class FrmRelatoriosPersonalizadosEstoque
             ' throw, and the Catch below reports it.
             Figura = CType(PictureBox1.Image, Bitmap)
 
-            PrintableComponentLink.PageHeaderFooter = gr
+            PrintableComponentLink.PageHeaderFooter = headerFooter
             PrintableComponentLink.Margins.Bottom = 70
             PrintableComponentLink.Margins.Top = 110
 
