@@ -572,7 +572,7 @@ Public Class FRM_Calendario_Contas
             Dim phf As New DevExpress.XtraPrinting.PageHeaderFooter(Nothing, PagAreaFooter)
             Figura = PictureBox1.Image
 
-            Link.PageHeaderFooter = BrickGraphics
+            Link.PageHeaderFooter = phf
 
             ' Margins are in hundredths of an inch: 1.1 at the top, 0.7 at the bottom and 0.1 at
             ' the sides.
