@@ -1162,7 +1162,7 @@ Public Class FRM_Pagamento_Varios_Cartoes_Tickets
     Private Sub txtValor8_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor8.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
-                If cboCartaoTicket8.Visible = False Then
+                If cboCartaoTicket9.Visible = False Then
                     FinalizaParcelamento()
                     e.Handled = False
                     Exit Sub
@@ -1184,7 +1184,7 @@ Public Class FRM_Pagamento_Varios_Cartoes_Tickets
     Private Sub txtValor9_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor9.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
-                If cboCartaoTicket9.Visible = False Then
+                If cboCartaoTicket10.Visible = False Then
                     FinalizaParcelamento()
                     e.Handled = False
                     Exit Sub
@@ -1206,7 +1206,7 @@ Public Class FRM_Pagamento_Varios_Cartoes_Tickets
     Private Sub txtValor10_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor10.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
-                If cboCartaoTicket10.Visible = False Then
+                If cboCartaoTicket11.Visible = False Then
                     FinalizaParcelamento()
                     e.Handled = False
                     Exit Sub
@@ -1228,7 +1228,7 @@ Public Class FRM_Pagamento_Varios_Cartoes_Tickets
     Private Sub txtValor11_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor11.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
-                If cboCartaoTicket11.Visible = False Then
+                If cboCartaoTicket12.Visible = False Then
                     FinalizaParcelamento()
                     e.Handled = False
                     Exit Sub
