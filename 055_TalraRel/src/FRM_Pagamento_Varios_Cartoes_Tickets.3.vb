@@ -483,7 +483,7 @@ Partial Public Class FRM_Pagamento_Varios_Cartoes_Tickets
 
     Private Sub txtValor7_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor7.KeyDown
         Try
-            If e.KeyCode = Keys.Enter AndAlso cbCartaoTicket7.Visible = False Then
+            If e.KeyCode = Keys.Enter AndAlso cbCartaoTicket8.Visible = False Then
                 FinalizaParcelamento()
                 e.Handled = False
                 Exit Sub
@@ -499,7 +499,7 @@ Partial Public Class FRM_Pagamento_Varios_Cartoes_Tickets
 
     Private Sub txtValor8_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor8.KeyDown
         Try
-            If e.KeyCode = Keys.Enter AndAlso cbCartaoTicket8.Visible = False Then
+            If e.KeyCode = Keys.Enter AndAlso cbCartaoTicket9.Visible = False Then
                 FinalizaParcelamento()
                 e.Handled = False
                 Exit Sub
@@ -515,7 +515,7 @@ Partial Public Class FRM_Pagamento_Varios_Cartoes_Tickets
 
     Private Sub txtValor9_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor9.KeyDown
         Try
-            If e.KeyCode = Keys.Enter AndAlso cbCartaoTicket9.Visible = False Then
+            If e.KeyCode = Keys.Enter AndAlso cbCartaoTicket10.Visible = False Then
                 FinalizaParcelamento()
                 e.Handled = False
                 Exit Sub
@@ -531,7 +531,7 @@ Partial Public Class FRM_Pagamento_Varios_Cartoes_Tickets
 
     Private Sub txtValor10_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor10.KeyDown
         Try
-            If e.KeyCode = Keys.Enter AndAlso cbCartaoTicket10.Visible = False Then
+            If e.KeyCode = Keys.Enter AndAlso cbCartaoTicket11.Visible = False Then
                 FinalizaParcelamento()
                 e.Handled = False
                 Exit Sub
@@ -547,7 +547,7 @@ Partial Public Class FRM_Pagamento_Varios_Cartoes_Tickets
 
     Private Sub txtValor11_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor11.KeyDown
         Try
-            If e.KeyCode = Keys.Enter AndAlso cbCartaoTicket11.Visible = False Then
+            If e.KeyCode = Keys.Enter AndAlso cbCartaoTicket12.Visible = False Then
                 FinalizaParcelamento()
                 e.Handled = False
                 Exit Sub
