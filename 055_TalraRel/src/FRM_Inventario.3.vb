@@ -423,7 +423,7 @@ Partial Public Class FRM_Inventario
     End Function
 
     Private Sub CalculaLinha(ByVal Linha As Integer)
-        UsarCLS.RotinaErro = "CancelaRowLista"
+        UsarCLS.RotinaErro = "CalculaLinha"
         Try
             GridView2.SetRowCellValue(Linha, "Diferença", CDbl2(CStr(GridView2.GetRowCellValue(Linha, "Quantidade Contada"))) - CDbl2(CStr(GridView2.GetRowCellValue(Linha, "Quantidade Atual"))))
             GridView2.SetRowCellValue(Linha, "Valor", CDbl2(CStr(GridView2.GetRowCellValue(Linha, "Diferença"))) * CDbl2(CStr(GridView2.GetRowCellValue(Linha, "Preço Unitário"))))
