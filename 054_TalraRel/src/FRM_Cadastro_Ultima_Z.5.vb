@@ -229,7 +229,6 @@ Partial Public Class FRM_Cadastro_Ultima_Z
             If SeVazio(lines) Then
                 arzRow = (GridView2.RowCount - 1)
                 lines = GridView2.GetRowCellDisplayText(arzRow, "ID")
-                GridView2.FocusedRowHandle = arzRow
             End If
             GridView2.FocusedRowHandle = arzRow
 
