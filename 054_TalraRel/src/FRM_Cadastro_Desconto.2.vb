@@ -376,8 +376,8 @@ Partial Public Class FRM_Cadastro_Desconto
     End Function
     Private Function ValidaSubgrupoALL() As Boolean
         Try
-            ' This runs after the record is saved and before any FrmClear, so txtCodigo still
-            ' holds the record's code, also on the web path.
+            ' This runs after the record is saved and reloaded, or on the web path before
+            ' FrmClear, so txtCodigo still holds the record's code.
             If ChkTodosSubgrupos.Checked = True Then Call SubgrupoInsertALL(False)
         Catch ex As Exception
             MsgBox(ex.Message)
