@@ -274,7 +274,6 @@ Partial Public Class FRM_Cadastro_Ultima_Z
                 If SeVazio(varID) Then
                     arzRow = GridView2.RowCount - 1
                     varID = GridView2.GetRowCellDisplayText(arzRow, "ID")
-                    GridView2.FocusedRowHandle = arzRow
                 End If
                 GridView2.FocusedRowHandle = arzRow
                 If Not SelecionaRegistro(varID, False) Then Return False
