@@ -693,7 +693,8 @@ Public Class FRM_Cadastro_Unidade
     End Sub
 
     ''' <summary>
-    ''' Returns True only when the stored procedure reports the sigla in use by a product.
+    ''' Returns True when the stored procedure reports the sigla in use by a product, or when the
+    ''' check fails, so a unit is not deleted unchecked.
     ''' </summary>
     Private Function usando(ByVal sigla As String) As Boolean
         Try
