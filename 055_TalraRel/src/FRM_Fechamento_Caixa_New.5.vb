@@ -412,7 +412,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
                 If GridView2.GetRowCellDisplayText(i, "Tipo Pagamento") = "SANGRIA DINHEIRO" Then
                     valorDinheiro = c_double(GridView2.GetRowCellDisplayText(i, "Valor Apurado"))
                 End If
-                If GridView2.GetRowCellDisplayText(i, "Tipo Pagamento") = "DINHEIRO" Then
+                If GridView2.GetRowCellDisplayText(i, "Tipo Pagamento") = "DINHEIRO" AndAlso GridView2.GetRowCellValue(i, "Retirada") = False Then
                     temDinheiro = True
                 End If
             Next
