@@ -298,6 +298,8 @@ Public Class Vendas3Tests
             Sub(t)
                 CType(Membro(t, "txtCartao"), Control).Text = CStr(Cartao)
                 t.GetType().GetMethod("CarregaNumero", Flags).Invoke(t, {True})
+                ' the card's empty cover-charge flag is read and locked, not stopped on a conversion error
+                Assert.False(CType(Membro(t, "chkCobrarConsumacao"), Control).Enabled)
                 CType(Membro(t, "chkHomem"), Object).Checked = True
                 t.GetType().GetMethod("CartaoFinaliza", Flags).Invoke(t, Nothing)
                 CType(Membro(t, "txtNome"), Control).Text = "TESTE I28B PORTARIA"
@@ -309,20 +311,5 @@ Public Class Vendas3Tests
         Assert.True(CStr(If(cartoes.Rows(0)("Nome Cliente"), "")) = "TESTE I28B PORTARIA", String.Join(" / ", mensagens))
         Assert.Equal("99285001", CStr(cartoes.Rows(0)("RG")))
         Assert.True(CBool(cartoes.Rows(0)("Passou Portaria")))
-    End Sub
-
-    ' A generated card whose cover-charge flag is empty, read at the door: the lookup goes on to
-    ' lock the flag and fill the charges instead of stopping on a conversion error
-    <Fact>
-    Public Sub PortariaCartaoSemConsumacaoCarregado()
-        Ambiente.Consulta("INSERT INTO [Cartoes Gerados] ([Cartão], [Homem], [Limite], [Passou Portaria]) VALUES (" & Cartao & ", '1', 100, 0)")
-        Dim livre As Boolean = True
-        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Portaria)(Sub() FuncoesDados.TelaPortaria(),
-            Sub(t)
-                CType(Membro(t, "txtCartao"), Control).Text = CStr(Cartao)
-                t.GetType().GetMethod("CarregaNumero", Flags).Invoke(t, {True})
-                livre = CType(Membro(t, "chkCobrarConsumacao"), Control).Enabled
-            End Sub)
-        Assert.False(livre, String.Join(" / ", mensagens))
     End Sub
 End Class
