@@ -103,19 +103,7 @@ Public Class CaixaTests
         Ambiente.Consulta("Execute Abertura_Caixa_Inserir '" & Now.AddMinutes(-5).ToString("yyyy-MM-dd HH:mm:ss") & "', 0, 120, 'TESTE CAIXA', 1, 9, '" & Config.ConsultaNomePC.Replace("'", "''") & "'")
         ' the folder the installation leaves for the closing tapes
         IO.Directory.CreateDirectory("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos")
-        Dim tela As New FRM_Fechamento_Caixa_New
-        Dim fechado As Boolean
-        Dim relogio As New Timer With {.Interval = 300}
-        AddHandler relogio.Tick, Sub()
-                                     If Not tela.Visible Then Return
-                                     relogio.Stop()
-                                     fechado = tela.finaliza(True, False)
-                                     tela.Close()
-                                 End Sub
-        relogio.Start()
-        Dim mensagens = Respondendo(Sub() tela.ShowDialog())
-        relogio.Dispose()
-        Assert.True(fechado, String.Join(" / ", mensagens))
+        Finaliza()
         Dim fechamento = Ambiente.Consulta("SELECT [Nº Fechamento], [Finalizado], [Troco] FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9")
         Assert.Equal(1, fechamento.Rows.Count)
         Assert.True(CBool(fechamento.Rows(0)("Finalizado")))
@@ -156,19 +144,7 @@ Public Class CaixaTests
         Ambiente.Consulta("INSERT INTO [Caixa Local] ([Nº Cupom], [tipo pagamento], [valor total], [Valor Apurado], [sangria], [nº caixa], [Loja], [Informativo_Cancelamento]) VALUES (99909, 'DINHEIRO', 100, 70, 0, '9', 1, 0), (99909, 'SANGRIA DINHEIRO', 30, 30, 1, '9', 1, 0)")
         IO.Directory.CreateDirectory("C:/Ms/MisterChefNet/PDV/Dados/Fechamentos/Impressos")
         Config.ConfigUsuarioNome = "TESTE CAIXA"
-        Dim tela As New FRM_Fechamento_Caixa_New
-        Dim fechado As Boolean
-        Dim relogio As New Timer With {.Interval = 300}
-        AddHandler relogio.Tick, Sub()
-                                     If Not tela.Visible Then Return
-                                     relogio.Stop()
-                                     fechado = tela.finaliza(True, False)
-                                     tela.Close()
-                                 End Sub
-        relogio.Start()
-        Dim mensagens = Respondendo(Sub() tela.ShowDialog())
-        relogio.Dispose()
-        Assert.True(fechado, String.Join(" / ", mensagens))
+        Finaliza()
         Dim recebido = Ambiente.Consulta("SELECT SUM([Valor Líquido]) FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA' AND [Nº Caixa] = 9").Rows(0)(0)
         Assert.Equal(100D, CDec(recebido))
     End Sub
@@ -270,6 +246,23 @@ Public Class CaixaTests
             Config.Config_Perifericos_Serie_ECF = serie
             Config.Config_Perifericos_EmitirZ_Fechamento_Caixa = emiteZ
         End Try
+    End Sub
+
+    ' opens the closing and finalises it as its confirm button does, answering its messages
+    Private Shared Sub Finaliza()
+        Dim tela As New FRM_Fechamento_Caixa_New
+        Dim fechado As Boolean
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     If Not tela.Visible Then Return
+                                     relogio.Stop()
+                                     fechado = tela.finaliza(True, False)
+                                     tela.Close()
+                                 End Sub
+        relogio.Start()
+        Dim mensagens = Respondendo(Sub() tela.ShowDialog())
+        relogio.Dispose()
+        Assert.True(fechado, String.Join(" / ", mensagens))
     End Sub
 
     ' runs acao, answering each message box with its default button (the screens stay open), and

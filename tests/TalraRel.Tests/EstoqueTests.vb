@@ -50,8 +50,9 @@ Public Class EstoqueTests
         CType(Tela.Membro(o, nome), Control).Text = texto
     End Sub
 
-    ''' <summary>Picks an order in the pending-orders list the receipt opens modal.</summary>
-    Private Shared Function EscolhePedido(ByVal numero As String) As Timer
+    ''' <summary>Picks an order in the pending-orders list the receipt opens modal (or, with
+    ''' another menu button, acts on it there and closes the list).</summary>
+    Private Shared Function EscolhePedido(ByVal numero As String, Optional ByVal botao As String = "btnMenuSelecionar") As Timer
         Dim relogio As New Timer With {.Interval = 150}
         AddHandler relogio.Tick, Sub()
                                      Dim lista = Application.OpenForms.OfType(Of FRM_Lista_Pedidos_Compras)().FirstOrDefault()
@@ -61,7 +62,8 @@ Public Class EstoqueTests
                                      For i = 0 To grade.DataRowCount - 1
                                          If CInt(grade.GetRowCellValue(i, "Nº Pedido")) = CInt(numero) Then grade.FocusedRowHandle = i
                                      Next
-                                     Tela.Clica(lista, "btnMenuSelecionar")
+                                     Tela.Clica(lista, botao)
+                                     If lista.Visible Then lista.Close()
                                  End Sub
         relogio.Start()
         Return relogio
@@ -140,22 +142,11 @@ Public Class EstoqueTests
         Ambiente.Consulta("INSERT INTO [Pedidos Compras] ([Nº Pedido], [Data Pedido], [Data Entrega], [Código Produto], [Produto], [Quantidade Pedido], [Quantidade Entregue], [Fornecedor], [Código Fornecedor], [Preço], [Valor], [Valor IPI], [Loja], [Grupo], [Subgrupo]) " &
                           "VALUES (" & Pedido & ", GETDATE(), GETDATE(), " & Produto1 & ", 'TESTE I31', 10, 0, '" & Fornecedor & "', " & CodigoFornecedor & ", 3, 30, 0, 1, 'TESTE I31 GRUPO', 'TESTE I31 SUBGRUPO')")
         If FuncoesDados.FRM_Compras.IsDisposed Then FuncoesDados.FRM_Compras = New FRM_Entrada_Compras
-        Dim exclui As New Timer With {.Interval = 150}
-        AddHandler exclui.Tick, Sub()
-                                    Dim lista = Application.OpenForms.OfType(Of FRM_Lista_Pedidos_Compras)().FirstOrDefault()
-                                    If lista Is Nothing OrElse Not lista.Visible Then Return
-                                    exclui.Stop()
-                                    Dim grade = CType(Tela.Membro(lista, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
-                                    For i = 0 To grade.DataRowCount - 1
-                                        If CInt(grade.GetRowCellValue(i, "Nº Pedido")) = CInt(Pedido) Then grade.FocusedRowHandle = i
-                                    Next
-                                    Tela.Clica(lista, "btnMenuEliminar")
-                                    If lista.Visible Then lista.Close()
-                                End Sub
+        Dim exclui As Timer = Nothing
         Dim mensagens = Tela.Abre(Of FRM_Entrada_Compras)(
             Sub() FuncoesDados.FRM_Compras.ShowDialog(),
             Sub(t)
-                exclui.Start()
+                exclui = EscolhePedido(Pedido, "btnMenuEliminar")
                 Tela.Clica(t, "btnMenuOperacoesPedidosPendentes")
             End Sub)
         exclui.Dispose()

@@ -88,14 +88,7 @@ Public Class FiscalTests
         Config.ConfigDataCaixa = Today.ToShortDateString()
         Config.ConfigUsuarioNomeProvisorio = "ADMINISTRADOR"
         Dim achadas As Integer = -1
-        Dim justificativa As New Timer With {.Interval = 200}
-        AddHandler justificativa.Tick, Sub()
-                                           For Each tela In Application.OpenForms.OfType(Of FRM_Cancelamento_NFe)().Where(Function(f) f.Visible).ToList()
-                                               CType(Membro(tela, "txtJustificativa"), TextBox).Text = "cliente desistiu da compra"
-                                               CType(Membro(tela, "btnMenuSeleciona"), DevExpress.XtraEditors.SimpleButton).PerformClick()
-                                           Next
-                                       End Sub
-        justificativa.Start()
+        Dim justificativa = Justifica()
         Try
             Dim mensagens = Tela.Abre(Of FRM_Consulta_NFe)(Sub() Call New FRM_Consulta_NFe().ShowDialog(),
                 Sub(t)
@@ -131,14 +124,7 @@ Public Class FiscalTests
                           "VALUES (1, CONVERT(date, GETDATE()), GETDATE(), 1, 93044, 1, '35261211222333000181550010000930441000930449', 'N', 93002, '11444777000161', 80, '" & guid & "', 9301)")
         Config.ConfigDataCaixa = Today.ToShortDateString()
         Config.ConfigUsuarioNomeProvisorio = "ADMINISTRADOR"
-        Dim justificativa As New Timer With {.Interval = 200}
-        AddHandler justificativa.Tick, Sub()
-                                           For Each tela In Application.OpenForms.OfType(Of FRM_Cancelamento_NFe)().Where(Function(f) f.Visible).ToList()
-                                               CType(Membro(tela, "txtJustificativa"), TextBox).Text = "cliente desistiu"
-                                               CType(Membro(tela, "btnMenuSeleciona"), DevExpress.XtraEditors.SimpleButton).PerformClick()
-                                           Next
-                                       End Sub
-        justificativa.Start()
+        Dim justificativa = Justifica()
         Try
             Tela.Abre(Of FRM_Consulta_NFe)(Sub() Call New FRM_Consulta_NFe().ShowDialog(),
                 Sub(t)
@@ -216,6 +202,19 @@ Public Class FiscalTests
     ' cancelled and discounts (21 columns)
     Private Shared ReadOnly BasesTP As String = String.Join(", ", Enumerable.Range(1, 16).Select(Function(n) "[Base Calculo TP " & n.ToString("00") & "]")) &
         ", [Totalizador de Substituicao Tributaria de ICMS], [Totalizador de Insencao de ICMS], [Totalizador de Nao Incidencia de ICMS], [Totalizador de Cancelamentos em ICMS], [Totalizador de Descontos em ICMS]"
+
+    ' answers the cancellation's justification screen, once it is shown
+    Private Shared Function Justifica() As Timer
+        Dim justificativa As New Timer With {.Interval = 200}
+        AddHandler justificativa.Tick, Sub()
+                                           For Each tela In Application.OpenForms.OfType(Of FRM_Cancelamento_NFe)().Where(Function(f) f.Visible).ToList()
+                                               CType(Membro(tela, "txtJustificativa"), TextBox).Text = "cliente desistiu da compra"
+                                               CType(Membro(tela, "btnMenuSeleciona"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                                           Next
+                                       End Sub
+        justificativa.Start()
+        Return justificativa
+    End Function
 
     ' The SINTEGRA file of a month as report 35's screen writes it, line by line, for the
     ' store's CNPJ and IE (the licence holder's data, as a passed licence check leaves it)

@@ -64,12 +64,7 @@ Public Class VisualizaTests
         Dim mensagens = Tela.Abre(Of FRM_Visualiza_Caixas)(Sub() TelaVisualizaCaixas(False),
             Sub(t)
                 ' the screen reads the registers from its timer, once shown
-                Dim grade = CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
-                Dim ate = Date.Now.AddSeconds(20)
-                While grade.DataRowCount = 0 AndAlso Date.Now < ate
-                    Application.DoEvents()
-                    Threading.Thread.Sleep(50)
-                End While
+                Dim grade = GradeComLinhas(t)
                 For i = 0 To grade.DataRowCount - 1
                     If CStr(grade.GetRowCellValue(i, "Caixa")) = "localhost" Then dinheiro = grade.GetRowCellValue(i, "Dinheiro")
                 Next
@@ -88,12 +83,7 @@ Public Class VisualizaTests
         Dim faturamento As Object = Nothing
         Dim mensagens = Tela.Abre(Of FRM_Visualiza_Resumo)(Sub() TelaVisualizaResumo(False),
             Sub(t)
-                Dim grade = CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
-                Dim ate = Date.Now.AddSeconds(20)
-                While grade.DataRowCount = 0 AndAlso Date.Now < ate
-                    Application.DoEvents()
-                    Threading.Thread.Sleep(50)
-                End While
+                Dim grade = GradeComLinhas(t)
                 If grade.DataRowCount = 1 Then faturamento = grade.GetRowCellValue(0, "Faturamento")
             End Sub)
         Dim soma = CDec(Ambiente.Consulta("SELECT SUM([valor total]) FROM [Caixa Local] WHERE [sangria] = 0 AND [repique] = 0 AND [crédito pendura] = 0").Rows(0)(0)) *
@@ -114,12 +104,7 @@ Public Class VisualizaTests
         Try
             Dim mensagens = Tela.Abre(Of FRM_Visualiza_Resumo)(Sub() TelaVisualizaResumo(False),
                 Sub(t)
-                    Dim grade = CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
-                    Dim ate = Date.Now.AddSeconds(20)
-                    While grade.DataRowCount = 0 AndAlso Date.Now < ate
-                        Application.DoEvents()
-                        Threading.Thread.Sleep(50)
-                    End While
+                    Dim grade = GradeComLinhas(t)
                     For i = 0 To grade.DataRowCount - 1
                         If Convert.ToString(grade.GetRowCellValue(i, "Setor")) = "TESTEPESSOAS" Then pessoas = grade.GetRowCellValue(i, "Pessoas")
                     Next
@@ -132,6 +117,17 @@ Public Class VisualizaTests
         Dim caixas = CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Caixas em Uso] WHERE UPPER([Nome Caixa]) = 'LOCALHOST'").Rows(0)(0))
         Assert.Equal(5D * caixas, CDec(pessoas))
     End Sub
+
+    ' the screen's grid once it has rows, or after 20 s
+    Private Shared Function GradeComLinhas(ByVal t As Object) As DevExpress.XtraGrid.Views.Grid.GridView
+        Dim grade = CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+        Dim ate = Date.Now.AddSeconds(20)
+        While grade.DataRowCount = 0 AndAlso Date.Now < ate
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+        Return grade
+    End Function
 
     Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
         Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
