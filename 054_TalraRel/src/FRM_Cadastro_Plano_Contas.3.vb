@@ -536,16 +536,15 @@ Partial Public Class FRM_Cadastro_Plano_Contas
                 Dim indice As Integer = cbPlanos2.SelectedIndex
 
 
-                ' After a link the chosen account leaves the list, so the list shrinks by one.
-                ' When the last item was selected, the index steps back. For example, with 5 items
-                ' and index 4 selected, index 3 is reselected from the 4 that remain.
-
 
                 ' Links can only be created from a first-level account.
                 If NumeroPlano = 1 Then
                     VinculaPlano2(cbPlanos2.Text, True)
                     ' This runs after VinculaPlano2 has reloaded cbPlanos2, so the index applies
                     ' to the refreshed list.
+                    ' After a link the chosen account leaves the list, so the list shrinks by one.
+                    ' When the last item was selected, the index steps back. For example, with 5 items
+                    ' and index 4 selected, index 3 is reselected from the 4 that remain.
                     If indice + 1 > cbPlanos2.Items.Count Then
                         indice -= 1
                     End If
