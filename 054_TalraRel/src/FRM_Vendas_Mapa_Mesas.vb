@@ -165,32 +165,32 @@ Public Class FRM_Vendas_Mapa_Mesas
         Try
             Dim Contador As Integer = 0
             Using tConexao As New SqlConnection(Config.ConexaoDados), tComando As New SqlCommand("Execute MapaMesaCarregaMapa", tConexao)
-            tConexao.Open()
-            Using tDataReader As SqlDataReader = tComando.ExecuteReader
-            While tDataReader.Read
-                Contador = Contador + 1
-                Dim CodigoDestino As Integer
-                ' The status text in column 1 picks the image index in ImageList3: 0 open, 1
-                ' closed, 2 grouped, and any other status uses index 3. Reordering that image list
-                ' changes every icon.
-                Select Case tDataReader.Item(1)
-                    Case Is = "MESA ABERTA"
-                        CodigoDestino = 0
-                    Case Is = "MESA FECHADA"
-                        CodigoDestino = 1
-                    Case Is = "MESA AGRUPADA"
-                        CodigoDestino = 2
-                    Case Else
-                        CodigoDestino = 3
-                End Select
-                Dim tProduto As New ListViewItem(Trim(tDataReader.Item(0)), CodigoDestino)
-                lstMapa.Items.Add(tProduto)
-                'Limita mapas
-                If (Contador = 5000) Then
-                    Exit While
-                End If
-            End While
-            End Using
+                tConexao.Open()
+                Using tDataReader As SqlDataReader = tComando.ExecuteReader
+                    While tDataReader.Read
+                        Contador = Contador + 1
+                        Dim CodigoDestino As Integer
+                        ' The status text in column 1 picks the image index in ImageList3: 0 open, 1
+                        ' closed, 2 grouped, and any other status uses index 3. Reordering that image list
+                        ' changes every icon.
+                        Select Case tDataReader.Item(1)
+                            Case Is = "MESA ABERTA"
+                                CodigoDestino = 0
+                            Case Is = "MESA FECHADA"
+                                CodigoDestino = 1
+                            Case Is = "MESA AGRUPADA"
+                                CodigoDestino = 2
+                            Case Else
+                                CodigoDestino = 3
+                        End Select
+                        Dim tProduto As New ListViewItem(Trim(tDataReader.Item(0)), CodigoDestino)
+                        lstMapa.Items.Add(tProduto)
+                        'Limita mapas
+                        If (Contador = 5000) Then
+                            Exit While
+                        End If
+                    End While
+                End Using
             End Using
             ' Selecting the first item raises SelectedIndexChanged, which loads that item's
             ' products at once. On an empty map nothing is selected and the totals stay cleared.
