@@ -159,7 +159,7 @@ Public Class FRM_Vendas_Entrega_Mapa_1024x768
                     End If
                 End If
                 ' Calcula o Tempo
-                Dr("Tempo") = RetornaDiffHora(CStr(IIf(IsDBNull(Dr("Minutos")), 0, Dr("Minutos"))))
+                Dr("Tempo") = RetornaDiffHora(CStr(MinutosAcumulados))
                 ' A recorded Saida takes precedence over counter pickup. Values 1 and 2 map to
                 ' ImageList2 images 1 and 5 through RepositoryItemImageComboBox1, the same images
                 ' the legend uses.
