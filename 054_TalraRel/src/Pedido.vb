@@ -990,70 +990,70 @@ Public Class Pedido
 
                 '============================= Seleciona opção de onde será retirado o dinheiro =========
                 Using frmVendasCanc As FRM_Cancelamento_Vendas = New FRM_Cancelamento_Vendas
-                ' Modal. The choice is read only after the dialog closes, and
-                ' TipoCancelamento.Nenhum stops the cancellation.
-                frmVendasCanc.ShowDialog()
-                Select Case frmVendasCanc.TipoCancelamentoEscolhido
-                    Case FRM_Cancelamento_Vendas.TipoCancelamento.Nenhum
-                        processado = False
-                    Case FRM_Cancelamento_Vendas.TipoCancelamento.Sangria
-                        ' Withdraws the full order total from the register, with the order
-                        ' number in the description.
-                        processado = CaixaRealizaSangria(Config.ConexaoDadosLocal, Config.ConexaoDados, pedido.Total, ComCLS.FrmVenda, True, , , "Cancelamento do Pedido de Venda Nº " & pedido.CodigoPedido.ToString)
-                    Case FRM_Cancelamento_Vendas.TipoCancelamento.Credito
-                        Dim cmdDB1 As String = "Execute Conta_Corrente_Seleciona_Saldo "
-                        cmdDB1 &= Converters.C_numCampo(CType(pedido.CodigoCliente, String), False)
-                        cmdDB1 &= "," & Converters.C_numCampo(CType(pedido.CodigoLoja, String), False)
-
-                        If Not ComCLS.ProcuraCampoBD1("Saldo Atual", Config.ConexaoDados, cmdDB1) Then
+                    ' Modal. The choice is read only after the dialog closes, and
+                    ' TipoCancelamento.Nenhum stops the cancellation.
+                    frmVendasCanc.ShowDialog()
+                    Select Case frmVendasCanc.TipoCancelamentoEscolhido
+                        Case FRM_Cancelamento_Vendas.TipoCancelamento.Nenhum
                             processado = False
-                            Exit Try
-                        Else
-                            ' The balance read here is passed to ContaCorrenteInsert together
-                            ' with the order total.
-                            saldoAtual = Decimal.Parse(ComCLS.Retorno1)
-                        End If
+                        Case FRM_Cancelamento_Vendas.TipoCancelamento.Sangria
+                            ' Withdraws the full order total from the register, with the order
+                            ' number in the description.
+                            processado = CaixaRealizaSangria(Config.ConexaoDadosLocal, Config.ConexaoDados, pedido.Total, ComCLS.FrmVenda, True, , , "Cancelamento do Pedido de Venda Nº " & pedido.CodigoPedido.ToString)
+                        Case FRM_Cancelamento_Vendas.TipoCancelamento.Credito
+                            Dim cmdDB1 As String = "Execute Conta_Corrente_Seleciona_Saldo "
+                            cmdDB1 &= Converters.C_numCampo(CType(pedido.CodigoCliente, String), False)
+                            cmdDB1 &= "," & Converters.C_numCampo(CType(pedido.CodigoLoja, String), False)
 
-                        ' A fresh coupon number is generated for the customer credit entry.
-                        ' The credit receipt is printed only after the insert succeeds.
-                        If ComCLS.ProcuraCampos1("Nº Cupom Atual", Config.ConexaoDados, "Execute Numero_Cupom_Gera_Sequencial") Then
-                            cupom = CType(ComCLS.Retorno1, Integer)
-                            If Not ComCLS.ContaCorrenteInsert(Config.ConexaoDados, Now, Config.ConfigDataCaixa, CType(pedido.CodigoCliente, String), CType(pedido.Total, String), "0", saldoAtual, CStr(cupom), Config.CaixaNumero, ConfigLoja, ConfigLoja, Config.ConfigPeriodo, False, Config.ConfigCxUnificado, , Config.Config_Data_Movimento_ECF, False, ComCLS.NumeroBNF) Then
+                            If Not ComCLS.ProcuraCampoBD1("Saldo Atual", Config.ConexaoDados, cmdDB1) Then
                                 processado = False
-                                MsgBox("Erro ao tentar inserir dados na tabela [Conta Corrente Assinada] - Método ContaCorrenteInsert.")
                                 Exit Try
                             Else
-                                PedidoFuncoesFiscais.EmitirComprovanteCredito(pedido)
+                                ' The balance read here is passed to ContaCorrenteInsert together
+                                ' with the order total.
+                                saldoAtual = Decimal.Parse(ComCLS.Retorno1)
                             End If
-                        Else
-                            processado = False
-                        End If
-                    ' When CancelarFinanceiro is False, processado stays True and the order is
-                    ' cancelled with no financial reversal. Otherwise the conciliation row for
-                    ' the order's register and closing decides the path. Not yet conciliated
-                    ' reverses the conciliation, conciliated adjusts receivables, and no row
-                    ' found marks the register records as cancelled.
-                    Case FRM_Cancelamento_Vendas.TipoCancelamento.PorProcesso
-                        If frmVendasCanc.CancelarFinanceiro Then
-                            Dim vendaConciliada As Boolean
-                            Dim cmdDB1 As String
-                            cmdDB1 = "SELECT CONCILIADO FROM [CONCILIAÇÃO DE CAIXA] WHERE "
-                            cmdDB1 &= "[Nº Caixa] = " & pedido.NumeroCaixa.ToString
-                            cmdDB1 &= " AND [Nº Fechamento] = " & pedido.NumeroFechamento.ToString
-                            If ComCLS.ProcuraCampos1("Conciliado", Config.ConexaoDados, cmdDB1) Then
-                                ' Retorno1 is converted to Boolean at run time under Option
-                                ' Strict Off.
-                                vendaConciliada = ComCLS.Retorno1
-                                If Not vendaConciliada Then
-                                    processado = CancelaConciliacao(pedido)
+
+                            ' A fresh coupon number is generated for the customer credit entry.
+                            ' The credit receipt is printed only after the insert succeeds.
+                            If ComCLS.ProcuraCampos1("Nº Cupom Atual", Config.ConexaoDados, "Execute Numero_Cupom_Gera_Sequencial") Then
+                                cupom = CType(ComCLS.Retorno1, Integer)
+                                If Not ComCLS.ContaCorrenteInsert(Config.ConexaoDados, Now, Config.ConfigDataCaixa, CType(pedido.CodigoCliente, String), CType(pedido.Total, String), "0", saldoAtual, CStr(cupom), Config.CaixaNumero, ConfigLoja, ConfigLoja, Config.ConfigPeriodo, False, Config.ConfigCxUnificado, , Config.Config_Data_Movimento_ECF, False, ComCLS.NumeroBNF) Then
+                                    processado = False
+                                    MsgBox("Erro ao tentar inserir dados na tabela [Conta Corrente Assinada] - Método ContaCorrenteInsert.")
+                                    Exit Try
                                 Else
-                                    processado = CancelaContasReceber(pedido)
+                                    PedidoFuncoesFiscais.EmitirComprovanteCredito(pedido)
                                 End If
                             Else
-                                processado = CancelaValoresCaixa(pedido)
+                                processado = False
                             End If
-                        End If
-                End Select
+                        ' When CancelarFinanceiro is False, processado stays True and the order is
+                        ' cancelled with no financial reversal. Otherwise the conciliation row for
+                        ' the order's register and closing decides the path. Not yet conciliated
+                        ' reverses the conciliation, conciliated adjusts receivables, and no row
+                        ' found marks the register records as cancelled.
+                        Case FRM_Cancelamento_Vendas.TipoCancelamento.PorProcesso
+                            If frmVendasCanc.CancelarFinanceiro Then
+                                Dim vendaConciliada As Boolean
+                                Dim cmdDB1 As String
+                                cmdDB1 = "SELECT CONCILIADO FROM [CONCILIAÇÃO DE CAIXA] WHERE "
+                                cmdDB1 &= "[Nº Caixa] = " & pedido.NumeroCaixa.ToString
+                                cmdDB1 &= " AND [Nº Fechamento] = " & pedido.NumeroFechamento.ToString
+                                If ComCLS.ProcuraCampos1("Conciliado", Config.ConexaoDados, cmdDB1) Then
+                                    ' Retorno1 is converted to Boolean at run time under Option
+                                    ' Strict Off.
+                                    vendaConciliada = ComCLS.Retorno1
+                                    If Not vendaConciliada Then
+                                        processado = CancelaConciliacao(pedido)
+                                    Else
+                                        processado = CancelaContasReceber(pedido)
+                                    End If
+                                Else
+                                    processado = CancelaValoresCaixa(pedido)
+                                End If
+                            End If
+                    End Select
                 End Using
 
                 '========================== Atualiza estoque e status do pedido =========================
