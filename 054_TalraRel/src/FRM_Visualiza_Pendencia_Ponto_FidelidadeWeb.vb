@@ -90,74 +90,74 @@ Public Class FRM_Visualiza_Pendencia_Ponto_FidelidadeWeb
             Dim Registro As Boolean = False
 
             Using dbc As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
-            Dim dbcmd As SqlClient.SqlCommand
-            Dim sdrLeftData As SqlClient.SqlDataReader
+                Dim dbcmd As SqlClient.SqlCommand
+                Dim sdrLeftData As SqlClient.SqlDataReader
 
-            dbcmd = New SqlClient.SqlCommand("Execute CaixasemUso_Select ", dbc)
-            dbc.Open()
-            sdrLeftData = dbcmd.ExecuteReader()
-            Using sdrLeftData
+                dbcmd = New SqlClient.SqlCommand("Execute CaixasemUso_Select ", dbc)
+                dbc.Open()
+                sdrLeftData = dbcmd.ExecuteReader()
+                Using sdrLeftData
 
-            Dim strLinkedServidorCaixa As String
+                    Dim strLinkedServidorCaixa As String
 
-            ' If the central server's linked-server check fails, nothing is scanned and False is
-            ' returned, so the timer closes the form. Finally still hides the label and restores
-            ' the cursor.
-            If ClassesMisterChefNet.BancoDados.Util.LinkedServer.linkedValida(ClassesMisterChefNet.Configuracoes.Config.ServidorDados, ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal) = False Then
+                    ' If the central server's linked-server check fails, nothing is scanned and False is
+                    ' returned, so the timer closes the form. Finally still hides the label and restores
+                    ' the cursor.
+                    If ClassesMisterChefNet.BancoDados.Util.LinkedServer.linkedValida(ClassesMisterChefNet.Configuracoes.Config.ServidorDados, ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal) = False Then
 
-                Return False
-
-            End If
-
-            While sdrLeftData.Read()
-
-                strLinkedServidorCaixa = ClassesMisterChefNet.Configuracoes.Config.TestarInstancia(ClassesMisterChefNet.Configuracoes.Config.InstanciaDadosLocal, sdrLeftData(0).ToString)
-
-                If (FuncoesDados.ComCLS.ConexaoRemotaPC(strLinkedServidorCaixa) = True) Then
-
-                    ' A reachable till whose linked-server check fails is skipped without a
-                    ' message.
-                    If ClassesMisterChefNet.BancoDados.Util.LinkedServer.linkedValida(sdrLeftData(0), ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal) = False Then
-
-                        Continue While
+                        Return False
 
                     End If
 
-                    Using dbcCaixa As New SqlClient.SqlConnection("data source=" & strLinkedServidorCaixa & ";DataBase=" & ClassesMisterChefNet.Configuracoes.Config.BancoDados & ";UID=" & ClassesMisterChefNet.Configuracoes.Config.UsuarioDadosLocal & "; pwd=" & ClassesMisterChefNet.Configuracoes.Config.SenhaDadosLocal & ";Pooling = false;")
-                    Dim dbcmdCaixa As SqlClient.SqlCommand
-                    Dim dtrLeftData As SqlClient.SqlDataReader
+                    While sdrLeftData.Read()
 
-                    dbcmdCaixa = New SqlClient.SqlCommand("Execute VisualizaPendenciaPontoCaixas @LojaId ", dbcCaixa)
-                    dbcmdCaixa.Parameters.AddWithValue("@LojaId", ClassesMisterChefNet.Configuracoes.Config.Config_Fidelidade_LojaId)
+                        strLinkedServidorCaixa = ClassesMisterChefNet.Configuracoes.Config.TestarInstancia(ClassesMisterChefNet.Configuracoes.Config.InstanciaDadosLocal, sdrLeftData(0).ToString)
 
-                    dbcCaixa.Open()
+                        If (FuncoesDados.ComCLS.ConexaoRemotaPC(strLinkedServidorCaixa) = True) Then
 
-                    dtrLeftData = dbcmdCaixa.ExecuteReader()
+                            ' A reachable till whose linked-server check fails is skipped without a
+                            ' message.
+                            If ClassesMisterChefNet.BancoDados.Util.LinkedServer.linkedValida(sdrLeftData(0), ClassesMisterChefNet.Configuracoes.Config.ConexaoDadosLocal) = False Then
 
-                    While dtrLeftData.Read()
+                                Continue While
 
-                        drC = dtC.NewRow
+                            End If
 
-                        ' The first column of each CaixasemUso_Select row identifies the till. It
-                        ' is used both to build the instance name and as the row label.
-                        drC("Caixa") = sdrLeftData(0)
-                        ' Operador is filled but has no grid column.
-                        drC("Operador") = ""
-                        drC("QuantidadePendente") = dtrLeftData("QuantidadePendente")
-                        drC("DataProblema") = dtrLeftData("DataProblema")
-                        dtC.Rows.Add(drC)
+                            Using dbcCaixa As New SqlClient.SqlConnection("data source=" & strLinkedServidorCaixa & ";DataBase=" & ClassesMisterChefNet.Configuracoes.Config.BancoDados & ";UID=" & ClassesMisterChefNet.Configuracoes.Config.UsuarioDadosLocal & "; pwd=" & ClassesMisterChefNet.Configuracoes.Config.SenhaDadosLocal & ";Pooling = false;")
+                                Dim dbcmdCaixa As SqlClient.SqlCommand
+                                Dim dtrLeftData As SqlClient.SqlDataReader
 
-                        Registro = True
+                                dbcmdCaixa = New SqlClient.SqlCommand("Execute VisualizaPendenciaPontoCaixas @LojaId ", dbcCaixa)
+                                dbcmdCaixa.Parameters.AddWithValue("@LojaId", ClassesMisterChefNet.Configuracoes.Config.Config_Fidelidade_LojaId)
+
+                                dbcCaixa.Open()
+
+                                dtrLeftData = dbcmdCaixa.ExecuteReader()
+
+                                While dtrLeftData.Read()
+
+                                    drC = dtC.NewRow
+
+                                    ' The first column of each CaixasemUso_Select row identifies the till. It
+                                    ' is used both to build the instance name and as the row label.
+                                    drC("Caixa") = sdrLeftData(0)
+                                    ' Operador is filled but has no grid column.
+                                    drC("Operador") = ""
+                                    drC("QuantidadePendente") = dtrLeftData("QuantidadePendente")
+                                    drC("DataProblema") = dtrLeftData("DataProblema")
+                                    dtC.Rows.Add(drC)
+
+                                    Registro = True
+
+                                End While
+
+                                dbcCaixa.Close()
+                            End Using
+
+                        End If
 
                     End While
-
-                    dbcCaixa.Close()
-                    End Using
-
-                End If
-
-            End While
-            End Using
+                End Using
             End Using
 
             ' The grid is bound only when at least one till returned a row. With no pending
