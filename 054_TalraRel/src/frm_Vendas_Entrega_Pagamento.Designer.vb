@@ -41,6 +41,7 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento
     Friend WithEvents lblTempoEntrega As Label
     Friend WithEvents chkBalcao As DevExpress.XtraEditors.CheckEdit
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRM_Vendas_Entrega_Pagamento))
         Me.PanelControl2 = New DevExpress.XtraEditors.PanelControl()
         Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
@@ -53,7 +54,6 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento
         Me.cbFormaPgto = New Stimulsoft.Controls.StiComboBox()
         Me.lblFormaPgto = New System.Windows.Forms.Label()
         Me.lblTempoEntrega = New System.Windows.Forms.Label()
-        Me.components = New System.ComponentModel.Container()
         Me.dlfMenu = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
         Me.bmrMenu = New DevExpress.XtraBars.BarManager(Me.components)
         Me.barMenu = New DevExpress.XtraBars.Bar()
