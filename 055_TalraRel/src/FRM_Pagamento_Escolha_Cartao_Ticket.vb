@@ -388,24 +388,24 @@ IniciaMais:
 
             Using Frm As New FRM_Pagamento_Mais_de_Um_Cartao_Ticket
 
-            With Frm
-                .linhas = Resposta
-                .tela = TipoTela
-                .valorCupom = ValorCupom
-                .valorConta = ValorConta
-                .ShowDialog()
-                ' After the dialog, an empty name in slot 1 means nothing was chosen. This form
-                ' then stays open so the cashier can pick again.
-                If TipoTela = "Cartão" Then
-                    If CartaoArray(1).CartaoNome = "" Then
-                        Exit Function
+                With Frm
+                    .linhas = Resposta
+                    .tela = TipoTela
+                    .valorCupom = ValorCupom
+                    .valorConta = ValorConta
+                    .ShowDialog()
+                    ' After the dialog, an empty name in slot 1 means nothing was chosen. This form
+                    ' then stays open so the cashier can pick again.
+                    If TipoTela = "Cartão" Then
+                        If CartaoArray(1).CartaoNome = "" Then
+                            Exit Function
+                        End If
+                    Else
+                        If InfosTicket(1).TicketNome = "" Then
+                            Exit Function
+                        End If
                     End If
-                Else
-                    If InfosTicket(1).TicketNome = "" Then
-                        Exit Function
-                    End If
-                End If
-            End With
+                End With
             End Using
 
             TelaVariosCartoesTickets = True
