@@ -360,165 +360,165 @@ Partial Public Class FRM_Importacao_Produtos
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
             Using server_connection As New SqlClient.SqlConnection(server_connectionString)
-            server_connection.Open()
+                server_connection.Open()
 
-            For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
+                For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
 
-                If UsarCLS.ProcuraCampos1("Código Produto", UsarCLS.ConexaoDados, "SELECT [Código Produto] FROM Estoque WHERE [Código Produto] = " & UsarCLS.crtNumero(ds.Tables(0).Rows(Contador1).Item("Código Produto")) & " AND [Loja] = " & UsarCLS.crtNumero(ds.Tables(0).Rows(Contador1).Item("Loja")), False) = False Then
+                    If UsarCLS.ProcuraCampos1("Código Produto", UsarCLS.ConexaoDados, "SELECT [Código Produto] FROM Estoque WHERE [Código Produto] = " & UsarCLS.crtNumero(ds.Tables(0).Rows(Contador1).Item("Código Produto")) & " AND [Loja] = " & UsarCLS.crtNumero(ds.Tables(0).Rows(Contador1).Item("Loja")), False) = False Then
 
-                    Dim Command2 As New SqlClient.SqlCommand("INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Estoque] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Estoque]" & _
-                      " WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja", server_connection)
-                    Command2.Parameters.AddWithValue("@CodigoProduto", ds.Tables(0).Rows(Contador1).Item("Código Produto"))
-                    Command2.Parameters.AddWithValue("@Loja", ds.Tables(0).Rows(Contador1).Item("Loja"))
-                    Command2.ExecuteNonQuery()
+                        Dim Command2 As New SqlClient.SqlCommand("INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Estoque] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Estoque]" & _
+                          " WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja", server_connection)
+                        Command2.Parameters.AddWithValue("@CodigoProduto", ds.Tables(0).Rows(Contador1).Item("Código Produto"))
+                        Command2.Parameters.AddWithValue("@Loja", ds.Tables(0).Rows(Contador1).Item("Loja"))
+                        Command2.ExecuteNonQuery()
 
-                    If UsarCLS.Config_MultiLojas_Nao_Importar_Ordenacao_touch = True Then
-                        If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "UPDATE [Estoque] SET [Ordem Touch] = " & UsarCLS.C_numCampo(UsarCLS.MaximaOrdemTouch(UsarCLS.ConexaoDados, ds.Tables(0).Rows(Contador1).Item("Loja"), False, ds.Tables(0).Rows(Contador1).Item("Subgrupo"), CBool2(ds.Tables(0).Rows(Contador1).Item("Não Exibir no Cardápio"))), False) & " WHERE [Código Produto] = " & UsarCLS.C_numCampo(ds.Tables(0).Rows(Contador1).Item("Código Produto"), False) & " AND [Loja] = " & UsarCLS.C_numCampo(ds.Tables(0).Rows(Contador1).Item("Loja"), False), False) = False Then
-                            CopyProduto = False
-                            Exit Function
-                        End If
-                    End If
-
-                Else
-
-                    Dim Contador3 As Long
-                    Dim CampoSelecionado As String
-
-                    For Contador3 = 0 To GridView1.DataRowCount - 1 Step 1
-
-                        CampoSelecionado = UCase(GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME"))
-
-                        '[VALIDIANDO OS IMPORTADORES]
-                        If CampoSelecionado <> "CÓDIGO PRODUTO" And CampoSelecionado <> "LOJA" And CampoSelecionado <> "QUANTIDADE ESTOQUE" And CampoSelecionado <> "PREÇO COMPRA" And CampoSelecionado <> "ENCOMENDADO" Then
-
-                            If CampoSelecionado = "IMPOSTO" Or CampoSelecionado = "TRIBUTO" Then
-
-                                If UsarCLS.Config_MultiLojas_Nao_Importar_Tributos = True Then
-                                    GoTo Proximo
-                                End If
-
-                            ElseIf CampoSelecionado = "PREÇO VENDA" Then
-
-                                If UsarCLS.Config_MultiLojas_Nao_Importar_Preco_Venda = True Then
-                                    GoTo Proximo
-                                Else
-                                    If ds.Tables(0).Rows(Contador1).Item("Bloquear Preço") = True Then
-                                        GoTo ValidaProximo
-                                    End If
-                                    GoTo Proximo
-                                End If
-
-                            ElseIf CampoSelecionado = "LOCAL IMPRESSÃO" Then
-
-                                If UsarCLS.Config_MultiLojas_Nao_Importar_Local_Impressao = True Then
-                                    GoTo Proximo
-                                End If
-
-                            ElseIf CampoSelecionado = "EXIBE ADICIONAL" Or CampoSelecionado = "EXIBE ADICIONAL EM CASCATA" Or CampoSelecionado = "UM ADICIONAL" Or CampoSelecionado = "NAO VENDER ADICIONAL" Then
-
-                                If UsarCLS.Config_MultiLojas_Nao_Importar_Adicionais = True Then
-                                    GoTo Proximo
-                                End If
-
-                            ElseIf CampoSelecionado = "PROMO HABILITADO" Or CampoSelecionado = "PROMO DATA INICIO" Or CampoSelecionado = "PROMO DATA FIM" Or CampoSelecionado = "PROMO HORA INICIO" Or CampoSelecionado = "PROMO HORA FIM" Or _
-                            CampoSelecionado = "PROMO DOMINGO" Or CampoSelecionado = "PROMO SEGUNDA" Or CampoSelecionado = "PROMO TERÇA" Or CampoSelecionado = "PROMO QUARTA" Or CampoSelecionado = "PROMO QUINTA" Or CampoSelecionado = "PROMO SEXTA" Or CampoSelecionado = "PROMO SABADO" Or _
-                            CampoSelecionado = "PROMO PREÇO" Or CampoSelecionado = "PROMO PERCENTUAL" Then
-
-                                If UsarCLS.Config_MultiLojas_Nao_Importar_Promocoes = True Then
-                                    GoTo Proximo
-                                End If
-
-                            ElseIf CampoSelecionado = "ORDEM TOUCH" Then
-
-                                If UsarCLS.Config_MultiLojas_Nao_Importar_Ordenacao_touch = True Then
-                                    GoTo Proximo
-                                End If
-
-                            ElseIf CampoSelecionado = "ORDEM MAIS VENDIDOS" Or CampoSelecionado = "MAIS VENDIDOS" Then
-
-                                If UsarCLS.Config_MultiLojas_Nao_Importar_Mais_Vendidos = True Then
-                                    GoTo Proximo
-                                End If
-
+                        If UsarCLS.Config_MultiLojas_Nao_Importar_Ordenacao_touch = True Then
+                            If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "UPDATE [Estoque] SET [Ordem Touch] = " & UsarCLS.C_numCampo(UsarCLS.MaximaOrdemTouch(UsarCLS.ConexaoDados, ds.Tables(0).Rows(Contador1).Item("Loja"), False, ds.Tables(0).Rows(Contador1).Item("Subgrupo"), CBool2(ds.Tables(0).Rows(Contador1).Item("Não Exibir no Cardápio"))), False) & " WHERE [Código Produto] = " & UsarCLS.C_numCampo(ds.Tables(0).Rows(Contador1).Item("Código Produto"), False) & " AND [Loja] = " & UsarCLS.C_numCampo(ds.Tables(0).Rows(Contador1).Item("Loja"), False), False) = False Then
+                                CopyProduto = False
+                                Exit Function
                             End If
+                        End If
+
+                    Else
+
+                        Dim Contador3 As Long
+                        Dim CampoSelecionado As String
+
+                        For Contador3 = 0 To GridView1.DataRowCount - 1 Step 1
+
+                            CampoSelecionado = UCase(GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME"))
+
+                            '[VALIDIANDO OS IMPORTADORES]
+                            If CampoSelecionado <> "CÓDIGO PRODUTO" And CampoSelecionado <> "LOJA" And CampoSelecionado <> "QUANTIDADE ESTOQUE" And CampoSelecionado <> "PREÇO COMPRA" And CampoSelecionado <> "ENCOMENDADO" Then
+
+                                If CampoSelecionado = "IMPOSTO" Or CampoSelecionado = "TRIBUTO" Then
+
+                                    If UsarCLS.Config_MultiLojas_Nao_Importar_Tributos = True Then
+                                        GoTo Proximo
+                                    End If
+
+                                ElseIf CampoSelecionado = "PREÇO VENDA" Then
+
+                                    If UsarCLS.Config_MultiLojas_Nao_Importar_Preco_Venda = True Then
+                                        GoTo Proximo
+                                    Else
+                                        If ds.Tables(0).Rows(Contador1).Item("Bloquear Preço") = True Then
+                                            GoTo ValidaProximo
+                                        End If
+                                        GoTo Proximo
+                                    End If
+
+                                ElseIf CampoSelecionado = "LOCAL IMPRESSÃO" Then
+
+                                    If UsarCLS.Config_MultiLojas_Nao_Importar_Local_Impressao = True Then
+                                        GoTo Proximo
+                                    End If
+
+                                ElseIf CampoSelecionado = "EXIBE ADICIONAL" Or CampoSelecionado = "EXIBE ADICIONAL EM CASCATA" Or CampoSelecionado = "UM ADICIONAL" Or CampoSelecionado = "NAO VENDER ADICIONAL" Then
+
+                                    If UsarCLS.Config_MultiLojas_Nao_Importar_Adicionais = True Then
+                                        GoTo Proximo
+                                    End If
+
+                                ElseIf CampoSelecionado = "PROMO HABILITADO" Or CampoSelecionado = "PROMO DATA INICIO" Or CampoSelecionado = "PROMO DATA FIM" Or CampoSelecionado = "PROMO HORA INICIO" Or CampoSelecionado = "PROMO HORA FIM" Or _
+                                CampoSelecionado = "PROMO DOMINGO" Or CampoSelecionado = "PROMO SEGUNDA" Or CampoSelecionado = "PROMO TERÇA" Or CampoSelecionado = "PROMO QUARTA" Or CampoSelecionado = "PROMO QUINTA" Or CampoSelecionado = "PROMO SEXTA" Or CampoSelecionado = "PROMO SABADO" Or _
+                                CampoSelecionado = "PROMO PREÇO" Or CampoSelecionado = "PROMO PERCENTUAL" Then
+
+                                    If UsarCLS.Config_MultiLojas_Nao_Importar_Promocoes = True Then
+                                        GoTo Proximo
+                                    End If
+
+                                ElseIf CampoSelecionado = "ORDEM TOUCH" Then
+
+                                    If UsarCLS.Config_MultiLojas_Nao_Importar_Ordenacao_touch = True Then
+                                        GoTo Proximo
+                                    End If
+
+                                ElseIf CampoSelecionado = "ORDEM MAIS VENDIDOS" Or CampoSelecionado = "MAIS VENDIDOS" Then
+
+                                    If UsarCLS.Config_MultiLojas_Nao_Importar_Mais_Vendidos = True Then
+                                        GoTo Proximo
+                                    End If
+
+                                End If
 
 ValidaProximo:
 
-                            If IsDBNull(ds.Tables(0).Rows(Contador1).Item(GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME"))) = False Then
-                                Valor_Campo = ds.Tables(0).Rows(Contador1).Item(GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME"))
-                            Else
-                                Valor_Campo = ""
+                                If IsDBNull(ds.Tables(0).Rows(Contador1).Item(GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME"))) = False Then
+                                    Valor_Campo = ds.Tables(0).Rows(Contador1).Item(GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME"))
+                                Else
+                                    Valor_Campo = ""
+                                End If
+
+                                Dim Tipo_Campo As String = UCase(GridView1.GetRowCellDisplayText(Contador3, "DATA_TYPE"))
+
+                                If Tipo_Campo = "BIT" Then
+
+                                    If Sql = "" Then
+                                        Sql = Sql & "[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtBooleano(Valor_Campo)
+                                    Else
+                                        Sql = Sql & ",[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtBooleano(Valor_Campo)
+                                    End If
+
+                                ElseIf Tipo_Campo = "DATETIME" Or Tipo_Campo = "SMALLDATETIME" Then
+
+                                    If Sql = "" Then
+                                        Sql = Sql & "[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtData(Valor_Campo)
+                                    Else
+                                        Sql = Sql & ",[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtData(Valor_Campo)
+                                    End If
+
+                                ElseIf Tipo_Campo = "FLOAT" Or Tipo_Campo = "INT" Or Tipo_Campo = "BIGINT" Or Tipo_Campo = "MONEY" Or Tipo_Campo = "DECIMAL" Or Tipo_Campo = "NUMERIC" Or Tipo_Campo = "REAL" Or Tipo_Campo = "SMALLINT" Or Tipo_Campo = "SMALLMONEY" Then
+
+                                    If Sql = "" Then
+                                        Sql = Sql & "[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtNumeroNullo(Valor_Campo)
+                                    Else
+                                        Sql = Sql & ",[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtNumeroNullo(Valor_Campo)
+                                    End If
+
+                                ElseIf Tipo_Campo = "NVARCHAR" Or Tipo_Campo = "CHAR" Or Tipo_Campo = "NCHAR" Or Tipo_Campo = "NTEXT" Or Tipo_Campo = "TEXT" Or Tipo_Campo = "VARCHAR" Then
+
+                                    If Sql = "" Then
+                                        Sql = Sql & "[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtTexto(Valor_Campo)
+                                    Else
+                                        Sql = Sql & ",[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtTexto(Valor_Campo)
+                                    End If
+
+                                End If
+
                             End If
-
-                            Dim Tipo_Campo As String = UCase(GridView1.GetRowCellDisplayText(Contador3, "DATA_TYPE"))
-
-                            If Tipo_Campo = "BIT" Then
-
-                                If Sql = "" Then
-                                    Sql = Sql & "[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtBooleano(Valor_Campo)
-                                Else
-                                    Sql = Sql & ",[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtBooleano(Valor_Campo)
-                                End If
-
-                            ElseIf Tipo_Campo = "DATETIME" Or Tipo_Campo = "SMALLDATETIME" Then
-
-                                If Sql = "" Then
-                                    Sql = Sql & "[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtData(Valor_Campo)
-                                Else
-                                    Sql = Sql & ",[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtData(Valor_Campo)
-                                End If
-
-                            ElseIf Tipo_Campo = "FLOAT" Or Tipo_Campo = "INT" Or Tipo_Campo = "BIGINT" Or Tipo_Campo = "MONEY" Or Tipo_Campo = "DECIMAL" Or Tipo_Campo = "NUMERIC" Or Tipo_Campo = "REAL" Or Tipo_Campo = "SMALLINT" Or Tipo_Campo = "SMALLMONEY" Then
-
-                                If Sql = "" Then
-                                    Sql = Sql & "[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtNumeroNullo(Valor_Campo)
-                                Else
-                                    Sql = Sql & ",[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtNumeroNullo(Valor_Campo)
-                                End If
-
-                            ElseIf Tipo_Campo = "NVARCHAR" Or Tipo_Campo = "CHAR" Or Tipo_Campo = "NCHAR" Or Tipo_Campo = "NTEXT" Or Tipo_Campo = "TEXT" Or Tipo_Campo = "VARCHAR" Then
-
-                                If Sql = "" Then
-                                    Sql = Sql & "[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtTexto(Valor_Campo)
-                                Else
-                                    Sql = Sql & ",[" & GridView1.GetRowCellDisplayText(Contador3, "COLUMN_NAME") & "] = " & UsarCLS.crtTexto(Valor_Campo)
-                                End If
-
-                            End If
-
-                        End If
 
 Proximo:
 
-                    Next
+                        Next
 
-                    '[ATUALIZA]
-                    If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "UPDATE [Estoque] SET " & Sql & " WHERE [Código Produto] = " & UsarCLS.crtNumero(ds.Tables(0).Rows(Contador1).Item("Código Produto")) & " AND [Loja] = " & UsarCLS.crtNumero(ds.Tables(0).Rows(Contador1).Item("Loja")), False) = True Then
-                        Sql = Nullo
-                    Else
+                        '[ATUALIZA]
+                        If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "UPDATE [Estoque] SET " & Sql & " WHERE [Código Produto] = " & UsarCLS.crtNumero(ds.Tables(0).Rows(Contador1).Item("Código Produto")) & " AND [Loja] = " & UsarCLS.crtNumero(ds.Tables(0).Rows(Contador1).Item("Loja")), False) = True Then
+                            Sql = Nullo
+                        Else
 
-                        MsgBox("Erro ao atualizar produto !", MsgBoxStyle.Critical, UsarCLS.paf_nome)
-                        Exit Function
+                            MsgBox("Erro ao atualizar produto !", MsgBoxStyle.Critical, UsarCLS.paf_nome)
+                            Exit Function
+
+                        End If
 
                     End If
 
-                End If
+                    Try
+                        pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
+                    Catch ex As Exception
+                    End Try
 
-                Try
-                    pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
-                Catch ex As Exception
-                End Try
+                    Try
+                        FrmEvento()
+                    Catch ex As Exception
+                    End Try
 
-                Try
-                    FrmEvento()
-                Catch ex As Exception
-                End Try
+                Next
 
-            Next
+                ds.Dispose()
 
-            ds.Dispose()
-
-            server_connection.Close()
+                server_connection.Close()
             End Using
 
             CopyProduto = True
@@ -564,41 +564,41 @@ Proximo:
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
             Using server_connection As New SqlClient.SqlConnection(server_connectionString)
-            server_connection.Open()
+                server_connection.Open()
 
-            T_Registro = ds.Tables(0).Rows.Count
-            Controle_Registro = 0
+                T_Registro = ds.Tables(0).Rows.Count
+                Controle_Registro = 0
 
-            '[EXCLUIR REGISTROS DA LOJA ORIGEM E PERMANECER OUTROS]
-            If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE FROM [Composições] WHERE [Loja] = " & crtNumero(UsarCLS.ConfigLoja), False) = False Then
-                CopyComposicao = False
-                Exit Function
-            End If
+                '[EXCLUIR REGISTROS DA LOJA ORIGEM E PERMANECER OUTROS]
+                If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE FROM [Composições] WHERE [Loja] = " & crtNumero(UsarCLS.ConfigLoja), False) = False Then
+                    CopyComposicao = False
+                    Exit Function
+                End If
 
-            Dim Contador1 As Long
+                Dim Contador1 As Long
 
-            For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
+                For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
 
-                Sql = "INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Composições] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Composições]" & _
-                            " WHERE [Contador] = " & crtNumero(ds.Tables(0).Rows(Contador1).Item("Contador")) & " AND [Loja] = " & crtNumero(ds.Tables(0).Rows(Contador1).Item("Loja"))
-                Dim Command2 As New SqlClient.SqlCommand(Sql, server_connection)
-                Command2.ExecuteNonQuery()
+                    Sql = "INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Composições] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Composições]" & _
+                                " WHERE [Contador] = " & crtNumero(ds.Tables(0).Rows(Contador1).Item("Contador")) & " AND [Loja] = " & crtNumero(ds.Tables(0).Rows(Contador1).Item("Loja"))
+                    Dim Command2 As New SqlClient.SqlCommand(Sql, server_connection)
+                    Command2.ExecuteNonQuery()
 
-                Try
-                    pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
-                Catch ex As Exception
-                End Try
+                    Try
+                        pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
+                    Catch ex As Exception
+                    End Try
 
-                Try
-                    FrmEvento()
-                Catch ex As Exception
-                End Try
+                    Try
+                        FrmEvento()
+                    Catch ex As Exception
+                    End Try
 
-            Next
+                Next
 
-            ds.Dispose()
+                ds.Dispose()
 
-            server_connection.Close()
+                server_connection.Close()
             End Using
 
             CopyComposicao = True
@@ -644,41 +644,41 @@ Proximo:
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
             Using server_connection As New SqlClient.SqlConnection(server_connectionString)
-            server_connection.Open()
+                server_connection.Open()
 
-            T_Registro = ds.Tables(0).Rows.Count
-            Controle_Registro = 0
+                T_Registro = ds.Tables(0).Rows.Count
+                Controle_Registro = 0
 
-            '[EXCLUIR REGISTROS DA LOJA ORIGEM E PERMANECER OUTROS]
-            If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE FROM [Adicionais] WHERE [Loja] = " & crtNumero(UsarCLS.ConfigLoja), False) = False Then
-                CopyEspecial = False
-                Exit Function
-            End If
+                '[EXCLUIR REGISTROS DA LOJA ORIGEM E PERMANECER OUTROS]
+                If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE FROM [Adicionais] WHERE [Loja] = " & crtNumero(UsarCLS.ConfigLoja), False) = False Then
+                    CopyEspecial = False
+                    Exit Function
+                End If
 
-            Dim Contador1 As Long
+                Dim Contador1 As Long
 
-            For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
+                For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
 
-                Sql = "INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Adicionais] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Adicionais]" & _
-                            " WHERE [Contador] = " & crtNumero(ds.Tables(0).Rows(Contador1).Item("Contador")) & " AND [Loja] = " & crtNumero(ds.Tables(0).Rows(Contador1).Item("Loja"))
-                Dim Command2 As New SqlClient.SqlCommand(Sql, server_connection)
-                Command2.ExecuteNonQuery()
+                    Sql = "INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Adicionais] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Adicionais]" & _
+                                " WHERE [Contador] = " & crtNumero(ds.Tables(0).Rows(Contador1).Item("Contador")) & " AND [Loja] = " & crtNumero(ds.Tables(0).Rows(Contador1).Item("Loja"))
+                    Dim Command2 As New SqlClient.SqlCommand(Sql, server_connection)
+                    Command2.ExecuteNonQuery()
 
-                Try
-                    pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
-                Catch ex As Exception
-                End Try
+                    Try
+                        pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
+                    Catch ex As Exception
+                    End Try
 
-                Try
-                    FrmEvento()
-                Catch ex As Exception
-                End Try
+                    Try
+                        FrmEvento()
+                    Catch ex As Exception
+                    End Try
 
-            Next
+                Next
 
-            ds.Dispose()
+                ds.Dispose()
 
-            server_connection.Close()
+                server_connection.Close()
             End Using
 
             CopyEspecial = True
@@ -724,44 +724,44 @@ Proximo:
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
             Using server_connection As New SqlClient.SqlConnection(server_connectionString)
-            server_connection.Open()
+                server_connection.Open()
 
-            T_Registro = ds.Tables(0).Rows.Count
-            Controle_Registro = 0
+                T_Registro = ds.Tables(0).Rows.Count
+                Controle_Registro = 0
 
-            '[EXCLUIR REGISTROS DA LOJA ORIGEM E PERMANECER OUTROS]
-            If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE FROM [Grupo Subgrupo] WHERE [Loja] = " & crtNumero(UsarCLS.ConfigLoja), False) = False Then
-                CopySubgrupo = False
-                Exit Function
-            End If
+                '[EXCLUIR REGISTROS DA LOJA ORIGEM E PERMANECER OUTROS]
+                If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE FROM [Grupo Subgrupo] WHERE [Loja] = " & crtNumero(UsarCLS.ConfigLoja), False) = False Then
+                    CopySubgrupo = False
+                    Exit Function
+                End If
 
-            Dim Contador1 As Long
+                Dim Contador1 As Long
 
-            For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
+                For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
 
-                Sql = "INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Grupo Subgrupo] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Grupo Subgrupo]" & _
-                            " WHERE [Código] = @Codigo AND [Loja] = @Loja"
+                    Sql = "INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Grupo Subgrupo] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Grupo Subgrupo]" & _
+                                " WHERE [Código] = @Codigo AND [Loja] = @Loja"
 
-                Dim Command2 As New SqlClient.SqlCommand(Sql, server_connection)
-                Command2.Parameters.AddWithValue("@Codigo", ds.Tables(0).Rows(Contador1).Item("Código"))
-                Command2.Parameters.AddWithValue("@Loja", ds.Tables(0).Rows(Contador1).Item("Loja"))
-                Command2.ExecuteNonQuery()
+                    Dim Command2 As New SqlClient.SqlCommand(Sql, server_connection)
+                    Command2.Parameters.AddWithValue("@Codigo", ds.Tables(0).Rows(Contador1).Item("Código"))
+                    Command2.Parameters.AddWithValue("@Loja", ds.Tables(0).Rows(Contador1).Item("Loja"))
+                    Command2.ExecuteNonQuery()
 
-                Try
-                    pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
-                Catch ex As Exception
-                End Try
+                    Try
+                        pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
+                    Catch ex As Exception
+                    End Try
 
-                Try
-                    FrmEvento()
-                Catch ex As Exception
-                End Try
+                    Try
+                        FrmEvento()
+                    Catch ex As Exception
+                    End Try
 
-            Next
+                Next
 
-            ds.Dispose()
+                ds.Dispose()
 
-            server_connection.Close()
+                server_connection.Close()
             End Using
 
             CopySubgrupo = True
@@ -808,43 +808,43 @@ Proximo:
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
             Using server_connection As New SqlClient.SqlConnection(server_connectionString)
-            server_connection.Open()
+                server_connection.Open()
 
-            T_Registro = ds.Tables(0).Rows.Count
-            Controle_Registro = 0
+                T_Registro = ds.Tables(0).Rows.Count
+                Controle_Registro = 0
 
-            '[EXCLUIR REGISTROS DA LOJA ORIGEM E PERMANECER OUTROS]
-            If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE FROM [Modo Preparo] WHERE [Loja] = " & crtNumero(UsarCLS.ConfigLoja), False) = False Then
-                CopyModoPreparo = False
-                Exit Function
-            End If
+                '[EXCLUIR REGISTROS DA LOJA ORIGEM E PERMANECER OUTROS]
+                If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE FROM [Modo Preparo] WHERE [Loja] = " & crtNumero(UsarCLS.ConfigLoja), False) = False Then
+                    CopyModoPreparo = False
+                    Exit Function
+                End If
 
-            Dim Contador1 As Long
+                Dim Contador1 As Long
 
-            For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
+                For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
 
-                Sql = "INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Modo Preparo] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Modo Preparo]" & _
-                            " WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja"
-                Dim Command2 As New SqlClient.SqlCommand(Sql, server_connection)
-                Command2.Parameters.AddWithValue("@CodigoProduto", ds.Tables(0).Rows(Contador1).Item("Código Produto"))
-                Command2.Parameters.AddWithValue("@Loja", ds.Tables(0).Rows(Contador1).Item("Loja"))
-                Command2.ExecuteNonQuery()
+                    Sql = "INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Modo Preparo] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Modo Preparo]" & _
+                                " WHERE [Código Produto] = @CodigoProduto AND [Loja] = @Loja"
+                    Dim Command2 As New SqlClient.SqlCommand(Sql, server_connection)
+                    Command2.Parameters.AddWithValue("@CodigoProduto", ds.Tables(0).Rows(Contador1).Item("Código Produto"))
+                    Command2.Parameters.AddWithValue("@Loja", ds.Tables(0).Rows(Contador1).Item("Loja"))
+                    Command2.ExecuteNonQuery()
 
-                Try
-                    pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
-                Catch ex As Exception
-                End Try
+                    Try
+                        pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
+                    Catch ex As Exception
+                    End Try
 
-                Try
-                    FrmEvento()
-                Catch ex As Exception
-                End Try
+                    Try
+                        FrmEvento()
+                    Catch ex As Exception
+                    End Try
 
-            Next
+                Next
 
-            ds.Dispose()
+                ds.Dispose()
 
-            server_connection.Close()
+                server_connection.Close()
             End Using
 
             CopyModoPreparo = True
@@ -892,43 +892,43 @@ Proximo:
 
             Dim server_connectionString As String = UsarCLS.ConexaoMDB
             Using server_connection As New SqlClient.SqlConnection(server_connectionString)
-            server_connection.Open()
+                server_connection.Open()
 
-            T_Registro = ds.Tables(0).Rows.Count
-            Controle_Registro = 0
+                T_Registro = ds.Tables(0).Rows.Count
+                Controle_Registro = 0
 
-            '[EXCLUIR TODOS OS REGISTROS]
-            If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE FROM [Unidades] ", False) = False Then
-                CopyUnidade = False
-                Exit Function
-            End If
+                '[EXCLUIR TODOS OS REGISTROS]
+                If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "DELETE FROM [Unidades] ", False) = False Then
+                    CopyUnidade = False
+                    Exit Function
+                End If
 
-            Dim Contador1 As Long
+                Dim Contador1 As Long
 
-            For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
+                For Contador1 = 0 To ds.Tables(0).Rows.Count - 1 Step 1
 
-                Sql = "INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Unidades] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Unidades]" & _
-                            " WHERE [id] = @Id"
+                    Sql = "INSERT INTO [" & UsarCLS.ServidorDados & "].[" & UsarCLS.BancoDados & "].dbo.[Unidades] (" & T_Tabela & ") SELECT " & T_Tabela & " FROM [" & arqName & "]...[Unidades]" & _
+                                " WHERE [id] = @Id"
 
-                Dim Command2 As New SqlClient.SqlCommand(Sql, server_connection)
-                Command2.Parameters.AddWithValue("@Id", ds.Tables(0).Rows(Contador1).Item("id"))
-                Command2.ExecuteNonQuery()
+                    Dim Command2 As New SqlClient.SqlCommand(Sql, server_connection)
+                    Command2.Parameters.AddWithValue("@Id", ds.Tables(0).Rows(Contador1).Item("id"))
+                    Command2.ExecuteNonQuery()
 
-                Try
-                    pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
-                Catch ex As Exception
-                End Try
+                    Try
+                        pbControl3.Position = CInt(((Contador1 + 1) / (T_Registro) * 100))
+                    Catch ex As Exception
+                    End Try
 
-                Try
-                    FrmEvento()
-                Catch ex As Exception
-                End Try
+                    Try
+                        FrmEvento()
+                    Catch ex As Exception
+                    End Try
 
-            Next
+                Next
 
-            ds.Dispose()
+                ds.Dispose()
 
-            server_connection.Close()
+                server_connection.Close()
             End Using
 
             CopyUnidade = True
