@@ -300,6 +300,9 @@ Partial Public Class FRM_RelatorioConsumoClientes
             Comando = Comando & " AND [Loja Cliente] = " & Formata_Numerico_Dados(GridView1.GetRowCellDisplayText(GridView1.FocusedRowHandle, "Loja Cliente"))
             Comando = Comando & " AND [Data Caixa] >= " & Formata_Data_Dados_ST(arzDataUmRelatorio) & " "
             Comando = Comando & " AND [Data Caixa] <= " & Formata_Data_Dados_ST(arzDataDoisRelatorio) & " "
+            If Not SelecaoLoja = "" Then
+                Comando = Comando & " AND " & SelecaoLoja
+            End If
             ' With an item filter, each receipt total counts only that item's lines.
             If Not txtCodigo.Text = "" Then
                 Comando = Comando & " AND [Código Produto] = " & UsarCLS.Formata_Numerico_Dados(txtCodigo.Text)
@@ -353,6 +356,7 @@ Partial Public Class FRM_RelatorioConsumoClientes
 
             Comando = "SELECT [Código Produto], [Nome Produto], SUM(Quantidade) 'Quantidade', SUM(Quantidade * Preço) 'Valor' FROM [Produto] "
             Comando = Comando & " WHERE [Nº Cupom]= " & UsarCLS.Formata_Numerico_Dados(GridView7.GetRowCellDisplayText(GridView7.FocusedRowHandle, "Nº Cupom"))
+            Comando = Comando & " AND [Loja] = " & UsarCLS.Formata_Numerico_Dados(GridView7.GetRowCellDisplayText(GridView7.FocusedRowHandle, "Loja"))
             Comando = Comando & " AND [Código Cliente] = " & UsarCLS.Formata_Numerico_Dados(GridView1.GetRowCellDisplayText(GridView1.FocusedRowHandle, "Código Cliente"))
             Comando = Comando & " AND [Loja Cliente] = " & UsarCLS.Formata_Numerico_Dados(GridView1.GetRowCellDisplayText(GridView1.FocusedRowHandle, "Loja Cliente"))
 
