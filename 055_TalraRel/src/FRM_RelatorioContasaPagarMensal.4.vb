@@ -197,6 +197,8 @@ Partial Public Class FRM_RelatorioContasaPagarMensal
             link.CreateDocument()
 
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
             PrintRelatorioFRM = True
 
         Catch ex As Exception
