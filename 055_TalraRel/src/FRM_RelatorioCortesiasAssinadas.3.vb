@@ -245,11 +245,10 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
                             Comando &= " AND C.[Data Caixa] <= " & arzDataDoisRelatorio
                         End If
                         Comando &= " AND " & SelecaoLojasC
-                        ' In this totalled view, debit rows are further limited to store 1,
-                        ' whatever stores were chosen.
+                        ' In this totalled view, debit rows are limited to the chosen stores
+                        ' above, like the credit rows.
                         Comando &= " AND " _
                          & " C.[Saida] > 0 " _
-                         & " AND (C.Loja = 1) " _
                          & " Group By " _
                          & " L.Tipo, " _
                          & " C.[Loja], " _
@@ -449,7 +448,10 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
                             Comando &= " [Data Caixa] >= " & arzDataUmRelatorio
                         End If
                         If txtDataFim.Visible = True Then
-                            Comando &= " AND [Data Caixa] <= " & arzDataDoisRelatorio & " AND "
+                            If txtDataInicio.Visible = True Then
+                                Comando &= " AND "
+                            End If
+                            Comando &= " [Data Caixa] <= " & arzDataDoisRelatorio & " AND "
                         Else
                             If txtDataInicio.Visible = True Then
                                 Comando &= " AND "
