@@ -152,6 +152,7 @@ Partial Public Class FRM_RelatorioEstoqueGeral
             ' The final SQL text is written to this file on every run.
             Grava_Arquivo_Texto("c:\ms\misterchefnet\comando.txt", SQLString)
             If Not CarregaGridTotalLocal(ConexaoFuncoesDados, GridControl1, SQLString, UsarCLS.TemWEB) Then
+                PbAguarde.Visible = False
                 Cursor = Cursors.Default
                 Exit Function
             End If
@@ -162,13 +163,14 @@ Partial Public Class FRM_RelatorioEstoqueGeral
                 MsgBox("Nenhum registro foi encontrado.", vbOKOnly + vbInformation, UsarCLS.paf_nome)
             End If
 
-            ' The wait indicator is hidden only on this path. The early exits above reset the
-            ' cursor.
+            ' The wait indicator is hidden here, on the failed-load exit above and in the error
+            ' handler. The early exits above reset the cursor.
             Filtrar = True
             PbAguarde.Visible = False
             Cursor = Cursors.Default
             Application.DoEvents()
         Catch ex As Exception
+            PbAguarde.Visible = False
             UsarCLS.MontaMsgErro(ex.Message, True) : UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Function
@@ -279,6 +281,8 @@ Partial Public Class FRM_RelatorioEstoqueGeral
             link1.CreateDocument()
 
             link1.ShowPreviewDialog()
+            link1.PrintingSystem.Dispose()
+            link1.Dispose()
 
 
         Catch ex As Exception
@@ -469,6 +473,8 @@ Partial Public Class FRM_RelatorioEstoqueGeral
             ColValor.Visible = False
         Else
             ColPrecoVenda.Visible = True
+            ColPrecoCompra.Visible = Not ChkPreco.Checked
+            ColValor.Visible = Not ChkPreco.Checked
             ColQtdeCompra.Visible = True
             ColQtdeMinima.Visible = True
         End If
