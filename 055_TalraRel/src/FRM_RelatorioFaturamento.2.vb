@@ -131,6 +131,7 @@ Partial Public Class FRM_RelatorioFaturamento
     Private Function PrintRelatorioFRM() As Boolean
         PrintRelatorioFRM = False
         UsarCLS.RotinaErro = "PrintRelatorioFRM"
+        Dim PrintLink As DevExpress.XtraPrinting.PrintableComponentLink = Nothing
         Try
 
             ' When the list is empty, no document is built and the function returns False.
@@ -143,7 +144,7 @@ Partial Public Class FRM_RelatorioFaturamento
 
             ' A new link and printing system is created for each print, so the handler added below
             ' is never attached twice to the same link.
-            Dim PrintLink As New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem)
+            PrintLink = New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem)
             Dim PageFooter As DevExpress.XtraPrinting.PageFooterArea
             PrintLink.Component = Me.GridControl1
 
@@ -187,6 +188,10 @@ Partial Public Class FRM_RelatorioFaturamento
             ' The Finally block also runs on the early Exit Function for an empty list, so the
             ' cursor is always restored.
             Me.Cursor = Cursors.Default
+            If PrintLink IsNot Nothing Then
+                PrintLink.PrintingSystem.Dispose()
+                PrintLink.Dispose()
+            End If
         End Try
     End Function
 
