@@ -42,6 +42,7 @@ Partial Public Class FRM_RelatorioProdutosSetor
     Private Sub AjustaColunas(ByVal Controle As Object, ByVal View As Object, ByVal SelecaoWhere As String)
 
         Dim col As DevExpress.XtraGrid.Columns.GridColumn
+        Dim UpdateIniciado As Boolean = False
 
         Try
 
@@ -71,6 +72,7 @@ Partial Public Class FRM_RelatorioProdutosSetor
             View.Columns.Clear()
 
             Controle.BeginUpdate()
+            UpdateIniciado = True
             ' Unbinding the data before adding columns keeps the grid from binding rows against a
             ' half-built column set.
             Controle.DataSource = Nothing
@@ -361,9 +363,9 @@ Partial Public Class FRM_RelatorioProdutosSetor
 
         Finally
 
-            ' This runs on every exit, including the early one for no store, so the grid always
+            ' This runs on every exit after the update lock was taken, so the grid always
             ' resumes painting.
-            Controle.EndUpdate()
+            If UpdateIniciado Then Controle.EndUpdate()
 
         End Try
 
