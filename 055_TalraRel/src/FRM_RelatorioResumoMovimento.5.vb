@@ -243,12 +243,13 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
         UsarCLS.RotinaErro = "AdicionaProdutosFornecedor"
 
+        Dim MyDataReader As SqlClient.SqlDataReader = Nothing
+        Dim MyConn As SqlClient.SqlConnection = Nothing
+
         Try
 
             Dim MyCom As SqlClient.SqlCommand
             Dim Comando As String
-            Dim MyDataReader As SqlClient.SqlDataReader
-            Dim MyConn As SqlClient.SqlConnection
 
             Comando = "SELECT R.[Fornecedor], SUM(R.[Preço]*R.Quantidade) 'Valor' " 'IMPLANTAÇÃO EM 18-06-2007 - SOMA A QUANTIDADE NO VALOR DO PRODUTO
             Comando += "FROM [Produto] R WHERE R.[Data Caixa] >= " & DataInicial & " AND R.[Data Caixa] <= " & DataFinal & " AND R.[Composição] = 0 AND " & SelecaoLojasC & PeriodoEscolhido
@@ -290,6 +291,9 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
+        Finally
+            If MyDataReader IsNot Nothing Then MyDataReader.Close()
+            If MyConn IsNot Nothing Then MyConn.Close()
         End Try
 
     End Function
@@ -345,14 +349,15 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
         UsarCLS.RotinaErro = "AdicionaProdutosCIB"
 
+        Dim MyDataReader As SqlClient.SqlDataReader = Nothing
+        Dim MyConn As SqlClient.SqlConnection = Nothing
+
         Try
 
             Dim MyCom As SqlClient.SqlCommand
             Dim MyCom2 As SqlClient.SqlCommand
             Dim Comando, Comando2, Comando3 As String
             Dim SMISUM, SMICOU As String
-            Dim MyDataReader As SqlClient.SqlDataReader
-            Dim MyConn As SqlClient.SqlConnection
             Dim CH1 As Boolean
 
             'EM 03/11/2005
@@ -446,6 +451,9 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
+        Finally
+            If MyDataReader IsNot Nothing Then MyDataReader.Close()
+            If MyConn IsNot Nothing Then MyConn.Close()
         End Try
 
     End Function
