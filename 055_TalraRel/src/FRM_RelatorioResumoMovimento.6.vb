@@ -111,12 +111,13 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
         UsarCLS.RotinaErro = "AdicionaProdutosDorvotro"
 
+        Dim ConnectionDB As SqlConnection = Nothing
+        Dim DB_Var As SqlDataReader = Nothing
+
         Try
 
             Dim SourceString As String
-            Dim ConnectionDB As SqlConnection
             Dim CommandDB As SqlCommand
-            Dim DB_Var As SqlDataReader
             Dim Pessoas As String
             Dim Valor As String
             Dim sourceValue As String
@@ -202,6 +203,11 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
+
+        Finally
+
+            If DB_Var IsNot Nothing Then DB_Var.Close()
+            If ConnectionDB IsNot Nothing Then ConnectionDB.Close()
 
         End Try
 
@@ -304,12 +310,14 @@ Partial Public Class FRM_RelatorioResumoMovimento
         AdicionaProdutosSetor = False
 
         UsarCLS.RotinaErro = "AdicionaProdutosSetor"
+
+        Dim ConnectionDB As SqlConnection = Nothing
+        Dim DB_Var As SqlDataReader = Nothing
+
         Try
 
             Dim SourceString As String
-            Dim ConnectionDB As SqlConnection
             Dim CommandDB As SqlCommand
-            Dim DB_Var As SqlDataReader
             Dim Retorno As Boolean
 
             SourceString = "SELECT R.Setor, SUM(R.Quantidade * R.Preço) 'Valor' "
@@ -329,14 +337,16 @@ Partial Public Class FRM_RelatorioResumoMovimento
             While DB_Var.Read()
                 LinhaDataRow = DataTable_Resumo.NewRow()
                 LinhaDataRow("Tipo") = "8.PRODUTOS POR SETOR"
-                Select Case DB_Var("Setor")
-                    Case "BALCÃO"
-                        LinhaDataRow("Descrição") = "BALCAO"
-                    Case "CARTÃO"
-                        LinhaDataRow("Descrição") = "CARTAO"
-                    Case Else
-                        LinhaDataRow("Descrição") = DB_Var("Setor")
-                End Select
+                If IsDBNull(DB_Var("Setor")) = False Then
+                    Select Case DB_Var("Setor")
+                        Case "BALCÃO"
+                            LinhaDataRow("Descrição") = "BALCAO"
+                        Case "CARTÃO"
+                            LinhaDataRow("Descrição") = "CARTAO"
+                        Case Else
+                            LinhaDataRow("Descrição") = DB_Var("Setor")
+                    End Select
+                End If
                 If IsDBNull(DB_Var("Valor")) = True Then
                     LinhaDataRow("Valor") = FormataPreco(0)
                 Else
@@ -354,6 +364,11 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
+
+        Finally
+
+            If DB_Var IsNot Nothing Then DB_Var.Close()
+            If ConnectionDB IsNot Nothing Then ConnectionDB.Close()
 
         End Try
 
