@@ -244,6 +244,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
 
                 If chkTotalizadoParcial.CheckState = CheckState.Checked Then
+                    GridView2.GroupSummary.Clear()
                     ' Summaries are looked up by column name. Money and Compras show two decimals
                     ' ({0:n2}), and the other quantities show three ({0:n3}).
                     GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Compras", GridView2.Columns("Compras"), "{0:n2}")
@@ -360,8 +361,8 @@ Partial Public Class FRM_Relatorio_Analise_Produto
                 Select Case e.KeyCode
                     Case Keys.F7 'Código
                         AbreCardapio()
-                        ' If the picker returns nothing, CodigoCardapio still holds the previous
-                        ' pick, and that value is written.
+                        ' If the picker returns nothing, CodigoCardapio is empty and the field
+                        ' is left as it was.
                         If CodigoCardapio <> Nullo Then
                             txtCodigoInicio.Text = CodigoCardapio
                         End If
@@ -373,9 +374,10 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
     Private Sub AbreCardapio()
         Try
+            CodigoCardapio = Nullo
             TelaCardapio(1, "Compras", True, TemWEB, "")
-            ' CodigoCardapio is updated only on a non-empty result, so it keeps its last value
-            ' when the picker returns nothing.
+            ' CodigoCardapio is set only on a non-empty result, so it stays empty when the
+            ' picker returns nothing.
             If ArmazenaCodigoCardapio <> "" Then
                 CodigoCardapio = ArmazenaCodigoCardapio
             End If
