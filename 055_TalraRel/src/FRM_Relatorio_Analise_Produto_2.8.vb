@@ -69,7 +69,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
     End Sub
     Private Sub PbMenuImprimeTransferenciaEstoqueEntrada_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuImprimeTransferenciaEstoqueEntrada.Click
         Try
-            PrintRelatorioFRM(Me.GridView7, Me.gcTransferenciaEstoqueEntrada, "Transferências Estoques - Entradas")
+            PrintRelatorioFRM(Me.GridView17, Me.gcTransferenciaEstoqueEntrada, "Transferências Estoques - Entradas")
         Catch ex As Exception
 
         End Try
