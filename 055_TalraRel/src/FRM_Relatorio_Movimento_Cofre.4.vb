@@ -243,7 +243,7 @@ Partial Public Class FRM_Relatorio_Movimento_Cofre
     Private Sub txtCampo3_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCampo3_5.TextChanged, txtCampo3_4.TextChanged, txtCampo3_3.TextChanged, txtCampo3_2.TextChanged, txtCampo3_1.TextChanged
 
         Try
-            txtCampo3_6.Text = FuncoesDados.CDbl2(txtCampo3_1.Text) + FuncoesDados.CDbl2(txtCampo3_2.Text) - FuncoesDados.CDbl2(txtCampo3_3.Text) - FuncoesDados.CDbl2(txtCampo3_4.Text) - FuncoesDados.CDbl2(txtCampo3_5.Text)
+            txtCampo3_6.Text = FuncoesDados.FormataPreco(FuncoesDados.CDbl2(txtCampo3_1.Text) + FuncoesDados.CDbl2(txtCampo3_2.Text) - FuncoesDados.CDbl2(txtCampo3_3.Text) - FuncoesDados.CDbl2(txtCampo3_4.Text) - FuncoesDados.CDbl2(txtCampo3_5.Text))
         Catch ex As Exception
 
         Finally
