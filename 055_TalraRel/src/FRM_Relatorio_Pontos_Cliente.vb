@@ -210,6 +210,9 @@ Public Class FRM_Relatorio_Pontos_Cliente
 
             CrystalReport1.ShowPreviewDialog()
 
+            CrystalReport1.PrintingSystem.Dispose()
+            CrystalReport1.Dispose()
+
             Return True
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
