@@ -154,7 +154,7 @@ Public Class FRM_Relatorio_Reimpressao_Pedidos
             comandoSQL = "SELECT * FROM  [Contas Reimpressas] "
             ' Both ends of the period are inclusive and are compared against the cash-register
             ' date, not the reprint time.
-            comandoSQL = comandoSQL & "WHERE [Data Caixa]>= " & arzDataUmRelatorio & " AND [Data Caixa]<= " & arzDataDoisRelatorio & " ORDER BY [Data Caixa], [Data/Hora Reimpressão]"
+            comandoSQL = comandoSQL & "WHERE " & Replace(SelecaoLojas, "Loja", "[Código Loja]") & " AND [Data Caixa]>= " & arzDataUmRelatorio & " AND [Data Caixa]<= " & arzDataDoisRelatorio & " ORDER BY [Data Caixa], [Data/Hora Reimpressão]"
             If Not CarregaGridTotalLocal(ConexaoFuncoesDados, Me.GridControl2, comandoSQL, UsarCLS.TemWEB) Then MontaMsgBox("Erro ao carregar grade!", 2, paf_nome) : Exit Function
             Me.Cursor = Cursors.Default
             PbAguarde.Visible = False
@@ -250,7 +250,8 @@ Public Class FRM_Relatorio_Reimpressao_Pedidos
             Cursor.Current = Cursors.WaitCursor
             ' A new PrintingSystem is built for each print, so no document carries over from the
             ' previous one.
-            Dim link As New PrintableComponentLink(New PrintingSystem)
+            Dim ps As New PrintingSystem
+            Dim link As New PrintableComponentLink(ps)
 
             link.Component = CType(GridControl2, IPrintable)
 
@@ -278,6 +279,8 @@ Public Class FRM_Relatorio_Reimpressao_Pedidos
             link.Margins.Top = 100
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.Dispose()
+            ps.Dispose()
             PrintRelatorio = True
 
         Catch excecao As Exception
