@@ -11,6 +11,9 @@ Imports DevExpress.XtraGrid.Views.Base
 Partial Public Class FRM_Relatorio_Sangrias
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private mDataUmCarregada As String
+    Private mDataDoisCarregada As String
+
 
 #Region " Windows Form Designer generated code "
 
@@ -176,6 +179,8 @@ Partial Public Class FRM_Relatorio_Sangrias
 
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
+            mDataUmCarregada = txtDataInicio.Text
+            mDataDoisCarregada = txtDataFim.Text
 
             ExportaData = "DT" & Replace(txtDataInicio.Text, "/", "", 1, -1) & "a" & Replace(txtDataFim.Text, "/", "", 1, -1)
             ' This gives a short store tag for export and the print title. For example, "(C.[Loja]
@@ -391,8 +396,8 @@ Partial Public Class FRM_Relatorio_Sangrias
 
             PrintableComponentLink1.Component = Me.GridControl1
 
-            arzDataUmRelatorio = txtDataInicio.Text
-            arzDataDoisRelatorio = txtDataFim.Text
+            arzDataUmRelatorio = mDataUmCarregada
+            arzDataDoisRelatorio = mDataDoisCarregada
             AddHandler PrintableComponentLink1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim pfa As PageFooterArea = New PageFooterArea()
@@ -415,6 +420,10 @@ Partial Public Class FRM_Relatorio_Sangrias
             PrintableComponentLink1.CreateDocument()
             ' Show the document's print preview.
             PrintableComponentLink1.ShowPreviewDialog()
+
+            RemoveHandler PrintableComponentLink1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
+            PrintableComponentLink1.PrintingSystem.Dispose()
+            PrintableComponentLink1.Dispose()
 
             ImprimeRelatorio = True
 
