@@ -200,7 +200,7 @@ Partial Public Class FRM_Relatorio_Transferencia_Entre_Estoque
                 SQL_Comando = SQL_Comando & "CAST(T.[Código Estoque Origem] AS nvarchar) + ' - ' + ISNULL(EO.[Nome Estoque],'ESTOQUE CENTRAL') 'Estoque Origem', "
             End If
             If chkDestino.Checked Then
-                SQL_Comando = SQL_Comando & "CAST(T.[Código Estoque Destino] AS nvarchar) + ' - ' + ED.[Nome Estoque] 'Estoque Destino', "
+                SQL_Comando = SQL_Comando & "CAST(T.[Código Estoque Destino] AS nvarchar) + ' - ' + ISNULL(ED.[Nome Estoque],'ESTOQUE CENTRAL') 'Estoque Destino', "
             End If
             If chkData.Checked Then
                 SQL_Comando = SQL_Comando & "T.Data, "
@@ -362,7 +362,7 @@ Partial Public Class FRM_Relatorio_Transferencia_Entre_Estoque
     End Sub
     Private Function PrintRelatorio() As Boolean
         Dim PageFooter As PageFooterArea
-        Dim Painel As PrintableComponentLink
+        Dim Painel As PrintableComponentLink = Nothing
         Dim HeaderFooter As PageHeaderFooter
 
         UsarCLS.RotinaErro = "ImprimeProdutos"
@@ -419,6 +419,11 @@ Partial Public Class FRM_Relatorio_Transferencia_Entre_Estoque
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
         Finally
+            If Painel IsNot Nothing Then
+                Dim Sistema As PrintingSystemBase = Painel.PrintingSystem
+                Painel.Dispose()
+                If Sistema IsNot Nothing Then Sistema.Dispose()
+            End If
             Cursor = Cursors.Default
         End Try
     End Function
