@@ -23,11 +23,11 @@ Partial Public Class FRM_Relatorios
 
     Private Sub FRM_Relatorios_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
-            Me.GridControl1.Focus()
             ' Paint runs on every redraw, so this waits until the grid has rows and then focuses
             ' row 0 only once.
             If Me.GridView2.RowCount <> 0 And Me.Passou = False Then
                 Me.Passou = True
+                Me.GridControl1.Focus()
                 Me.GridView2.FocusedRowHandle = 0
             End If
         Catch ex As Exception
@@ -39,6 +39,7 @@ Partial Public Class FRM_Relatorios
             Me.AtualizaAjuda()
             Me.SelecionaRelatorio()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -49,6 +50,7 @@ Partial Public Class FRM_Relatorios
             Me.AtualizaAjuda()
             Me.SelecionaRelatorio()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
