@@ -21,7 +21,9 @@ Partial Public Class FRM_Saida_Almoxarifado
                     ' Deeper levels keep their own composition rows. A child's rows are deleted
                     ' before the parent's row that points to it.
                     If Tabela.Tables(0).Rows(r).Item("Composto") = True And Tabela.Tables(0).Rows(r).Item("Processado") = False And Nivel <= 2 Then
-                        DeletaComposicoesLinha(CInt(Tabela.Tables(0).Rows(r).Item("Código Produto")), CStr(Tabela.Tables(0).Rows(r).Item("GUID")), Nivel + 1)
+                        If DeletaComposicoesLinha(CInt(Tabela.Tables(0).Rows(r).Item("Código Produto")), CStr(Tabela.Tables(0).Rows(r).Item("GUID")), Nivel + 1) = False Then
+                            Exit Function
+                        End If
                     End If
                     Dim str2 As String = " DELETE FROM [Almoxarifado Composições] WHERE [Código Composto] = " & crtNumero(CStr(CodigoProduto)) & " And [Guid composto] = " & crtTexto(GUID) & " AND [Código Produto] = " & crtNumero(CStr(Tabela.Tables(0).Rows(r).Item("Código Produto")))
                     If UsarCLS.InserirAtualizaRegistro(UsarCLS.ConexaoDadosLocal, str2, False) = False Then
@@ -96,7 +98,9 @@ Partial Public Class FRM_Saida_Almoxarifado
             End If
             Me.Cursor = Cursors.WaitCursor
             If SeVazio(txtCodigoTransferencia.Text) = True Then
-                GeraCodigoTransferencia()
+                If GeraCodigoTransferencia() = False Then
+                    Return False
+                End If
             Else
                 'Se já tem um número de Transferência, então limpa os itens para poder regravar
                 If InserirRegistro("CotacaodePrecos_Delete " & crtNumero(txtCodigoTransferencia.Text)) = False Then
