@@ -60,7 +60,7 @@ Public Class FRM_Senha
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -82,6 +82,7 @@ Public Class FRM_Senha
                     Dim Id As Frm_Id = New Frm_Id
                     Id.Timer1.Enabled = True
                     Id.ShowDialog()
+                    Id.Dispose()
 
                     If IdentificaPelaDigital > 0 Then
                         ControleTeclado1.ExibeValor = CStr(IdentificaPelaDigital)
@@ -96,12 +97,16 @@ Public Class FRM_Senha
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Me.Show()
         End Try
     End Sub
 
     ''' <summary>
     ''' The timer turns itself off on entry so a slow step, such as the modal fingerprint dialog, is
-    ''' not re-entered by another tick; Finally turns it back on on every path, including Exit Sub.
+    ''' not re-entered by another tick; Finally turns it back on on every path, including Exit Sub,
+    ''' unless the form is closing: a closed dialog stays visible until this tick returns, and only
+    ''' DialogResult tells it.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Try
@@ -132,7 +137,7 @@ Public Class FRM_Senha
             End If
         Catch ex As Exception
         Finally
-            Timer1.Enabled = True
+            If Me.DialogResult = DialogResult.None Then Timer1.Enabled = True
         End Try
     End Sub
 
