@@ -262,7 +262,7 @@ Partial Public Class FRM_Transferencia_Estoques
         Dim DSEstoqueDestino As DataSet
         Dim i As Integer
         PreparaDatasetEstoques = False
-        UsarCLS.RotinaErro &= "PreparaDatasetEstoques"
+        UsarCLS.RotinaErro = "PreparaDatasetEstoques"
         Try
             DataSet_Estoque = New DataSet
             DataTable_Estoque = New DataTable
