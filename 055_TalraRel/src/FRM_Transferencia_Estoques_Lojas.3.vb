@@ -448,9 +448,8 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
 
         AdicionaItemListaEstoque = False
 
-        ' Appends to the caller's routine name instead of replacing it. After the first call from
-        ' PreparaDatasetEstoques it reads "PreparaDatasetEstoques_AdicionaItemListaEstoque".
-        UsarCLS.RotinaErro &= "_AdicionaItemListaEstoque"
+        ' Replaces the caller's routine name, as the other helpers in this form do.
+        UsarCLS.RotinaErro = "AdicionaItemListaEstoque"
 
         Try
             ' ItemDataRow is a form-level field that AdicionaItemLista also uses. It only holds
