@@ -157,6 +157,7 @@ ByVal Historico As String) As Boolean
 
             FRM_Varios_PagamentosB.ArmazenaValor = dblValorTotal
             FRM_Varios_PagamentosB.ShowDialog()
+            FRM_Varios_PagamentosB.Dispose()
             ' The table is checked after the dialog closes. With no rows, the form falls back
             ' to single due date mode.
             If dsMultiploPgto.Tables(0).Rows.Count = 0 Then
