@@ -108,6 +108,13 @@ Partial Public Class FRM_Vendas_Balcao
                 Exit Function
             End If
 
+            ' Loading into a non-empty list would mix two orders, and would replace the ticket
+            ' number of the order on screen.
+            If Me.lstProduto.Items.Count <> 0 Then
+                MsgBox("Encerre o pedido atual primeiro...", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
+                Exit Function
+            End If
+
             ' VendeItemPendente reads the ticket number from CupomTelaBalcao, so it must be stored
             ' first.
             UsarCLS.CupomTelaBalcao = txtInputDado.Text
@@ -384,6 +391,7 @@ Partial Public Class FRM_Vendas_Balcao
                 AnalisaEnter()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             Me.PbMenuCardapio.Shortcut = Shortcut.CtrlC
             LimpaeFoco(txtInputDado, False)
