@@ -464,7 +464,8 @@ Partial Public Class FRM_Vendas_Balcao
                     MsgBox("Função inválida !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
             End Select
         Catch ex As Exception
-
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
