@@ -444,6 +444,7 @@ Partial Public Class FRM_Vendas_Balcao
             If Not TelaCaixaRemove() Then
                 Exit Function
             End If
+            CaixaRemove = True
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
