@@ -423,6 +423,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
         Try
             FrmFracoes = New FRM_Vendas_Fracoes
             FrmFracoes.ShowDialog()
+            FrmFracoes.Dispose()
             ' An empty first fraction means the fractions dialog was left without a choice.
             If FuncoesDados.ProdutoFracionado(1).Codigo <> "" Then
                 FuncoesDados.VariavelInputPadrao = "1"
