@@ -560,6 +560,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             End Select
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
