@@ -24,6 +24,8 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
+            LimpaeFoco(txtInputDado, False)
         End Try
     End Sub
 
@@ -206,6 +208,8 @@ Final:
             Call TelaVisualizaProdutoHora(True)
             LimpaeFoco(txtInputDado, False)
         Catch ex As Exception
+            MsgBox(ex.Message)
+            LimpaeFoco(txtInputDado, False)
         End Try
     End Sub
 
@@ -213,6 +217,7 @@ Final:
         Try
             Call RelatorioTabelaProduto(txtInputDado, False)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
