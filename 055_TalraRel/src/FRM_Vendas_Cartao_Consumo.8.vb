@@ -39,11 +39,16 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                         LimpaeFoco(txtInputDado, False)
                         Exit Sub
                     End If
-                    If UsarCLS.ProcuraCampoBD1("Contador", UsarCLS.ConexaoDados, "SELECT MAX([Contador Inteiros]) 'Contador' FROM Movimentação WHERE Mesa = " & txtMesa.Text, False) = False Then
+                    Dim MesaNumero As Long
+                    If Long.TryParse(txtMesa.Text, MesaNumero) = False Then
+                        LimpaeFoco(txtInputDado, False)
+                        Exit Sub
+                    End If
+                    If UsarCLS.ProcuraCampoBD1("Contador", UsarCLS.ConexaoDados, "SELECT MAX([Contador Inteiros]) 'Contador' FROM Movimentação WHERE Mesa = " & MesaNumero.ToString(), False) = False Then
                         MontaMsgBox("Erro ao procurar o maximo contador da mesa !", vbYesNoCancel, UsarCLS.paf_nome)
                         Exit Sub
                     End If
-                    If UsarCLS.InserirAtualizaRegistro(UsarCLS.ConexaoDados, "UPDATE Movimentação SET Tablita = " & ArmazenaTablita & " WHERE [Contador Inteiros] = " & UsarCLS.Retorno1 & " AND Mesa = " & txtMesa.Text, False) = True Then
+                    If UsarCLS.InserirAtualizaRegistro(UsarCLS.ConexaoDados, "UPDATE Movimentação SET Tablita = " & ArmazenaTablita & " WHERE [Contador Inteiros] = " & UsarCLS.Retorno1 & " AND Mesa = " & MesaNumero.ToString(), False) = True Then
                         FrmErase(txtMesa.Text, UsarCLS.TerminalNumero)
                     Else
                         MontaMsgBox("Erro ao atualizar a tablita do maximo contador da mesa !", vbYesNoCancel, UsarCLS.paf_nome)
