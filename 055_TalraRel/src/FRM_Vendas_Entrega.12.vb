@@ -373,7 +373,7 @@ Partial Public Class FRM_Vendas_Entrega
 
     Private Function TelaCadastro(ByVal Telefone As String, ByVal TcEnter As Boolean, ByVal Cliente As String) As Boolean
         Dim Retorno As Boolean = False
-        UsarCLS.RotinaErro = "TelaPesquisa"
+        UsarCLS.RotinaErro = "TelaCadastro"
         Try
             txtInputDado.Enabled = False
             ' An empty customer code starts a fresh registration. A filled code registers another
