@@ -376,6 +376,7 @@ Partial Public Class FRM_Vendas_Entrega
     End Sub
 
     Private Function MapaDeliveryEspera() As Boolean
+        Dim BinaParada As Boolean = False
         MapaDeliveryEspera = False
 
         UsarCLS.RotinaErro = "MapaDeliveryEspera"
@@ -389,9 +390,10 @@ Partial Public Class FRM_Vendas_Entrega
                 Exit Function
             End If
 
-            ' StopBinaDelivery runs before the modal map opens. It is restarted here only when the
-            ' map closes without a choice.
+            ' StopBinaDelivery runs before the modal map opens. It is restarted here when the
+            ' map closes without a choice or fails.
             StopBinaDelivery()
+            BinaParada = True
             FRM3.PageLoadFRM()
             CType(FRM3, Form).ShowDialog()
 
@@ -407,6 +409,7 @@ Partial Public Class FRM_Vendas_Entrega
             MapaDeliveryEspera = True
 
         Catch ex As Exception
+            If BinaParada Then StartBinaDelivery()
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
         Finally
