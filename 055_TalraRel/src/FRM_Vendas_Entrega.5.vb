@@ -50,9 +50,9 @@ Partial Public Class FRM_Vendas_Entrega
             ' order.
             If PortaAberta = False Then
                 Dim iRet As Integer
-                ' Only the result of SerialSetPortDefaults reaches the check below, because each
-                ' call overwrites iRet with its own result.
-                iRet = IO3.Open(UsarCLS.Config_Entrega_Identificador_Serial, "baud=2400 parity=N data=8 stop=1")
+                ' The results of Open and SerialSetPortDefaults both reach the check below.
+                Dim iOpen As Integer
+                iOpen = IO3.Open(UsarCLS.Config_Entrega_Identificador_Serial, "baud=2400 parity=N data=8 stop=1")
                 iRet = IO3.SerialGetPortDefaults(UsarCLS.Config_Entrega_Identificador_Serial)
                 iRet = IO3.SerialSetPortDefaults(UsarCLS.Config_Entrega_Identificador_Serial, "", -1)
                 ' The string read here is discarded, and Telefone_Bina is cleared even when
@@ -60,7 +60,7 @@ Partial Public Class FRM_Vendas_Entrega
                 IO3.ReadString(50)
 
                 Telefone_Bina = ""
-                If iRet = 0 Then
+                If iOpen = 0 OrElse iRet = 0 Then
                     MsgBox("Problemas ao abrir a porta do identificador de chamadas!")
                     Exit Sub
                 End If
@@ -107,10 +107,10 @@ Partial Public Class FRM_Vendas_Entrega
                 txtHora.Text = Format(Now, "dd/MM/yy HH:mm")
                 Timer1.Enabled = True
                 TEFAtivado = False
+                PortaAberta = False
                 FrmErase()
                 ' The order number is the negated terminal number, so terminal "33" gives -33.
                 itemNumero = -C_dblCampo(UsarCLS.TerminalNumero)
-                PortaAberta = False
                 txtOperador.Text = UsarCLS.ConfigUsuarioNome
                 PbBarraNomeProprietario.Text = UsarCLS.ConfigNomeFantasia
 
