@@ -128,6 +128,7 @@ Partial Public Class FRM_Vendas_Entrega
             End If
 
             If Not CarregaMesa(Entregador) Then
+                UsarCLS.CupomDeliveryUpdate(UsarCLS.ConexaoDados, txtPedido.Tag, -8888, False)
                 Return False
             End If
 
