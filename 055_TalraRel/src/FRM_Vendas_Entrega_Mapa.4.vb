@@ -160,7 +160,7 @@ Partial Public Class FRM_Vendas_Entrega_Mapa
                 Col_Nome.Width = 126
                 Col_Endereco.Width = 124
                 Col_Hora.Width = 47
-                Col_Hora_Comb.Width = 82
+                Col_Hora_Comb.Width = 83
                 Col_Tempo.Width = 58
                 Col_Saida.Width = 60
                 Col_Entregador.Width = 92
