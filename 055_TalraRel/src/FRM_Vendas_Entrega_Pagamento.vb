@@ -219,8 +219,8 @@ Public Class FRM_Vendas_Entrega_Pagamento
                     Case "CHEQUE" : cbFormaPgto.SelectedIndex = 1
                     Case "TICKET" : cbFormaPgto.SelectedIndex = 2
                     Case "CARTAO" : cbFormaPgto.SelectedIndex = 3
-                    Case "CORTESIA" : cbFormaPgto.SelectedIndex = 4
-                    Case "ASSINADA" : cbFormaPgto.SelectedIndex = 5
+                    Case "CORTESIA" : If BloquearAssinada Then cbFormaPgto.SelectedIndex = 0 Else cbFormaPgto.SelectedIndex = 4
+                    Case "ASSINADA" : If BloquearAssinada Then cbFormaPgto.SelectedIndex = 0 Else cbFormaPgto.SelectedIndex = 5
 
                     Case Else : cbFormaPgto.SelectedIndex = 0
                 End Select
