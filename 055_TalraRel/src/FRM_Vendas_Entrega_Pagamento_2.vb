@@ -16,6 +16,7 @@ Public Class FRM_Vendas_Entrega_Pagamento_2
     End Sub
 
     Private CloseAllowFRM As Boolean
+    Private FocoInicialAplicado As Boolean
     Private DsTempo As DataSet
     Private DsPgto As DataSet
     Private DtTempo As DataTable
@@ -117,7 +118,7 @@ Public Class FRM_Vendas_Entrega_Pagamento_2
                 DsConfig_Entrega = New DataSet
                 DsConfig_Entrega = UsarCLS.RetornaDataSet(UsarCLS.ConexaoDados, "Execute Configuracoes_Entrega", False)
 
-                If DsTempo.Tables(0).Rows.Count > 0 Then
+                If DsConfig_Entrega.Tables(0).Rows.Count > 0 Then
                     If Not IsDBNull(DsConfig_Entrega.Tables(0).Rows(0).Item("Tempo Entrega Padrão")) Then
                         UsarCLS.Config_Entrega_Tempo_Entrega_Padrao = Convert.ToString(DsConfig_Entrega.Tables(0).Rows(0).Item("Tempo Entrega Padrão"))
                     End If
@@ -828,6 +829,9 @@ End Try
     Private Sub FRM_Vendas_Entrega_Pagamento_2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
 Try
 
+    If FocoInicialAplicado Then Exit Sub
+    FocoInicialAplicado = True
+
     If CDbl2(ColValor.SummaryText) >= CDbl2(FRM_Vendas_Entregas_Memoria.txtTotal.Text) Then
         LimpaeFoco(cbTempoEntrega, False)
     Else
@@ -844,6 +848,7 @@ Try
     Dim fCalculadora As New Frm_Calculadora
 
     fCalculadora.ShowDialog()
+    fCalculadora.Dispose()
 
 Catch ex As Exception
 
