@@ -255,6 +255,7 @@ Public Class FRM_Vendas_Fracoes
                  , "", "", "", "", "", "", "", "", "", "" _
                  , "", "", "") Then
                     resultadoAcao = False
+                    LimpaeFoco(txtCodigoProduto, True)
                     Exit Function
                 End If
 
