@@ -63,7 +63,7 @@ Public Class FRM_Vendas_Mapa_Mesas
 
             Call CarregaMapaMesas()
 
-            Retorno = False
+            Retorno = True
 
         Catch ex As Exception
 
@@ -203,14 +203,14 @@ Public Class FRM_Vendas_Mapa_Mesas
 
         Dim Retorno As Boolean = False
 
-        Dim Cn As SqlClient.SqlConnection
+        Dim Cn As SqlClient.SqlConnection = Nothing
         Dim Cmder As SqlClient.SqlCommand
 
         Dim Contador As Integer
 
         Dim Flag As Integer
 
-        Dim RegistroAuxiliar As SqlClient.SqlDataReader
+        Dim RegistroAuxiliar As SqlClient.SqlDataReader = Nothing
 
         Dim ItemLista As System.Windows.Forms.ListViewItem
 
@@ -275,6 +275,11 @@ Public Class FRM_Vendas_Mapa_Mesas
             Retorno = False
 
             MsgBox("Erro: " & ex.Message)
+
+        Finally
+
+            If RegistroAuxiliar IsNot Nothing Then RegistroAuxiliar.Close()
+            If Cn IsNot Nothing Then Cn.Dispose()
 
         End Try
 
