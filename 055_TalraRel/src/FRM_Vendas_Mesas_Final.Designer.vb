@@ -390,7 +390,7 @@ Partial Class FRM_Vendas_Mesas_Final
         Me.PbMenuFechaConta.Index = 0
         Me.PbMenuFechaConta.Shortcut = System.Windows.Forms.Shortcut.F4
         Me.PbMenuFechaConta.SidebarImage = CType(resources.GetObject("PbMenuFechaConta.SidebarImage"), System.Drawing.Image)
-        Me.PbMenuFechaConta.Text = "Recebimento"
+        Me.PbMenuFechaConta.Text = "Fechar Conta"
         '
         'PbMenuRecebeConta
         '
