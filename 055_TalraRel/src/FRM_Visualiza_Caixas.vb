@@ -128,7 +128,7 @@ Public Class FRM_Visualiza_Caixas
             Dim EncontrouCaixas As Boolean = False
 
 
-            Dim cnExplorerX As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
+            Using cnExplorerX As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
 
             Dim cmExplorerX As New SqlClient.SqlCommand("Execute CaixasemUso_Select ", cnExplorerX)
             cnExplorerX.Open()
@@ -150,7 +150,7 @@ Public Class FRM_Visualiza_Caixas
                         ' Each till is read straight from its own server, using this till's
                         ' database, user and password, with pooling off so no connection to that
                         ' till stays open after Close.
-                        Dim cnCrystal As New SqlClient.SqlConnection("data source=" & CStr(drExplorerX(0)) & ";DataBase=" & FuncoesDados.UsarCLS.BancoDados & ";UID=" & FuncoesDados.UsarCLS.UsuarioDadosLocal & "; pwd=" & FuncoesDados.UsarCLS.SenhaDadosLocal & ";Pooling = false;")
+                        Using cnCrystal As New SqlClient.SqlConnection("data source=" & CStr(drExplorerX(0)) & ";DataBase=" & FuncoesDados.UsarCLS.BancoDados & ";UID=" & FuncoesDados.UsarCLS.UsuarioDadosLocal & "; pwd=" & FuncoesDados.UsarCLS.SenhaDadosLocal & ";Pooling = false;")
                         Dim cmCrystal As New SqlClient.SqlCommand("Execute VisualizaCaixas", cnCrystal)
                         cnCrystal.Open()
                         Dim drCrystal As SqlClient.SqlDataReader = cmCrystal.ExecuteReader()
@@ -202,6 +202,7 @@ Public Class FRM_Visualiza_Caixas
                         Loop
 
                         cnCrystal.Close()
+                        End Using
 
 
                     End If
@@ -209,6 +210,7 @@ Public Class FRM_Visualiza_Caixas
                 End If
 
             End While
+            End Using
 
             ' With no rows from any till the grid is never bound, so GridView1.DataRowCount stays
             ' 0 and every print option stops at the "no data" message.
