@@ -45,13 +45,14 @@ Partial Public Class FRM_Visualiza_Comissoes_Pendentes
     Private Function ComissaoExibe() As Boolean
 
         ComissaoExibe = False
+        Dim cnDadosCaixa As SqlConnection = Nothing
         Try
 
             PbAguarde.Visible = True
 
             Cursor = Cursors.WaitCursor
 
-            Dim cnDadosCaixa As New SqlConnection(UsarCLS.ConexaoDados)
+            cnDadosCaixa = New SqlConnection(UsarCLS.ConexaoDados)
             Dim cmDadosCaixa As New SqlCommand("Execute CaixasemUso_Select", cnDadosCaixa)
             Dim drDadosCaixa As SqlDataReader
 
@@ -134,8 +135,10 @@ Partial Public Class FRM_Visualiza_Comissoes_Pendentes
                         Try
                             cnDados.Open()
                             dr = cmDados.ExecuteReader()
-                            cnDados.Close()
                         Catch ex As Exception
+                            MsgBox(ex.Message)
+                        Finally
+                            cnDados.Close()
                         End Try
 
                         'Preenche a tabela de produtos vendidos pela consulta SQL.
@@ -159,8 +162,10 @@ Partial Public Class FRM_Visualiza_Comissoes_Pendentes
                         Try
                             cnDados2.Open()
                             dr2 = cmDados2.ExecuteReader()
-                            cnDados2.Close()
                         Catch ex As Exception
+                            MsgBox(ex.Message)
+                        Finally
+                            cnDados2.Close()
                         End Try
 
                     End If
@@ -189,6 +194,7 @@ Partial Public Class FRM_Visualiza_Comissoes_Pendentes
         Finally
             PbAguarde.Visible = False
             Cursor = Cursors.Default
+            If cnDadosCaixa IsNot Nothing Then cnDadosCaixa.Dispose()
         End Try
     End Function
 
