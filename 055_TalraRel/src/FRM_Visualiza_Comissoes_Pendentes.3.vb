@@ -88,6 +88,7 @@ Partial Public Class FRM_Visualiza_Comissoes_Pendentes
 
             Dim Matriz As String
             Dim Quantidade As String
+            Dim cTotal As String
 
             Dim PulaLinha As Boolean
 
@@ -200,14 +201,14 @@ Partial Public Class FRM_Visualiza_Comissoes_Pendentes
                             ' The subtotal is reset when the next subgroup header prints, which
                             ' always follows this branch, so the formatted value is not carried
                             ' into the next block.
-                            TSubGrupo = FormatNumber(TSubGrupo, 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
+                            cTotal = FormatNumber(TSubGrupo, 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
                         Else
-                            TSubGrupo = FormatNumber(TSubGrupo, 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
+                            cTotal = FormatNumber(TSubGrupo, 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
                         End If
 
                         ' Label and value take 10 columns each, 20 in total, the same width used
                         ' for the expanded group and subgroup headers.
-                        Conteudo = Conteudo & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("  TOTAL S:", 10, 1) & UsarCLS.Formata_Texto_Fixo(CStr(TSubGrupo), 10, 3) & UsarCLS.PulaLinhaImpressao
+                        Conteudo = Conteudo & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("  TOTAL S:", 10, 1) & UsarCLS.Formata_Texto_Fixo(cTotal, 10, 3) & UsarCLS.PulaLinhaImpressao
 
                         Conteudo = Conteudo & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
                     End If
@@ -216,12 +217,12 @@ Partial Public Class FRM_Visualiza_Comissoes_Pendentes
                         Conteudo = Conteudo & UsarCLS.Normal & "========================================" & UsarCLS.PulaLinhaImpressao
 
                         If TGrupo = Int(TGrupo) Then
-                            TGrupo = FormatNumber(TGrupo, 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
+                            cTotal = FormatNumber(TGrupo, 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
                         Else
-                            TGrupo = FormatNumber(TGrupo, 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
+                            cTotal = FormatNumber(TGrupo, 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
                         End If
 
-                        Conteudo = Conteudo & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("TOTAL G:", 10, 1) & UsarCLS.Formata_Texto_Fixo(CStr(TGrupo), 10, 3) & UsarCLS.PulaLinhaImpressao
+                        Conteudo = Conteudo & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("TOTAL G:", 10, 1) & UsarCLS.Formata_Texto_Fixo(cTotal, 10, 3) & UsarCLS.PulaLinhaImpressao
                         Conteudo = Conteudo & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
 
                     End If
@@ -229,24 +230,24 @@ Partial Public Class FRM_Visualiza_Comissoes_Pendentes
                     Conteudo = Conteudo & UsarCLS.Normal & "========================================" & UsarCLS.PulaLinhaImpressao
 
                     If TSubGrupo = Int(TSubGrupo) Then
-                        TSubGrupo = FormatNumber(TSubGrupo, 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
+                        cTotal = FormatNumber(TSubGrupo, 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
                     Else
-                        TSubGrupo = FormatNumber(TSubGrupo, 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
+                        cTotal = FormatNumber(TSubGrupo, 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
                     End If
 
-                    Conteudo = Conteudo & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("  TOTAL S:", 10, 1) & UsarCLS.Formata_Texto_Fixo(CStr(TSubGrupo), 10, 3) & UsarCLS.PulaLinhaImpressao
+                    Conteudo = Conteudo & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("  TOTAL S:", 10, 1) & UsarCLS.Formata_Texto_Fixo(cTotal, 10, 3) & UsarCLS.PulaLinhaImpressao
 
                     Conteudo = Conteudo & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
 
                     Conteudo = Conteudo & UsarCLS.Normal & "========================================" & UsarCLS.PulaLinhaImpressao
 
                     If TGrupo = Int(TGrupo) Then
-                        TGrupo = FormatNumber(TGrupo, 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
+                        cTotal = FormatNumber(TGrupo, 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
                     Else
-                        TGrupo = FormatNumber(TGrupo, 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
+                        cTotal = FormatNumber(TGrupo, 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
                     End If
 
-                    Conteudo = Conteudo & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("TOTAL G:", 10, 1) & UsarCLS.Formata_Texto_Fixo(CStr(TGrupo), 10, 3) & UsarCLS.PulaLinhaImpressao
+                    Conteudo = Conteudo & UsarCLS.Expandido & UsarCLS.Formata_Texto_Fixo("TOTAL G:", 10, 1) & UsarCLS.Formata_Texto_Fixo(cTotal, 10, 3) & UsarCLS.PulaLinhaImpressao
                     Conteudo = Conteudo & UsarCLS.Normal & " " & UsarCLS.PulaLinhaImpressao
 
                 End If
