@@ -36,7 +36,7 @@ Partial Public Class FRM_Visualiza_Comissoes_Pendentes
             ColTotal.Visible = False
             ColEsperado.Visible = False
         Else
-            ColTotalProdutos.Visible = True
+            If FuncoesDados.UsarCLS.FrmVenda <> "Entrega" Then ColTotalProdutos.Visible = True
             ColRealizado.Visible = True
             ColRepique.Visible = True
             ColTotal.Visible = True
