@@ -120,8 +120,12 @@ Partial Public Class FRM_Visualiza_Cupons
                             CupomNumero = CupomNumero + (rs1.Tables(0).Rows(i)("Nº Cupom") & ",")
                         End If
                     Next
-                    CupomNumero = Strings.Left(CupomNumero, Len(CupomNumero) - 1)
-                    CupomNumero = CupomNumero & ")"
+                    If Strings.Right(CupomNumero, 1) = "," Then
+                        CupomNumero = Strings.Left(CupomNumero, Len(CupomNumero) - 1)
+                        CupomNumero = CupomNumero & ")"
+                    Else
+                        CupomNumero = ""
+                    End If
                 End If
                 If Not rs1 Is Nothing Then rs1.Dispose()
             End If
