@@ -388,6 +388,15 @@ Partial Public Class FRM_Visualiza_Cupons
 
             If Not Me.PbMenuRestauraMesa.Enabled Then CupomRestauro = False : Exit Function
 
+            ' The cancellation in CupomDelete refuses under these same conditions, so they are
+            ' checked before the table is reopened.
+            If Not Me.PbMenuEliminaCupom.Enabled Then CupomRestauro = False : Exit Function
+            If UsarCLS.UsandoECF = True Then
+                If UsarCLS.ConfigEstado = "MG" Or UsarCLS.ConfigEstado = "BA" Or UsarCLS.ConfigEstado = "SC" Or UsarCLS.ConfigEstado = "ES" Or UsarCLS.ConfigEstado = "AL" Then
+                    CupomRestauro = False : Exit Function
+                End If
+            End If
+
 
             If Not CupomPega() Then CupomRestauro = False : Exit Function
 
