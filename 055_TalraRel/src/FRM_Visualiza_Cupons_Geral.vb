@@ -326,6 +326,8 @@ Fim:
             cnE.Open()
             drrE = cmd.ExecuteReader
 
+            Try
+
             While drrE.Read()
 
                 ' verifica se a conexão do pc Remoto é valida
@@ -384,6 +386,7 @@ Fim:
                         ' Funcionários lookup.
                         cmdR.Parameters.AddWithValue("@Loja", UsarCLS.ConfigLoja)
 
+                        Try
                         cnrm.Open()
                         drrR = cmdR.ExecuteReader
 
@@ -435,10 +438,12 @@ Fim:
 
                         End While
 
-                        Try
-                            cnrm.Close()
-                        Catch ex As Exception
+                        Finally
+                            Try
+                                cnrm.Close()
+                            Catch ex As Exception
 
+                            End Try
                         End Try
 
                     End If
@@ -446,6 +451,11 @@ Fim:
                 End If
 
             End While
+
+            Finally
+                drrE.Close()
+                cnE.Close()
+            End Try
 
             CarregaPedidosRecebidos = True
 
