@@ -662,6 +662,7 @@ Partial Class FRM_Visualiza_Mesa_Geral
         FormatConditionRuleValue1.Appearance.Options.UseBackColor = True
         FormatConditionRuleValue1.ApplyToRow = True
         FormatConditionRuleValue1.Column = Me.Col_Status
+        FormatConditionRuleValue1.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
         FormatConditionRuleValue1.Tag = "RECEBIDO"
         FormatConditionRuleValue1.Value1 = "RECEBIDO"
         FormatConditionRuleValue2.Appearance.BackColor = System.Drawing.Color.LightGreen
@@ -670,6 +671,7 @@ Partial Class FRM_Visualiza_Mesa_Geral
         FormatConditionRuleValue2.Appearance.Options.UseBackColor = True
         FormatConditionRuleValue2.ApplyToRow = True
         FormatConditionRuleValue2.Column = Me.Col_Status
+        FormatConditionRuleValue2.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
         FormatConditionRuleValue2.Tag = "ABERTO"
         FormatConditionRuleValue2.Value1 = "ABERTO"
         Me.GridView2.FormatConditions.AddRange(New DevExpress.XtraGrid.StyleFormatCondition() {FormatConditionRuleValue1, FormatConditionRuleValue2})
