@@ -202,6 +202,8 @@ Public Class FRM_Visualiza_Mesa_Geral
 
             sqlConn.Open()
 
+            Try
+
             Dr = sqlCmd.ExecuteReader
 
             While Dr.Read
@@ -248,12 +250,14 @@ Public Class FRM_Visualiza_Mesa_Geral
                 TemRow = True
             End While
 
+            Finally
             ' A failure while closing is ignored, so the rows already read are kept and the step
             ' still reports success.
             Try
                 sqlConn.Close()
             Catch ex As Exception
 
+            End Try
             End Try
 
             Return True
@@ -282,6 +286,7 @@ Public Class FRM_Visualiza_Mesa_Geral
 
             sqlConn.Open()
 
+            Try
             Dr = sqlCmd.ExecuteReader
 
             While Dr.Read
@@ -318,6 +323,7 @@ Public Class FRM_Visualiza_Mesa_Geral
 
                         sqlCnxLoc.Open()
 
+                        Try
                         Dr2 = sqlCmd2.ExecuteReader
 
                         While Dr2.Read
@@ -358,6 +364,7 @@ Public Class FRM_Visualiza_Mesa_Geral
 
                         End While
 
+                        Finally
                         ' Same as the central close: a close error does not undo the rows read
                         ' from this register.
                         Try
@@ -365,12 +372,21 @@ Public Class FRM_Visualiza_Mesa_Geral
                         Catch ex As Exception
 
                         End Try
+                        End Try
 
                     End If
 
                 End If
 
             End While
+
+            Finally
+            Try
+                sqlConn.Close()
+            Catch ex As Exception
+
+            End Try
+            End Try
 
             Return True
 
