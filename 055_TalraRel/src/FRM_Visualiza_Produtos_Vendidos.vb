@@ -132,6 +132,8 @@ Public Class FRM_Visualiza_Produtos_Vendidos
 
                         Catch ex As Exception
 
+                        Finally
+                            ConexaoLocal.Close()
                         End Try
 
                     End If
@@ -161,6 +163,8 @@ Public Class FRM_Visualiza_Produtos_Vendidos
 
             Catch ex As Exception
 
+            Finally
+                If Not ConexaoLocal Is Nothing Then ConexaoLocal.Close()
             End Try
 
             ds = New DataSet
