@@ -192,8 +192,10 @@ Partial Public Class FRM_RelatorioResumoMovimento
             Link.Landscape = False
             Link.CreateDocument()
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
-            Return Nothing
+            Return True
 
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
