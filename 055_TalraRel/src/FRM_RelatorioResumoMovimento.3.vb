@@ -26,6 +26,8 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
         UsarCLS.RotinaErro = "ClickFiltro"
 
+        Dim Conexao As SqlConnection = Nothing
+
         Try
             'CONSUMAÇÃO
 
@@ -39,7 +41,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
             UsarCLS.GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", SQL_Comando)
 
-            Dim Conexao As New SqlConnection(ConexaoFuncoesDados)
+            Conexao = New SqlConnection(ConexaoFuncoesDados)
             Dim Comando As New SqlCommand(SQL_Comando, Conexao)
 
             Dim DataReader As SqlDataReader
@@ -109,6 +111,10 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
+
+        Finally
+
+            If Conexao IsNot Nothing Then Conexao.Close()
 
         End Try
 
@@ -203,8 +209,9 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
         UsarCLS.RotinaErro = "AdicionaTicketMedio"
 
+        Dim Conexao As SqlClient.SqlConnection = Nothing
+
         Try
-            Dim Conexao As SqlClient.SqlConnection
             Dim Comando As SqlClient.SqlCommand
             Dim DataReader As SqlClient.SqlDataReader
             Dim SQL_Comando As String
@@ -414,6 +421,10 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
+
+        Finally
+
+            If Conexao IsNot Nothing Then Conexao.Close()
 
         End Try
 
