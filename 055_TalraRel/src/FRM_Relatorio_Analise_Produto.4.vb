@@ -208,7 +208,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
                                     LinhaDataRow("Data Inicial") = IniInv
 
                                     'Só busca inventário com dada maior ou igual a data inicial
-                                    If UsarCLS.ProcuraCampoBD("Data", "Inventário", UsarCLS.ConexaoDados, "SELECT Data, Inventário FROM Inventario WHERE [Código Produto] = " & rsInv.Tables(0).Rows(I1).Item("Código Produto") & " AND (Data > " & Formata_Data_Dados_ST(TipoDataBoleano) & " AND Data < " & Formata_Data_Dados_ST(Me.txtDataFim.Text) & ") AND Loja = " & UsarCLS.ConfigLoja & " ORDER BY Data, [Código Inventario]", UsarCLS.TemWEB) = False Then
+                                    If UsarCLS.ProcuraCampoBD("Data", "Inventário", UsarCLS.ConexaoDados, "SELECT Data, Inventário FROM Inventario WHERE [Código Produto] = " & rsInv.Tables(0).Rows(I1).Item("Código Produto") & " AND (Data > " & Formata_Data_Dados_ST(IniInv) & " AND Data < " & Formata_Data_Dados_ST(Me.txtDataFim.Text) & ") AND Loja = " & UsarCLS.ConfigLoja & " ORDER BY Data, [Código Inventario]", UsarCLS.TemWEB) = False Then
                                         Exit Function
 
                                         'caso não exista nenhum inventário com data maior, procura o inventário neste período
@@ -216,7 +216,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
                                         'Modificado Total - 08/06/2006
                                         '------------------------------------
-                                        If UsarCLS.ProcuraCampoBD("Data", "Inventário", UsarCLS.ConexaoDados, "SELECT Data, Inventário FROM Inventario WHERE [Código Produto] = " & rsInv.Tables(0).Rows(I1).Item("Código Produto") & " AND Data >= " & Formata_Data_Dados_ST(Me.txtDataFim.Text) & " AND Loja = " & UsarCLS.ConfigLoja & " ORDER BY Data Desc, [Código Inventario] Desc", UsarCLS.TemWEB) = False Then
+                                        If UsarCLS.ProcuraCampoBD("Data", "Inventário", UsarCLS.ConexaoDados, "SELECT Data, Inventário FROM Inventario WHERE [Código Produto] = " & rsInv.Tables(0).Rows(I1).Item("Código Produto") & " AND Data >= " & Formata_Data_Dados_ST(Me.txtDataFim.Text) & " AND Loja = " & UsarCLS.ConfigLoja & " ORDER BY Data, [Código Inventario]", UsarCLS.TemWEB) = False Then
                                             'end Modificado total
                                             '------------------------------------
                                             Exit Function
@@ -344,7 +344,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
                                     dt3.Rows.Add(LinhaDataRow)
 
                                     'Este IF o desvio ainda não terminou, tem saldo a zero entre as datas procurando nova data inicial
-                                    If UltInv >= txtDataFim.Text Then
+                                    If CDate(UltInv) >= CDate(txtDataFim.Text) Then
                                         Exit Do
                                     End If
 
@@ -513,7 +513,11 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
                                 'Modificado Total - 08/06/2006
                                 '------------------------------------
-                                ValorConsumo = CDblMister(CDblMister(CDblMister(rsInventarioGeral.Tables(0).Rows(I2).Item("Preço Compra")) / CDblMister(rsInventarioGeral.Tables(0).Rows(I2).Item("Dividido por"))) * CDblMister(Consumo))
+                                DivididoPor = CDblMister(rsInventarioGeral.Tables(0).Rows(I2).Item("Dividido por"))
+                                If CDbl(DivididoPor) = 0 Then
+                                    DivididoPor = CDblMister(rsInv.Tables(0).Rows(I1).Item("Dividido Por"))
+                                End If
+                                ValorConsumo = CDblMister(CDblMister(CDblMister(rsInventarioGeral.Tables(0).Rows(I2).Item("Preço Compra")) / CDblMister(DivididoPor)) * CDblMister(Consumo))
                                 LinhaDataRow("Valor Consumo") = FormatNumber(ValorConsumo, 2)
 
                                 If UsarCLS.ProcuraCampoBD("Quantidade", "", UsarCLS.ConexaoDados, "SELECT ISNULL(SUM(Quantidade),0) 'Quantidade' FROM Produto WHERE [Código Produto] = " & rsInv.Tables(0).Rows(I1).Item("Código Produto") & " AND [Data Caixa] >= " & Formata_Data_Dados_ST(rsInventarioGeral.Tables(0).Rows(I2).Item("Data")) & " AND [Data Caixa] " & TipoDataServe & " AND Loja = " & UsarCLS.ConfigLoja, UsarCLS.TemWEB) = False Then
@@ -528,7 +532,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
 
                                 LinhaDataRow("Desvio") = FormatNumber(Desvio, 3)
 
-                                ValorD = CDblMister(CDblMister(CDblMister(rsInventarioGeral.Tables(0).Rows(I2).Item("Preço Compra")) / CDblMister(rsInventarioGeral.Tables(0).Rows(I2).Item("Dividido por"))) * CDblMister(Desvio))
+                                ValorD = CDblMister(CDblMister(CDblMister(rsInventarioGeral.Tables(0).Rows(I2).Item("Preço Compra")) / CDblMister(DivididoPor)) * CDblMister(Desvio))
 
                                 LinhaDataRow("Valor Desvio") = FormatNumber(ValorD, 2)
 
