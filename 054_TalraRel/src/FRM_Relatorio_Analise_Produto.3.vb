@@ -199,7 +199,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
                                 End If
 
                                 If ComCLS.Retorno1 = "" Then
-                                    Selecao = "SELECT Data, Inventário FROM Inventario WHERE [Código Produto] = " & ds.Tables(0).Rows(i).Item("Código Produto") & " AND Data >= " & Formata_Data_Dados_ST(txtDataFim.Text, "-", False) & " AND Loja = " & ConfigLoja & " ORDER BY Data Desc, [Código Inventario] Desc"
+                                    Selecao = "SELECT Data, Inventário FROM Inventario WHERE [Código Produto] = " & ds.Tables(0).Rows(i).Item("Código Produto") & " AND Data >= " & Formata_Data_Dados_ST(txtDataFim.Text, "-", False) & " AND Loja = " & ConfigLoja & " ORDER BY Data, [Código Inventario]"
 
                                     If Not ComCLS.ProcuraCampoBD("Data", "Inventário", ConexaoDados, Selecao, Config.TemWEB) Then
                                         Return False
