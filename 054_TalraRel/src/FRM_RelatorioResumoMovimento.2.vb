@@ -9,6 +9,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
     Private Function AdicionarIngressos() As Boolean
         Dim controle As Boolean = False
+        Dim con As SqlClient.SqlConnection = Nothing
         Try
             Dim achou As Boolean
 
@@ -19,7 +20,7 @@ Partial Public Class FRM_RelatorioResumoMovimento
 
             Util.FileIO.GravaArquivoTexto("C:\Ms\Misterchefnet\Comando.txt", Comando)
 
-            Dim con As New SqlClient.SqlConnection(ConexaoFuncoesDados)
+            con = New SqlClient.SqlConnection(ConexaoFuncoesDados)
             Dim Conta As New SqlClient.SqlCommand(Comando, con)
             Dim ler As SqlClient.SqlDataReader
 
@@ -78,6 +79,8 @@ Partial Public Class FRM_RelatorioResumoMovimento
         Catch ex As System.Exception
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
 
 
