@@ -131,7 +131,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
             Select1 = Select1 & " from Comissões INNER JOIN Clientes ON Comissões.[Código Cliente] = Clientes.[Código Cliente] AND Comissões.Loja = Clientes.Loja"
             ' Rows with a zero Tempo Entrega are left out so they do not pull the averages down.
             ' Repique rows and counter pickups are also excluded.
-            Select1 = Select1 & " Where Repique=0 and [retirada balcão]=0 and [Tempo Entrega]>0 "
+            Select1 = Select1 & " Where " & Replace(Selecao2, "C.", "Comissões.") & "Repique=0 and [retirada balcão]=0 and [Tempo Entrega]>0 "
             ' The first query names the table in full, so "C." is swapped for "Comissões." to give
             ' "(Comissões.Loja =3 ...)".
             Comando1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & Replace(SelecaoLojasC, "C.", "Comissões.") & ""
@@ -153,47 +153,47 @@ Partial Public Class FRM_RelatorioTemposEntrega
             Select1 = ""
             Select1 = Select1 & "select  Clientes.Bairro,C.[Código Vendedor],"
             Select1 = Select1 & "[Nome Funcionário] 'Nome Vendedor', "
-            ' The per-attendant subqueries filter by attendant, period and stores but not by
-            ' neighbourhood, so every row of one attendant repeats the same figures whatever its
-            ' Bairro. They use SelecaoLojas, the form without the "C." prefix, so Loja resolves to
-            ' the inner Comissões rather than the outer row.
+            ' The per-attendant subqueries filter by attendant, period, stores and, through
+            ' FiltroBairro, the Bairro of the outer row. They use SelecaoLojas, the form without the
+            ' "C." prefix, so Loja resolves to the inner Comissões rather than the outer row.
+            Dim FiltroBairro As String = " and exists (select 1 from Clientes CL where CL.[Código Cliente]=Comissões.[Código Cliente] and CL.Loja=Comissões.Loja and CL.Bairro=Clientes.Bairro) "
             Select1 = Select1 & "(Select Count([Nº Cupom]) from [Comissões] where  Entrega=1 and  [Código Vendedor]=C.[Código Vendedor]"
             ' Atendimentos counts every delivery with Repique=0, including those with a zero Tempo
             ' Total Entrega; the averages below count only rows where it is above 0.
-            Select1 = Select1 & " and Repique=0     and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )               'Atendimentos',"
+            Select1 = Select1 & " and Repique=0     and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )               'Atendimentos',"
             Select1 = Select1 & "(Select AVG(Comissões.[Tempo Total Entrega]) from [Comissões] where  Entrega=1 and  [Código Vendedor]=C.[Código Vendedor] "
             Select1 = Select1 & " and Repique=0   AND [Tempo Total Entrega]>0 "
-            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Entrega Total',"
+            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Entrega Total',"
             Select1 = Select1 & "(Select AVG(Comissões.[Tempo Entrega]) from [Comissões] where  Entrega=1 and  [Código Vendedor]=C.[Código Vendedor] "
             Select1 = Select1 & " and Repique=0   AND [Tempo Total Entrega]>0 "
-            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Entrega Viagem',"
+            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Entrega Viagem',"
             Select1 = Select1 & "(Select AVG(Comissões.[Tempo Entrega]-Comissões.[Tempo Preparo])  from [Comissões] where  Entrega=1 and  "
             Select1 = Select1 & "[Código Vendedor]=C.[Código Vendedor]  and Repique=0   AND [Tempo Total Entrega]>0 "
-            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Viagem Ida',"
+            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Viagem Ida',"
             Select1 = Select1 & "(Select AVG(Comissões.[Tempo Total Entrega]-Comissões.[Tempo Preparo])  from [Comissões] where  Entrega=1 and  "
             Select1 = Select1 & "[Código Vendedor]=C.[Código Vendedor]  and Repique=0   AND [Tempo Total Entrega]>0 "
-            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Viagem Ida/Volta',"
+            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Viagem Ida/Volta',"
             Select1 = Select1 & "(Select AVG(Comissões.[Tempo Preparo])   from [Comissões] where  Entrega=1 and  "
             Select1 = Select1 & "[Código Vendedor]=C.[Código Vendedor]  and Repique=0   AND [Tempo Total Entrega]>0 "
-            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Preparo',"
+            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Preparo',"
             Select1 = Select1 & "(Select AVG(Comissões.[Tempo Combinado])   from [Comissões] where  Entrega=1 and  "
             Select1 = Select1 & "[Código Vendedor]=C.[Código Vendedor]  and Repique=0   AND [Tempo Total Entrega]>0 "
-            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Combinado',"
+            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Combinado',"
             Select1 = Select1 & "(Select AVG(Comissões.[Tempo Entrega]-Comissões.[Tempo Combinado])    from [Comissões] where  Entrega=1 and  "
             Select1 = Select1 & "[Código Vendedor]=C.[Código Vendedor]  and Repique=0   AND [Tempo Total Entrega]>0 "
-            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Diferença Real'"
+            Select1 = Select1 & " and [Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Diferença Real'"
             Select1 = Select1 & " from [Comissões] C "
             Select1 = Select1 & " inner join [Funcionários] "
             Select1 = Select1 & " ON C.[Código Vendedor]=[Funcionários].[Código Funcionário] and "
             Select1 = Select1 & " C.[Loja]=[Funcionários].[Loja] INNER JOIN  Clientes ON C.[Código Cliente] = Clientes.[Código Cliente] AND C.Loja = Clientes.Loja"
             ' The outer query only decides which attendant and neighbourhood rows appear; like
             ' the subqueries, it leaves out Repique rows.
-            Select1 = Select1 & " Where C.Entrega=1 and  C.[Tempo Total Entrega]>0 and C.Repique=0 "
+            Select1 = Select1 & " Where " & Selecao2 & "C.Entrega=1 and  C.[Tempo Total Entrega]>0 and C.Repique=0 "
             Comando1 = Select1 & " and C.[Data Caixa]>= (convert(DATETIME," & arzDataUmRelatorio & ",102)) AND C.[Data Caixa]<= (convert(DATETIME," & arzDataDoisRelatorio & ",102)) and " & SelecaoLojasC & ""
 
-            ' Comissão is part of the grouping, so one attendant can take several rows in a
-            ' neighbourhood when that column differs.
-            Comando1 = Comando1 & " group by Clientes.Bairro,C.[Código Vendedor],[Nome Funcionário],Comissão"
+            ' Grouping is by neighbourhood and attendant, so one attendant takes one row per
+            ' neighbourhood.
+            Comando1 = Comando1 & " group by Clientes.Bairro,C.[Código Vendedor],[Nome Funcionário]"
             Grava_Arquivo_Texto("c:\ms\sellerionet\comando.txt", Comando1)
             ' The per-attendant result goes into GridControl1, the same grid CarregaProdutos
             ' fills, so loading products replaces it.
@@ -302,6 +302,8 @@ Partial Public Class FRM_RelatorioTemposEntrega
             Grava_Arquivo_Texto("c:\ms\sellerionet\comando.txt", CommandoSQL)
             If Not CarregaGridTotalLocal(ConexaoFuncoesDados, GridControl1, CommandoSQL, UsarCLS.TemWEB) Then Exit Sub
         Catch ex As Exception
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
 
@@ -346,6 +348,8 @@ Partial Public Class FRM_RelatorioTemposEntrega
         End If
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
         Dim brick As DevExpress.XtraPrinting.BrickGraphics
+        Dim DataUmFiltro As String = arzDataUmRelatorio
+        Dim DataDoisFiltro As String = arzDataDoisRelatorio
         Try
             Dim Link1 As New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem)
             Link1.Component = GridControl1
@@ -357,8 +361,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
                 TituloRelatorio = TituloRelatorio & " - Somente Salão"
             End If
             ' Replaces the query-form dates that Filtrar set with the text of the date boxes.
-            ' CarregaProdutos reads these same variables, and Filtrar sets them back before its
-            ' own queries.
+            ' CarregaProdutos reads these same variables, so they are put back after the preview.
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
             AddHandler Link1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
@@ -376,6 +379,9 @@ Partial Public Class FRM_RelatorioTemposEntrega
 
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
+        Finally
+            arzDataUmRelatorio = DataUmFiltro
+            arzDataDoisRelatorio = DataDoisFiltro
         End Try
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub
@@ -388,6 +394,8 @@ Partial Public Class FRM_RelatorioTemposEntrega
         End If
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
         Dim brick As DevExpress.XtraPrinting.BrickGraphics
+        Dim DataUmFiltro As String = arzDataUmRelatorio
+        Dim DataDoisFiltro As String = arzDataDoisRelatorio
         Try
             Dim Link1 As New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem)
             Link1.Component = GridControl2
@@ -414,6 +422,9 @@ Partial Public Class FRM_RelatorioTemposEntrega
 
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
+        Finally
+            arzDataUmRelatorio = DataUmFiltro
+            arzDataDoisRelatorio = DataDoisFiltro
         End Try
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub
