@@ -235,35 +235,35 @@ Partial Public Class FRM_RelatorioTemposEntrega
             SQL &= "[Nome Funcionário] 'Nome Vendedor', "
             ' Atendimentos counts every delivery coupon of the salesperson, including those with
             ' zero Tempo Total Entrega. The averages below keep only rows with Tempo Total Entrega
-            ' > 0. Each subquery is tied to the outer row by salesperson code alone, so it covers
-            ' all neighbourhoods in the chosen stores and dates. The same figures repeat on every
-            ' neighbourhood row of that salesperson.
+            ' > 0. Each subquery is tied to the outer row by salesperson code and, through
+            ' FiltroBairro, by the customer's neighbourhood, in the chosen stores and dates.
+            Dim FiltroBairro As String = " and exists (select 1 from Clientes CL where CL.[Código Cliente]=Comissões.[Código Cliente] and CL.Loja=Comissões.Loja and CL.Bairro=Clientes.Bairro) "
             SQL &= "(Select Count([Nº Cupom]) from [Comissões] where  Entrega=1 and  [Código Vendedor]=C.[Código Vendedor] and Repique=0  " _
-                   & "   and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )               'Atendimentos',"
+                   & "   and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )               'Atendimentos',"
 
             SQL &= "(Select AVG(Comissões.[Tempo Total Entrega]) from [Comissões] where  Entrega=1 and  [Código Vendedor]=C.[Código Vendedor]  and Repique=0  " _
                 & " AND [Tempo Total Entrega]>0 " _
-                   & " and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Entrega Total',"
+                   & " and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Entrega Total',"
 
 
             SQL &= "(Select AVG(Comissões.[Tempo Entrega]) from [Comissões] where  Entrega=1 and  [Código Vendedor]=C.[Código Vendedor]  and Repique=0  " _
                 & " AND [Tempo Total Entrega]>0 " _
-                & " and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Entrega Viagem',"
+                & " and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Entrega Viagem',"
 
             SQL &= "(Select AVG(Comissões.[Tempo Entrega]-Comissões.[Tempo Preparo])  from [Comissões] where  Entrega=1 and  [Código Vendedor]=C.[Código Vendedor]  and Repique=0  " _
-                   & " AND [Tempo Total Entrega]>0  and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Viagem Ida',"
+                   & " AND [Tempo Total Entrega]>0  and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Viagem Ida',"
 
             SQL &= "(Select AVG(Comissões.[Tempo Total Entrega]-Comissões.[Tempo Preparo])  from [Comissões] where  Entrega=1 and  [Código Vendedor]=C.[Código Vendedor]  and Repique=0  " _
-                  & " AND [Tempo Total Entrega]>0  and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Viagem Ida/Volta',"
+                  & " AND [Tempo Total Entrega]>0  and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Viagem Ida/Volta',"
 
 
             SQL &= "(Select AVG(Comissões.[Tempo Preparo])   from [Comissões] where  Entrega=1 and  [Código Vendedor]=C.[Código Vendedor]  and Repique=0  " _
-                  & " AND [Tempo Total Entrega]>0  and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Preparo',"
+                  & " AND [Tempo Total Entrega]>0  and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Preparo',"
 
             SQL &= "(Select AVG(Comissões.[Tempo Combinado])   from [Comissões] where  Entrega=1 and  [Código Vendedor]=C.[Código Vendedor]  and Repique=0  " _
-                   & " AND [Tempo Total Entrega]>0  and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Combinado',"
+                   & " AND [Tempo Total Entrega]>0  and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Combinado',"
             SQL &= "(Select AVG(Comissões.[Tempo Entrega]-Comissões.[Tempo Combinado])    from [Comissões] where  Entrega=1 and  [Código Vendedor]=C.[Código Vendedor]  and Repique=0  " _
-                   & " AND [Tempo Total Entrega]>0  and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & " )'Diferença Real'"
+                   & " AND [Tempo Total Entrega]>0  and [Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND [Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojas & FiltroBairro & " )'Diferença Real'"
 
 
             SQL &= " from [Comissões] C "
@@ -275,9 +275,9 @@ Partial Public Class FRM_RelatorioTemposEntrega
             SQL &= " Where C.Entrega=1 and  C.[Tempo Total Entrega]>0 and C.Repique=0 "
             SQL &= " and C.[Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND C.[Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojasC
 
-            ' Comissão is part of the grouping, so a salesperson with more than one Comissão value
-            ' in a neighbourhood gets one row per value.
-            SQL &= " group by Clientes.Bairro,C.[Código Vendedor],[Nome Funcionário],Comissão"
+            ' Grouping is by neighbourhood and salesperson, so a salesperson gets one row per
+            ' neighbourhood.
+            SQL &= " group by Clientes.Bairro,C.[Código Vendedor],[Nome Funcionário]"
 
 
             FuncoesDados.Grava_Arquivo_Texto("c:\ms\misterchefnet\comando.txt", SQL)
