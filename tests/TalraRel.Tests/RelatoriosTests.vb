@@ -1246,4 +1246,27 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 36, Tempos de Entregas: a delivery person's row of a district counts and averages
+    ' the deliveries to that district only, in one row
+    <Fact>
+    Public Sub Relatorio36EntregadorPorBairro()
+        For Each cliente In {"993236, 'TESTE I32 CLIENTE', 'TESTE I32 BAIRRO'", "993237, 'TESTE I32 VIZINHO', 'TESTE I32 OUTRO BAIRRO'"}
+            Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Bairro], [Loja]) VALUES (" & cliente & ", 1)")
+        Next
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja]) VALUES (9932, 'TESTE I32 MOTOBOY', 1)")
+        For Each entrega In {"93361, 993236, 20, 40", "93362, 993236, 30, 50", "93363, 993237, 60, 80"}
+            Ambiente.Consulta("INSERT INTO [Comissões] ([Nº Cupom], [Código Cliente], [Tempo Entrega], [Tempo Total Entrega], [Loja], [Data Caixa], [Entrega], [Código Vendedor], [Tempo Preparo], [Tempo Combinado], [Repique]) VALUES (" & entrega & ", 1, '" & Dia & "', 1, 9932, 10, 30, 0)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioTemposEntrega)("36",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellValue(i, "Código Vendedor")) = "9932" AndAlso CStr(vista.GetRowCellValue(i, "Bairro")) = "TESTE I32 BAIRRO").ToList()
+                Dim linha = Assert.Single(linhas)
+                Assert.Equal("2", CStr(vista.GetRowCellValue(linha, "Atendimentos")))
+                Assert.Equal(TimeSpan.FromMinutes(25), vista.GetRowCellValue(linha, "Entrega Viagem"))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
 End Class
