@@ -376,6 +376,8 @@ Partial Public Class FRM_RelatorioTemposEntrega
             Link1.Margins.Top = 110
             Link1.CreateDocument()
             Link1.ShowPreviewDialog()
+            Link1.PrintingSystem.Dispose()
+            Link1.Dispose()
 
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
@@ -419,6 +421,8 @@ Partial Public Class FRM_RelatorioTemposEntrega
             Link1.Margins.Top = 100
             Link1.CreateDocument()
             Link1.ShowPreviewDialog()
+            Link1.PrintingSystem.Dispose()
+            Link1.Dispose()
 
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
