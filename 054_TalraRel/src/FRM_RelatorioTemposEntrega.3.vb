@@ -59,6 +59,8 @@ Partial Public Class FRM_RelatorioTemposEntrega
             link.CreateDocument()
 
             link.ShowPreviewDialog()
+            printing_system.Dispose()
+            link.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
         Finally
@@ -114,6 +116,8 @@ Partial Public Class FRM_RelatorioTemposEntrega
             link.CreateDocument()
 
             link.ShowPreviewDialog()
+            printing_system.Dispose()
+            link.Dispose()
         Catch ex As Exception
             MsgBox("Erro: " & ex.Message)
         Finally
