@@ -483,13 +483,6 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
                     ColCliente.VisibleIndex = colXX
                     colXX += 1
                 End If
-                If chkDetalhado.Checked Then
-                    ColMovimento.Visible = True
-                    ColMovimento.VisibleIndex = GrXX
-                    GrXX += 1
-                Else
-                    ColMovimento.Visible = False
-                End If
                 ColCodExterno.VisibleIndex = colXX
                 colXX += 1
 
@@ -617,6 +610,8 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             RelatoriosTodos.Margins.Top = 100
             RelatoriosTodos.CreateDocument()
             RelatoriosTodos.ShowPreviewDialog()
+            RelatoriosTodos.PrintingSystem.Dispose()
+            RelatoriosTodos.Dispose()
 
             PrintCortesiaAssinada80Col = True
         Catch exON As Exception
