@@ -54,6 +54,8 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
 
 
             pls.ShowPreviewDialog()
+            pls.PrintingSystem.Dispose()
+            pls.Dispose()
 
             blnErro = True
 
