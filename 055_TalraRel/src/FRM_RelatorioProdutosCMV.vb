@@ -344,6 +344,8 @@ Partial Public Class FRM_RelatorioProdutosCMV
             Link.Landscape = True
             Link.CreateDocument()
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
             ImprimeProdutos = True
             Exit Function
