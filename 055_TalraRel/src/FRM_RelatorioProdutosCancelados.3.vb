@@ -308,6 +308,8 @@ Sair:
             ' what was built.
             pcl.CreateDocument()
             pcl.ShowPreviewDialog()
+            pcl.PrintingSystem.Dispose()
+            pcl.Dispose()
 
             Ret = True
             GoTo Sair
