@@ -345,6 +345,8 @@ Partial Public Class FRM_RelatorioProdutosInsumos
             printableComponentLink1.CreateDocument()
 
             printableComponentLink1.ShowPreviewDialog()
+            printableComponentLink1.Dispose()
+            printSystem1.Dispose()
 
             PrintRelatorio = True
         Catch ex As Exception
