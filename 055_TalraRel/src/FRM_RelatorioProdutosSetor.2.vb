@@ -191,6 +191,8 @@ Partial Public Class FRM_RelatorioProdutosSetor
             ' The document must be built before the preview can show it.
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.Dispose()
+            ps.Dispose()
 
             PrintRelatorio = True
         Catch ex As Exception
