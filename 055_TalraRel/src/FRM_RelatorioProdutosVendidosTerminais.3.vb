@@ -434,9 +434,15 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
 
     Public Sub RemoveColunasProvisorias()
         Dim ic As Integer
+        For ig As Integer = GridView2.GroupSummary.Count - 1 To 0 Step -1
+            If InStr(GridView2.GroupSummary(ig).FieldName, "Terminal") = 1 Or GridView2.GroupSummary(ig).FieldName = "Total" Then
+                GridView2.GroupSummary.RemoveAt(ig)
+            End If
+        Next
         For ic = 0 To Me.GridView1.DataRowCount - 1
             Try
-                GridView2.Columns.Remove(GridView2.Columns.Item("Terminal" & Me.GridView1.GetRowCellDisplayText(ic, "Terminal")))
+                Dim ColunaTerminal As DevExpress.XtraGrid.Columns.GridColumn = GridView2.Columns.ColumnByFieldName("Terminal" & Me.GridView1.GetRowCellDisplayText(ic, "Terminal"))
+                If Not ColunaTerminal Is Nothing Then GridView2.Columns.Remove(ColunaTerminal)
             Catch ex As Exception
                 MsgBox(ex.message)
             End Try
