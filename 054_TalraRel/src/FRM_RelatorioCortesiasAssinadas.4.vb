@@ -531,14 +531,6 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
 
                 End If
 
-                If chkDetalhado.Checked Then
-                    ColMovimento.Visible = True
-                    ColMovimento.VisibleIndex = indiceAgrupar
-                    indiceAgrupar += 1
-                Else
-                    ColMovimento.Visible = False
-                End If
-
 
                 ColCodExterno.VisibleIndex = indiceVisible
                 indiceVisible += 1
@@ -549,8 +541,8 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
 
                 If chkDetalhado.Checked Then
                     ColMovimento.Visible = True
-                    ColMovimento.VisibleIndex = indiceAgrupar
-                    indiceAgrupar += 1
+                    ColMovimento.VisibleIndex = indiceVisible
+                    indiceVisible += 1
                 Else
                     ColMovimento.Visible = False
                 End If
