@@ -854,7 +854,7 @@ Partial Class FRM_RelatorioDescontos
         '
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label1.Location = New System.Drawing.Point(144, 16)
+        Me.Label1.Location = New System.Drawing.Point(16, 16)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(40, 16)
         Me.Label1.TabIndex = 6
@@ -864,7 +864,7 @@ Partial Class FRM_RelatorioDescontos
         '
         Me.Label2.BackColor = System.Drawing.Color.Transparent
         Me.Label2.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label2.Location = New System.Drawing.Point(16, 16)
+        Me.Label2.Location = New System.Drawing.Point(144, 16)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(37, 16)
         Me.Label2.TabIndex = 7
