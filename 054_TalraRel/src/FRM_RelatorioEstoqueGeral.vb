@@ -429,7 +429,8 @@ Public Class FRM_RelatorioEstoqueGeral
 
     ''' <summary>
     ''' Inventory mode hides price, minimum, purchase quantity and value, and unchecks "Sem Preço".
-    ''' Unchecking it brings back only sale price, purchase quantity and minimum.
+    ''' Unchecking it brings back sale price, purchase quantity and minimum, and purchase price
+    ''' and value unless "Sem Preço" is checked.
     ''' </summary>
     Private Sub chkInventario_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkInventario.CheckedChanged
         If chkInventario.Checked = True Then
@@ -441,6 +442,8 @@ Public Class FRM_RelatorioEstoqueGeral
             ColValor.Visible = False
         Else
             ColPrecoVenda.Visible = True
+            ColPrecoCompra.Visible = Not ChkPreco.Checked
+            ColValor.Visible = Not ChkPreco.Checked
             ColQtdeCompra.Visible = True
             ColQtdeMinima.Visible = True
         End If
