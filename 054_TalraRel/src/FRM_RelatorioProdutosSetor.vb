@@ -396,6 +396,7 @@ Public Class FRM_RelatorioProdutosSetor
     ''' then the enabled sector columns, then Total last.
     ''' </summary>
     Private Sub AjustaColunas(ByVal Controle As Object, ByVal View As Object, ByVal SelecaoWhere As String)
+        Dim UpdateIniciado As Boolean = False
         Try
             Dim Coluna As GridColumn
             Dim Indice As Integer
@@ -411,7 +412,7 @@ Public Class FRM_RelatorioProdutosSetor
                     End If
                 Next
             End If
-            View.Columns.Clear() : Controle.BeginUpdate() : Controle.DataSource = Nothing : GridView2.ClearGrouping()
+            View.Columns.Clear() : Controle.BeginUpdate() : UpdateIniciado = True : Controle.DataSource = Nothing : GridView2.ClearGrouping()
             Indice = 0
             If chkLoja.Checked Then
                 Coluna = View.Columns.Add()
@@ -522,7 +523,7 @@ Public Class FRM_RelatorioProdutosSetor
             MontaMsgErro(ex.Message, True)
             MontaInsertErro(ex.Message)
         Finally
-            Controle.EndUpdate()
+            If UpdateIniciado Then Controle.EndUpdate()
         End Try
     End Sub
 
