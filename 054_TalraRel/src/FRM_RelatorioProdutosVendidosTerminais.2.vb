@@ -498,8 +498,8 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
     End Sub
 
     Public Sub RemoveColunasProvisorias()
-        ' Any terminal column that is not found raises an error here, and a message is shown for
-        ' each one. A missing Total column is ignored silently.
+        ' A terminal without a column (an unmarked one) is skipped. A missing Total column is
+        ' ignored silently.
         For I = 0 To GridView1.DataRowCount - 1
             Try
                 For J As Integer = GridView2.GroupSummary.Count - 1 To 0 Step -1
@@ -507,7 +507,7 @@ Partial Public Class FRM_RelatorioProdutosVendidosTerminais
                         GridView2.GroupSummary.RemoveAt(J)
                     End If
                 Next
-                GridView2.Columns.Remove(GridView2.Columns("Terminal" & GridView1.GetRowCellDisplayText(I, "Terminal")))
+                If GridView2.Columns("Terminal" & GridView1.GetRowCellDisplayText(I, "Terminal")) IsNot Nothing Then GridView2.Columns.Remove(GridView2.Columns("Terminal" & GridView1.GetRowCellDisplayText(I, "Terminal")))
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
