@@ -808,4 +808,20 @@ Public Class Relatorios2Tests
         Assert.Equal({"Selecione ao menos um tipo de filtro: " & vbNewLine & "CONCILIADO ou NÃO CONCILIADO"}, mensagens)
         Assert.Equal(0, linhas)
     End Sub
+
+    ' Report 23 after an inventory count is unticked again: the purchase price and value
+    ' columns come back with the others
+    <Fact>
+    Public Sub Relatorio23InventarioDesmarcadoMostraPrecos()
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioEstoqueGeral)("23",
+            Sub(t)
+                Dim inventario = CType(Tela.Membro(t, "chkInventario"), DevExpress.XtraEditors.CheckEdit)
+                inventario.Checked = True
+                inventario.Checked = False
+                For Each coluna In {"ColPrecoVenda", "ColPrecoCompra", "ColValor"}
+                    Assert.True(CType(Tela.Membro(t, coluna), DevExpress.XtraGrid.Columns.GridColumn).Visible, coluna)
+                Next
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
 End Class
