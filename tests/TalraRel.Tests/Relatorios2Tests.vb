@@ -824,4 +824,19 @@ Public Class Relatorios2Tests
             End Sub)
         Assert.Empty(mensagens)
     End Sub
+
+    ' Report 31, Descontos: the Início caption stands over the start date and Fim over the
+    ' end date
+    <Fact>
+    Public Sub Relatorio31LegendasDoPeriodo()
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioDescontos)("31",
+            Sub(t)
+                Dim inicio = CType(Tela.Membro(t, "Label1"), Control)
+                Dim fim = CType(Tela.Membro(t, "Label2"), Control)
+                Assert.Equal("Início", inicio.Text)
+                Assert.Equal(CType(Tela.Membro(t, "txtDataInicio"), Control).Left, inicio.Left)
+                Assert.Equal(CType(Tela.Membro(t, "txtDataFim"), Control).Left, fim.Left)
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
 End Class
