@@ -399,6 +399,9 @@ Partial Public Class FRM_RelatorioConsumoClientes
             ' boxes.
             ComandoSQL = ComandoSQL & " AND C.[Data Caixa] >= " & FuncoesDados.Formata_Data_Dados_ST(FuncoesDados.arzDataUmRelatorio, "-", False) & " "
             ComandoSQL = ComandoSQL & " AND C.[Data Caixa] <= " & FuncoesDados.Formata_Data_Dados_ST(FuncoesDados.arzDataDoisRelatorio, "-", False) & " "
+            If SelecaoLojaC <> "" Then
+                ComandoSQL = ComandoSQL & " AND " & SelecaoLojaC
+            End If
 
             ' The product filter is applied before SUM, so each receipt total covers only that
             ' product's lines, not the whole receipt.
@@ -469,6 +472,7 @@ Partial Public Class FRM_RelatorioConsumoClientes
             ComandoSQL = ComandoSQL & "          AND E.[Numero Item] = C.[Contador Inteiros] "
             ComandoSQL = ComandoSQL & "          AND E.[GuidNfe] = C.[GuidNfe] "
             ComandoSQL = ComandoSQL & " WHERE C.[Nº Cupom]= " & Util.Conversoes.Converters.Formata_Numerico_Dados(Me.GridView7.GetRowCellDisplayText(Me.GridView7.FocusedRowHandle, "Nº Cupom"))
+            ComandoSQL = ComandoSQL & " AND C.[Loja] = " & Util.Conversoes.Converters.Formata_Numerico_Dados(Me.GridView7.GetRowCellDisplayText(Me.GridView7.FocusedRowHandle, "Loja"))
             ComandoSQL = ComandoSQL & " AND C.[Código Cliente] = " & Util.Conversoes.Converters.Formata_Numerico_Dados(Me.GridView1.GetRowCellDisplayText(Me.GridView1.FocusedRowHandle, "Código Cliente"))
             ComandoSQL = ComandoSQL & " AND C.[Loja Cliente] = " & Util.Conversoes.Converters.Formata_Numerico_Dados(Me.GridView1.GetRowCellDisplayText(Me.GridView1.FocusedRowHandle, "Loja Cliente"))
             ' Both bounds use the focused receipt's own Data Caixa, so only lines from that single
