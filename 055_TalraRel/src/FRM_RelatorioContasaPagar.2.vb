@@ -465,6 +465,8 @@ Partial Public Class FRM_RelatorioContasaPagar
 
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             PrintRelatorio = True
 
