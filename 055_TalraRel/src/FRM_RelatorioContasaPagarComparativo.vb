@@ -360,6 +360,8 @@ Public Class FRM_RelatorioContasaPagarComparativo
             printableComponentLink.Landscape = True
             printableComponentLink.CreateDocument()
             printableComponentLink.ShowPreviewDialog()
+            printableComponentLink.PrintingSystem.Dispose()
+            printableComponentLink.Dispose()
 
             Retorno = True
         Catch ex As Exception
