@@ -518,4 +518,24 @@ Public Class Relatorios3Tests
             End Sub)
         Assert.Empty(mensagens)
     End Sub
+
+    ' Report 29, Consumo de Clientes: a customer's receipts are those of the report's store,
+    ' not the customer's receipts in another store
+    <Fact>
+    Public Sub Relatorio29CuponsSoDaLojaDoRelatorio()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente]) VALUES (993334, 1, 'TESTE REL3 CLIENTE 993334')")
+        For Each venda In {"1, 5, 993341", "2, 7, 993342"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Loja], [Preço], [Nº Cupom], [Data Caixa], [Composição], [Código Cliente], [Loja Cliente], [Quantidade]) VALUES (993329, 'TESTE REL3 TAPIOCA', " & venda & ", '" & Dia & "', 0, 993334, 1, 1)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioConsumoClientes)("29",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                CType(Tela.Membro(t, "GridView1"), GridView).FocusedRowHandle = Linhas(t, "GridView1", "Nome Cliente", "TESTE REL3 CLIENTE 993334").Single()
+                t.GetType().GetMethod("GridView1_Click", Tela.Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                Dim cupons = CType(Tela.Membro(t, "GridView7"), GridView)
+                Assert.Equal(1, cupons.DataRowCount)
+                Assert.Equal(993341L, CLng(cupons.GetRowCellValue(0, "Nº Cupom")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
 End Class
