@@ -538,4 +538,26 @@ Public Class Relatorios3Tests
             End Sub)
         Assert.Empty(mensagens)
     End Sub
+
+    ' Report 29, Consumo de Clientes: a receipt's items are those of its own store, not those of
+    ' the receipt with the same number in another store on the same day
+    <Fact>
+    Public Sub Relatorio29ItensSoDoCupomDaSuaLoja()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente]) VALUES (993335, 1, 'TESTE REL3 CLIENTE 993335')")
+        For Each venda In {"993329, 'TESTE REL3 TAPIOCA', 1", "993330, 'TESTE REL3 CUSCUZ', 2"}
+            Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Loja], [Nº Cupom], [Data Caixa], [Composição], [Código Cliente], [Loja Cliente], [Quantidade], [Preço]) VALUES (" & venda & ", 993343, '" & Dia & "', 0, 993335, 1, 1, 5)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioConsumoClientes)("29",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                CType(Tela.Membro(t, "GridView1"), GridView).FocusedRowHandle = Linhas(t, "GridView1", "Nome Cliente", "TESTE REL3 CLIENTE 993335").Single()
+                t.GetType().GetMethod("GridView1_Click", Tela.Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                CType(Tela.Membro(t, "GridView7"), GridView).FocusedRowHandle = Linhas(t, "GridView7", "Loja", "1").First()
+                t.GetType().GetMethod("GridView7_Click", Tela.Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                Dim itens = CType(Tela.Membro(t, "GridView2"), GridView)
+                Assert.Equal(1, itens.DataRowCount)
+                Assert.Equal(993329L, CLng(itens.GetRowCellValue(0, "Código Produto")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
 End Class
