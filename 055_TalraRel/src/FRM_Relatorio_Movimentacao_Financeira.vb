@@ -708,6 +708,8 @@ Public Class FRM_Relatorio_Movimentacao_Financeira
             Else
                 link1.ShowPreviewDialog()
             End If
+            link1.PrintingSystem.Dispose()
+            link1.Dispose()
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
