@@ -315,6 +315,8 @@ Partial Public Class FRM_Relatorio_Reducao_Z
             '------------------------------
             link1.CreateDocument()
             link1.ShowPreviewDialog()
+            link1.Dispose()
+            ps.Dispose()
             '------------------------------
             PrintRelatorio = True
         Catch ex As Exception
