@@ -19,6 +19,8 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
     Dim ArmazenaDataExporta As String
 
     Dim ArmazenaLojaExporta As String
+    Dim DataInicioFiltro As String
+    Dim DataFimFiltro As String
 #End Region
 
     Private Sub FRM_RelatorioProdutosVendidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -136,6 +138,8 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
             SelecaoLojaC &= ")"
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
+            DataInicioFiltro = txtDataInicio.Text
+            DataFimFiltro = txtDataFim.Text
 
             ' Slashes are removed so the dates can go in a file name. "dd/mm/yyyy" to "dd/mm/yyyy"
             ' becomes "DTddmmyyyyaddmmyyyy".
@@ -271,8 +275,8 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
                 ' With the tag "LJ03-12", the title gets " Loja:03-12" appended.
                 TituloRelatorio = "Total Refeicao por Empresa" & Replace(ArmazenaLojaExporta, "LJ", " Loja:")
             End If
-            arzDataUmRelatorio = txtDataInicio.Text
-            arzDataDoisRelatorio = txtDataFim.Text
+            arzDataUmRelatorio = DataInicioFiltro
+            arzDataDoisRelatorio = DataFimFiltro
             Dim footer As DevExpress.XtraPrinting.PageFooterArea
             AddHandler link.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             footer = New DevExpress.XtraPrinting.PageFooterArea
