@@ -384,6 +384,8 @@ Partial Public Class FRM_Relatorio_Movimento_Cofre
             link.CreateDocument()
             ' The preview is modal, so the cleanup below waits until the user closes it.
             link.ShowPreviewDialog()
+            link.Dispose()
+            printSystem.Dispose()
 
             gcCampo.DataSource = Nothing
 
