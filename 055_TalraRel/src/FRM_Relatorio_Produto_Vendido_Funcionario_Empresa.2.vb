@@ -404,6 +404,8 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Funcionario_Empresa
 
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
             bRetorno = True
 
         Catch EX As Exception
