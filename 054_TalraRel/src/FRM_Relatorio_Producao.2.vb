@@ -790,8 +790,8 @@ Partial Public Class FRM_Relatorio_Producao
                 GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Valor", GridView2.Columns("Valor"), "{0:n2}")
 
                 If ChkPerda.Checked Then
-                    GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Valor Perda", GridView2.Columns("Valor Perda"), "{0:n4}")
-                    GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Valor Diferença", GridView2.Columns("Valor Diferença"), "{0:n4}")
+                    GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Valor Perda", GridView2.Columns("Valor Perda"), "{0:n2}")
+                    GridView2.GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Valor Diferença", GridView2.Columns("Valor Diferença"), "{0:n2}")
                 End If
 
 
