@@ -468,6 +468,8 @@ Partial Public Class FRM_Relatorio_Transferencia_Entre_Estoque
             link.CreateDocument()
 
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
+            link.Dispose()
 
             PrintRelatorio = True
 
