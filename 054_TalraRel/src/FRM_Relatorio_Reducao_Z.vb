@@ -289,6 +289,8 @@ Public Class FRM_Relatorio_Reducao_Z
             Link.Margins.Left = 5
             Link.CreateDocument()
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
             PrintRelatorio = True
 
