@@ -344,6 +344,8 @@ Public Class FRM_Relatorio_Sangrias
             Link.PrintingSystem.ShowMarginsWarning = False
             Link.CreateDocument()
             Link.ShowPreviewDialog()
+            Link.PrintingSystem.Dispose()
+            Link.Dispose()
 
             Return True
 
