@@ -776,6 +776,8 @@ Public Class FRM_Relatorio_Movimentacao_Financeira
                 ' dialog.
                 If ImpressoraEscolhida = "" Then
                     printableComponentLink1.ShowPreviewDialog()
+                    printableComponentLink1.PrintingSystem.Dispose()
+                    printableComponentLink1.Dispose()
                     Exit Sub
                 End If
 
@@ -785,6 +787,8 @@ Public Class FRM_Relatorio_Movimentacao_Financeira
                 printableComponentLink1.ShowPreviewDialog()
 
             End If
+            printableComponentLink1.PrintingSystem.Dispose()
+            printableComponentLink1.Dispose()
 
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
