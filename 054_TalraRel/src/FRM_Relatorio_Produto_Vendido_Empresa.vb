@@ -12,6 +12,8 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
     Dim CarregandoTela As Boolean = True
     Dim ArmazenaDataExporta As String
     Dim ArmazenaLojaExporta As String
+    Dim DataInicioFiltro As String
+    Dim DataFimFiltro As String
     Dim FocoInicialDefinido As Boolean = False
 
     Private Sub FRM_RelatorioProdutosVendidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -127,6 +129,8 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
 
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
+            DataInicioFiltro = txtDataInicio.Text
+            DataFimFiltro = txtDataFim.Text
 
             ArmazenaDataExporta = "DT" & Replace(txtDataInicio.Text, "/", "", 1) & "a" & Replace(txtDataFim.Text, "/", "", 1)
 
@@ -248,8 +252,8 @@ Public Class FRM_Relatorio_Produto_Vendido_Empresa
             Else
                 TituloRelatorio = "Total Refeicao por Empresa" & Replace(ArmazenaLojaExporta, "LJ", " Loja:")
             End If
-            arzDataUmRelatorio = txtDataInicio.Text
-            arzDataDoisRelatorio = txtDataFim.Text
+            arzDataUmRelatorio = DataInicioFiltro
+            arzDataDoisRelatorio = DataFimFiltro
 
             AddHandler Link.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
 
