@@ -839,4 +839,20 @@ Public Class Relatorios2Tests
             End Sub)
         Assert.Empty(mensagens)
     End Sub
+
+    ' Report 43, Transferência entre Estoques: a transfer into a stock room with no register,
+    ' the central stock, names its destination ESTOQUE CENTRAL, as it names such an origin
+    <Fact>
+    Public Sub Relatorio43DestinoSemCadastroEEstoqueCentral()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade]) VALUES (993244, 1, 'TESTE REL2 VINAGRE', 'LT')")
+        Ambiente.Consulta("INSERT INTO [Transferencia Estoques] ([Código Produto], [Loja], [Data], [Código Estoque Origem], [Código Estoque Destino], [Operador], [Código Transferencia], [Preço], [Quantidade], [Valor], [Transferência]) VALUES (993244, 1, '" & Dia & "', 1, 0, 'TESTE REL2 ESTOQUISTA', 9344, 8, 2, 16, 1)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Transferencia_Entre_Estoque)("43",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim l = Linhas(t, "GridView2", "Nome Produto", "TESTE REL2 VINAGRE")
+                Assert.Single(l)
+                Assert.EndsWith(" - ESTOQUE CENTRAL", CStr(Valor(t, "GridView2", l(0), "Estoque Destino")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
 End Class
