@@ -14472,7 +14472,7 @@ AS
 DECLARE @Colunas nvarchar(1500), @Grupos nvarchar(1500), @Comando nvarchar(4000)
 SET @Colunas = CASE WHEN @PorLoja = 1 THEN N'T.[Loja], ' ELSE N'' END
   + CASE WHEN @PorOrigem = 1 THEN N'CAST(T.[Código Estoque Origem] AS nvarchar(20)) + '' - '' + ISNULL(EO.[Nome Estoque], ''ESTOQUE CENTRAL'') AS [Estoque Origem], ' ELSE N'' END
-  + CASE WHEN @PorDestino = 1 THEN N'CAST(T.[Código Estoque Destino] AS nvarchar(20)) + '' - '' + ED.[Nome Estoque] AS [Estoque Destino], ' ELSE N'' END
+  + CASE WHEN @PorDestino = 1 THEN N'CAST(T.[Código Estoque Destino] AS nvarchar(20)) + '' - '' + ISNULL(ED.[Nome Estoque], ''ESTOQUE CENTRAL'') AS [Estoque Destino], ' ELSE N'' END
 SET @Grupos = CASE WHEN @PorLoja = 1 THEN N'T.[Loja], ' ELSE N'' END
   + CASE WHEN @PorOrigem = 1 THEN N'T.[Código Estoque Origem], EO.[Nome Estoque], ' ELSE N'' END
   + CASE WHEN @PorDestino = 1 THEN N'T.[Código Estoque Destino], ED.[Nome Estoque], ' ELSE N'' END
