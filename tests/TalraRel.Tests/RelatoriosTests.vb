@@ -1269,4 +1269,24 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 53 with the value totals and the losses ticked: the group totals of the loss value
+    ' and of the value difference are money, shown with two decimals as the value total is
+    <Fact>
+    Public Sub Relatorio53TotaisDasPerdasEmDinheiroComDuasCasas()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade]) VALUES (993254, 1, 'TESTE I32 MOLHO', 'KG')")
+        Ambiente.Consulta("INSERT INTO [Transferencia Estoques] ([Processamento], [Código Produto], [Loja], [Data], [Operador], [Quantidade], [Valor], [Preço], [Perdas]) VALUES (1, 993254, 1, '" & Dia & " 09:00:00', 'TESTE I32 COZINHEIRO', 10, 50, 5, '2')")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Producao)("53",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkPerda"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "chkTotalizadorValor"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                For Each campo In {"Valor Perda", "Valor Diferença"}
+                    Dim total = vista.GroupSummary.Cast(Of DevExpress.XtraGrid.GridSummaryItem)().Last(Function(s) s.FieldName = campo)
+                    Assert.Equal(12.5D.ToString("n2"), total.GetDisplayText(12.5D, False))
+                Next
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
 End Class
