@@ -217,11 +217,11 @@ Partial Public Class FRM_Relatorio_Cupom_ECF_NFD
             SQL += "   (SELECT DISTINCT(P.[CPF ou CNPJ Consumidor]) FROM [Produto] P WHERE P.[Loja] = C.[Loja] AND P.[Data Caixa] = C.[Data Caixa] AND P.[Nº Caixa] = C.[Nº Caixa] AND P.[Período] = C.[Período] AND P.[Nº Cupom] = C.[Nº Cupom]) 'CPF ou CNPJ', " & vbNewLine
             ' COALESCE turns a missing Conta Corrente Assinada match into 0. A receipt with Valor
             ' Total 50 and no matching row gives 50 + 0 = 50, not NULL.
-            SQL += "	SUM(C.[Valor Total]) + COALESCE(SUM(A.[Saida]), 0) 'Valor Total'  " & vbNewLine
+            SQL += "	SUM(C.[Valor Total]) + COALESCE(MAX(A.[Saida]), 0) 'Valor Total'  " & vbNewLine
             SQL += "FROM " & vbNewLine
             SQL += "	[Caixa] C " & vbNewLine
             SQL += "            LEFT OUTER JOIN " & vbNewLine
-            SQL += "	    [Conta Corrente Assinada] A ON C.[Loja] = A.[Loja] AND C.[Data Caixa] = A.[Data Caixa] AND C.[Nº Caixa] = A.[Nº Caixa] AND C.[Período] = A.[Período] AND C.[Nº Cupom] = A.[Nº Cupom] " & vbNewLine
+            SQL += "	    (SELECT [Loja], [Data Caixa], [Nº Caixa], [Período], [Nº Cupom], SUM([Saida]) 'Saida' FROM [Conta Corrente Assinada] GROUP BY [Loja], [Data Caixa], [Nº Caixa], [Período], [Nº Cupom]) A ON C.[Loja] = A.[Loja] AND C.[Data Caixa] = A.[Data Caixa] AND C.[Nº Caixa] = A.[Nº Caixa] AND C.[Período] = A.[Período] AND C.[Nº Cupom] = A.[Nº Cupom] " & vbNewLine
             SQL += "WHERE " & vbNewLine
             ' Both date bounds are inclusive. Rows flagged Sangria or Repique are left out.
             ' SelecaoLojaC arrives wrapped in parentheses, so the AND applies to the whole OR list
