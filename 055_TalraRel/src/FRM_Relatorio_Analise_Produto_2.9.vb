@@ -89,14 +89,13 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
 
 
     ''' <summary>
-    ''' Incoming stock transfers follow the same pattern with GridView7, not a view numbered next to
-    ''' GridView3.
+    ''' Incoming stock transfers follow the same pattern with GridView17, the view of their grid.
     ''' </summary>
     Private Sub PbMenuExportaTransferenciaEstoqueEntradaExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbMenuExportaTransferenciaEstoqueEntradaExcel.Click
 
         Try
 
-            PbMenuExportaExcelFRM(GridView7, gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
+            PbMenuExportaExcelFRM(GridView17, gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
 
         Catch ex As Exception
 
@@ -108,7 +107,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
 
         Try
 
-            PbMenuExportaHtmlFRM(GridView7, gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
+            PbMenuExportaHtmlFRM(GridView17, gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
 
         Catch ex As Exception
 
@@ -120,7 +119,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
 
         Try
 
-            PbMenuExportaTxtFRM(GridView7, gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
+            PbMenuExportaTxtFRM(GridView17, gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
 
         Catch ex As Exception
 
