@@ -116,7 +116,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
     Private Sub btnMenuImprimeTransferenciaEstoqueEntrada_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuImprimeTransferenciaEstoqueEntrada.ItemClick
         Try
 
-            PrintRelatorioFRM(GridView7, gcTransferenciaEstoqueEntrada, "Transferências Estoques - Entradas")
+            PrintRelatorioFRM(GridView17, gcTransferenciaEstoqueEntrada, "Transferências Estoques - Entradas")
 
         Catch ex As Exception
 

@@ -100,11 +100,11 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
     End Sub
 
     ''' <summary>
-    ''' The incoming stock transfer grid uses GridView7 in all three formats.
+    ''' The incoming stock transfer grid uses GridView17 in all three formats.
     ''' </summary>
     Private Sub btnMenuExportaTransferenciaEstoqueEntradaExcel_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaTransferenciaEstoqueEntradaExcel.ItemClick
         Try
-            PbMenuExportaExcelFRM(Me.GridView7, Me.gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
+            PbMenuExportaExcelFRM(Me.GridView17, Me.gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
         Catch ex As Exception
 
         End Try
@@ -112,7 +112,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
 
     Private Sub btnMenuExportaTransferenciaEstoqueEntradaHtml_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaTransferenciaEstoqueEntradaHtml.ItemClick
         Try
-            PbMenuExportaHtmlFRM(Me.GridView7, Me.gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
+            PbMenuExportaHtmlFRM(Me.GridView17, Me.gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
         Catch ex As Exception
 
         End Try
@@ -120,7 +120,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto_2
 
     Private Sub btnMenuExportaTransferenciaEstoqueEntradaTXT_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaTransferenciaEstoqueEntradaTXT.ItemClick
         Try
-            PbMenuExportaTxtFRM(Me.GridView7, Me.gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
+            PbMenuExportaTxtFRM(Me.GridView17, Me.gcTransferenciaEstoqueEntrada, "TransferenciaEstoqueEntrada")
         Catch ex As Exception
 
         End Try
