@@ -209,6 +209,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
             ' Composição = 0 rule as the subqueries. Grouped rows therefore come only from the
             ' selected stores.
             strSql = strSql & "    P.[Composição] = 0 AND " & SelecaoLojaC & Space(1)
+            strSql = strSql & "AND P.[Data/Hora Venda] >= '" & CDate(txtDataInicio.Text).Year & "-" & CDate(txtDataInicio.Text).Month & "-" & CDate(txtDataInicio.Text).Day & " 00:00:00' AND P.[Data/Hora Venda] <= '" & CDate(txtDataInicio.Text).Year & "-" & CDate(txtDataInicio.Text).Month & "-" & CDate(txtDataInicio.Text).Day & " 23:59:59' "
 
             ' GROUP BY is written only when at least one split is chosen. With none chosen, the
             ' outer query has no grouping.
