@@ -715,6 +715,7 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
             ' The trailing space keeps a following GROUP BY from running into the closing
             ' parenthesis.
             SqlFluxo = SqlFluxo & "    P.[Composição] = 0 AND " & SelecaoLojaC & Space(1)
+            SqlFluxo = SqlFluxo & "AND P.[Data/Hora Venda] >= '" & CDate(txtDataInicio.Text).Year & "-" & CDate(txtDataInicio.Text).Month & "-" & CDate(txtDataInicio.Text).Day & " 00:00:00' AND P.[Data/Hora Venda] <= '" & CDate(txtDataInicio.Text).Year & "-" & CDate(txtDataInicio.Text).Month & "-" & CDate(txtDataInicio.Text).Day & " 23:59:59' "
 
             ' GROUP BY is written only when at least one breakdown is checked. The columns below
             ' must match the optional select columns flag for flag, or SQL Server rejects the
