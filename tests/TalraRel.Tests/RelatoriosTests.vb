@@ -1289,4 +1289,55 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 65 again: a receipt paid in two cash rows, part of it on a signed account, totals
+    ' its cash rows and the account's output once each
+    <Fact>
+    Public Sub Relatorio65CupomComDuasLinhasDeCaixaEContaAssinada()
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Período], [COO], [Valor Total], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, 93203, 'NOITE', 4323, 30, 0, 0)")
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Período], [COO], [Valor Total], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, 93203, 'NOITE', 4323, 20, 0, 0)")
+        Ambiente.Consulta("INSERT INTO [Conta Corrente Assinada] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Período], [Saida]) VALUES (1, '" & Dia & "', 93, 93203, 'NOITE', 15)")
+        Try
+            Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Cupom_ECF_NFD)("65",
+                Sub(t)
+                    Filtra(t, CDate(Dia), CDate(Dia))
+                    Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                    Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nº Cupom")) = "93203")
+                    Assert.Equal(65D, CDec(vista.GetRowCellValue(linha, "Valor Total")))
+                End Sub)
+            Assert.Empty(mensagens)
+        Finally
+            Ambiente.Consulta("DELETE FROM [Conta Corrente Assinada] WHERE [Nº Caixa] = 93 AND [Nº Cupom] = 93203")
+        End Try
+    End Sub
+
+    ' Report 55 again: Imprimir ▸ Transferências Estoques - Entradas previews the product's
+    ' stock entries of the period, also when it has no purchases
+    <Fact>
+    Public Sub Relatorio55ImprimeEntradasDeEstoqueSemCompras()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Loja], [Nome Produto], [Unidade], [Unidade Compra], [Dividido por], [Quantidade Estoque]) VALUES (993257, 1, 'TESTE I32 FEIJAO', 'KG', 'FD', '5', 50)")
+        Ambiente.Consulta("INSERT INTO [Transferencia Estoques] ([Código Produto], [Loja], [Data], [Quantidade], [Transferência], [Código Estoque Destino], [Operador]) VALUES (993257, 1, '" & Dia & "', 10, 1, 0, 'TESTE I32')")
+        Dim previas As Integer = 0
+        Using relogio As New Timer With {.Interval = 150}
+            AddHandler relogio.Tick, Sub()
+                                         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "PreviewForm" AndAlso x.Visible).ToList()
+                                             previas += 1
+                                             f.Close()
+                                         Next
+                                     End Sub
+            relogio.Start()
+            Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Analise_Produto_2)("55",
+                Sub(t)
+                    Dim codigo = CType(Tela.Membro(t, "txtCodigo"), Control)
+                    codigo.Text = "993257"
+                    GetType(Control).GetMethod("OnKeyDown", Tela.Flags).Invoke(codigo, {New KeyEventArgs(Keys.Enter)})
+                    Filtra(t, CDate("2026-11-01"), CDate("2026-11-30"))
+                    Assert.Equal(0, CType(Tela.Membro(t, "GridView7"), GridView).DataRowCount)
+                    Assert.Equal(1, CType(Tela.Membro(t, "GridView17"), GridView).DataRowCount)
+                    Tela.Clica(t, "btnMenuImprimeTransferenciaEstoqueEntrada")
+                End Sub)
+            Assert.DoesNotContain("Lista sem dados !", mensagens)
+        End Using
+        Assert.Equal(1, previas)
+    End Sub
+
 End Class
