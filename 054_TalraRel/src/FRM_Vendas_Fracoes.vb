@@ -233,6 +233,7 @@ Public Class FRM_Vendas_Fracoes
                 "Permitir Venda Fracionada", "Subgrupo", "Estoque OnLine", "", "", "", "", "", "", "", "", "", "", _
                                "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", _
                                "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "") = False Then
+                LimpaeFoco(txtCodigoProduto, True)
                 Return False
             End If
 
