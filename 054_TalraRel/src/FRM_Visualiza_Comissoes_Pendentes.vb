@@ -153,13 +153,14 @@ Public Class FRM_Visualiza_Comissoes_Pendentes
                         ' so they must stay in the GROUP BY.
                         Instrucao &= " GROUP BY C.[Código Vendedor], [Nome Funcionário], F.[Comissão], F.[Repique]"
                         Comando = New SqlClient.SqlCommand(Instrucao, Con2)
-                        ' An error on one register is swallowed here, so the loop goes on with the
-                        ' next register and no message is shown.
+                        ' An error on one register is shown here, and the loop goes on with the
+                        ' next register.
                         Try
                             Con2.Open()
                             Dim dtr As SqlClient.SqlDataReader = Comando.ExecuteReader
                             Con2.Close()
                         Catch ex As Exception
+                            MsgBox(ex.Message)
                         Finally
                             Con2.Close()
                         End Try
@@ -185,6 +186,7 @@ Public Class FRM_Visualiza_Comissoes_Pendentes
                             Dim dtr As SqlClient.SqlDataReader = Comando2.ExecuteReader
                             Con3.Close()
                         Catch ex As Exception
+                            MsgBox(ex.Message)
                         Finally
                             Con3.Close()
                         End Try
