@@ -490,6 +490,7 @@ Public Class FRM_Visualiza_Comissoes_Pendentes
             Dim QtdeTotalG As Decimal
             Dim QtdeTotalS As Decimal
             Dim TextoQtde As String
+            Dim TextoTotal As String
             Dim TGrupo As Boolean
 
             ' An empty products list shows a message and returns False without printing.
@@ -568,40 +569,40 @@ Public Class FRM_Visualiza_Comissoes_Pendentes
                     If Subgrupo <> GridView2.GetRowCellDisplayText(i + 1, "Subgrupo") Or Grupo <> GridView2.GetRowCellDisplayText(i + 1, "Grupo") Then
                         strs &= ComCLS.Normal & "========================================" & ComCLS.PulaLinhaImpressao
                         If QtdeTotalS = Int(QtdeTotalS) Then
-                            QtdeTotalS = FormatNumber(QtdeTotalS, 0)
+                            TextoTotal = FormatNumber(QtdeTotalS, 0)
                         Else
-                            QtdeTotalS = FormatNumber(QtdeTotalS, 3)
+                            TextoTotal = FormatNumber(QtdeTotalS, 3)
                         End If
-                        strs &= ComCLS.Expandido & Formata_Texto_Fixo("  TOTAL S:", 10, 1) & Formata_Texto_Fixo(QtdeTotalS, 10, 3) & ComCLS.PulaLinhaImpressao
+                        strs &= ComCLS.Expandido & Formata_Texto_Fixo("  TOTAL S:", 10, 1) & Formata_Texto_Fixo(TextoTotal, 10, 3) & ComCLS.PulaLinhaImpressao
                         strs &= ComCLS.Normal & " " & ComCLS.PulaLinhaImpressao
                     End If
 
                     If Grupo <> GridView2.GetRowCellDisplayText(i + 1, "Grupo") Then
                         strs &= ComCLS.Normal & "========================================" & ComCLS.PulaLinhaImpressao
                         If QtdeTotalG = Int(QtdeTotalG) Then
-                            QtdeTotalG = FormatNumber(QtdeTotalG, 0)
+                            TextoTotal = FormatNumber(QtdeTotalG, 0)
                         Else
-                            QtdeTotalG = FormatNumber(QtdeTotalG, 3)
+                            TextoTotal = FormatNumber(QtdeTotalG, 3)
                         End If
-                        strs &= ComCLS.Expandido & Formata_Texto_Fixo("TOTAL G:", 10, 1) & Formata_Texto_Fixo(QtdeTotalG, 10, 3) & ComCLS.PulaLinhaImpressao
+                        strs &= ComCLS.Expandido & Formata_Texto_Fixo("TOTAL G:", 10, 1) & Formata_Texto_Fixo(TextoTotal, 10, 3) & ComCLS.PulaLinhaImpressao
                         strs &= ComCLS.Normal & " " & ComCLS.PulaLinhaImpressao
                     End If
                 Else
                     strs &= ComCLS.Normal & "========================================" & ComCLS.PulaLinhaImpressao
                     If QtdeTotalS = Int(QtdeTotalS) Then
-                        QtdeTotalS = FormatNumber(QtdeTotalS, 0)
+                        TextoTotal = FormatNumber(QtdeTotalS, 0)
                     Else
-                        QtdeTotalS = FormatNumber(QtdeTotalS, 3)
+                        TextoTotal = FormatNumber(QtdeTotalS, 3)
                     End If
-                    strs &= ComCLS.Expandido & Formata_Texto_Fixo("  TOTAL S:", 10, 1) & Formata_Texto_Fixo(QtdeTotalS, 10, 3) & ComCLS.PulaLinhaImpressao
+                    strs &= ComCLS.Expandido & Formata_Texto_Fixo("  TOTAL S:", 10, 1) & Formata_Texto_Fixo(TextoTotal, 10, 3) & ComCLS.PulaLinhaImpressao
                     strs &= ComCLS.Normal & " " & ComCLS.PulaLinhaImpressao
                     strs &= ComCLS.Normal & "========================================" & ComCLS.PulaLinhaImpressao
                     If QtdeTotalG = Int(QtdeTotalG) Then
-                        QtdeTotalG = FormatNumber(QtdeTotalG, 0)
+                        TextoTotal = FormatNumber(QtdeTotalG, 0)
                     Else
-                        QtdeTotalG = FormatNumber(QtdeTotalG, 3)
+                        TextoTotal = FormatNumber(QtdeTotalG, 3)
                     End If
-                    strs &= ComCLS.Expandido & Formata_Texto_Fixo("TOTAL G:", 10, 1) & Formata_Texto_Fixo(QtdeTotalG, 10, 3) & ComCLS.PulaLinhaImpressao
+                    strs &= ComCLS.Expandido & Formata_Texto_Fixo("TOTAL G:", 10, 1) & Formata_Texto_Fixo(TextoTotal, 10, 3) & ComCLS.PulaLinhaImpressao
                     strs &= ComCLS.Normal & " " & ComCLS.PulaLinhaImpressao
                 End If
 
