@@ -392,8 +392,8 @@ Public Class FRM_Visualiza_Comissoes_Pendentes
 
         ' The two blocks run in order. The ini switch "Impresso Comissoes Simples" = "1" leaves
         ' only Código, Atendente and Receber visible. Otherwise the second block shows the columns
-        ' again but keeps Esperado hidden for "Entrega". Printing reads these Visible flags, so
-        ' they also decide the receipt lines.
+        ' again but keeps Esperado and Total Produtos hidden for "Entrega". Printing reads these
+        ' Visible flags, so they also decide the receipt lines.
         If ComCLS.FrmVenda = "Entrega" Then
             ColEsperado.Visible = False
             ColTotalProdutos.Visible = False
@@ -410,7 +410,7 @@ Public Class FRM_Visualiza_Comissoes_Pendentes
             ColTotal.Visible = False
             ColEsperado.Visible = False
         Else
-            ColTotalProdutos.Visible = True
+            If ComCLS.FrmVenda <> "Entrega" Then ColTotalProdutos.Visible = True
             ColRealizado.Visible = True
             ColRepique.Visible = True
             ColTotal.Visible = True
