@@ -116,9 +116,14 @@ Partial Public Class FRM_Visualiza_Cupons
                             BuscaCup += dsMesa_.Tables(0).Rows(i).Item("Nº Cupom") & ","
                         End If
                     Next
-                    ' Drops the comma left after the last receipt number.
-                    BuscaCup = Microsoft.VisualBasic.Left(BuscaCup, Len(BuscaCup) - 1)
-                    BuscaCup = BuscaCup + ")"
+                    ' Drops the comma left after the last receipt number. With no receipt number
+                    ' at all the list is left out, and the table number is searched instead.
+                    If Microsoft.VisualBasic.Right(BuscaCup, 1) = "," Then
+                        BuscaCup = Microsoft.VisualBasic.Left(BuscaCup, Len(BuscaCup) - 1)
+                        BuscaCup = BuscaCup + ")"
+                    Else
+                        BuscaCup = ""
+                    End If
                 End If
                 If dsMesa_ IsNot Nothing Then
                     dsMesa_.Dispose()
