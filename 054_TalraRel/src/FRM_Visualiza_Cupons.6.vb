@@ -225,6 +225,10 @@ Partial Public Class FRM_Visualiza_Cupons
             End If
 
             If Not btnMenuRestauraMesa.Enabled Then Return False
+            ' CupomDelete refuses under these same conditions, so they are checked before the
+            ' table is reopened.
+            If Not btnMenuEliminaCupom.Enabled Then Return False
+            If ComCLS.UsandoECF AndAlso (Config.ConfigEstado = "MG" Or Config.ConfigEstado = "BA" Or Config.ConfigEstado = "SC" Or Config.ConfigEstado = "ES" Or Config.ConfigEstado = "AL") Then Return False
             If Not CupomPega() Then Return False
 
             ' A receipt with a COO cannot be restored.
