@@ -533,6 +533,7 @@ Partial Class FRM_Visualiza_Mesa_Geral
         StyleFormatCondition1.Appearance.Options.UseBackColor = True
         StyleFormatCondition1.ApplyToRow = True
         StyleFormatCondition1.Column = Me.Col_Status
+        StyleFormatCondition1.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
         StyleFormatCondition1.Tag = "RECEBIDO"
         StyleFormatCondition1.Value1 = "RECEBIDO"
         StyleFormatCondition2.Appearance.BackColor = System.Drawing.Color.LightGreen
@@ -541,6 +542,7 @@ Partial Class FRM_Visualiza_Mesa_Geral
         StyleFormatCondition2.Appearance.Options.UseBackColor = True
         StyleFormatCondition2.ApplyToRow = True
         StyleFormatCondition2.Column = Me.Col_Status
+        StyleFormatCondition2.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
         StyleFormatCondition2.Tag = "ABERTO"
         StyleFormatCondition2.Value1 = "ABERTO"
         Me.GridView2.FormatConditions.AddRange(New DevExpress.XtraGrid.StyleFormatCondition() {StyleFormatCondition1, StyleFormatCondition2})
