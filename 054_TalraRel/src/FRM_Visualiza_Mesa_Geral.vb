@@ -157,8 +157,9 @@ Public Class FRM_Visualiza_Mesa_Geral
     ''' </summary>
     Private Function CarregaPedidosAbertos() As Boolean
         CarregaPedidosAbertos = False
+        Dim cnABERTO_EntregaPC As SqlConnection = Nothing
         Try
-            Dim cnABERTO_EntregaPC As New SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
+            cnABERTO_EntregaPC = New SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
             ' Operador comes from the table's [Movimentação] line with the highest [Contador
             ' Inteiros].
             Dim ABERTO_EntregaSQLPC As String = "SELECT " & _
@@ -210,6 +211,8 @@ Public Class FRM_Visualiza_Mesa_Geral
         Catch ex As Exception
             MsgBox(ex.Message)
 
+        Finally
+            If cnABERTO_EntregaPC IsNot Nothing Then cnABERTO_EntregaPC.Dispose()
         End Try
     End Function
     ''' <summary>
@@ -221,6 +224,7 @@ Public Class FRM_Visualiza_Mesa_Geral
     Private Function CarregaPedidosRecebidos() As Boolean
         CarregaPedidosRecebidos = False
         Dim cn As SqlConnection = Nothing
+        Dim cnABERTO_EntregaPC As SqlConnection = Nothing
         Try
             cn = New SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados)
             Dim sql = "SELECT * FROM [Caixas em Uso] ORDER BY [Nome Caixa]"
@@ -229,7 +233,6 @@ Public Class FRM_Visualiza_Mesa_Geral
             Dim dr As SqlClient.SqlDataReader = cm.ExecuteReader()
 
             Dim ConexaoRemotaPC As String
-            Dim cnABERTO_EntregaPC As SqlConnection
             Dim ABERTO_EntregaSQLPC As String
             While dr.Read()
                 ConexaoRemotaPC = ClassesMisterChefNet.Configuracoes.Config.TestarInstancia(ClassesMisterChefNet.Configuracoes.Config.InstanciaDadosLocal, dr(0).ToString)
@@ -290,6 +293,7 @@ Public Class FRM_Visualiza_Mesa_Geral
             MsgBox(ex.Message)
 
         Finally
+            If cnABERTO_EntregaPC IsNot Nothing Then cnABERTO_EntregaPC.Dispose()
             If cn IsNot Nothing Then cn.Dispose()
 
         End Try
