@@ -321,4 +321,28 @@ Public Class Entregas4Tests
         Assert.Equal(0, linhas)
     End Sub
 
+    ' a table search whose paid card carries no receipt number finds the receipt by its table
+    <Fact>
+    Public Sub PesquisaPorMesaComCartaoSemCupom()
+        Ambiente.Consulta("DELETE FROM [Cartões Pagos] WHERE [Cartão] = 9493")
+        Ambiente.Consulta("INSERT INTO [Cartões Pagos] ([Cartão], [Loja], [Data Caixa]) VALUES (9493, 1, '" & Dia & "')")
+        Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Período], [Setor], [COO], [Valor Total], [Tipo Pagamento], [Sangria], [Repique], [Mesa]) VALUES (1, '" & Dia & "', 9492, 94923, 'NOITE', 'Mesa', 0, 18, 'DINHEIRO', 0, 0, 9493)")
+        Dim cupons As New List(Of String)
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_Visualiza_Cupons)(Sub() TelaVisualizaCupons("CUPONS CAIXA FECHADO", False),
+                Sub(t)
+                    CType(Tela.Membro(t, "txtMesaPesquisa"), Control).Text = "9493"
+                    Pesquisa(t)
+                    Dim recibos = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                    For i = 0 To recibos.DataRowCount - 1
+                        cupons.Add(CStr(recibos.GetRowCellValue(i, "Nº Cupom")))
+                    Next
+                End Sub)
+            Assert.Empty(mensagens)
+            Assert.Equal({"94923"}, cupons)
+        Finally
+            Ambiente.Consulta("DELETE FROM [Cartões Pagos] WHERE [Cartão] = 9493")
+        End Try
+    End Sub
+
 End Class
