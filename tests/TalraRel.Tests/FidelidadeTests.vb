@@ -476,4 +476,15 @@ Public Class FidelidadeTests
         Assert.True(pendentes.Contains("localhost 1"), String.Join(", ", pendentes) & ": " & String.Join(" / ", mensagens))
     End Sub
 
+    ' Controle de Entregadores, the commissions screen in delivery mode, keeps the product
+    ' total column hidden
+    <Fact>
+    Public Sub ComissoesDeEntregadoresSemTotalProdutos()
+        ComCLS.FrmVenda = "Entrega"
+        Using t As New FRM_Visualiza_Comissoes_Pendentes()
+            Assert.Equal("Controle de Entregadores", t.Text)
+            Assert.False(CType(t.GetType().GetField("_ColTotalProdutos", Flags).GetValue(t), DevExpress.XtraGrid.Columns.GridColumn).Visible)
+        End Using
+    End Sub
+
 End Class
