@@ -238,6 +238,8 @@ Fim:
 
             cnE.Open()
 
+            Try
+
             drrE = cmd.ExecuteReader
 
             While drrE.Read()
@@ -284,11 +286,13 @@ Fim:
 
             End While
 
+            Finally
             ' An error while closing is ignored so that rows already read still count as loaded.
             Try
                 cnE.Close()
             Catch ex As Exception
 
+            End Try
             End Try
 
             CarregaPedidosAbertos = True
