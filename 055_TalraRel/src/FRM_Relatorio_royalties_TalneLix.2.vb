@@ -178,7 +178,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
             Comando = Comando & " ORDER BY " & Chr(13)
             Comando = Comando & "	[loja]," & Chr(13)
             Comando = Comando & "	YEAR([Data Caixa])," & Chr(13)
-            Comando = Comando & "	UPPER(Datename(m,[Data Caixa]))," & Chr(13)
+            Comando = Comando & "	MIN(MONTH([Data Caixa]))," & Chr(13)
             Comando = Comando & "	DAY([Data Caixa])," & Chr(13)
             Comando = Comando & "	UPPER(Datename(dw,[Data Caixa]))" & Chr(13)
             UsarCLS.GravaArquivoTexto("C:\Ms\Sellerionet\Comando.txt", Comando)
