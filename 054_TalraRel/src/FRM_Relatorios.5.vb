@@ -27,12 +27,11 @@ Partial Public Class FRM_Relatorios
 
     Private Sub FRM_Relatorios_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Try
-            GridControl1.Focus()
-
             ' Paint fires on every repaint, so Passou makes the first row get focus only once and
             ' later user selection is kept.
             If GridView2.RowCount <> 0 And Passou = False Then
                 Passou = True
+                GridControl1.Focus()
                 GridView2.FocusedRowHandle = 0
             End If
         Catch ex As Exception
