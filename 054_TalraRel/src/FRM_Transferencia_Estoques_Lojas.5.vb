@@ -74,6 +74,7 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
                 VariosPag.ArmazenaValor = FormatNumber(SomaValor, 2)
 
                 VariosPag.ShowDialog()
+                VariosPag.Dispose()
 
             End If
 
@@ -227,6 +228,7 @@ Partial Public Class FRM_Transferencia_Estoques_Lojas
             VariosPag.ArmazenaValor = SomaValor
 
             VariosPag.ShowDialog()
+            VariosPag.Dispose()
 
             ' If the dialog leaves no instalments, the screen falls back to the single due-date
             ' field.
