@@ -562,7 +562,7 @@ Partial Public Class FRM_Saida_Almoxarifado
 
     ''' <summary>
     ''' Removes the staged component rows of one composite line, keyed by the composite's code and
-    ''' GUID. Returns False if a delete fails. The return value of the recursive call is ignored.
+    ''' GUID. Returns False if a delete fails, also in the recursive call.
     ''' </summary>
     Private Function DeletaComposicoesLinha(ByVal CodigoProduto As Integer, ByVal GUID As String, ByVal Nivel As Integer) As Boolean
         DeletaComposicoesLinha = False
@@ -578,7 +578,9 @@ Partial Public Class FRM_Saida_Almoxarifado
                     ' Because ApagaRowGrid starts at Nivel 2, the recursion goes one level deeper
                     ' (Nivel 3) and then stops descending.
                     If CDS.Tables(0).Rows(i).Item("Composto") = True And CDS.Tables(0).Rows(i).Item("Processado") = False And Nivel <= 2 Then
-                        DeletaComposicoesLinha(CDS.Tables(0).Rows(i).Item("Código Produto"), CDS.Tables(0).Rows(i).Item("GUID"), Nivel + 1)
+                        If DeletaComposicoesLinha(CDS.Tables(0).Rows(i).Item("Código Produto"), CDS.Tables(0).Rows(i).Item("GUID"), Nivel + 1) = False Then
+                            Exit Function
+                        End If
                     End If
                     Dim cmdSQL As String
                     ' Removes only this component's link to this composite and GUID. Other lines
