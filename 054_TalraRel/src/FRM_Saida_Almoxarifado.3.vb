@@ -226,7 +226,9 @@ Partial Public Class FRM_Saida_Almoxarifado
             End If
             Me.Cursor = Cursors.WaitCursor
             If FuncoesDados.SeVazio(txtCodigoTransferencia.Text) Then
-                GeraCodigoTransferencia()
+                If Not GeraCodigoTransferencia() Then
+                    Exit Function
+                End If
             Else
                 ' An existing code has its previous records deleted before they are written again;
                 ' if the delete fails the save stops with False.
