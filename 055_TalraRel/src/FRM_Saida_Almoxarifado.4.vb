@@ -330,6 +330,7 @@ Partial Public Class FRM_Saida_Almoxarifado
             ' is being adjusted.
             Frm.Guid = GridView2.GetRowCellDisplayText(GridView2.FocusedRowHandle, "GUID")
             Frm.ShowDialog()
+            Frm.Dispose()
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
