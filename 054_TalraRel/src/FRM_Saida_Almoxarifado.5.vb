@@ -192,6 +192,7 @@ Partial Public Class FRM_Saida_Almoxarifado
             FRM_Almoxarifado_Ajusta_Composicao_NovoAcerto.Guid = GridView2.GetRowCellDisplayText(GridView2.FocusedRowHandle, "GUID")
 
             FRM_Almoxarifado_Ajusta_Composicao_NovoAcerto.ShowDialog()
+            FRM_Almoxarifado_Ajusta_Composicao_NovoAcerto.Dispose()
 
             EditaComposto = True
 
