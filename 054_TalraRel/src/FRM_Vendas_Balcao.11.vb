@@ -399,6 +399,7 @@ vai:            If Not ProdutoListaADD(lstProduto, ArmazenaCodigo, ArmazenaProdu
             Else
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             btnMenuCardapio.ShortCut = Shortcut.CtrlC
             FuncoesDados.LimpaeFoco(txtInputDado, False)
