@@ -280,6 +280,7 @@ Partial Public Class FRM_Vendas_Balcao
             ' Each gate returns early, but Finally still refocuses the input field.
             If Not ValidaEmDigitacao(False) Then Return False
             If Not TelaCaixaRemove() Then Return False
+            Return True
 
         Catch ex As Exception
             MsgBox(ex.Message)
