@@ -257,7 +257,7 @@ Partial Public Class FRM_Orcamento
             If Not TelaCaixaRemove() Then
                 Return False
             End If
-
+            Return True
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, , True)
