@@ -432,6 +432,7 @@ Partial Public Class FRM_Pedido
             If Not TelaCaixaRemove() Then
                 Return False
             End If
+            Return True
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", True)
