@@ -195,6 +195,7 @@ Partial Public Class Frm_Balcao_Touch
                 CaixaRemove = False
                 Exit Function
             End If
+            CaixaRemove = True
 
         Catch ex As Exception
             MsgBox(ex.Message)
