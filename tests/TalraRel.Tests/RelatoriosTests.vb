@@ -1340,4 +1340,23 @@ Public Class RelatoriosTests
         Assert.Equal(1, previas)
     End Sub
 
+    ' The list gives the grid the focus once, when it first shows its rows: a repaint
+    ' afterwards leaves the focus in the help text the user clicked into
+    <Fact>
+    Public Sub ListaRepintadaDeixaOFocoNaAjuda()
+        Dim lista As New FRM_Relatorios
+        lista.Show()
+        Try
+            Application.DoEvents()
+            Dim ajuda = CType(Tela.Membro(lista, "txtAjuda"), Control)
+            ajuda.Controls(0).Focus()
+            Assert.True(ajuda.ContainsFocus)
+            lista.Refresh()
+            Application.DoEvents()
+            Assert.True(ajuda.ContainsFocus)
+        Finally
+            lista.Close()
+        End Try
+    End Sub
+
 End Class
