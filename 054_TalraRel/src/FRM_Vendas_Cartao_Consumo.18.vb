@@ -507,6 +507,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                     MsgBox("Função inválida !", MsgBoxStyle.Exclamation, Config.paf_nome)
             End Select
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 #End Region
