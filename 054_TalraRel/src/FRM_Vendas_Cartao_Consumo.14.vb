@@ -328,6 +328,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
             FRM_Vendas_Fracoes = New FRM_Vendas_Fracoes(ComCLS)
             FRM_Vendas_Fracoes.ShowDialog()
+            FRM_Vendas_Fracoes.Dispose()
             ' Keys stay locked while the fractions are written. Finally unlocks them on every
             ' exit, including the early Return False and Return True paths.
             KeyBloqueado(True)
