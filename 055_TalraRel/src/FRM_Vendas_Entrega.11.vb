@@ -50,6 +50,7 @@ Partial Public Class FRM_Vendas_Entrega
             End If
 
             If UsarTEF.Grava_Tef(TipoTef) = False Then
+                UsarTEF.Limpa_Arquivos_TEF(TipoTef)
                 Desbloqueia()
                 txtInputDado.Focus()
                 Exit Function
