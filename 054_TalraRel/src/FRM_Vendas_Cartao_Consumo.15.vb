@@ -372,6 +372,7 @@ Rotina:
                 Exit Function
             End If
             If UsarTEF.Grava_Tef(TipoTef) = False Then
+                UsarTEF.Limpa_Arquivos_TEF(TipoTef)
                 Desbloqueia()
                 txtInputDado.Focus()
                 Exit Function

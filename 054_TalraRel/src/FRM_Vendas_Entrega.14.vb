@@ -242,6 +242,7 @@ nova_tentativa:
             End If
             'Grava os dados da operação de cancelamento TEF
             If UsarTEF.Grava_Tef(TipoTef) = False Then
+                UsarTEF.Limpa_Arquivos_TEF(TipoTef)
                 Me.Desbloqueia()
                 txtInputDado.Focus()
                 Exit Function
