@@ -599,6 +599,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
             If Not UsarTEF.Grava_Tef(TipoTef) Then
 
+                UsarTEF.Limpa_Arquivos_TEF(TipoTef)
                 Call Desbloqueia()
                 txtInputDado.Focus()
                 Exit Function
@@ -748,7 +749,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
             If Not UsarTEF.Grava_Tef(TipoTef) Then
 
-                ' Unlike the cancel flow, a failed Grava_Tef here also clears the TEF files before
+                ' As in the cancel flow, a failed Grava_Tef here clears the TEF files before
                 ' unblocking.
                 UsarTEF.Limpa_Arquivos_TEF(TipoTef)
                 Call Desbloqueia()
