@@ -713,7 +713,8 @@ Partial Public Class FRM_Vendas_Entrega
             ControleGaveta()
 
         Catch ex As Exception
-
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Sub
 #End Region
