@@ -100,7 +100,7 @@ Partial Public Class FRM_Vendas_Entrega
             '' Abre tela de controle de gaveta
             FuncoesDados.ControleGaveta()
         Catch ex As Exception
-
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         End Try
     End Sub
     Private Sub btnMenuSangria_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuSangria.ItemClick
