@@ -501,6 +501,7 @@ Partial Public Class FRM_Vendas_Entrega
     ''' </summary>
     Private Function TelaMapaEntregas(ByVal Verificar As Boolean) As Boolean
         Dim Retorno As Boolean = False
+        Dim BinaParada As Boolean = False
         Try
             txtInputDado.Enabled = False
             If ValidaEmDigitacao(False) = False Then
@@ -513,10 +514,11 @@ Partial Public Class FRM_Vendas_Entrega
                     Return False
                 End If
             End If
-            ' The caller-ID port is closed while the map dialog is open. It is reopened only when
-            ' nothing was chosen. After a choice it stays closed until the next FrmErase calls
-            ' StartBinaDelivery.
+            ' The caller-ID port is closed while the map dialog is open. It is reopened when
+            ' nothing was chosen or the map fails. After a choice it stays closed until the next
+            ' FrmErase calls StartBinaDelivery.
             StopBinaDelivery()
+            BinaParada = True
             FRM2.FrmLoad()
             FRM2.ShowDialog()
             If Trim(RetornoMesaMapa) = "" Then
@@ -529,6 +531,7 @@ Partial Public Class FRM_Vendas_Entrega
             txtInputDado.Text = RetornoMesaMapa
             Return True
         Catch ex As Exception
+            If BinaParada Then StartBinaDelivery()
             MsgBox(ex.Message)
         Finally
             ' This runs on every exit path, including the early returns, after txtInputDado was
