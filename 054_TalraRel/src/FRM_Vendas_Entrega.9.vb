@@ -385,6 +385,7 @@ Partial Public Class FRM_Vendas_Entrega
 
                 'CARREGA PRODUTOS
                 If Not CarregaMesa(Entregador, False, False, ModoBackGround) Then
+                    FuncoesDados.ComCLS.CupomDeliveryUpdate(Config.ConexaoDados, txtPedido.Tag, -8888, False)
                     Return False
                 End If
 
