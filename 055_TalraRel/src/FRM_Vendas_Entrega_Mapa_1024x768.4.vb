@@ -241,7 +241,7 @@ Partial Public Class FRM_Vendas_Entrega_Mapa_1024x768
             Dim aTempo2 As Long = Integer.MaxValue
 
             If IsDate(HoraCombinada) Then
-                aTempo1 = DateDiff(DateInterval.Minute, CDate(Hora), CDate(HoraCombinada))
+                If IsDate(Hora) Then aTempo1 = DateDiff(DateInterval.Minute, CDate(Hora), CDate(HoraCombinada))
                 aTempo2 = DateDiff(DateInterval.Minute, Now, CDate(HoraCombinada))
             End If
 
