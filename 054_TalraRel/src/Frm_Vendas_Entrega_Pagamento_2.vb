@@ -1392,6 +1392,7 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento_2
         Try
             Dim f As New Frm_Calculadora
             f.ShowDialog()
+            f.Dispose()
         Catch EX As Exception
             ComCLS.cErro.GravaLogErro(EX, Me)
         End Try
