@@ -395,6 +395,7 @@ OK:         PedidoCompleto = True
         Try
             Dim frmCalculadora As New Frm_Calculadora
             frmCalculadora.ShowDialog()
+            frmCalculadora.Dispose()
             AbreTelaCalculadora = True
         Catch ex As Exception
             MontaMsgErro(ex.Message, True)
