@@ -128,4 +128,18 @@ Public Class FuncoesRedeTests
         Return False
     End Function
 
+    ' Function 037: the calculator, once closed, is disposed by the till's opener itself and
+    ' leaves no window behind
+    <Fact>
+    Public Sub CalculadoraDescartadaAoFechar()
+        Dim calculadora As Form = Nothing
+        Dim descartada As Boolean
+        Tela.Abre(Of Frm_Calculadora)(Sub()
+                                          FuncoesDados.AbreTelaCalculadora()
+                                          descartada = calculadora IsNot Nothing AndAlso calculadora.IsDisposed
+                                      End Sub,
+            Sub(t) calculadora = t)
+        Assert.True(descartada)
+    End Sub
+
 End Class
