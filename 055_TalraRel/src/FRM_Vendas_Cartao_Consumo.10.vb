@@ -248,7 +248,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
                     ' The tablita goes back to the attendant only when ProcuraCampos1 returns
                     ' False. The new count is the stored tablita minus one, so a stored "3" is
                     ' written as 2.
-                    If Not UsarCLS.ProcuraCampos1("Tablita", UsarCLS.ConexaoDados, "SELECT Tablita FROM Movimentação WHERE Mesa = " & txtMesa.Text & " AND (Encerrado = 1 OR [Impresso Pendente] = 1) ORDER BY [Contador Inteiros]", False) Then
+                    If Not UsarCLS.ProcuraCampos1("Tablita", UsarCLS.ConexaoDados, "SELECT Tablita FROM Movimentação WHERE Mesa = " & CLng(Val(txtMesa.Text)) & " AND (Encerrado = 1 OR [Impresso Pendente] = 1) ORDER BY [Contador Inteiros]", False) Then
                         If Not UsarCLS.AtualizaTablitaAtendente(UsarCLS.ConexaoDados, ArmazenaAtendente, CDbl2(ArmazenaTablita) - 1, UsarCLS.ConfigLoja, False) Then
                             'Usar esse mesmo código em todos os pontos onde é dada baixa na tablita, na parte de cancelamento de vendas.
                             Exit Sub
