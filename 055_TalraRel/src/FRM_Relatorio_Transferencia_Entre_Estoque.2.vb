@@ -420,9 +420,8 @@ Partial Public Class FRM_Relatorio_Transferencia_Entre_Estoque
             UsarCLS.MontaInsertErro(ex.Message)
         Finally
             If Painel IsNot Nothing Then
-                Dim Sistema As PrintingSystemBase = Painel.PrintingSystem
+                Painel.PrintingSystem.Dispose()
                 Painel.Dispose()
-                If Sistema IsNot Nothing Then Sistema.Dispose()
             End If
             Cursor = Cursors.Default
         End Try
