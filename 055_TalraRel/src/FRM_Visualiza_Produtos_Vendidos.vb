@@ -126,13 +126,12 @@ Public Class FRM_Visualiza_Produtos_Vendidos
                         Try
                             ConexaoLocal.Open()
                             RetornoLocal = CnxLocal.ExecuteReader
-                            ' Closing the connection also closes the reader returned by the
-                            ' insert.
-                            ConexaoLocal.Close()
 
                         Catch ex As Exception
 
                         Finally
+                            ' Closing the connection also closes the reader returned by the
+                            ' insert.
                             ConexaoLocal.Close()
                         End Try
 
@@ -157,7 +156,6 @@ Public Class FRM_Visualiza_Produtos_Vendidos
                     CnxLocal = New SqlCommand(SQLLocal, ConexaoLocal)
                     ConexaoLocal.Open()
                     RetornoLocal = CnxLocal.ExecuteReader
-                    ConexaoLocal.Close()
 
                 End If
 
