@@ -198,9 +198,6 @@ Partial Public Class FRM_Visualiza_Comissoes_Pendentes
                         Conteudo = Conteudo & UsarCLS.Normal & "========================================" & UsarCLS.PulaLinhaImpressao
 
                         If TSubGrupo = Int(TSubGrupo) Then
-                            ' The subtotal is reset when the next subgroup header prints, which
-                            ' always follows this branch, so the formatted value is not carried
-                            ' into the next block.
                             cTotal = FormatNumber(TSubGrupo, 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
                         Else
                             cTotal = FormatNumber(TSubGrupo, 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
