@@ -268,6 +268,7 @@ Final:
                 CaixaRemove = False
                 GoTo Final
             End If
+            CaixaRemove = True
 
 Final:
         Catch ex As Exception
