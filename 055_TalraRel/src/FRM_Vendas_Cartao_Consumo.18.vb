@@ -187,6 +187,7 @@ Final:
                 Retorno = False
                 GoTo Final
             End If
+            Retorno = True
 ' GoTo jumps to this label inside the Try, so the Finally block still runs LimpaeFoco before the
 ' return.
 Final:
