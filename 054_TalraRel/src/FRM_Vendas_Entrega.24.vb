@@ -426,6 +426,7 @@ Partial Public Class FRM_Vendas_Entrega
         Try
             If ValidaEmDigitacao(False, False) = False Then Retorno = False : Exit Function
             If TelaCaixaRemove() = False Then Retorno = False : Exit Function
+            Retorno = True
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
