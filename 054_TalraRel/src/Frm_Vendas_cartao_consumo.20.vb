@@ -261,6 +261,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
             If TelaCaixaRemove() = False Then
                 Return False
             End If
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
