@@ -341,6 +341,7 @@ Partial Public Class FRM_Vendas_Balcao
             VariavelInputPadrao = "1"
             Dim myfrm As New FRM_Vendas_Fracoes(ComCLS)
             myfrm.ShowDialog()
+            myfrm.Dispose()
             ' A cancelled fraction dialog leaves ProdutosFracionados as Nothing or empty, and
             ' nothing is sold.
             If ProdutosFracionados Is Nothing Then
