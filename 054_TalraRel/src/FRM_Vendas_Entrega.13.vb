@@ -417,6 +417,7 @@ Partial Public Class FRM_Vendas_Entrega
 
             Dim _FormFracao As New FRM_Vendas_Fracoes(FuncoesDados.ComCLS)
             _FormFracao.ShowDialog()
+            _FormFracao.Dispose()
 
             If FuncoesDados.ProdutosFracionados Is Nothing OrElse FuncoesDados.ProdutosFracionados.Count = 0 Then
                 Rtn = False
