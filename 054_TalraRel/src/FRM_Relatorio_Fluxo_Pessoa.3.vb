@@ -698,9 +698,8 @@ Partial Public Class FRM_Relatorio_Fluxo_Pessoa
                 SqlSetor & SqlTipoFuncionario & SqlLoja &
                 "AND P2.[Composição] = 0) 'Total do Dia' "
 
-            ' The outer query has no date condition. Its rows, and so the store, sector and
-            ' employee-type groups shown, come from every date in the selected stores. A group
-            ' with no sale on the chosen day still appears, with zero in every slot.
+            ' The outer query keeps the chosen day, like the subqueries, so only the store, sector
+            ' and employee-type groups with a sale on that day appear.
             SqlFluxo = SqlFluxo & "FROM "
             SqlFluxo = SqlFluxo & "	[Produto] P INNER JOIN "
             ' This is an inner join to Clientes on customer code plus Loja Cliente, and every
