@@ -13,7 +13,7 @@ Partial Public Class FRM_Divide_Assinada
         Dim Retorno As Boolean = False
 
         ' Each called routine sets its own name here. After the first PreencheValoresCliente call
-        ' this holds "PreencheValoresCliente", not this routine's name.
+        ' this holds "PreencheValoresCliente", so the Catch below sets this routine's name again.
         UsarCLS.RotinaErro = "ArmazenaValoresParcela"
 
         Try
