@@ -582,14 +582,14 @@ Partial Public Class FRM_Cadastro_Plano_Contas
                 Exit Try
             Else
                 IdxCid = cbPlanos2.SelectedIndex
-                ' The combo is reloaded after linking and the linked account leaves it, so the
-                ' list shrinks by one. If the last item was chosen, step back one index.
-                ' Example: 5 items with index 4 chosen leaves 4 items, so index 3 is restored.
                 ' Only level-1 accounts can own links. If NumeroPlano is not numeric, CDbl
                 ' throws and the Catch below shows the message.
                 If CDbl(NumeroPlano) = 1 Then
                     'IREMOS INCLUIR UM VÍNCULO PARA CONTAS MÃE
                     VinculaPlano2(cbPlanos2.Text, True)
+                    ' The combo is reloaded after linking and the linked account leaves it, so
+                    ' the list shrinks by one. If the last item was chosen, step back one index.
+                    ' Example: 5 items with index 4 chosen leaves 4 items, so index 3 is restored.
                     If IdxCid + 1 > cbPlanos2.Items.Count Then
                         IdxCid = IdxCid - 1
                     End If
