@@ -11,8 +11,8 @@ Imports DevExpress.XtraGrid.Views.Base
 Partial Public Class FRM_Relatorio_Sangrias
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private mDataUmCarregada As String
-    Private mDataDoisCarregada As String
+    Private DataInicioFiltro As String
+    Private DataFimFiltro As String
 
 
 #Region " Windows Form Designer generated code "
@@ -179,8 +179,8 @@ Partial Public Class FRM_Relatorio_Sangrias
 
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
-            mDataUmCarregada = txtDataInicio.Text
-            mDataDoisCarregada = txtDataFim.Text
+            DataInicioFiltro = txtDataInicio.Text
+            DataFimFiltro = txtDataFim.Text
 
             ExportaData = "DT" & Replace(txtDataInicio.Text, "/", "", 1, -1) & "a" & Replace(txtDataFim.Text, "/", "", 1, -1)
             ' This gives a short store tag for export and the print title. For example, "(C.[Loja]
@@ -396,8 +396,8 @@ Partial Public Class FRM_Relatorio_Sangrias
 
             PrintableComponentLink1.Component = Me.GridControl1
 
-            arzDataUmRelatorio = mDataUmCarregada
-            arzDataDoisRelatorio = mDataDoisCarregada
+            arzDataUmRelatorio = DataInicioFiltro
+            arzDataDoisRelatorio = DataFimFiltro
             AddHandler PrintableComponentLink1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
 
             Dim pfa As PageFooterArea = New PageFooterArea()
