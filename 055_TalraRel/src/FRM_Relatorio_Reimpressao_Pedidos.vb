@@ -250,8 +250,7 @@ Public Class FRM_Relatorio_Reimpressao_Pedidos
             Cursor.Current = Cursors.WaitCursor
             ' A new PrintingSystem is built for each print, so no document carries over from the
             ' previous one.
-            Dim ps As New PrintingSystem
-            Dim link As New PrintableComponentLink(ps)
+            Dim link As New PrintableComponentLink(New PrintingSystem)
 
             link.Component = CType(GridControl2, IPrintable)
 
@@ -279,8 +278,8 @@ Public Class FRM_Relatorio_Reimpressao_Pedidos
             link.Margins.Top = 100
             link.CreateDocument()
             link.ShowPreviewDialog()
+            link.PrintingSystem.Dispose()
             link.Dispose()
-            ps.Dispose()
             PrintRelatorio = True
 
         Catch excecao As Exception
