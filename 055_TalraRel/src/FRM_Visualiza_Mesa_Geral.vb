@@ -381,11 +381,11 @@ Public Class FRM_Visualiza_Mesa_Geral
             End While
 
             Finally
-            Try
-                sqlConn.Close()
-            Catch ex As Exception
+                Try
+                    sqlConn.Close()
+                Catch ex As Exception
 
-            End Try
+                End Try
             End Try
 
             Return True
