@@ -46,6 +46,7 @@ Public Class FRM_Visualiza_Promotores
     ''' </summary>
     Private Function ExibePromoter() As Boolean
         Dim Query As String
+        Dim ConLimpaCaixasdeLoja As SqlClient.SqlConnection = Nothing
         ExibePromoter = False
         Try
             Me.PbAguarde.Visible = True
@@ -53,7 +54,7 @@ Public Class FRM_Visualiza_Promotores
 
             ' This reader lists the terminals in use and is read in the loop below, after the
             ' local table has been cleared.
-            Dim ConLimpaCaixasdeLoja As New SqlClient.SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
+            ConLimpaCaixasdeLoja = New SqlClient.SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
             Dim cmLimpaCaixasdeLoja As New SqlClient.SqlCommand("Execute CaixasemUso_Select ", ConLimpaCaixasdeLoja)
             Dim drLimpaCaixasdeLoja As SqlClient.SqlDataReader
             ConLimpaCaixasdeLoja.Open()
@@ -91,6 +92,8 @@ Public Class FRM_Visualiza_Promotores
                             drInsertVisualizaProdutosVendidos = cmInsertVisualizaProdutosVendidos.ExecuteReader()
                             ConInsertVisualizaProdutosVendidos.Close()
                         Catch ex As Exception
+                        Finally
+                            ConInsertVisualizaProdutosVendidos.Dispose()
                         End Try
                     End If
                 End If
@@ -133,6 +136,7 @@ Public Class FRM_Visualiza_Promotores
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
+            If ConLimpaCaixasdeLoja IsNot Nothing Then ConLimpaCaixasdeLoja.Dispose()
             Me.PbAguarde.Visible = False
             Me.Cursor = Cursors.Default
         End Try
