@@ -181,7 +181,7 @@ Public Class FRM_Visualiza_Resumo
                             SQL2 = SQL2 & "   SUM(P.[Quantidade] * P.[Preço]) 'Faturamento', " & vbNewLine
                             SQL2 = SQL2 & "   Isnull((SELECT SUM(R.[Quantidade]) 'Pessoas' FROM [" & Computador & "].[" & BancoDadosLocal & "].dbo.[Produto Local] R INNER JOIN [" & ServidorDados & _
                                 "].[" & BancoDados & _
-                                "].dbo.[Estoque] E ON R.[Código Produto]=E.[Código Produto] And R.[Loja]=E.[Loja] WHERE E.[Contabilizar_Ticket_medio]=1 AND R.[Composição] = 0 And R.[Nº Caixa]=P.[Nº Caixa] And R.[Setor]=P.[Setor]),0) 'Pessoas' " & vbNewLine
+                                "].dbo.[Estoque] E ON R.[Código Produto]=E.[Código Produto] And R.[Loja]=E.[Loja] WHERE E.[Contabilizar_Ticket_medio]=1 AND R.[Composição] = 0 And R.[Nº Caixa]=P.[Nº Caixa] And R.[Gravar em Moviment]=P.[Gravar em Moviment] And R.[Setor]=P.[Setor]),0) 'Pessoas' " & vbNewLine
                             SQL2 = SQL2 & "FROM " & vbNewLine
                             SQL2 = SQL2 & "   [" & Computador & "].[" & BancoDadosLocal & "].dbo.[Produto Local] P " & vbNewLine
                             SQL2 = SQL2 & "WHERE " & vbNewLine
@@ -205,6 +205,8 @@ Public Class FRM_Visualiza_Resumo
 
                             ConnectionDB2.Close()
                         Catch ex As Exception
+                        Finally
+                            ConnectionDB2.Close()
                         End Try
 
                     End If
@@ -269,6 +271,8 @@ Public Class FRM_Visualiza_Resumo
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
+            If DataReader IsNot Nothing Then DataReader.Close()
+            If ConnectionDB IsNot Nothing Then ConnectionDB.Close()
             PbAguarde.Visible = False
             Me.Cursor = System.Windows.Forms.Cursors.Default
         End Try
