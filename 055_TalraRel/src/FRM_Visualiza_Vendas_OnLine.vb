@@ -26,7 +26,7 @@ Public Class FRM_Visualiza_Vendas_OnLine
             facesrv_res = False
 
             LimpaCampos()
-            CarregaMapaTerminais()
+            If CarregaMapaTerminais() = False Then Return facesrv_res
             Timer1.Enabled = True
 
             facesrv_res = True
@@ -89,7 +89,7 @@ Public Class FRM_Visualiza_Vendas_OnLine
             ' The list is rebuilt on every Timer1 tick, which drops the selection. txtTerminal
             ' keeps the chosen terminal, so Timer2 keeps refreshing it.
             ListViewMapaTerminais.Items.Clear()
-            Dim conexao_sql As New SqlClient.SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
+            Using conexao_sql As New SqlClient.SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
             If FuncoesDados.UsarCLS.FrmVenda = "Balcão" Then
                 ' In counter mode a sale is a Movimentação row with Mesa between -8880 and 0, both
                 ' exclusive. Otherwise the terminals come from StatusMesa.
@@ -115,6 +115,7 @@ Public Class FRM_Visualiza_Vendas_OnLine
             End While
             DR.Close()
             conexao_sql.Close()
+            End Using
             facesrv_res = True
         Catch ex As Exception
             FuncoesDados.UsarCLS.MontaMsgErro(ex.Message, True)
@@ -135,8 +136,8 @@ Public Class FRM_Visualiza_Vendas_OnLine
             Dim sqlstr2 As String
             Dim MesaBalcao As String
 
-            ' With an empty list nothing is cleared or queried.
-            If ListViewMapaTerminais.Items.Count = 0 Then Return False : Exit Function
+            ' With an empty list no sale is open, so the screen is cleared and nothing is queried.
+            If ListViewMapaTerminais.Items.Count = 0 Then txtTerminal.Text = "" : LimpaCampos() : Return False
 
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
