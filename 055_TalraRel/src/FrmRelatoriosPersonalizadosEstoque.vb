@@ -56,14 +56,15 @@ Public Class FrmRelatoriosPersonalizadosEstoque
             Next
 
             ' This drops the trailing comma: "[A],[B]," becomes "[A],[B]". With no row selected,
-            ' strCampos stays Nothing and .Length throws. The empty Catch then ends the click with
-            ' the grid already emptied.
+            ' strCampos stays Nothing and .Length throws. The Catch then shows the error message,
+            ' with the grid already emptied.
             strCampos = Mid(strCampos, 1, strCampos.Length - 1)
             CarregaGridTotalLocal(FuncoesDados.UsarCLS.ConexaoDados, GridControl2, "Select " + strCampos + " From Estoque ", UsarCLS.TemWEB)
             If GridView2.RowCount = 0 Then
                 MsgBox("Nenhum registro foi selecionado com o critério utilizado.", MsgBoxStyle.Information Or MsgBoxStyle.Question, UsarCLS.paf_nome)
             End If
         Catch ex As Exception
+            MsgBox("Erro: " + ex.Message)
         End Try
     End Sub
 
@@ -83,7 +84,7 @@ Public Class FrmRelatoriosPersonalizadosEstoque
     End Sub
 
     Sub Link_CreatePageHeaderArea(ByVal sender As Object, ByVal e As DevExpress.XtraPrinting.CreateAreaEventArgs)
-        CreatePageHeader(e.Graph, "Vendas de Produtos", Figura, Color.Black)
+        CreatePageHeader(e.Graph, "Estoque de Produtos", Figura, Color.Black)
         CreatePageFooter(e.Graph)
     End Sub
 
@@ -191,11 +192,11 @@ Public Class FrmRelatoriosPersonalizadosEstoque
     Private Sub btMarcarTodos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btMarcarTodos.Click
         Dim i As Integer
         For i = 0 To GridView5.RowCount - 1
-            ' Each row is flipped on its own. A row whose display text is "Checked" is cleared,
-            ' and any other row, including an unset one, is marked. A mixed list is therefore
-            ' inverted, not all marked.
+            ' Each row is marked on its own. A row whose display text is "Checked" stays marked,
+            ' and any other row, including an unset one, is marked. A mixed list therefore ends
+            ' all marked.
             If GridView5.GetRowCellDisplayText(i, "Marcar") = "Checked" Then
-                GridView5.SetRowCellValue(i, "Marcar", False)
+                GridView5.SetRowCellValue(i, "Marcar", True)
             Else
                 GridView5.SetRowCellValue(i, "Marcar", True)
             End If
