@@ -409,7 +409,7 @@ Partial Public Class Frm_Balcao_Touch
             If FuncoesDados.UsarCLS.Config_Perifericos_Display_Torre <> "" Then FuncoesDados.PreparaDisplay2(IO1)
 
             ' Runs only when the table field holds a number above zero.
-            If FuncoesDados.C_dblCampo(txtMesa.Text) > 0 Then FuncoesDados.EmBranco(txtMesa) : FuncoesDados.UsarCLS.StatusNumeroDelete(FuncoesDados.UsarCLS.ConexaoDados, CStr(txtMesa.Text), FuncoesDados.UsarCLS.TerminalNumero, FuncoesDados.UsarCLS.FrmVenda, False)
+            If FuncoesDados.C_dblCampo(txtMesa.Text) > 0 Then FuncoesDados.UsarCLS.StatusNumeroDelete(FuncoesDados.UsarCLS.ConexaoDados, CStr(txtMesa.Text), FuncoesDados.UsarCLS.TerminalNumero, FuncoesDados.UsarCLS.FrmVenda, False) : FuncoesDados.EmBranco(txtMesa)
 
             FuncoesDados.FrmEvento()
 
