@@ -462,7 +462,8 @@ Partial Public Class Frm_Balcao_Touch
 
 
         Finally
-
+            If dr IsNot Nothing AndAlso dr.IsClosed = False Then dr.Close()
+            If cn IsNot Nothing AndAlso cn.State = ConnectionState.Open Then cn.Close()
         End Try
 
     End Function
