@@ -7,12 +7,12 @@ Partial Public Class Frm_Balcao_Touch : Inherits System.Windows.Forms.Form
         ' Callers get False on every normal return; failures surface as exceptions instead.
         CarregaProduto = False
         'Carrega os Produtos
+        Dim connection As SqlConnection = Nothing
+        Dim dr As SqlDataReader = Nothing
         Try
             'Apaga os botões antes de Preenchê-los
             FrmEraseBotaoProduto()
 
-            Dim connection As SqlConnection
-            Dim dr As SqlDataReader
 
             ' Runs the query once per page attempt; it only loops again when the requested page
             ' came back empty and an earlier page exists.
@@ -513,6 +513,8 @@ ProximoRegistro:
             If Not dr.IsClosed Then dr.Close()
             If connection.State = ConnectionState.Open Then connection.Close()
         Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            If connection IsNot Nothing Then connection.Close()
         End Try
         Return CarregaProduto
     End Function
