@@ -225,7 +225,7 @@ Partial Public Class Frm_Balcao_Touch
 
         Try
 
-            Controle.Items(arzLinhaTrocaProduto).Text = Produto.ToUpper
+            Controle.Items(Row).Text = Produto.ToUpper
             Controle.Items(Row).SubItems(1).Text = UsarCLS.FormataQTDE(Qtde)
             ' CType throws on a non-numeric Qtde or Preco. The catch shows the message and returns
             ' False, with the name and quantity cells already written.
