@@ -162,6 +162,7 @@ Partial Public Class Frm_Balcao_Touch
     Private Sub GrupoMaisVendido()
         Try
             txtSubgrupoSelect.Text = Nullo
+            IndexProduto = 0
             If UsarCLS.Config_Vendas_Usar_Observacoes_Por_Subgrupo Then
                 ObservaçãoIndex = 0
                 CarregaObservaçãoMaisVendidos()
