@@ -559,8 +559,8 @@ TrataErro:
             If UsarCLS.Config_Controle_Contabilizar_Ticket_Medio_Produto = False Then
                 ' This is per-person mode. Covers come from [Caixa Local], and the average divides
                 ' this cashier's sales by this cashier's covers.
-                TextoPessoas = "SELECT ISNULL((SELECT SUM([Número Pessoas]) FROM [Caixa Local]), 0) 'Pessoas', "
-                TextoPessoas = TextoPessoas & "ISNULL(SUM(R.Quantidade * R.[Preço]) / (SELECT SUM([Número Pessoas]) FROM [Caixa Local] Where [Nº Caixa] = " & banco(UsarCLS.CaixaNumero) & "), 0) 'Valor TM' "
+                TextoPessoas = "SELECT ISNULL((SELECT SUM([Número Pessoas]) FROM [Caixa Local] Where [Nº Caixa] = " & banco(UsarCLS.CaixaNumero) & "), 0) 'Pessoas', "
+                TextoPessoas = TextoPessoas & "ISNULL(SUM(R.Quantidade * R.[Preço]) / NULLIF((SELECT SUM([Número Pessoas]) FROM [Caixa Local] Where [Nº Caixa] = " & banco(UsarCLS.CaixaNumero) & "), 0), 0) 'Valor TM' "
                 TextoPessoas = TextoPessoas & "FROM [Produto Local] R "
                 TextoPessoas = TextoPessoas & "WHERE R.[Composição] = 0 And"
                 TextoPessoas = TextoPessoas & "[Nº Caixa] = " & banco(UsarCLS.CaixaNumero)
