@@ -75,7 +75,7 @@ Partial Public Class Frm_Balcao_Touch
         Try
             ' The typing check is skipped while the fiscal printer is in use and failing.
             If Not (UsarCLS.UsandoECF = True And ECF_OK = False) Then
-                If InStr(UsarCLS.FrmVenda, "Balcao") Then
+                If InStr(UsarCLS.FrmVenda, "Balcão") Then
                     If ValidaEmDigitacao() = False Then
                         ChamaTelaFuncao = False
                         Exit Function
@@ -205,8 +205,8 @@ Partial Public Class Frm_Balcao_Touch
                 Exit Function
             End If
             txtDesconto.Text = FormataPreco(0)
-            ' This total is the subtotal minus the now-zero discount, without the service charge.
-            txtTotal.Text = FormataPreco(C_dblCampo(txtSubtotal.Text) - C_dblCampo(txtDesconto.Text))
+            ' This total is the subtotal plus the service charge minus the now-zero discount.
+            txtTotal.Text = FormataPreco(C_dblCampo(txtSubtotal.Text) + C_dblCampo(txtServico.Text) - C_dblCampo(txtDesconto.Text))
             TiraDesconto = True
         Catch ex As Exception
             MsgBox(ex.Message)
