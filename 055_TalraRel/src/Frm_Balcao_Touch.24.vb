@@ -9,6 +9,7 @@ Partial Public Class Frm_Balcao_Touch
 
     Private Function DeliveryExpede() As Boolean
         Dim REPIQUE As Boolean
+        Dim PERGUNTO As Boolean
         Dim ImprimiuECF As Boolean
         Dim INormal As Boolean
         Dim EstaImpressoECF As Boolean
@@ -112,7 +113,8 @@ Partial Public Class Frm_Balcao_Touch
             ' Nº NFD is copied out now because the Contas Fechadas lookup further down reuses
             ' Retorno1, and the printing decision compares both values.
             OrdemNotaFiscal = UsarCLS.Retorno1
-            REPIQUE = UsarCLS.Retorno2
+            REPIQUE = CBool2(UsarCLS.Retorno4)
+            PERGUNTO = CBool2(UsarCLS.Retorno5)
 
             UsarCLS.EntregaREPIQUE = CBool2(UsarCLS.Retorno4)
             UsarCLS.EntregaPERGUNTO = CBool2(UsarCLS.Retorno5)
@@ -196,10 +198,10 @@ Partial Public Class Frm_Balcao_Touch
             UsarCLS.EntregaCORTESIA = 0
             UsarCLS.EntregaTrocoDINHEIRO = 0
             UsarCLS.EntregaTrocoTICKET = 0
-            ' These lines overwrite the flags read from the order, so the voucher checks below
-            ' start from False.
-            UsarCLS.EntregaREPIQUE = False
-            UsarCLS.EntregaPERGUNTO = False
+            ' These lines set the flags back to the values read from the order, so the voucher
+            ' checks below use them.
+            UsarCLS.EntregaREPIQUE = REPIQUE
+            UsarCLS.EntregaPERGUNTO = PERGUNTO
             ' ----------------------------------------------------------------------------------------------------------------
 
             If RetornaConsulta(datRensed, UsarCLS.ConexaoDados, "SELECT * FROM [Entrega Pagamento] WHERE [Nº Pedido] = " & UsarCLS.C_numCampo(txtPedido.Text, False) & " ORDER BY [Ordenador]", False) = False Then Exit Function
