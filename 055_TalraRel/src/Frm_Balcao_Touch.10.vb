@@ -372,8 +372,8 @@ Partial Public Class Frm_Balcao_Touch
     End Function
 
     ''' <summary>
-    ''' Each sales-mode menu is locked or unlocked according to FrmCaixaBloqueia. Cartão and Mesa
-    ''' are both given the F10 shortcut when unlocked.
+    ''' Each sales-mode menu is locked or unlocked according to FrmCaixaBloqueia. Cartão is given
+    ''' the F9 shortcut and Mesa the F10 shortcut when unlocked.
     ''' </summary>
     Private Sub FrmLibera()
 
@@ -382,7 +382,7 @@ Partial Public Class Frm_Balcao_Touch
             If FrmCaixaBloqueia("Cartão") Then
                 BloqueiaMenu(PbMenuTelaCartao)
             Else
-                DesbloqueiaMenu(PbMenuTelaCartao, Shortcut.F10)
+                DesbloqueiaMenu(PbMenuTelaCartao, Shortcut.F9)
             End If
 
             If FrmCaixaBloqueia("Mesa") Then

@@ -421,7 +421,7 @@ Partial Public Class Frm_Balcao_Touch
         'PbMenuTelaCartao
         '
         Me.PbMenuTelaCartao.Index = 1
-        Me.PbMenuTelaCartao.Shortcut = System.Windows.Forms.Shortcut.F10
+        Me.PbMenuTelaCartao.Shortcut = System.Windows.Forms.Shortcut.F9
         Me.PbMenuTelaCartao.Text = "Tela de Cartão"
         '
         'PbMenuTelaMesa
