@@ -36,6 +36,7 @@ Partial Public Class Frm_Balcao_Touch
     ''' </summary>
     Private Function FrmConferencia() As Boolean
         FrmConferencia = False
+        Dim contaGravada As Boolean = False
 
         Try
             If UsarCLS.Config_Conta_NaoPermitir_Fechamento_F4 Then
@@ -170,6 +171,8 @@ Partial Public Class Frm_Balcao_Touch
                 Exit Function
             End If
 
+            contaGravada = True
+
             'Atualiza dados em tela
             frmAlerta()
 
@@ -177,7 +180,7 @@ Partial Public Class Frm_Balcao_Touch
             Dim arzTotalSaldo As Decimal = 0
 
             ' txtServico and txtDesconto must hold numeric text. A conversion exception
-            ' reaches the Catch, which only shows the message and does not call apagaConta.
+            ' reaches the Catch, which shows the message and calls apagaConta.
             If arzSemServico Then
                 arzTotalSaldo = UsarCLS.C_dblCampo(arzDIFF_CONSUMO) - CDbl(txtDesconto.Text)
             Else
@@ -294,6 +297,7 @@ Partial Public Class Frm_Balcao_Touch
             End If
 
 Chegou_Fim_Rotina:
+            contaGravada = False
             'apaga a tela
             FrmErase(False)
             ' Reached on success and in emergency mode alike. Any exception leaves the initial
@@ -302,6 +306,10 @@ Chegou_Fim_Rotina:
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            If contaGravada Then
+                'apago o cabeçalho da conta em caso de erro
+                apagaConta()
+            End If
         End Try
 
     End Function
