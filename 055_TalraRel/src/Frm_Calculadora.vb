@@ -115,6 +115,7 @@ Public Class Frm_Calculadora
             ' Every key is passed on. Digits and other keys match no operation and are left to the
             ' input box.
             PressionaTecla(e.KeyCode)
+            If e.KeyCode = Keys.Add Or e.KeyCode = Keys.Subtract Or e.KeyCode = Keys.Multiply Or e.KeyCode = Keys.Divide Then e.SuppressKeyPress = True
         Catch ex As Exception
 
         End Try
@@ -128,7 +129,7 @@ Public Class Frm_Calculadora
             ' branches catches it first. Any other Enter falls through to the sum branch below.
             If TeclaAscII = Keys.Multiply Or _
                     (TeclaAscII = Keys.Enter And Ultima_Operacao = "x") Then
-                If Me.txtInputDado.Text = "" And FuncoesDados.UsarCLS.CDblMister(Me.txtInputDado.Text) = 0.0 Then
+                If Me.txtInputDado.Text = "" And FuncoesDados.UsarCLS.CDblMister(Me.txtTotal.Text) = 0.0 Then
                     Return False
                 End If
                 ' An empty entry reuses the previous value, so pressing Enter repeatedly applies
@@ -160,6 +161,9 @@ Public Class Frm_Calculadora
                 End If
                 If Me.txtInputDado.Text = "" Then
                     Me.txtInputDado.Text = Valor_Anterior
+                End If
+                If FuncoesDados.UsarCLS.CDblMister(Me.txtInputDado.Text) = 0.0 Then
+                    Return False
                 End If
                 AdicionaLista(Me.ListaCalculadora, FormatNumber(Me.txtInputDado.Text, 2), "/", 0)
                 Ultima_Operacao = "/"
