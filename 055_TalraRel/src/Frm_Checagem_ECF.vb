@@ -385,6 +385,16 @@ sair:
             End Select
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "ECF")
+            If FuncoesDados.TemBNF = False Then
+                FuncoesDados.ecf_TerminouChecagem = True
+                MsgBox("O acesso ao aplicaivo será permitido mas nenhuma operação de venda poderá ser realizada !", MsgBoxStyle.Critical, "ECF")
+            ElseIf MsgBox("Problemas com o ECF, deseja entrar no modo emergencial ?" & vbCr & vbCr & _
+                         "Caso escolha sim, não esqueça de anotar os documentos emitidos no seu livro RUDFTO !", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "ECF") = MsgBoxResult.Yes Then
+                FuncoesDados.ecf_TerminouChecagem = True
+            Else
+                FuncoesDados.ecf_TerminouChecagem = False
+            End If
 
         Finally
             ' This runs on every exit, including the Exit Sub after Me.Hide on success and the TEF
