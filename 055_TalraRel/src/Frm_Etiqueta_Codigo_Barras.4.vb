@@ -199,7 +199,7 @@ Partial Public Class FRM_Etiqueta_Codigo_Barras
     ''' </summary>
     Public Function Formata_Texto_Barras(ByVal Texto As String) As String
         Try
-            Formata_Texto_Barras = """" & Convert.ToString(Texto).ToUpper & """"
+            Formata_Texto_Barras = """" & Convert.ToString(Texto).ToUpper.Replace("\", "\\").Replace("""", "\""") & """"
         Catch ex As Exception
         End Try
     End Function
