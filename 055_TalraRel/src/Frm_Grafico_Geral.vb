@@ -93,7 +93,13 @@ Public Class Frm_Grafico_Geral
             Case "0002 - Faturamento Líquido"
 
             Case "0003 - Faturamento Comparativo 3 anos"
-                GraficoFaturamento3Anos()
+                Try
+                    GraficoFaturamento3Anos()
+                Catch ex As Exception
+                    MsgBox("Erro ao carregar o gráfico de barras: " & ex.Message)
+                    Grafico1.Clear()
+                    Grafico1.Refresh()
+                End Try
             Case "0004 - Faturamento Mensal"
                 Dim anoMensal As Integer
                 If Not AnoInformado(anoMensal) Then
