@@ -22,6 +22,7 @@ Partial Public Class Frm_Id
 
     Private m_NBioAPI As NBioAPI
     Private m_IndexSearch As NBioAPI.IndexSearch
+    Private m_PrimeiraCarga As Boolean = True
 
     Public Sub DisplayErrorMsg(ByVal ret As UInt32)
         MessageBox.Show(NBioAPI.Error.GetErrorDescription(ret) & " [" & ret.ToString() & "]", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -43,6 +44,7 @@ Partial Public Class Frm_Id
         Me.Text = String.Format("IndexSearch Demo for VB.NET using class library (BSP Version : v{0}.{1:D4})", Version.Major, Version.Minor)
         Me.listSearchDB.Items.Clear()
         Me.listResult.Items.Clear()
+        MyBase.OnLoad(e)
     End Sub
 
     Protected Overrides Sub OnClosed(ByVal e As System.EventArgs)
@@ -70,8 +72,8 @@ Partial Public Class Frm_Id
         Try
             UID = Convert.ToInt32(textUserID.Text, 10)
 
-            ' A zero or non-numeric ID ends registration silently, before the reader is opened.
-            If UID = 0 Then
+            ' A zero, negative or non-numeric ID ends registration silently, before the reader is opened.
+            If UID <= 0 Then
                 Throw New Exception
             End If
         Catch
@@ -219,8 +221,8 @@ Partial Public Class Frm_Id
         Dim Ret As UInt32 = System.Convert.ToUInt32(0)
         Dim i As Integer
         Dim bRet As Boolean = True
-        ' RemoveData stops at the first nonzero code. The list rows are removed only if every call
-        ' succeeded.
+        ' RemoveData stops at the first nonzero code. Each list row is removed as soon as its call
+        ' succeeds.
         For i = Me.listSearchDB.SelectedItems.Count - 1 To 0 Step -1
             Dim UID As UInt32 = System.Convert.ToUInt32(Me.listSearchDB.SelectedItems(i).Text)
             Dim FingerID As Byte = System.Convert.ToByte(Me.listSearchDB.SelectedItems(i).SubItems(1).Text)
@@ -231,6 +233,7 @@ Partial Public Class Frm_Id
                 bRet = False
                 Exit For
             End If
+            Me.listSearchDB.SelectedItems(i).Remove()
         Next
 
         If bRet Then
@@ -408,12 +411,15 @@ Partial Public Class Frm_Id
     End Sub
 
     ''' <summary>
-    ''' The form is invisible (Opacity 0), so painting starts the work. In ADMDigitais mode each
+    ''' The form is invisible (Opacity 0), so painting starts the work. In ADMDigitais mode the first
     ''' paint arms the timer for one LoadDB after 1000 ms. Otherwise it starts identification.
     ''' </summary>
     Private Sub Frm_Id_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         If ADMDigitais Then
-            Timer1.Enabled = True
+            If m_PrimeiraCarga Then
+                m_PrimeiraCarga = False
+                Timer1.Enabled = True
+            End If
             Exit Sub
         Else
             IdentificaUsuario()
