@@ -354,6 +354,8 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
                 CarregaObservacao(True, Subgrupos)
             End If
 
+            Retorno = True
+
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
