@@ -240,7 +240,6 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
     Private Sub PWBtGrupo6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PWBtGrupo6.Click
         Try
             If TrocandoOrdem And Me.PWBtGrupo6.Text <> arzGrupo Then Exit Sub
-            If TrocandoOrdem Then Exit Sub
 
             If Me.PWBtGrupo6.Text = "" Then Exit Sub
 
@@ -277,7 +276,6 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
 
     Private Sub PWBtGrupo8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PWBtGrupo8.Click
         Try
-            If TrocandoOrdem And Me.Text <> arzGrupo Then Exit Sub
             If TrocandoOrdem And Me.PWBtGrupo8.Text <> arzGrupo Then Exit Sub
             If Me.PWBtGrupo8.Text = "" Then Exit Sub
 
