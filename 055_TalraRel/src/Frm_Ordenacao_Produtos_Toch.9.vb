@@ -190,13 +190,6 @@ Partial Public Class Frm_Ordenacao_Produtos_Toch
             Else
                 IndiceObservacoes = IndiceObservacoes - 18
             End If
-            CarregaObservacao(False, "")
-
-            If IndiceObservacoes - 18 <= 0 Then
-                IndiceObservacoes = 0
-            Else
-                IndiceObservacoes = IndiceObservacoes - 18
-            End If
             ' An empty subgroup box means the best-sellers view, which has its own notes loader.
             If txtSubgrupoSelect.Text = "" Then
                 CarregaObservacaoMV()
