@@ -210,6 +210,8 @@ SaiDaRotina:
 
             ' Any existing discount is cleared first, so a new discount replaces the old one
             ' instead of adding to it.
+            Dim DescontoAnterior As String = txtDesconto.Text
+            Dim TotalAnterior As String = txtTotal.Text
             If Not CancelaDesconto() Then
                 AplicaDescontoPagamento = False
                 Exit Function
@@ -220,10 +222,14 @@ SaiDaRotina:
             End If
 
             If Not TelaEscolheDesconto(txtTotal.Text, False) Then
+                txtDesconto.Text = DescontoAnterior
+                txtTotal.Text = TotalAnterior
                 Return False
             End If
 
             If Not ValidaTipoDesconto(arzNumero, txtTotal.Text) Then
+                txtDesconto.Text = DescontoAnterior
+                txtTotal.Text = TotalAnterior
                 Return False
             End If
 
