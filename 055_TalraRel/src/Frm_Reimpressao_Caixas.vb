@@ -285,7 +285,7 @@ Public Class Frm_Reimpressao_Caixas
 
             If PageLoad() = False Then
 
-                Me.Close()
+                CloseFRM()
 
             End If
 
@@ -296,8 +296,8 @@ Public Class Frm_Reimpressao_Caixas
     End Sub
 
     ''' <summary>
-    ''' Every close is cancelled unless CloseFRM set AllowCloseFRM first. This includes the Me.Close
-    ''' issued after a failed load.
+    ''' Every close is cancelled unless CloseFRM set AllowCloseFRM first. A failed load also closes
+    ''' through CloseFRM.
     ''' </summary>
     Private Sub FRM_Reimpressao_Caixas_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
