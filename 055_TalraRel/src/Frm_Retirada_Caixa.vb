@@ -386,11 +386,12 @@ Public Class FRM_Retirada_Caixa
     Private Function FinalizaRetirada() As Boolean
         FinalizaRetirada = False
         Dim OK As Boolean = False
+        Dim Fechado As Boolean = False
         Try
 
 
             ' The timer is stopped so the keypad value copied into lblRetornoTouch cannot change
-            ' while amounts are read. The Finally block always turns it back on.
+            ' while amounts are read. The Finally block turns it back on unless the form was closed.
             Timer2.Enabled = False
 
             Dim acumulador As Integer = 0
@@ -451,6 +452,7 @@ Public Class FRM_Retirada_Caixa
             Next
             MsgBox("Operação realizada !", MsgBoxStyle.Information, FuncoesDados.UsarCLS.paf_nome)
             ' False skips the "Encerrar" question after a successful withdrawal.
+            Fechado = True
             FrmClose(False)
             Return True
         Catch ex As Exception
@@ -465,7 +467,7 @@ Public Class FRM_Retirada_Caixa
                 Cursor.Current = Cursors.Default
                 FrmEvento()
             End If
-            Timer2.Enabled = True
+            If Not Fechado Then Timer2.Enabled = True
         End Try
     End Function
     Private Function FrmValida() As Boolean
