@@ -6,6 +6,7 @@ Imports System.ComponentModel
 Public Class FRM_Teclado_Input_Padrao
     Public AceitaZero As Boolean
     Public OperacaoTeclado As String
+    Private Fechando As Boolean
 
     Private Sub Frm_Teclado_Touch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -20,6 +21,7 @@ Public Class FRM_Teclado_Input_Padrao
     Private Function Pageload() As Boolean
         Pageload = False
         Try
+            Fechando = False
             Timer1.Enabled = True
             ' Cleared first so a value left by an earlier dialog is not returned when this one
             ' closes without an entry.
@@ -64,7 +66,7 @@ Public Class FRM_Teclado_Input_Padrao
             Timer1.Enabled = True
         Catch ex As Exception
         Finally
-            Timer1.Enabled = True
+            If Not Fechando Then Timer1.Enabled = True
         End Try
     End Sub
 
@@ -120,7 +122,7 @@ Public Class FRM_Teclado_Input_Padrao
     ''' </summary>
     Private Sub FRM_Teclado_Input_Padrao_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         Try
-            If Me.Visible Then VariavelInputPadrao = Nothing
+            If Me.Visible Then VariavelInputPadrao = Nothing : Fechando = False
             Timer1.Enabled = Me.Visible
         Catch ex As Exception
         End Try
@@ -131,6 +133,7 @@ Public Class FRM_Teclado_Input_Padrao
     ''' </summary>
     Private Sub FRM_Teclado_Input_Padrao_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
+            Fechando = True
             Timer1.Enabled = False
         Catch ex As Exception
         End Try
