@@ -70,7 +70,7 @@ Public Class Frm_Teclado_Touch
     ''' <summary>
     ''' Each tick is 500 ms (Timer1.Interval), so tempoConta counts seconds. The timer stays off
     ''' while a tick runs, so a message box inside finaliza cannot start a second tick. Finally
-    ''' turns it back on on every exit path, including Exit Sub.
+    ''' turns it back on on every exit path, including Exit Sub, unless fim closed the dialog.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Try
@@ -115,7 +115,9 @@ Public Class Frm_Teclado_Touch
             End If
         Catch EX As Exception
         Finally
-            Timer1.Enabled = True
+            If pode_fechar = False Then
+                Timer1.Enabled = True
+            End If
         End Try
     End Sub
 
@@ -243,6 +245,17 @@ Public Class Frm_Teclado_Touch
             e.Cancel = False
         Else
             e.Cancel = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A reused dialog is not loaded again, so polling that fim stopped starts again when it is
+    ''' shown again.
+    ''' </summary>
+    Private Sub Frm_Teclado_Touch_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        If pode_fechar = True Then
+            pode_fechar = False
+            Timer1.Enabled = True
         End If
     End Sub
 
