@@ -47,8 +47,8 @@ Partial Public Class FRM_Vendas_Balcao
                 Tributo = UsarCLS.Retorno2
                 ServicoCobrar = UsarCLS.Retorno3
                 ConsumacaoCobrar = UsarCLS.Retorno4
-                ProdutoComposto = UsarCLS.Retorno5
-                QuantidadeEstoque = UsarCLS.Retorno6
+                QuantidadeEstoque = UsarCLS.Retorno5
+                ProdutoComposto = UsarCLS.Retorno6
                 Processado = UsarCLS.Retorno7
                 EstoqueOnLine = UsarCLS.Retorno8
                 TextoFiscal = UsarCLS.Retorno9
