@@ -76,6 +76,9 @@ Partial Public Class FRM_Vendas_Entrega
             End Try
             strNome = UsarCLS.Retorno1
             PBExibicao.Text = strNome
+            If strNome = "" Then
+                Exit Function
+            End If
             SelecionaAtendenteDigitado = True
         Catch ex As Exception
             Call UsarCLS.MontaMsgErro(ex.Message, True)
