@@ -105,7 +105,7 @@ Partial Public Class Frm_Vendas_Periodo
                 ' empty field, and a missing Contato key yields the literal "CONTATO".
                 Reg11 = Reg11 & UsarCLS.StringFormatoPAF("11", "BAIRRO", ReadConfig("Sintegra", "BAIRRO", "", UsarCLS.arqConfig), 15)
                 Reg11 = Reg11 & UsarCLS.NumeroFormatoPAF("11", "CEP", UsarCLS.TextoLimpoPAF(UsarCLS.ConfigCEP, False), 8, False)
-                Reg11 = Reg11 & UsarCLS.NumeroFormatoPAF("11", "CONTATO", ReadConfig("Sintegra", "Contato", "CONTATO", UsarCLS.arqConfig), 28, False)
+                Reg11 = Reg11 & UsarCLS.StringFormatoPAF("11", "CONTATO", ReadConfig("Sintegra", "Contato", "CONTATO", UsarCLS.arqConfig), 28)
                 Reg11 = Reg11 & StringConverteEFD("11", "TELEFONE", UsarCLS.TextoLimpoPAF(UsarCLS.ConfigTelefone, False), 12, False, True)
                 Reg11 = Reg11 & vbNewLine
             End If
@@ -850,6 +850,7 @@ Partial Public Class Frm_Vendas_Periodo
                             strSqlecf = strSqlecf & "ORDER BY "
                             strSqlecf = strSqlecf & vbTab & "[Tmp].[Data Movimento], "
                             strSqlecf = strSqlecf & vbTab & "[Tmp].[Nº Serie ECF], "
+                            strSqlecf = strSqlecf & vbTab & "[Tmp].[COO], "
                             strSqlecf = strSqlecf & vbTab & "[Tmp].[Numero Item], "
                             strSqlecf = strSqlecf & vbTab & "[Tmp].[Código Item]"
 
@@ -1079,8 +1080,8 @@ Partial Public Class Frm_Vendas_Periodo
                 strSqlecf = strSqlecf & vbTab & "[Tmp].[Aliquota] "
                 strSqlecf = strSqlecf & "ORDER BY "
                 strSqlecf = strSqlecf & vbTab & "[Tmp].[Data Movimento], "
-                strSqlecf = strSqlecf & vbTab & "[Tmp].[Numero Inicial de Ordem], "
-                strSqlecf = strSqlecf & vbTab & "[Tmp].[Numero Final de Ordem]"
+                strSqlecf = strSqlecf & vbTab & "[Numero Inicial de Ordem], "
+                strSqlecf = strSqlecf & vbTab & "[Numero Final de Ordem]"
 
                 If dtsLocal IsNot Nothing Then
                     dtsLocal.Dispose()
