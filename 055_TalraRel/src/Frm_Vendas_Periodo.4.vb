@@ -179,7 +179,7 @@ Partial Public Class Frm_Vendas_Periodo
 		SQL += "	FROM "
 		SQL += "		[ECF Item Log] "
 		SQL += "	WHERE "
-		SQL += "	    [Data Movimento] BETWEEN " & UsarCLS.C_dateCampo(itemDataUm) & " AND " & UsarCLS.C_dateCampo(itemDataDois)
+		SQL += "	    [Data Movimento] BETWEEN " & UsarCLS.C_dateCampo(DTINI) & " AND " & UsarCLS.C_dateCampo(DTFIM)
 		SQL += "       AND [Cancelado] = 'N' "
 		SQL += "	GROUP BY "
 		SQL += colunasItens
@@ -190,7 +190,7 @@ Partial Public Class Frm_Vendas_Periodo
 		SQL += "	FROM "
 		SQL += "		[ECF Item Log Local] "
 		SQL += "	WHERE "
-		SQL += "	    [Data Movimento] BETWEEN " & UsarCLS.C_dateCampo(itemDataUm) & " AND " & UsarCLS.C_dateCampo(itemDataDois)
+		SQL += "	    [Data Movimento] BETWEEN " & UsarCLS.C_dateCampo(DTINI) & " AND " & UsarCLS.C_dateCampo(DTFIM)
 		SQL += "       AND [Cancelado] = 'N' "
 		SQL += "	GROUP BY "
 		SQL += colunasItens
