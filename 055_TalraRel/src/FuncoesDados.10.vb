@@ -243,6 +243,7 @@ TentaNovamente:
             RetVal = False
             Return RetVal
         Finally
+            If webresp IsNot Nothing Then webresp.Close()
             webresp = Nothing
         End Try
     End Function
