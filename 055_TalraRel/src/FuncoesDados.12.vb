@@ -423,6 +423,8 @@ Partial Module FuncoesDados
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Function
+        Finally
+            If Conexao IsNot Nothing Then Conexao.Close()
         End Try
     End Function
     Public Function TipoDescontoCarrega(ByVal Controle As ListView, ByVal IndexImage As Integer, ByVal CodigoDesconto As String, ByVal NomeDesconto As String, ByVal ValorDesconto As String, ByVal emReais As Boolean) As Boolean
