@@ -63,9 +63,9 @@ Partial Module FuncoesDados
 
             For IndexAux = 0 To DataSetAux.Tables(0).Rows.Count - 1
 
-                ' The first row opens the quoted list and later rows add ", 'x'". Two subgroups A
-                ' and B give 'A', 'B' for the IN clause.
-                If IndexAux = 0 Then
+                ' The first non-null row opens the quoted list and later rows add ", 'x'". Two
+                ' subgroups A and B give 'A', 'B' for the IN clause.
+                If SubgrupoSel = Nothing Then
 
                     If Not IsDBNull(DataSetAux.Tables(0).Rows(IndexAux).Item("Subgrupo")) Then
 
@@ -571,6 +571,11 @@ Avisos:
 
             MsgBox(ex.Message)
 
+        Finally
+
+            If Not drAux Is Nothing Then drAux.Close()
+            If Not cnAux Is Nothing Then cnAux.Close()
+
         End Try
 
     End Function
@@ -759,6 +764,8 @@ Avisos:
                 DataSetTemp.Dispose()
             End If
 
+            BackupBDSegurancaEmXML = True
+
         Catch ex As Exception
 
             MsgBox(ex.Message, MsgBoxStyle.Critical, UsarCLS.paf_nome)
@@ -799,6 +806,7 @@ Avisos:
             ' access.
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE BAIRROS", UsarCLS.ConfigUsuarioCodigo, "", "0", "0", "0", "1") Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
