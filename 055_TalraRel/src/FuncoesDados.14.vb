@@ -156,20 +156,23 @@ Partial Module FuncoesDados
             If Not TrocaLojaPadrao() Then Exit Function
 
             ' The inner Try keeps an exception from the report screen from skipping the restore
-            ' steps below. The method still goes on and can return True.
+            ' steps below. The error is shown and logged, and the method then returns False.
+            Dim ErroRelatorio As Boolean = False
             Try
                 ' The report screen takes no Retorno flags, unlike the maintenance screens.
                 Dim relDescritivos As New FRM_Relatorios
                 relDescritivos.ShowDialog()
             Catch ex As Exception
-
+                UsarCLS.MontaMsgErro(ex.Message, True)
+                UsarCLS.MontaInsertErro(ex.Message)
+                ErroRelatorio = True
             End Try
 
             If Not TrocaLojaPadrao() Then Exit Function
             If Not VoltaTemOriginalWEB() Then Exit Function
             If Not VoltaUsuarioLogado() Then Exit Function
 
-            TelaRelatoriosDescritivos = True
+            TelaRelatoriosDescritivos = Not ErroRelatorio
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
