@@ -175,7 +175,7 @@ Partial Module FuncoesDados
     Public Function TelaVisualizaProdutos(ByVal PedeSenha As Boolean) As Boolean
 
         TelaVisualizaProdutos = False
-        UsarCLS.RotinaErro = "TelaVisualizaCaixas"
+        UsarCLS.RotinaErro = "TelaVisualizaProdutos"
         Try
 
             If UsuarioArmazenaLogado() = False Then
