@@ -137,11 +137,12 @@ Partial Module FuncoesDados
             ' The flag is cleared first so an earlier payment cannot make this call return True.
             ' Only something that sets it while the modal dialog is open makes the result True.
             PedidoRecebidoOk = False
-            Dim TelaPagamento As New FRM_Pagamento_Conta
+            Using TelaPagamento As New FRM_Pagamento_Conta
 
-            TelaPagamento.arzControle = Controle
-            TelaPagamento.arzMultiplo = Multiplo
-            TelaPagamento.ShowDialog()
+                TelaPagamento.arzControle = Controle
+                TelaPagamento.arzMultiplo = Multiplo
+                TelaPagamento.ShowDialog()
+            End Using
 
             If PedidoRecebidoOk Then
                 TelaPagamentoConta = True
@@ -451,6 +452,7 @@ Partial Module FuncoesDados
         '</pos>
         TelaVisualizaCupons = False
         UsarCLS.RotinaErro = "TelaVisualizaCuponsRecebidos"
+        Dim UsuarioTrocado As Boolean = False
         Try
             Dim Exibir As String
             '<pos>
@@ -474,6 +476,7 @@ Partial Module FuncoesDados
                     ' This switches the logged-in user to the one who typed the password.
                     ' VoltaUsuarioLogado below switches back.
                     If Not UsuarioTrocaLogado() Then Exit Function
+                    UsuarioTrocado = True
                 Else
                     If Not UsarCLS.ChecaDireitoAcesso(Exibir, UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                         Call MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
@@ -500,10 +503,13 @@ Partial Module FuncoesDados
             '<pos>
             'VOLTAR USURIO QUE ESTA LOGADO
             '</pos>
+            UsuarioTrocado = False
             If Not VoltaUsuarioLogado() Then Exit Function
             TelaVisualizaCupons = True
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If UsuarioTrocado Then VoltaUsuarioLogado()
         End Try
     End Function
 
