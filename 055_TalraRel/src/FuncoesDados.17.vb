@@ -45,8 +45,8 @@ Partial Module FuncoesDados
             Dim arzDataHora As String
 
 
-            WgtBNF = CBool2(UsarCLS.Retorno6)
-            WgtVinculado = CBool2(UsarCLS.Retorno7)
+            WgtBNF = CBool2(UsarCLS.Retorno4)
+            WgtVinculado = CBool2(UsarCLS.Retorno6)
             arzDataHora = UsarCLS.Retorno8
 
 
