@@ -392,6 +392,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso("INVENTÁRIO", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -424,7 +425,8 @@ Partial Module FuncoesDados
             End If
 
             If UsarCLS.ChecaDireitoAcesso("CADASTRO DE COMPOSIÇÕES", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
-                MsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                MsgBox("Acesso negado!", MsgBoxStyle.Information, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -433,14 +435,25 @@ Partial Module FuncoesDados
             If ValorTemOriginalWEB() = False Then Exit Function
             UsarCLS.TemWEB = WEB
 
-            If TrocaLojaPadrao() = False Then Exit Function
+            If TrocaLojaPadrao() = False Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
+                Exit Function
+            End If
 
 
             Dim FRM As New FRM_Composicoes
             FRM.ShowDialog()
 
-            If TrocaLojaPadrao() = False Then Exit Function
-            If VoltaTemOriginalWEB() = False Then Exit Function
+            If TrocaLojaPadrao() = False Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
+                Exit Function
+            End If
+            If VoltaTemOriginalWEB() = False Then
+                VoltaUsuarioLogado()
+                Exit Function
+            End If
             If VoltaUsuarioLogado() = False Then Exit Function
 
             TelaCadastroComposicoes = True
