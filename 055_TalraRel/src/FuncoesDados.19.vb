@@ -55,6 +55,7 @@ Partial Module FuncoesDados
             End If
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE CONTAS FINANCEIRAS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 ' Exit Function returns False once the denial message has been shown.
                 Exit Function
             End If
@@ -143,6 +144,7 @@ Partial Module FuncoesDados
             End If
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE ESTOQUE AUXILIAR", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If Not ValorTemOriginalWEB() Then
@@ -358,6 +360,8 @@ Partial Module FuncoesDados
             End If
             Return True
         Catch ex As Exception
+            If leitor IsNot Nothing Then leitor.Close()
+            If conexao IsNot Nothing Then conexao.Close()
             MsgBox(ex.Message)
         End Try
     End Function
@@ -548,6 +552,7 @@ Partial Module FuncoesDados
             End If
             If Not UsarCLS.ChecaDireitoAcesso("TRANSFERÊNCIA DE ESTOQUE ENTRE LOJAS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
             If Not ValorTemOriginalWEB() Then
