@@ -87,12 +87,13 @@ Partial Module FuncoesDados
 
                 Dim Conn_String_Select As New SqlClient.SqlConnection(StringConnR)
                 Dim Cmd_Select As New SqlClient.SqlCommand(Comando, Conn_String_Select)
-                Dim dr As SqlClient.SqlDataReader
+                Dim dr As SqlClient.SqlDataReader = Nothing
 
                 ' A timeout of zero makes ADO.NET wait with no limit, so a slow query holds the
                 ' caller until it finishes.
                 Cmd_Select.CommandTimeout = 0
 
+                Try
                 Conn_String_Select.Open()
                 dr = Cmd_Select.ExecuteReader()
 
@@ -139,10 +140,12 @@ Partial Module FuncoesDados
                     result = True
                 End If
 
+                Finally
                 ' The reader is closed before the connection because it reads through that
                 ' connection.
-                If Not dr.IsClosed Then dr.Close()
+                If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
                 If Conn_String_Select.State = ConnectionState.Open Then Conn_String_Select.Close()
+                End Try
 
             End If
 
