@@ -21,6 +21,7 @@ Partial Module FuncoesDados
             End If
 
             If Not UsarCLS.acessoConfirma("SAIDA DE ALMOXARIFADO", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1, True) Then
+                VoltaUsuarioLogado()
                 Return False
             ElseIf Not ValorTemOriginalWEB() Then
                 Return False
@@ -78,6 +79,7 @@ Partial Module FuncoesDados
 
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE TERMINAIS x ESTOQUE", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 ' Falls through to the function's default False.
                 Exit Try
             ElseIf Not ValorTemOriginalWEB() Then
@@ -148,6 +150,8 @@ Partial Module FuncoesDados
 
             Return False
         Catch ex As System.Exception
+            UsarCLS.MontaMsgErro(ex.Message, True)
+            UsarCLS.MontaInsertErro(ex.Message)
         End Try
     End Function
 
@@ -483,7 +487,7 @@ Partial Module FuncoesDados
             If Not UsarCLS.ZerarCupomInsert(StringConnR, False, Now, UsarCLS.CaixaNumero,
                                             UsarCLS.ConfigUsuarioNome, UsarCLS.Retorno1,
                                            Zerado) Then
-                Return True
+                Return False
             ElseIf Not Zerado Then
                 Return True
             End If
