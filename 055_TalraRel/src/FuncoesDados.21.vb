@@ -133,6 +133,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso("CADASTRO DE MOTIVOS DE PONTOS DE FRANQUIAS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 ' Exit Function returns False, the Boolean default.
                 Exit Function
             End If
@@ -158,6 +159,7 @@ Partial Module FuncoesDados
             _FormCadastroMotivosPontos.Excluir = CBool(UsarCLS.Retorno3)
 
             _FormCadastroMotivosPontos.ShowDialog()
+            _FormCadastroMotivosPontos.Dispose()
 
             ' The same store call runs before and after the dialog. The closing steps mirror the
             ' opening ones in reverse order: store, TemWEB, user.
