@@ -103,6 +103,7 @@ Partial Module FuncoesDados
             ' current then.
             If Not UsarCLS.ChecaDireitoAcesso("VISUALIZA RESUMO DE MOVIMENTO", UsarCLS.ConfigUsuarioCodigo, "", "0", "0", "0", "1") Then
                 MontaMsgBox("Acesso negado !", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -111,6 +112,7 @@ Partial Module FuncoesDados
             ' ShowDialog blocks until the form closes, so the user-restoring step below runs only
             ' once the user is done with the screen.
             CadastroPadrao.ShowDialog()
+            CadastroPadrao.Dispose()
 
             If Not VoltaUsuarioLogado() Then
                 TelaVisualizaResumo = False
@@ -231,12 +233,14 @@ Partial Module FuncoesDados
             ' current then.
             If Not UsarCLS.ChecaDireitoAcesso("CONTROLE DE TABLITA", UsarCLS.ConfigUsuarioCodigo, "", "0", "0", "0", "1") Then
                 MontaMsgBox("Acesso negado !", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
             Dim CadastroPadrao As New FRM_Controle_Tablita
 
             CadastroPadrao.ShowDialog()
+            CadastroPadrao.Dispose()
 
             If Not VoltaUsuarioLogado() Then
                 TelaControleTablita = False
