@@ -492,6 +492,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso(arzNomeForm, UsarCLS.ConfigUsuarioCodigo, "", "0", "0", "0", "1") = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
