@@ -94,6 +94,7 @@ Partial Module FuncoesDados
                     Tela.Focus()
                     MsgBox("Arquivo de resposta não encontrado !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "TEF")
                     UsarTEF.Limpa_Arquivos_TEF(TipoTEF)
+                    Exit Function
                 End If
                 If Not UsarTEF.Verifica_Identificador_TEF(ValorTEF, TipoTEF) Then
                     Tela.Focus()
@@ -196,6 +197,8 @@ Partial Module FuncoesDados
 
     Public Function PropertyNumeroLista(ByVal Controle As ListView, ByVal arzNumero As String, ByVal Padrao As Boolean) As Boolean
         PropertyNumeroLista = False
+        Dim Dt4l As SqlClient.SqlDataReader = Nothing
+        Dim local_conexao As SqlClient.SqlConnection = Nothing
         Try
             ' The result globals are cleared before any lookup, so a failed or partial call leaves
             ' them empty instead of stale.
@@ -206,9 +209,8 @@ Partial Module FuncoesDados
 
             ArzFuncaoMenorIdade = False
             Dim SqlComm As SqlClient.SqlCommand
-            Dim Dt4l As SqlClient.SqlDataReader
             Controle.Items.Clear()
-            Dim local_conexao As New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
+            local_conexao = New SqlClient.SqlConnection(UsarCLS.ConexaoDados)
             local_conexao.Open()
             ' Tables grouped under the main one are listed in ascending order after the main
             ' entry.
@@ -284,13 +286,20 @@ Partial Module FuncoesDados
                 End If
 
             End If
-            ' The connection is closed only on this successful path.
+            ' The connection is closed here on success and in Finally on every other path.
             If local_conexao.State = ConnectionState.Open Then
                 local_conexao.Close()
             End If
             PropertyNumeroLista = True
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If Dt4l IsNot Nothing AndAlso Not Dt4l.IsClosed Then
+                Dt4l.Close()
+            End If
+            If local_conexao IsNot Nothing AndAlso local_conexao.State = ConnectionState.Open Then
+                local_conexao.Close()
+            End If
         End Try
     End Function
 
