@@ -211,8 +211,6 @@ Partial Module FuncoesDados
     Public Function QueryProdutoNFD(ByVal arzMesa As String, ByVal arzNaoCanceado As Boolean, ByVal arzCancelado As Boolean) As String
         Dim ret As String = Nullo
 
-        arzNaoCanceado = True
-
         Try
             If arzNaoCanceado = True Then
                 ret = ret & "SELECT "
@@ -389,6 +387,7 @@ Partial Module FuncoesDados
 
     Public Function CallAplicativoRemoto() As Boolean
         Dim x As System.Diagnostics.Process
+        Dim ret As Boolean = False
 
         Try
             x = New System.Diagnostics.Process
@@ -399,12 +398,15 @@ Partial Module FuncoesDados
             x.StartInfo.WindowStyle = ProcessWindowStyle.Normal
             x.EnableRaisingEvents = True
             ' Close releases only the process handle, and the launched program keeps running. The
-            ' function always returns the default False.
+            ' function returns True once the program has been launched, and False otherwise.
             x.Start()
+            ret = True
 
             x.Close()
         Catch EX As Exception
         End Try
+
+        Return ret
     End Function
 
     Public Function TelaCadastroEspecial(ByVal Codigo As String) As Boolean
