@@ -439,12 +439,16 @@ Partial Module FuncoesDados
                 UsarCLS.TextoCaixaECF = Replace(UsarCLS.TextoCaixaECF, "998", Space(1))
                 If Not UsarECF.ImprimeRelatorioGerencialECF(UsarCLS.Config_Perifericos_Modelo_ECF, UsarCLS.TextoCaixaECF, "GERAL", UsarCLS.ConfigEstado, UsarCLS.ComPAF, UsarCLS.Config_Perifericos_Serie_ECF, UsarCLS.ConexaoDadosLocal, UsarCLS.Config_Data_Movimento_ECF, UsarCLS.CaixaNumero, UsarCLS.ConfigLoja, UsarCLS.Config_Perifericos_Numero_ECF, True) Then
                     MsgBox("Erro ao imprimir os tickets 1 a 1 no ECF!", MsgBoxStyle.Critical, UsarCLS.paf_nome)
+                    Exit Function
                 End If
             Else
                 For contador_mensagens = 1 To linhas
                     linha = Util.Texto.le_linha(UsarCLS.TextoCaixaECF, contador_mensagens)
+                    If contador_mensagens = linhas And Trim(linha) <> "998" Then
+                        mensagem = mensagem & linha & Chr(13) & Chr(10)
+                    End If
                     ' A line that trims to exactly "998" ends a ticket. The last line also flushes
-                    ' pending text, but that last line itself is not added to mensagem.
+                    ' pending text, after being added to mensagem when it is not a marker.
                     If Trim(linha) = "998" Or (contador_mensagens = linhas And mensagem <> "") Then
                         ' tam_mensagem counts tickets, not text lines, so "Maximo Tickets
                         ' Gerencial" caps tickets per report. With a maximum of 2, tickets 1 and 2
@@ -493,6 +497,7 @@ Partial Module FuncoesDados
                 Next
 
             End If
+            Ticket1a1NoECF = True
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -506,8 +511,9 @@ Partial Module FuncoesDados
     Public Function telaCadastroUnidade(ByVal senha As Boolean, ByVal web As Boolean) As Boolean
         telaCadastroUnidade = False
         Try
-            ' The logged user is kept first. Any exit after this point skips VoltaUsuarioLogado at
-            ' the end, and exits after ValorTemOriginalWEB also skip VoltaTemOriginalWEB.
+            ' The logged user is kept first. Exits on a failed password or user swap skip
+            ' VoltaUsuarioLogado; later failures restore the user, and store-switch failures
+            ' also restore the web mode.
             If Not UsuarioArmazenaLogado() Then
                 telaCadastroUnidade = False
                 Exit Function
@@ -525,6 +531,7 @@ Partial Module FuncoesDados
             End If
 
             If Not UsarCLS.acessoConfirma("CADASTRO DE UNIDADES", UsarCLS.ConfigUsuarioCodigo, "", CStr(0), CStr(0), CStr(0), CStr(1), True) Then
+                VoltaUsuarioLogado()
                 telaCadastroUnidade = False
                 Exit Function
             End If
@@ -534,11 +541,14 @@ Partial Module FuncoesDados
             If ValorTemOriginalWEB() Then
                 UsarCLS.TemWEB = web
             Else
+                VoltaUsuarioLogado()
                 telaCadastroUnidade = False
                 Exit Function
             End If
 
             If Not TrocaLojaPadrao() Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 telaCadastroUnidade = False
                 Exit Function
             End If
@@ -554,6 +564,8 @@ Partial Module FuncoesDados
             ' TrocaLojaPadrao runs again after the dialog, so the unit form always runs between
             ' the two calls.
             If Not TrocaLojaPadrao() Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 telaCadastroUnidade = False
                 Exit Function
             End If
