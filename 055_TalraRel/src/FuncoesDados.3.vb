@@ -257,10 +257,12 @@ Partial Module FuncoesDados
 
         ' Destino has its quotes doubled and keeps its case, while the Guid goes through
         ' Formata_Texto_Dados and is stored uppercase.
-        Consulta = "Insert into [Status Impressão] (Destino,Impresso,Data,Guid) Values ('" & Replace(Destino, "'", "''") & "',0,CONVERT(DATETIME, '2005-05-09', 102)," & Formata_Texto_Dados(GerarGuid) & " )"
+        Consulta = "Insert into [Status Impressão] (Destino,Impresso,Data,Guid) Values ('" & Replace(Destino, "'", "''") & "',0,GETDATE()," & Formata_Texto_Dados(GerarGuid) & " )"
 
         If Inserir_Registro(ConexaoFuncoesDados, Consulta) = False Then
             Gerar_Numero_Controle_Impresso = ""
+        Else
+            Gerar_Numero_Controle_Impresso = GerarGuid.ToUpper
         End If
 
     End Function
