@@ -198,10 +198,10 @@ Partial Module FuncoesDados
         cn.ConnectionString = strconn
         cmd = cn.CreateCommand()
         cmd.CommandText = consulta
-        cn.Open()
-        Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader
         Numero_Linhas = "0"
         Try
+            cn.Open()
+            Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader
             Controle.Items.Clear()
             While reader.Read
                 Dim Valor As String = reader(0)
