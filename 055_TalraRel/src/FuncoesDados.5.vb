@@ -64,13 +64,13 @@ Partial Module FuncoesDados
                     ' picked up again on the next run.
                     If Not UsarCLS.AjustePrecoInsert(UsarCLS.ConexaoDados, dta, ds.Tables(0).Rows(X).Item("Código Produto"), ds.Tables(0).Rows(X).Item("Loja"), ds.Tables(0).Rows(X).Item("Preço Venda"), ds.Tables(0).Rows(X).Item("Novo Preço"), UsarCLS.TemWEB) Then
 
-                        Return True
+                        Return False
 
                     End If
 
                     If Not UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "UPDATE [Estoque] SET [Preço Venda] = [Novo Preço], [Atualizacao Preço] = NULL, [Novo Preço] = NULL WHERE [Código Produto] = " & CrtNumero(ds.Tables(0).Rows(X).Item("Código Produto")) & " AND [Loja] = " & CrtNumero(ds.Tables(0).Rows(X).Item("Loja")), UsarCLS.TemWEB) Then
 
-                        Return True
+                        Return False
 
                     End If
 
