@@ -193,6 +193,7 @@ Partial Module FuncoesDados
             Catch ex As Exception
 
                 MsgBox(ex.Message)
+                Exit Function
 
             Finally
 
@@ -259,6 +260,7 @@ Partial Module FuncoesDados
                 Catch ex As Exception
 
                     MsgBox(ex.Message)
+                    Exit Function
 
                 Finally
 
