@@ -376,7 +376,7 @@ Partial Module FuncoesDados
             End If
             Dim cont As Int32 = 0
 ' Retry point. The first exception from the closing form opens the form once more. A second
-' exception is swallowed with no message, and the function returns False.
+' exception is shown and logged, and the function returns False.
 ErraNovamente:
             Try
                 ' A new form instance is created on each try, including the retry.
@@ -392,6 +392,9 @@ ErraNovamente:
                 If cont = 0 Then
                     cont = 1
                     GoTo ErraNovamente
+                Else
+                    UsarCLS.MontaMsgErro(ex.Message, True)
+                    UsarCLS.MontaInsertErro(ex.Message)
                 End If
             End Try
         Catch ex As Exception
