@@ -90,11 +90,14 @@ Partial Module FuncoesDados
                         ' Each receipt printer case sends its command twice between 50 ms pauses,
                         ' then waits 500 ms after closing.
                         Controle.Open(UsarCLS.ReadConfig("IMPRESSORA CAIXA", "Porta", "COM1", UsarCLS.arqConfig), "")
-                        Controle.Sleep(50)
-                        Controle.WriteString(Chr(27) & "v" & Chr(140))
-                        Controle.WriteString(Chr(27) & "v" & Chr(140))
-                        Controle.Sleep(50)
-                        Controle.Close()
+                        Try
+                            Controle.Sleep(50)
+                            Controle.WriteString(Chr(27) & "v" & Chr(140))
+                            Controle.WriteString(Chr(27) & "v" & Chr(140))
+                            Controle.Sleep(50)
+                        Finally
+                            Controle.Close()
+                        End Try
                         Controle.Sleep(500)
 
                     Case "DARUMA DS600"
@@ -163,9 +166,12 @@ Partial Module FuncoesDados
 
                 Case "LOGIC CONTROLS"
                     Resp = Ferramenta.Open(UsarCLS.Config_Perifericos_Display_Torre_Serial, "baud=9600 parity=8 data=n stop=1")
-                    Ferramenta.WriteString(Chr(31) & Chr(20))
-                    Ferramenta.WriteString(Chr(17) & Linha1 & Linha2)
-                    Ferramenta.Close()
+                    Try
+                        Ferramenta.WriteString(Chr(31) & Chr(20))
+                        Ferramenta.WriteString(Chr(17) & Linha1 & Linha2)
+                    Finally
+                        Ferramenta.Close()
+                    End Try
 
 
                 Case "GRADUAL", "WILBOR"
