@@ -48,7 +48,7 @@ Public Class frmTecladoCodigo
     ''' <summary>
     ''' The keypad is polled on each tick. The timer is switched off while a tick is handled, so no
     ''' tick can start confirma again while the password dialog is modal. Finally turns it back on
-    ''' even after an error.
+    ''' even after an error, but not once fim or an accepted entry has closed the form.
     ''' </summary>
     Private Sub tmrOk_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrOk.Tick
         Try
@@ -64,7 +64,7 @@ Public Class frmTecladoCodigo
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
-            tmrOk.Enabled = True
+            If Not teclado.getFim AndAlso Not FuncoesDados.UsarCLS.AcessoPermitido Then tmrOk.Enabled = True
         End Try
     End Sub
 
@@ -89,6 +89,7 @@ Public Class frmTecladoCodigo
                 Dim index As Integer = 0
                 Dim senhas As String = ""
                 Dim senha() As String = frmSenha.getSenhas()
+                frmSenha.Dispose()
 
                 ' Each password gets a trailing comma, so {"12","34"} gives "12,34,". An empty
                 ' array gives "".
@@ -110,6 +111,7 @@ Public Class frmTecladoCodigo
                     Me.Show()
                 End If
             Else
+                frmSenha.Dispose()
                 Util.Formulario.dorme(350)
                 teclado.setOk(False)
                 teclado.setCodigo("")
@@ -118,6 +120,9 @@ Public Class frmTecladoCodigo
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            teclado.setOk(False)
+            teclado.setCodigo("")
+            If Not Me.IsDisposed Then Me.Show()
         End Try
     End Sub
 
