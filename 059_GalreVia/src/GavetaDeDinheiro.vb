@@ -38,13 +38,15 @@ Public Module GavetaDeDinheiro
 
                 Dim intRetorno As Integer = 0
                 ' Any port left open is closed before the model is configured and SerialPort is
-                ' opened. Each intRetorno is overwritten and never checked.
+                ' opened. The results of opening the port and sending the command are checked.
                 intRetorno = FechaPorta()
                 intRetorno = ConfiguraModeloImpressora(8)
                 intRetorno = IniciaPorta(SerialPort)
+                If intRetorno <> 1 Then Return False
                 ' The second argument is the command length, 3 characters.
                 intRetorno = ComandoTX(Chr(27) & "v" & Chr(140), (Chr(27) & "v" & Chr(140)).Length)
-                intRetorno = FechaPorta()
+                FechaPorta()
+                If intRetorno <> 1 Then Return False
 
             Else
 
