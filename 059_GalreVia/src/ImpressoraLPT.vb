@@ -61,6 +61,7 @@ Public Module ImpressoraLPT
 
                 ' Imp runs on its own thread so the wait below is bounded even if Imp never
                 ' returns. 20 × 50 ms is about one second.
+                ImpressoraLPTLigada = False
                 Dim t As New Thread(AddressOf ImprLPTLigada) With {.IsBackground = True}
                 t.Start()
 
@@ -73,6 +74,12 @@ Public Module ImpressoraLPT
                 t.Abort()
 
                 If Not ImpressoraLPTLigada Then
+                    ' Closing flushes what Imp could not send and may throw; the problem is
+                    ' still reported.
+                    Try
+                        ImprimeLPT.FechaPorta()
+                    Catch ex As Exception
+                    End Try
                     Return ("Problemas com a impressora.")
                 Else
                     ImprimeLPT.FechaPorta()
@@ -89,7 +96,7 @@ Public Module ImpressoraLPT
     Private Sub ImprLPTLigada()
 
         ImprimeLPT.Imp(Chr(27))
-        ' Set only here and never cleared, so once True it stays True for the life of the process.
+        ' Set True here once Imp returns; cleared before each LPT check.
         ImpressoraLPTLigada = True
 
     End Sub
