@@ -61,9 +61,10 @@ Public Class AjustaWindows
         ' keys to be modified
         key = "SYSTEM\CurrentControlSet\Control\TimeZoneInformation"
         regKeyLocalMachineTimeZoneInformation = regKeyLocalMachine.OpenSubKey(key, True)
+        Try
         ' Create subkeys if not exists
-        regKeyLocalMachineTimeZoneInformation.CreateSubKey("DynamicDaylightTimeDisabled")
-        regKeyLocalMachineTimeZoneInformation.CreateSubKey("DisableAutoDaylightTimeSet")
+        regKeyLocalMachineTimeZoneInformation.CreateSubKey("DynamicDaylightTimeDisabled").Close()
+        regKeyLocalMachineTimeZoneInformation.CreateSubKey("DisableAutoDaylightTimeSet").Close()
         regKeyLocalMachineW32Time = regKeyLocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\W32Time\Parameters", True)
         ' With daylight saving on, both disable flags are 0 and W32Time is set to NoSync so time
         ' sync does not move the clock; off sets the flags to 1 and restores NTP.
@@ -76,7 +77,10 @@ Public Class AjustaWindows
             regKeyLocalMachineTimeZoneInformation.SetValue("DisableAutoDaylightTimeSet", CType(1, Integer))
             regKeyLocalMachineW32Time.SetValue("Type", "NTP")
         End If
-        regKeyLocalMachineTimeZoneInformation.Close()
+        Finally
+            If regKeyLocalMachineW32Time IsNot Nothing Then regKeyLocalMachineW32Time.Close()
+            If regKeyLocalMachineTimeZoneInformation IsNot Nothing Then regKeyLocalMachineTimeZoneInformation.Close()
+        End Try
         Return True
     End Function
     ''' <summary>
@@ -91,9 +95,11 @@ Public Class AjustaWindows
         ' E. South America Standard Time is used when the zone name is not read from the registry.
         resstr = GetWinRegKey(TZKeyName, "E. South America Standard Time")
         If (flgAtiva) Then
-            Process.Start("C:\Windows\System32\tzutil.exe", "/s " & Chr(34) & resstr & Chr(34))
+            Using p As Process = Process.Start("C:\Windows\System32\tzutil.exe", "/s " & Chr(34) & resstr & Chr(34))
+            End Using
         Else
-            Process.Start("C:\Windows\System32\tzutil.exe", "/s " & Chr(34) & resstr & "_dstoff" & Chr(34))
+            Using p As Process = Process.Start("C:\Windows\System32\tzutil.exe", "/s " & Chr(34) & resstr & "_dstoff" & Chr(34))
+            End Using
         End If
         Return True
     End Function
@@ -105,6 +111,7 @@ Public Class AjustaWindows
     Private Shared Function GetWinRegKey(ByVal strRegistryKey As String, ByVal strDefault As String) As String
         Dim Shl
         Dim RV
+        On Error Resume Next
         Shl = CreateObject("WScript.Shell")
         RV = Shl.RegRead(strRegistryKey): With Err
             If .Number Then
@@ -130,7 +137,7 @@ Public Class AjustaWindows
                         Return WinVersion.Win95
 
                     Case 10
-                        If os.Version.Revision.ToString = "2222A" Then
+                        If os.Version.Build = 2222 Then
                             Return WinVersion.Win98Se
 
                         Else
