@@ -153,6 +153,7 @@ Partial Public Class ClassesBematech
         ' the next test sees only the lower bits. The tests must stay in descending order and
         ' expect values from 0 to 255. Example: ST1 = 72 gives 64 (low paper), leaving 8
         ' ("Primeiro dado do comando não foi Esc.").
+        Dim FimPapel As Boolean = (ST1 >= 128)
         If ST1 >= 128 Then
             ErroLeve = False
             ' This assigns rather than appends. It is the first flag tested, and the caller passes
@@ -161,10 +162,10 @@ Partial Public Class ClassesBematech
             ST1 = ST1 - 128
         End If
         ' Low paper is the only flag that sets ErroLeve to True, and every later flag sets it back
-        ' to False. So ErroLeve ends True only when no ST1 bit below 64 and no ST2 bit is set. The
-        ' bit is subtracted even when its message is not shown.
+        ' to False. So ErroLeve ends True only when not out of paper, no ST1 bit below 64 and no ST2
+        ' bit is set. The bit is subtracted even when its message is not shown.
         If ST1 >= 64 Then
-            ErroLeve = True
+            ErroLeve = Not FimPapel
             ' The low-paper text is added only when the ini key ECF/"Pouco Papel" reads "1", and
             ' the default is "0". With the default, low paper alone leaves StringRetorno empty:
             ' nothing is logged, nothing is shown, and closing the report still returns True.
