@@ -295,9 +295,9 @@ Partial Public Class ClassesBematech
             End If
             '
             iRet = 0
-            ' Only the return code of the IE call reaches the check below.
+            ' The IE is read only after the CNPJ read succeeds; either failure reaches the check below.
             iRet = DeclaracoesBematech.Bematech_FI_CNPJMFD(cnpj)
-            iRet = DeclaracoesBematech.Bematech_FI_InscricaoEstadualMFD(ie)
+            If iRet = 1 Then iRet = DeclaracoesBematech.Bematech_FI_InscricaoEstadualMFD(ie)
 
             If iRet <> 1 Then
                 MsgBox("Erro ao ler CNPJ/IE do ECF !", vbCritical, "ECF")
