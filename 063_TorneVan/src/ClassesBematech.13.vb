@@ -183,10 +183,10 @@ LbDownload:
                     iRet = Bematech_FI_FormatoDadosMFD("C:\Bematech\Download.mfd", "C:\Bematech\Download.txt", 0, 2, COO_Z, COO_Z, 1)
                 End If
 
-                ' If no text file was produced, the method still returns True and the
+                ' If no text file was produced, the method returns False and the
                 ' ClassesFiscais values are left as they were.
                 If System.IO.File.Exists("C:\Bematech\Download.txt") = False Then
-                    BematechRetornaZEspecifica = True
+                    BematechRetornaZEspecifica = False
                     Exit Function
                 End If
 
@@ -626,7 +626,7 @@ LbDownload:
 
     ''' <summary>
     ''' The series is read into a local 4-character buffer and copied, trimmed, into
-    ''' BematechRetornoTexto only on success. An exception returns False and is not logged.
+    ''' BematechRetornoTexto only on success. An exception returns False and is logged.
     ''' </summary>
     Public Function BematechRetornaNumeroSerieNFCe() As Boolean
         BematechRetornaNumeroSerieNFCe = False
@@ -656,6 +656,7 @@ LbDownload:
                 Exit Function
             End If
         Catch ex As Exception
+            ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         End Try
     End Function
 
