@@ -335,9 +335,15 @@ Partial Public Class ClassesBematech
                 strResultado = "Memória fiscal lotada" & vbCr
                 Flags = Flags - 128    ' Bit 7 - Memória fiscal lotada 
             End If
+            If Flags >= 64 Then
+                Flags = Flags - 64
+            End If
             If Flags >= 32 Then
                 strResultado = strResultado & "Permite o cancelamento do cupom" & vbCr
                 Flags = Flags - 32    ' Bit 5 - Permite o cancelamento do cupom 
+            End If
+            If Flags >= 16 Then
+                Flags = Flags - 16
             End If
             If Flags >= 8 Then
                 strResultado = strResultado & "Já houve redução 'Z' no dia" & vbCr
