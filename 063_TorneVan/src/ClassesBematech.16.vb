@@ -317,6 +317,10 @@ Partial Public Class ClassesBematech
         Dim valor As Short
 
         Dim ret = BemaFI32.Bematech_FI_FlagsFiscais(valor)
+        If ret <> 1 Then
+            BematechRetornoErro = BematechRetornoECF(True)
+            If Not ErroLeve Then Throw New System.Exception("BematechVerificaJaHouveReducaoZNoDia()_Erro ao ler flags fiscais do ECF !")
+        End If
 
         flag = valor
 
