@@ -268,9 +268,8 @@ Partial Public Class ClassesBematech
                 ' Trailing Chr(0) characters from the driver buffer are removed so they do not
                 ' break the comparison or the message.
                 BematechRetornoTexto = Trim(Replace(BematechRetornoTexto, Chr(0), ""))
-                ' This passes when the printer's serial appears anywhere inside the configured
-                ' serial, so a configured value that merely contains it is accepted.
-                If InStr(Trim(SerieECF), BematechRetornoTexto) = 0 Then
+                ' This passes only when the printer's serial equals the configured serial.
+                If Trim(SerieECF) <> BematechRetornoTexto Then
                     MsgBox("O número de série do ECF configurado no sistema (" & Trim(Replace(SerieECF, Chr(0), "")) & ") é diferente do número de série retornado pela impressora (" & Replace(Trim(BematechRetornoTexto), Chr(0), "") & ") !", MsgBoxStyle.Exclamation, "ECF")
                     Return bSucesso
                 End If
@@ -327,18 +326,17 @@ Txt:
             If GrandeTotal <> "" Then
 
                 ' Reassigning through CDbl normalises the configured total to the culture's number
-                ' text before the containment test.
+                ' text before the comparison.
                 GrandeTotal = CDbl(GrandeTotal)
                 If BematechRetornoTexto <> "" Then
                     ' The printer reports the grand total in cents. For example, "123456" becomes
-                    ' 1234.56 before it is searched for in the configured value.
+                    ' 1234.56 before it is compared with the configured value.
                     RetornoSerie = CDbl(BematechRetornoTexto) / 100
                 End If
 
-                ' This is a text containment test, not a numeric comparison. If the printer
-                ' returned nothing, RetornoSerie stays empty, and InStr with an empty search
-                ' string returns 1, so the check passes.
-                If InStr(Trim(GrandeTotal), RetornoSerie) = 0 Then
+                ' This is a numeric comparison rounded to cents. If the printer returned
+                ' nothing, RetornoSerie stays empty and the check fails.
+                If RetornoSerie = "" OrElse Round(CDbl(GrandeTotal), 2) <> Round(CDbl(RetornoSerie), 2) Then
                     ClassesMisterChefNet.ClasseFuncoesGerais.KeyBloqueado(False)
                     MsgBox("O grande total do ECF configurado no sistema (" & Trim(Replace(GrandeTotal, Chr(0), "")) & ") é diferente do grande total retornado pela impressora (" & Replace(Trim(BematechRetornoTexto), Chr(0), "") & ") !", MsgBoxStyle.Exclamation, "ECF")
                     Return bSucesso
@@ -474,10 +472,10 @@ Txt:
                 iRet = Bematech_FI_TerminaFechamentoCupom(MesagemPromocionalECF)
             End If
 
-            ' A close counts as failed when the call returns something other than 1 and also when
-            ' the error read-back yields any text. The read-back is always called here, with
-            ' display on.
-            If iRet <> 1 Or BematechRetornoECF(True) <> "" Then
+            ' A close that returns 1 still counts as failed when the error read-back yields any
+            ' text; other return codes go on to the retries below. The read-back is called here
+            ' only after a return of 1, with display on.
+            If iRet = 1 AndAlso BematechRetornoECF(True) <> "" Then
                 If ErroLeve Then
                     BematechRetornoTexto = Trim(BematechRetornoTexto)
                     bSucesso = True
@@ -607,14 +605,14 @@ Txt:
         Try
             iRet = 0
 
-            ' The value is sent with two decimal places using the current culture's separators,
-            ' for example "12.5" becomes "12.50".
-            iRet = DeclaracoesBematech.Bematech_FI_EfetuaFormaPagamento(TipoPagamentoECF, FormatNumber(ValorECF, 2))
+            ' The value is sent with two decimal places using the current culture's decimal
+            ' separator and no digit grouping, for example "12.5" becomes "12.50".
+            iRet = DeclaracoesBematech.Bematech_FI_EfetuaFormaPagamento(TipoPagamentoECF, FormatNumber(ValorECF, 2, , , TriState.False))
             If iRet <> 1 And G_ECF = True Then
                 For i As Integer = 1 To CDbl2(ComCLS.ReadConfig("ECF", "Tentativas", "3", "C:\ms\misterchefnet\misterchefnet.ini"))
                     iRet = 0
 
-                    iRet = ECF.Bematech.BemaFI32.Bematech_FI_EfetuaFormaPagamento(TipoPagamentoECF, FormatNumber(ValorECF, 2))
+                    iRet = ECF.Bematech.BemaFI32.Bematech_FI_EfetuaFormaPagamento(TipoPagamentoECF, FormatNumber(ValorECF, 2, , , TriState.False))
                     If iRet = 1 Then
                         Exit For
                     End If
