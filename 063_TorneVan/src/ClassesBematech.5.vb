@@ -137,15 +137,15 @@ SaiImprime:
 
             If ComGT = True Or comTempECF = True Then
                 ' Price × quantity is added to the running total arzGNDE. For example, price 2.50
-                ' and quantity 3 with DecimaisECF 2 add 7.50.
-                arzGNDE = ComCLS.FormataPreco(CDbl2(ComCLS.FormataPreco(arzGNDE)) + CDbl2(ComCLS.FormataPreco(CStr(FormatNumber(PrecoECF, CInt(DecimaisECF)) * FormatNumber(QuantidadeECF, CInt(DecimaisECF))))))
+                ' and quantity 3 add 7.50.
+                arzGNDE = ComCLS.FormataPreco(CDbl2(ComCLS.FormataPreco(arzGNDE)) + CDbl2(ComCLS.FormataPreco(CStr(FormatNumber(PrecoECF, 2) * FormatNumber(QuantidadeECF, 3)))))
 
                 ' The security text is rebuilt from the new total. If that text is empty, the user
                 ' is warned and False is returned.
                 Dim md5arq As String = ComCLS.GeraTextoECFSeguranca(SerieNumero, arzGNDE, Configuracoes.Config.paf_md5ArqTexto)
                 If Trim(md5arq) = "" Then
                     ClasseFuncoesGerais.KeyBloqueado(False)
-                    MsgBox("Erro ao gerar o arquivo de configuração auxiliar do ECF !", MsgBoxStyle.YesNoCancel, "ECF")
+                    MsgBox("Erro ao gerar o arquivo de configuração auxiliar do ECF !", MsgBoxStyle.Exclamation, "ECF")
                     GoTo SaiImprime
                 End If
                 ' Success depends on the security file being written, not only on the printer
@@ -254,7 +254,7 @@ SaiImprime:
                                                                        AliquotaECF, FormatNumber(PrecoECF, CInt(DecimaisECF)),
                                                                        FormatNumber(QuantidadeECF, CInt(DecimaisECF)),
                                                                        "0",
-                                                                       FormatNumber(ValorDescontoECF, CInt(DecimaisECF)), "01", FuncoesGeraisECF.PrimeiroDigitoUP(UnidadeECF))
+                                                                       valdesc, "01", FuncoesGeraisECF.PrimeiroDigitoUP(UnidadeECF))
                     End If
                     If iRet = 1 Then Exit For
                 Next
@@ -401,7 +401,7 @@ SaiImprime:
 
             ' The first count is taken as an integer. If CInt fails, the catch logs it and the
             ' function returns whatever copies were built so far.
-            Dim mntCort As Integer = CInt(Mid$(LinhaCorte, arzCort, InStr(Mid$(Texto, arzCort), ",") - 1))
+            Dim mntCort As Integer = CInt(Mid$(LinhaCorte, arzCort).Split(","c)(0))
             ' With "Vias" at 0 or below the loop never runs and the result is an empty string.
             Do While ivz < vias
 
@@ -425,7 +425,7 @@ SaiImprime:
                             sepcont = 1
                             separa = 1
                             arzCort = 1
-                            mntCort = CInt(Mid$(LinhaCorte, arzCort, InStr(Mid$(Texto, arzCort), ",") - 1))
+                            mntCort = CInt(Mid$(LinhaCorte, arzCort).Split(","c)(0))
 
                             If ivz = vias Or vias <= 1 Then
                             Else
@@ -444,7 +444,7 @@ SaiImprime:
                         ' This moves on to the next comma-separated count in LinhaCorte. The last
                         ' count has no trailing comma, so it is read to the end. For "12,8",
                         ' arzCort goes from 1 to 3 and the next count is CInt("8") = 8.
-                        arzCort = arzCort + InStr(Mid$(LinhaCorte, arzCort), ",") - 1
+                        arzCort = arzCort + InStr(Mid$(LinhaCorte, arzCort + 1), ",")
                         If InStr(Mid$(LinhaCorte, arzCort + 1), ",") = 0 Then
                             mntCort = CInt(Mid$(LinhaCorte, arzCort + 1))
                         Else
