@@ -228,6 +228,7 @@ Partial Public Class ClassesBematech
 
                     '***SEPARADOR DO CORTE - INICIO***
                     If Contador <> ViasTEF Then
+                        EspaçoAntesCorte = ""
                         For i = 0 To SaltoCorte(4) Step +1
                             EspaçoAntesCorte &= Space(1) & vbNewLine
                         Next
@@ -353,6 +354,7 @@ Partial Public Class ClassesBematech
                             Contador2 = 1
                             Do
                                 If Bematech_FI_UsaComprovanteNaoFiscalVinculado(ArrayTXTDiscado) <> 1 Then
+                                    ArquivoTEFGer.Close()
                                     GoTo LinhaBp
                                 End If
                                 Contador2 = Contador2 + 1
@@ -430,7 +432,7 @@ Partial Public Class ClassesBematech
                         Loop
                     End If
                     If LinhaArqDiscadoTXTTEF <> "" Then
-                        If Bematech_FI_UsaComprovanteNaoFiscalVinculado(LinhaArqTEF) = 1 Then
+                        If Bematech_FI_UsaComprovanteNaoFiscalVinculado(LinhaArqDiscadoTXTTEF) = 1 Then
                             'IMPRIME O TEF
                             LinhaArqDiscadoTXTTEF = ""
                         Else
