@@ -206,6 +206,7 @@ Partial Public Class ClassesBematech
                         If iCont <> ViasTEF Then
 
                             '@linha entre as vias para poder acionar a guilhotina
+                            textoCorte = ""
                             For iCont2 = 0 To SaltoCorte(4)
                                 textoCorte = textoCorte & Space(1) & vbNewLine
                             Next
@@ -387,7 +388,11 @@ Partial Public Class ClassesBematech
                         End If
                     Next
 
-                    If Bematech_FI_FechaRelatorioGerencialCV0909(1) <> 1 Then GoTo erro
+                    If Config.ValidaVersaoV7_CV0909() Then
+                        If Bematech_FI_FechaRelatorioGerencialCV0909(1) <> 1 Then GoTo erro
+                    Else
+                        If Bematech_FI_FechaRelatorioGerencial() <> 1 Then GoTo erro
+                    End If
 
                     BematechImprimeTEFADMECF = True
                 End If
