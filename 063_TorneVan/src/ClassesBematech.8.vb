@@ -59,10 +59,12 @@ Partial Public Class ClassesBematech
                 End If
                 iRet = 0
                 iRet = BemaFI32.Bematech_FI_ArquivoMFD("", DadoInicial, DadoFinal, TipoDownload, ECFRetorno, TipoLayout, ChavePublica, ChavePrivada, 1)
+            Else
+                BematechLeituraArquivoMFDECF = False
+                Exit Function
             End If
 
-            ' When ComTHC() is False no download is attempted, and iRet keeps whatever value the
-            ' last call on this instance left in the public field.
+            ' When ComTHC() is False no download is attempted and the function returns False.
             If iRet <> 1 Then
                 BematechRetornoErro = BematechRetornoECF(True)
                 If ErroLeve Then
@@ -188,9 +190,8 @@ Partial Public Class ClassesBematech
                 '========================================================
 
             End If
-            ' Any path that gets here returns True, even when no file matched or trataCOTEPE1704
-            ' returned False.
-            BematechLeituraArquivoMFDECF = True
+            ' Any path that gets here keeps the value set above, so it returns False when no file
+            ' matched or trataCOTEPE1704 returned False.
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", True)
         End Try
@@ -687,9 +688,9 @@ Partial Public Class ClassesBematech
 
             Dim CNPJ As String = Space(21)
             iRet = DeclaracoesBematech.Bematech_FI_CNPJMFD(CNPJ)
-            ' This result overwrites the CNPJ result, so only an error here is detected. The state
-            ' registration read is not stored.
-            iRet = DeclaracoesBematech.Bematech_FI_InscricaoEstadualMFD(InscEst)
+            ' This read runs only when the CNPJ read succeeded. The state registration read is not
+            ' stored.
+            If iRet = 1 Then iRet = DeclaracoesBematech.Bematech_FI_InscricaoEstadualMFD(InscEst)
 
             If iRet <> 1 Then
                 BematechRetornoErro = BematechRetornoECF(True)
