@@ -124,6 +124,12 @@ Partial Public Class ClassesBematech
 
                 If File.Exists("C:\Bematech\Download.txt") Then
                     Dim erroEAD As String = ComSEG.PAFGeraEAD("C:\Bematech\Download.txt")
+                    If Not String.IsNullOrEmpty(erroEAD) Then
+                        BematechRetornoErro = erroEAD
+                        MsgBox(erroEAD, MsgBoxStyle.Exclamation, Config.paf_nome)
+                        BematechDownloadMFD = False
+                        Exit Try
+                    End If
                     BematechDownloadMFD = True
                     ComCLS.CopyPath("C:\Bematech\Download.txt", "C:\Ms\SelleRioNet\")
                     Dim caminhoFinal As String = "C:\Ms\SelleRioNet\" & "EMFD" & Config.ConfigSerieECF & "_" & Date.Now.ToString("yyyyMMdd") & "_" & Date.Now.ToString("HHmmss") & ".txt"
@@ -228,6 +234,7 @@ Partial Public Class ClassesBematech
             iRet = Bematech_FI_AcionaGaveta()
             If iRet <> 1 Then
                 MsgBox("Erro na abertura de gaveta !", MsgBoxStyle.Exclamation, ClassesSelleRioNet.Configuracoes.Config.paf_nome)
+                BematechRetornoErro = BematechRetornoECF(False)
                 If ErroLeve Then
                     BematechAbreGavetaECF = True
                     Exit Try
@@ -422,7 +429,7 @@ Refaz:
             Inst = InStr(UCase(sRel), UCase(RG))
             If Inst = 0 Then
                 Dim x As Integer = 0
-                Do While x <= 30
+                Do While x < 30
                     If Trim(Mid(sRel, (x * 22) + 5, 15)) = "" Then
                         If Not BematechNomeiaRelatorioGerencial(CStr(x + 1), RG, True) Then Exit Try
                         Util.ConfigFile.Gravar("ECF Gerencial", UCase(RG), CStr(x + 1), "c:\ms\sellerionet\PDV\ECF.ini")
