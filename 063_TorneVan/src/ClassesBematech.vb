@@ -237,10 +237,11 @@ Partial Public Class ClassesBematech
             iRet = 0
             iRet = BemaFI32.Bematech_FIR_AbreCupomRestaurante(Mesa, CNPJ_CPF)
 
-            ' Or, unlike OrElse, evaluates both sides, so BematechRetornoECF always runs, even
-            ' when iRet is 1. A status it reports after a successful call still counts as a
-            ' failure here, and its text is not stored in BematechRetornoErro.
-            If iRet <> 1 Or BematechRetornoECF(True) <> "" Then
+            ' BematechRetornoECF always runs, even when iRet is 1. A status it reports after a
+            ' successful call still counts as a failure here, and its text is stored in
+            ' BematechRetornoErro.
+            BematechRetornoErro = BematechRetornoECF(True)
+            If iRet <> 1 Or BematechRetornoErro <> "" Then
 
                 If ErroLeve = True Then
                     Retorno = True
@@ -294,9 +295,9 @@ Partial Public Class ClassesBematech
                                 Exit For
                             End If
                         Else
-                            ' On the non-CV0909 path, retries use the plain AbreCupom, which takes
-                            ' only CNPJ_CPF, so Nome and Endereco are not sent again.
-                            iRet = BemaFI32.Bematech_FI_AbreCupom(CNPJ_CPF)
+                            ' On the non-CV0909 path, retries repeat the MFD call with CNPJ_CPF,
+                            ' Nome and Endereco.
+                            iRet = BemaFI32.Bematech_FI_AbreCupomMFD(CNPJ_CPF, Nome, Endereco)
                             If iRet = 1 Then
                                 Exit For
                             End If
@@ -309,7 +310,8 @@ Partial Public Class ClassesBematech
 
             ' As above, BematechRetornoECF runs even on success. Only a failure that is not
             ' flagged ErroLeve returns False; a light error falls through and returns True.
-            If iRet <> 1 Or BematechRetornoECF(MostraErro) <> "" Then
+            BematechRetornoErro = BematechRetornoECF(MostraErro)
+            If iRet <> 1 Or BematechRetornoErro <> "" Then
 
                 If ErroLeve = False Then
                     Retorno = False
