@@ -25,6 +25,7 @@ Partial Public Class ClassesElgin
         homologando = ComCLS.ReadConfig("TEF Padrao", "Homologando", "0", "C:\ms\sellerionet\sellerionet.ini")
 
         Dim k As Integer = 0
+        Dim arqleitura As StreamReader = Nothing
 
         Try
 
@@ -33,7 +34,7 @@ Partial Public Class ClassesElgin
                 ClassesSelleRioNet.ClasseFuncoesGerais.KeyBloqueado(True)
             End If
             ' Encoding.Default reads the file in the system ANSI code page.
-            Dim arqleitura As StreamReader = New StreamReader(arqTEF, System.Text.Encoding.Default)
+            arqleitura = New StreamReader(arqTEF, System.Text.Encoding.Default)
             Dim leitura As String = ""
             Dim auxleitura As String = ConfigName()
             Dim SiTefLoja As Boolean = False
@@ -154,6 +155,7 @@ Partial Public Class ClassesElgin
                 For linhaNaoFiscal = 1 To ViasTEF
                     If DeclaracoesElgin.Elgin_UsaComprovanteNaoFiscalVinculado(leitura) <> 1 Then GoTo continuaImpressao
                     If linhaNaoFiscal <> ViasTEF Then
+                        result = ""
                         For saltos As Integer = 0 To SaltoCorte(4)
                             result &= Space(1) & vbNewLine
                         Next
@@ -253,7 +255,10 @@ Partial Public Class ClassesElgin
                             p = " "
                             k = 1
                             While k <= 6
-                                If DeclaracoesElgin.Elgin_UsaComprovanteNaoFiscalVinculado(p) <> 1 Then GoTo continuaImpressao
+                                If DeclaracoesElgin.Elgin_UsaComprovanteNaoFiscalVinculado(p) <> 1 Then
+                                    reader.Close()
+                                    GoTo continuaImpressao
+                                End If
                                 k = k + 1
                             End While
                             DeclaracoesElgin.Elgin_AcionaGuilhotinaMFD(0)
@@ -294,8 +299,12 @@ Partial Public Class ClassesElgin
                                 End If
                             Next
                             ' The Do condition never turns false; the loop ends only when a chunk
-                            ' yields no text, that is at end of file.
-                            If linhagr = "" Then Exit Do
+                            ' yields no text and the file is exhausted (or a Homologando of 2 or more
+                            ' leaves no line per chunk).
+                            If linhagr = "" Then
+                                If reader.EndOfStream Or ultimaLinha >= 10 Then Exit Do
+                                Continue Do
+                            End If
                             If DeclaracoesElgin.Elgin_UsaComprovanteNaoFiscalVinculado(linhagr) <> 1 Then
                                 reader.Close()
                                 GoTo continuaImpressao
@@ -359,6 +368,7 @@ continuaImpressao:
 
         Catch ex As Exception
             ClassesSelleRioNet.ClasseFuncoesGerais.KeyBloqueado(False)
+            If arqleitura IsNot Nothing Then arqleitura.Close()
             MsgBox(ex.Message)
         Finally
             ' Runs on every exit, including the GoTo FimFunc jumps out of the Try, so the keyboard
