@@ -135,6 +135,7 @@ Partial Public Class ClassesElgin
                         ' Between copies a blank feed is printed and, when Corte is 1, the paper
                         ' is cut; the last copy is not cut before the close.
                         If temp <> ViasTEF Then
+                            SalvArqGer2 = ""
                             For Inicio = 0 To SaltoCorte(4)
                                 SalvArqGer2 = SalvArqGer2 & Space(1) & vbCrLf
                             Next Inicio
@@ -241,6 +242,7 @@ Partial Public Class ClassesElgin
                                     Campoalterna = Chr(32)
                                     For CampoInv = 1 To 6
                                         If Not DeclaracoesElgin.Elgin_RelatorioGerencial(Campoalterna) = 1 Then
+                                            reader.Close()
                                             GoTo ProximaTentativa
                                         End If
                                     Next
@@ -422,7 +424,7 @@ ProximaTentativa:
             Dim VinculadoImp As String
             QtdVias = CInt(ComCLS.ReadConfig("TEF Padrao", "Vias", "1", "C:\ms\misterchefnet\misterchefnet.ini"))
             CampoInv = 0
-            RecCampo = CInt(Mid(LinhaCorte, PosicaoCorte, InStr(Mid(Texto, PosicaoCorte), ",") - 1))
+            RecCampo = CInt(Mid(LinhaCorte, PosicaoCorte, InStr(Mid(LinhaCorte, PosicaoCorte) & ",", ",") - 1))
             Do Until CampoInv >= QtdVias
                 If CampoInv2 <= RecCampo Then
                     ' Each line is assumed to end in CR plus one more character (LF), hence the
@@ -442,7 +444,7 @@ ProximaTentativa:
                                 CampoInv2 = 1
                                 PosicaoDado = 1
                                 PosicaoCorte = 1
-                                RecCampo = CInt(Mid(LinhaCorte, PosicaoCorte, InStr(Mid(Texto, PosicaoCorte), ",") - 1))
+                                RecCampo = CInt(Mid(LinhaCorte, PosicaoCorte, InStr(Mid(LinhaCorte, PosicaoCorte) & ",", ",") - 1))
                                 If Not CampoInv = QtdVias And QtdVias > 1 Then
                                     If Homologando = 1 Then
                                         SeparaVinculado = SeparaVinculado & "SITEF CUT=HABILITADO" & vbCrLf
