@@ -282,6 +282,7 @@ Partial Public Class ClassesElgin
                     If contLinhaECF And contLinhaECF = Numero Then
                         'Finaliza o GERENCIAL
                         If ElginFechaRelatorioGerencialECF(MostraErro) = False Then
+                            infilein.Close()
                             Return False
                         End If
                         'Abre novo GERENCIAL
@@ -304,6 +305,7 @@ Partial Public Class ClassesElgin
                         If ErroLeve = True Then
                             retorno = True
                         Else
+                            infilein.Close()
                             Return False
                         End If
                     End If
