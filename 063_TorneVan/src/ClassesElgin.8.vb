@@ -71,9 +71,9 @@ Partial Public Class ClassesElgin
             strIE = strIEtemp.ToString
             If iRET <> 1 Then
                 ElginRetornoErro = ElginRetornoECF(True, True)
-                ' A light error returns True without setting ElginRetornoTexto, which then keeps
-                ' its previous value.
+                ' A light error returns True and still sets ElginRetornoTexto from the value read.
                 If ErroLeve = True Then
+                    ElginRetornoTexto = Trim(strIE)
                     ElginRetornaIEMDF = True
                     Exit Function
                 Else
@@ -121,13 +121,14 @@ Partial Public Class ClassesElgin
         Next
 
         'Parte 2: impressão vias do estabelecimento
+        Dim iVia As Integer = 0
         For Each via In viasEstabelecimento
+            iVia += 1
             iRET = 0
             iRET = Elgin_UsaComprovanteNaoFiscalVinculado(via)
             If Not ElginTrataErro(True) Then Return False
-            ' No cut after the last store copy. The test compares text, so a copy equal to the
-            ' last one also gets no cut.
-            If viasEstabelecimento.Count > 1 And (Not via = viasEstabelecimento(viasEstabelecimento.Count - 1)) Then
+            ' No cut after the last store copy. The test compares the position of the copy.
+            If viasEstabelecimento.Count > 1 And iVia < viasEstabelecimento.Count Then
                 iRET = 0
                 iRET = Elgin_AcionaGuilhotinaMFD(0)
                 Sleep(200)
@@ -163,6 +164,8 @@ Partial Public Class ClassesElgin
     Public Function ElginVerificaJaHouveReducaoZNoDia() As Boolean
         Dim flags As Short
         Dim rc = Elgin_FlagsFiscais(flags)
+        iRET = rc
+        If Not ElginTrataErro(True) Then Throw New InvalidOperationException("Elgin: " & ElginRetornoErro)
         Dim f As BematechFlagsFiscais = flags
         Return f.HasFlag(BematechFlagsFiscais.JaHouveReducaoZNoDia)
     End Function
