@@ -87,15 +87,17 @@ Partial Public Class ClassesElgin
             Dim iRet As Integer = 0
             '20/08/09: Alterado de 2000 para 1023
             iRet = Elgin_RetornoImpressora(iIdentificador, ElginRetornoStatus)
-            ' Status text is returned only when it is shown and iIdentificador is nonzero. With
-            ' iRet = 1 in any other case, and for return codes not listed below, the result is "".
+            ' Status text is returned whenever iIdentificador is nonzero, and shown only when
+            ' Exibe is True. With iRet = 1 and iIdentificador zero, the result is "".
             ' Callers read "" as no error.
             If iRet = 1 Then
-                If Exibe And iIdentificador <> 0 Then
+                If iIdentificador <> 0 Then
                     ElginRetornoECF = ElginRetornoStatus.ToString
-                    ' KeyBloqueado(False) is called before every message box in this function.
-                    ComCLS.KeyBloqueado(False)
-                    MsgBox(ElginRetornoECF, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Elgin")
+                    If Exibe Then
+                        ' KeyBloqueado(False) is called before every message box in this function.
+                        ComCLS.KeyBloqueado(False)
+                        MsgBox(ElginRetornoECF, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Elgin")
+                    End If
                 Else
                     ElginRetornoECF = ""
                 End If
@@ -146,6 +148,12 @@ Partial Public Class ClassesElgin
                     MsgBox(ElginRetornoECF, vbCritical, "Elgin")   'Se quiser tirar a exibição da mensagem, troque para vbNo
                 Else
                     ElginRetornoECF = "Número de série inválido !"
+                End If
+            Else
+                ElginRetornoECF = "Erro na execução da função ! Código: " & iRet.ToString
+                If Exibe = True Then
+                    ComCLS.KeyBloqueado(False)
+                    MsgBox(ElginRetornoECF, vbCritical, "Elgin")
                 End If
             End If
         Catch ex As Exception
