@@ -250,7 +250,9 @@ Partial Module ClassesEpson
 
     Public Function EpsonAcionaGuilhotina() As Boolean
         Try
-            EPSON_Impressora_Cortar_Papel()
+            iRET = 0
+            iRET = EPSON_Impressora_Cortar_Papel()
+            Return EpsonTrataErro(True)
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Nothing, "", True)
         End Try
@@ -514,13 +516,15 @@ Partial Module ClassesEpson
             iRET = EPSON_NaoFiscal_Imprimir_Linha(" ")
         Next
         If (Not EpsonTrataErro(True)) Then Exit Function
+        Dim viaAtual As Integer = 0
         For Each linha In viasEstabelecimento
+            viaAtual += 1
             iRET = 0
             iRET = EPSON_NaoFiscal_Imprimir_LinhaEX(linha)
             If (Not EpsonTrataErro(True)) Then Exit Function
             ' A cut goes between establishment copies but not after the last entry. The test
-            ' compares text, so an earlier entry equal to the last one also gets no cut.
-            If (viasEstabelecimento.Count > 1) And (linha <> viasEstabelecimento(viasEstabelecimento.Count - 1)) Then
+            ' uses the position of the entry, so copies with equal text are still cut.
+            If (viasEstabelecimento.Count > 1) And (viaAtual < viasEstabelecimento.Count) Then
                 iRET = 0
                 iRET = EPSON_Impressora_Cortar_Papel()
             End If
