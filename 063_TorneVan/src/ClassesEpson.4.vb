@@ -320,7 +320,7 @@ Partial Module ClassesEpson
 
             ' "000000" means there is no journey date. The function returns True and leaves
             ' EpsonRetornoTexto unchanged.
-            If auxtexto <> "000000" Then
+            If Meio(auxtexto, 1, 6) <> "000000" Then
                 ' Turns ddmmyy into dd/mm/yy before IsDate checks it.
                 auxtexto = (Meio(auxtexto, 1, 2) & "/" & _
                             Meio(auxtexto, 3, 2) & "/" & _
