@@ -173,7 +173,7 @@ Partial Module ClassesEpson
 
                 If iRET <> 0 Then    ' Se não houver sucesso no comando, 
                     EpsonRetornoErro = EpsonRetornoECF(True)
-                    If ClassesSweda.ErroLeve Then
+                    If ErroLeve Then
                         Return True
                     Else
                         Return False
@@ -437,7 +437,7 @@ Partial Module ClassesEpson
                 msgRodape = Replace(msgRodape, vbNewLine, "|")
             End If
             'verificar se existe pipe no final 
-            If Meio(msgRodape, msgRodape.Length - 1, 1) <> "|" Then
+            If Right(msgRodape, 1) <> "|" Then
                 ' The closing pipe makes the loop emit the last line.
                 msgRodape = msgRodape & "|"
             End If
@@ -455,8 +455,8 @@ Partial Module ClassesEpson
                 ' filled and any further text is ignored. For example, "ABC|DEF|" gives the rows
                 ' "ABC" and "DEF".
                 If (Meio(msgRodape, final, 1) = "|" Or final - inicio = 48) And msg <= 8 Then
-                    textoCampo(msg).row = Meio(msgRodape, inicio, final - inicio)
-                    inicio = final + 1
+                    If final > inicio Then textoCampo(msg).row = Meio(msgRodape, inicio, final - inicio)
+                    inicio = If(Meio(msgRodape, final, 1) = "|", final + 1, final)
                     msg = msg + 1
                 End If
             Next
