@@ -17,6 +17,8 @@ Partial Module ClassesEpson
 
         frmClear()
 
+        Dim st As StreamReader = Nothing
+
         Try
             Dim CaminhoFile As String = "C:\Ms\Misterchefnet\Gerencial.txt"
 
@@ -30,7 +32,7 @@ Partial Module ClassesEpson
             Dim QuebraGerencial As Integer = CInt(ComCLS.ReadConfig("ECF", "Quebra Gerencial", "0", "C:\ms\misterchefnet\misterchefnet.ini"))
 
             Dim Rel As String = ""
-            Dim st As New StreamReader(CaminhoFile)
+            st = New StreamReader(CaminhoFile)
             Dim Cabeca As Integer = 0
             Dim LinhaTXT As String
 
@@ -107,6 +109,8 @@ InicioRG:
             retornoFun = True
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex)
+        Finally
+            If st IsNot Nothing Then st.Close()
         End Try
 
         Return retornoFun
@@ -155,6 +159,10 @@ Fin:
             For I = 0 To texto.Length - 1
                 iRET = 0
                 iRET = EPSON_NaoFiscal_Imprimir_LinhaEX(texto(I).ToString)
+                If iRET <> 0 Then
+                    EpsonRetornoErro = EpsonRetornoECF(True)
+                    If Not ErroLeve Then GoTo Fin
+                End If
             Next
 
             If iRET <> 0 Then
@@ -200,6 +208,10 @@ Fin:
                     End If
                 Else
                     iRET = EPSON_NaoFiscal_Imprimir_LinhaEX(texto(I).ToString)
+                    If iRET <> 0 Then
+                        EpsonRetornoErro = EpsonRetornoECF(True)
+                        If Not ErroLeve Then GoTo Fin
+                    End If
                     If numVias = 1 Then Exit For
                 End If
 
@@ -237,6 +249,7 @@ Fin:
             iRET = EPSON_Impressora_Abrir_Gaveta()
 
             If iRET <> 0 Then
+                EpsonRetornoErro = EpsonRetornoECF(False)
                 MsgBox("Erro na abertura de gaveta !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 If ErroLeve Then
                     retornoFun = True
@@ -281,7 +294,12 @@ Fim:
                 End If
             End If
 
-            EPSON_NaoFiscal_Fechar_CCD(True)
+            iRET = EPSON_NaoFiscal_Fechar_CCD(True)
+            If iRET <> 0 Then
+                EpsonRetornoErro = EpsonRetornoECF(True)
+                retornoFun = ErroLeve
+                GoTo Fin
+            End If
 
             retornoFun = True
         Catch ex As Exception
@@ -692,7 +710,7 @@ fim:
             If iRET <> 0 Then
                 EpsonRetornoErro = EpsonRetornoECF(True)
                 If ErroLeve Then
-                    retornoFun = True
+                    retornoFun = False
                     GoTo Fim
                 Else
                     retornoFun = False
