@@ -401,7 +401,7 @@ Partial Module ClassesEpson
                     ClassesFiscais.CRO_ESP = Mid(Linha, 34, Linha.Length - 33).Trim : CRO = True
                 End If
                 If InStr(UCase(Mid(Linha, 1, 22)), "CONTADOR DE REDUÇÃO Z") > 0 Then
-                    ClassesFiscais.CRZ_ESP = Mid(Linha, 24, Linha.Length - 23).Trim : CRZ = True
+                    ClassesFiscais.CRZ_ESP = Mid(Linha, 23, Linha.Length - 22).Trim : CRZ = True
                 End If
                 If InStr(UCase(Mid(Linha, 1, 17)), "TOTALIZADOR GERAL") > 0 Then
                     ClassesFiscais.GT_ESP = Mid(Linha, 19, Linha.Length - 18).Trim : GT = True
