@@ -101,6 +101,11 @@ Partial Module ClassesEpson
                 'abrir nao fiscal
                 res = 0
                 res = EPSON_NaoFiscal_Abrir_Comprovante("", "", "", "", 0)
+                If res <> 0 Then
+                    res = 0
+                    res = EPSON_NaoFiscal_Cancelar_Comprovante()
+                    Return False
+                End If
                 'pagamento
                 Dim tp As TipoPagamento = tiposPagamento(i)
                 res = 0
