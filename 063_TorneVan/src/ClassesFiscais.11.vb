@@ -48,7 +48,7 @@ Partial Public Class ClassesFiscais
             End If
 
             If ComCLS.CampoOptional(ConexaoSql, "EstoqueSelectProduto " _
-                                        & CodigoProdutoECF & "," & LojaECF, False, False, "Imposto" _
+                                        & "'" & CodigoProdutoECF.Replace("'", "''") & "'," & LojaECF, False, False, "Imposto" _
                                              , "Tributo" _
                                              , "Texto Fiscal" _
                                              , "Unidade" _
@@ -184,7 +184,7 @@ Partial Public Class ClassesFiscais
 
             FormaAliquota = FormaAliquotaECF(ModeloECF, precoSaida, ComCLS.Retorno2)
 
-            If ValorDescontoECF = "" Then
+            If FormaAliquota = "" And config.MODO_SISTEMA <> ModoSistema.NFCE Then
                 PreparaItemECF = False
                 RetornoErro = "Erro na montagem da aliquota."
                 Exit Function
@@ -195,8 +195,8 @@ Partial Public Class ClassesFiscais
             If (config.MODO_SISTEMA = ModoSistema.NFCE) Then
                 QuantidadeECF = Format(CDbl(QuantidadeECF), "0.000")
                 PrecoECF = Format(CDbl(ComCLS.FormataPreco(PrecoECF)), "0.00")
-                ValorDescontoECF = Format(CDbl(ValorDescontoECF), "0.00")
-                If CDbl(taxaITEM) > 0 Then
+                ValorDescontoECF = Format(CDbl2(ValorDescontoECF), "0.00")
+                If CDbl2(taxaITEM) > 0 Then
                     valortaxaITEMStr = Format(CDbl(taxaITEM), "0.00").Replace(",", "").Replace(".", "").PadLeft(4, "0"c)
                 End If
             Else
@@ -209,7 +209,7 @@ Partial Public Class ClassesFiscais
                 End If
 
                 PrecoECF = Format(CDbl(ComCLS.FormataPreco(PrecoECF)), "00000000000.00")
-                ValorDescontoECF = Format(CDbl(ValorDescontoECF), "00000000000.00")
+                ValorDescontoECF = Format(CDbl2(ValorDescontoECF), "00000000000.00")
             End If
 
             Dim TipoFracao As String
