@@ -216,8 +216,9 @@ Partial Public Class ClassesFiscais
             End If
 
         Catch ex As Exception
-            ' Exceptions only show a message, and the function returns res. If a soft-error print
-            ' set res to True and the COO or log step then throws, the result is still True.
+            ' Exceptions show a message, and the function returns False even if a soft-error
+            ' print had set res to True before the COO or log step threw.
+            res = False
             MsgBox(ex.Message)
         End Try
 
