@@ -50,12 +50,11 @@ Partial Public Class ClassesFiscais
                 ' For example, key "1800" gets value 2 for the third slot.
                 ComCLS.WriteFileINI("ECF ALIQUOTAS", Left(Mid(TextoAliquota, Linha, 4), 2) & Right(Mid(TextoAliquota, Linha, 4), 2), qtdTotal, "c:\ms\sellerionet\PDV\ECF.ini")
                 If ComCLS.Aliquota(qtdTotal).Valor IsNot Nothing Then ComCLS.ListaAliquotasValidasECF.Add(ComCLS.Aliquota(qtdTotal).Valor)
-                If ComCLS.Aliquota(qtdTotal).Valor IsNot Nothing Then ComCLS.ListaAliquotasValidasECF.Add(ComCLS.Aliquota(qtdTotal).Valor)
                 qtdTotal += 1
                 Linha += 5
             Loop
 
-            If Linha = 0 Then MsgBox("Não existem alíquotas cadastradas neste ECF !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ECF")
+            If qtdTotal = 0 Then MsgBox("Não existem alíquotas cadastradas neste ECF !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ECF")
 
             ' Buscar produtos com imposto e que estejam cadastradas na ECF.
             Dim ProdutosTributados As New DataSet
@@ -135,7 +134,7 @@ Partial Public Class ClassesFiscais
                 ' The list is printed as a management report. A print failure leaves the function.
                 If ImprimeRelatorioGerencialECF(ModeloECF, Text, "Gerenciais", UF, comTempECF, SerieECF, ConnL, ConfigDiaECF, arzCaixa, arzLoja, NumeroECF, True, False, True, "") = False Then Exit Function
             End If
-            PreparaAliquotaECF = False
+            PreparaAliquotaECF = True
 
         Catch ex As Exception
             MsgBox(ex.Message, , )
@@ -317,7 +316,7 @@ Partial Public Class ClassesFiscais
                 End If
                 ' This marks every row with this Contador Inteiros, including the [1/3] rows
                 ' skipped above, so none of them is printed again.
-                If ClassesSelleRioNet.ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoDados, "UPDATE Movimentação SET [Impresso Fiscal] = 1 WHERE [Mesa] = " & NumeroSql(arzMesa) & " AND [Contador Inteiros] = " & Container.Tables(0).Rows(Z)("Contador Inteiros"), False) = False Then RegistraVendas = False : Exit Function
+                If ClassesSelleRioNet.ClasseFuncoesGerais.InserirAtualizaRegistro(Config.ConexaoDados, "UPDATE Movimentação SET [Impresso Fiscal] = 1 WHERE [Mesa] = " & NumeroSql(arzMesa) & " AND [Contador Inteiros]" & If(IsDBNull(Container.Tables(0).Rows(Z)("Contador Inteiros")), " IS NULL AND [Código Produto] = " & Container.Tables(0).Rows(Z)("Código Produto"), " = " & Container.Tables(0).Rows(Z)("Contador Inteiros")), False) = False Then RegistraVendas = False : Exit Function
             Next
 
             RegistraVendas = True
