@@ -339,6 +339,7 @@ Partial Public Class ClassesFiscais
                     End If
                 Case Else
                     Me.RetornoErro = "MODELO NAO EXISTENTE"
+                    Return False
             End Select
 
             Return True
@@ -443,6 +444,7 @@ Partial Public Class ClassesFiscais
                     End If
                 Case Else
                     RetornoErro = "MODELO NÃO EXISTENTE"
+                    Return False
             End Select
 
             Return True
