@@ -119,7 +119,7 @@ Partial Public Class ClassesFiscais
 			End Select
 
 ' The result is already True here, so when comTempECF is False the cancel succeeds without
-' touching the log; an exception below shows a message box and leaves True as the result.
+' touching the log; an exception below shows a message box and sets the result to False.
 ContinuaIME:
 			If comTempECF Then
 				' The COO is read again after cancelling, and it must be copied from RetornoTexto
@@ -182,6 +182,7 @@ ContinuaIME:
 			End If
 
 		Catch exErro As Exception
+			CancelaCupomECF = False
 			MsgBox(exErro.Message)
 		End Try
 
@@ -441,6 +442,7 @@ ContinuaIME:
 			End If
 
 		Catch exErro As Exception
+			CancelaItemECF = False
 			MsgBox(exErro.Message)
 		End Try
 
