@@ -73,9 +73,9 @@ Partial Public Class ClassesFiscais
             s += "	MIN(O.[Data/Hora]) as [Primeiro Pedido], "
             s += "	[código produto],"
             s += "    [nome produto],"
+            s += "    SUM([quantidade]) [quantidade],"
             s += "    [preço],"
-            s += "    [quantidade],"
-            s += "    [preço] * [quantidade] as [preço total]"
+            s += "    SUM([preço] * [quantidade]) as [preço total]"
             s += " FROM "
             s += "	[Movimentação] O "
             s += " WHERE "
@@ -91,9 +91,9 @@ Partial Public Class ClassesFiscais
             s += "	MIN(O.[Data/Hora]) as [Primeiro Pedido], "
             s += "	[código produto],"
             s += "    [nome produto],"
+            s += "    SUM([quantidade]) [quantidade],"
             s += "    [preço],"
-            s += "    [quantidade],"
-            s += "    [preço] * [quantidade] as [preço total]"
+            s += "    SUM([preço] * [quantidade]) as [preço total]"
             s += " FROM "
             s += "	[Movimentação] O "
             s += " WHERE "
@@ -229,7 +229,7 @@ Partial Public Class ClassesFiscais
             Try
 
                 Dim daL As SqlDataReader
-                Dim cnnL As New SqlConnection(ConnL)
+                Using cnnL As New SqlConnection(ConnL)
 
                 Dim strL As String = "INSERT INTO [" & Config.ServidorDadosLocal & "].[" & Config.BancoDadosLocal & "].dbo.[Visualiza Produtos Vendidos] ([Código Produto], [Nome Produto], [Preço Venda], [Tributo], [Imposto], [Quantidade]) "
                 strL += "SELECT [Código Produto], [Nome Produto], [Preço Venda], [Tributo], [Imposto], 0 'Quantidade' "
@@ -250,9 +250,10 @@ Partial Public Class ClassesFiscais
 
                 daL = cmdL.ExecuteReader
                 cnnL.Close()
+                End Using
 
             Catch ex As Exception
-
+                Throw
             End Try
 
             Dim cnn As New SqlConnection(ConnR)
@@ -303,6 +304,10 @@ Partial Public Class ClassesFiscais
                 End While
 
             Catch ex As Exception
+                Throw
+            Finally
+                rd.Close()
+                cnn.Close()
             End Try
 
             Try
@@ -331,7 +336,7 @@ Partial Public Class ClassesFiscais
                 cnnR.Close()
 
             Catch ex As Exception
-
+                Throw
             End Try
 
             'reforço na chamada para pegar todos os itens não exibidos nos cardápios, caso exista item que foi
