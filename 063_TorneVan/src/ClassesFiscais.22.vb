@@ -309,6 +309,7 @@ Partial Public Class ClassesFiscais
 
                 Case Else
                     RetornoErro = "MODELO NAO EXISTENTE"
+                    Return False
             End Select
 
             ' Reached by every model whose case does not exit early, including those that only
@@ -428,6 +429,7 @@ Partial Public Class ClassesFiscais
 
                 Case Else
                     RetornoErro = "MODELO NAO EXISTENTE"
+                    Return False
             End Select
 
             GeraArquivoTipoE = True
