@@ -435,28 +435,29 @@ JMP4:
                         Return Ret
                     Else
                         RetornoErro = ClassesEpson.ExibeErro
-                        ' An Epson failure does not return here. When comTempECF is True, the
-                        ' logging below can still turn the result into True.
+                        ' An Epson failure returns False at once, without logging.
                         Ret = False
+                        Return Ret
                     End If
                 Case Is = "SWEDA MFD"
-                    ' A Sweda success returns without logging. On failure Ret stays True and, with
-                    ' comTempECF True, the flow goes on to the counters and the log.
+                    ' A Sweda success returns without logging. A failure returns False at once,
+                    ' without logging.
                     If ClassesSweda.SwedaEstornoVinculado() = True Then
                         RetornoErro = ClassesSweda.ExibeRetorno
                         Ret = True
                         Return Ret
                     Else
                         RetornoErro = Trim(ClassesSweda.ExibeRetorno)
-                        Ret = True
+                        Ret = False
                         Dinheiro = True
+                        Return Ret
                     End If
                 Case Is = "ZPM"
                     Ret = False
                     Return Ret
                 Case Is = "ELGIN LOGGER"
-                    ' An Elgin success returns without logging. On failure Ret is False, but when
-                    ' comTempECF is True the logging result below replaces it.
+                    ' An Elgin success returns without logging. A failure returns False at once,
+                    ' without logging.
                     If _ecfElgin.ElginEstornoVinculado() = True Then
                         RetornoErro = _ecfElgin.ExibeRetorno
                         Ret = True
@@ -465,6 +466,7 @@ JMP4:
                         RetornoErro = _ecfElgin.ExibeErro
                         Ret = False
                         Dinheiro = True
+                        Return Ret
                     End If
                 Case Else
                     Return Ret
@@ -477,8 +479,7 @@ JMP4:
                 Dim COOoper As String
                 Dim CCF As String
                 ' Dinheiro is passed to all three counter reads. It is False only on the Daruma
-                ' path and True after the Bematech, Sweda and Elgin branches that reach this
-                ' point.
+                ' path and True after the Bematech branch that reaches this point.
                 If ChecaCOOECF(ModeloECF, Dinheiro, False, True) = True Then
                     COOFinal = RetornoTexto
                 Else
