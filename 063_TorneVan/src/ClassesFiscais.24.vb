@@ -519,10 +519,11 @@ Partial Public Class ClassesFiscais
             If flVendaBD Then
                 dsR02a = ComCLS.RetornaDataSet(rConn, sSQL, False, True)
                 ' Local rows are merged into the remote table, then dsR02 is refilled with
-                ' distinct rows only. A day recorded in both databases is therefore counted
-                ' once.
+                ' distinct rows only, sorted as in the query. A day recorded in both databases
+                ' is therefore counted once.
                 dsR02a.Tables(0).Merge(dsR02.Tables(0))
                 dsR02.Tables(0).Clear()
+                dsR02a.Tables(0).DefaultView.Sort = "[Data Movimento], [Data/Hora Emissao Z], [CRZ], [CRO]"
                 dsR02.Tables(0).Merge(dsR02a.Tables(0).DefaultView.ToTable(True))
             End If
             ' r02r04 holds the movement date of the previous row. Starting it empty makes the
@@ -1069,9 +1070,12 @@ Partial Public Class ClassesFiscais
 
             If flVendaBD Then
                 dsR04a = ComCLS.RetornaDataSet(rConn, sSQL, False, True)
-                ' Remote rows are merged into the local table. There is no distinct pass here,
-                ' unlike R02.
+                ' Remote rows are merged into the local table, then a distinct pass drops
+                ' rows found in both databases, as in R02.
                 dsR04.Tables(0).Merge(dsR04a.Tables(0))
+                Dim dtR04 As Data.DataTable = dsR04.Tables(0).DefaultView.ToTable(True)
+                dsR04.Tables(0).Clear()
+                dsR04.Tables(0).Merge(dtR04)
             End If
 
             For i = 0 To dsR04.Tables(0).Rows.Count - 1
@@ -1256,9 +1260,12 @@ Partial Public Class ClassesFiscais
 
             If flVendaBD Then
                 dsR05a = ComCLS.RetornaDataSet(rConn, sSQL, False, True)
-                ' As in R04, remote rows are appended to the local ones without a distinct
-                ' pass.
+                ' As in R04, remote rows are appended to the local ones, then a distinct
+                ' pass drops repeats.
                 dsR05.Tables(0).Merge(dsR05a.Tables(0))
+                Dim dtR05 As Data.DataTable = dsR05.Tables(0).DefaultView.ToTable(True)
+                dsR05.Tables(0).Clear()
+                dsR05.Tables(0).Merge(dtR05)
             End If
 
             For i = 0 To dsR05.Tables(0).Rows.Count - 1
@@ -1394,6 +1401,9 @@ Partial Public Class ClassesFiscais
             If flVendaBD Then
                 dsR06a = ComCLS.RetornaDataSet(rConn, sSQL, False, True)
                 dsR06.Tables(0).Merge(dsR06a.Tables(0))
+                Dim dtR06 As Data.DataTable = dsR06.Tables(0).DefaultView.ToTable(True)
+                dsR06.Tables(0).Clear()
+                dsR06.Tables(0).Merge(dtR06)
             End If
 
             ' Rows whose Simbolo Referente is "NC" (any case) produce no R06 line but still
@@ -1416,7 +1426,7 @@ Partial Public Class ClassesFiscais
                     r06_data_final_emissao = PeriodoFormatoPAF("R06", "Data Final de Emissão", CDate2(dsR06.Tables(0).Rows(i).Item("Data/Hora Emissao"), False), False) '8
                     ' Date and time both come from "Data/Hora Emissao", so the final-emission
                     ' fields describe the document's own timestamp.
-                    r06_hora_final_emissao = TempoFormatoPAF("R02", "Hora Final de Emissão", CHora2(dsR06.Tables(0).Rows(i).Item("Data/Hora Emissao")), False) & vbCrLf '6
+                    r06_hora_final_emissao = TempoFormatoPAF("R06", "Hora Final de Emissão", CHora2(dsR06.Tables(0).Rows(i).Item("Data/Hora Emissao")), False) & vbCrLf '6
 
                     sbR06 &= r06_tipoEcf & r06_num_fabricacao & r06_mf_adicional & r06_modelo_ecf & r06_num_usuario &
                         r06_coo & r06_gnf & r06_grg & r06_cdc & r06_tipo_documento & r06_data_final_emissao & r06_hora_final_emissao
@@ -1515,6 +1525,9 @@ Partial Public Class ClassesFiscais
             If flVendaBD Then
                 dsR07a = ComCLS.RetornaDataSet(rConn, sSQL, False, True)
                 dsR07.Tables(0).Merge(dsR07a.Tables(0))
+                Dim dtR07 As Data.DataTable = dsR07.Tables(0).DefaultView.ToTable(True)
+                dsR07.Tables(0).Clear()
+                dsR07.Tables(0).Merge(dtR07)
             End If
 
             ' Each row produces up to eight R07 lines, one per nonzero payment column, always
