@@ -685,9 +685,9 @@ Partial Public Class ClassesFiscais
                             Case "1.00"
                                 ConverteNomePAF = ConverteNomePAF + "01"
                             Case "2.01"
-                                ConverteNomePAF = ConverteNomePAF + "01"
+                                ConverteNomePAF = ConverteNomePAF + "02"
                             Case "3.00"
-                                ConverteNomePAF = ConverteNomePAF + "01"
+                                ConverteNomePAF = ConverteNomePAF + "03"
                         End Select
                     Case "ZPM/2EFC LOGGER"
                         ConverteNomePAF = ConverteNomePAF + "13"
