@@ -411,6 +411,7 @@ Partial Public Class ClassesFiscais
             ' leaves them pending for the next run.
             sql = "UPDATE [ECF Log Local] SET [Emitido] = 1 "
             sql += " Where [CNFM] = 1 AND [Emitido] = 0"
+            sql += " AND [Data Movimento] < " & Util.Conversoes.Converters.C_dateCampo(Now.Date)
             If DBUtil.QueryExecuteBD(StringConnL, sql, False, True, False) = False Then
                 EmiteCupomBNF = False
                 Exit Function
@@ -419,6 +420,7 @@ Partial Public Class ClassesFiscais
             ' local table.
             sql = "UPDATE [ECF Log] SET [Emitido] = 1 "
             sql += " Where [CNFM] = 1 AND [Emitido] = 0"
+            sql += " AND [Data Movimento] < " & Util.Conversoes.Converters.C_dateCampo(Now.Date)
             If DBUtil.QueryExecuteBD(StringConnL, sql, False, True, False) = False Then
                 EmiteCupomBNF = False
                 Exit Function
