@@ -291,7 +291,7 @@ Partial Public Class ClassesFiscais
     End Function
     ''' <summary>
     ''' Logs the receipt only when comTempECF is set. Without it, nothing is written and the
-    ''' function returns False, the Boolean default. COO must be read before the operation number,
+    ''' function returns True. COO must be read before the operation number,
     ''' because each result is taken from RetornoTexto straight after its call.
     ''' </summary>
     Public Function LogECF(ByVal ModeloECF As String, _
@@ -325,6 +325,7 @@ Partial Public Class ClassesFiscais
                 Return False
             End If
         End If
+        Return True
     End Function
     ''' <summary>
     ''' Fills the table's COO, CER and ECF numbers from the printer and saves them with the table.
