@@ -31,7 +31,7 @@ Partial Public Class ClassesFiscais
             mLINE = ComCLS.GeraTextoECFSeguranca(SerieNumero, arzGNDE, ClassesMisterChefNet.Configuracoes.Config.ConfigMD5ECF)
             If Trim(mLINE) = "" Then
                 ClassesMisterChefNet.ClasseFuncoesGerais.KeyBloqueado(False)
-                MsgBox("Erro ao gerar o arquivo de configuração auxiliar do ECF !", MsgBoxStyle.YesNoCancel, "ECF")
+                MsgBox("Erro ao gerar o arquivo de configuração auxiliar do ECF !", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "ECF")
                 ' Exit Function returns the Boolean default, False, as does the Catch path.
                 Exit Function
             End If
