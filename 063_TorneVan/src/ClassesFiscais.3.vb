@@ -114,8 +114,8 @@ Partial Public Class ClassesFiscais
     End Function
 
     Public Function ValidaDiaECF(ModeloECF As String) As Boolean
-        ' retorno starts True, so models with an empty branch and unknown models return True. An
-        ' exception raised by a driver call is shown and also returns True.
+        ' retorno starts True, so models with an empty branch return True. Unknown models return
+        ' False, and an exception raised by a driver call is shown and also returns False.
         Dim retorno As Boolean = True
         frmClear("")
         Try
@@ -175,6 +175,7 @@ Partial Public Class ClassesFiscais
                     Exit Try
                 Case Else
                     RetornoErro = "MODELO NAO EXISTENTE"
+                    retorno = False
             End Select
             ' Every handled branch leaves through Exit Try, on success or failure, and keeps the
             ' printer's reply. Only models without a handled branch reach this line, which puts
@@ -182,6 +183,7 @@ Partial Public Class ClassesFiscais
             RetornoTexto = Util.Conversoes.Converters.CDate2(CStr(Now), False)
         Catch ex As Exception
             MsgBox(ex.Message)
+            retorno = False
         End Try
         Return retorno
     End Function
