@@ -263,7 +263,7 @@ Partial Public Class ClassesFiscais
             If CDbl2(ComCLS.Retorno1) <> 0 Then
                 If CDbl2(ComCLS.Retorno1) > CDbl2(strCCF) Then
                     _ecfBema.BematechProgramaContadorNFCe(ComCLS.Retorno1)
-                    Exit Function
+                    Return True
                 End If
             End If
 
@@ -280,6 +280,8 @@ Partial Public Class ClassesFiscais
                     _ecfBema.BematechProgramaContadorNFCe(ComCLS.Retorno1)
                 End If
             End If
+
+            Return True
 
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "AtualizarCCF", False)
