@@ -178,6 +178,7 @@ Partial Public Class ClassesFiscais
 
                 Case Else
                     RetornoErro = "MODELO NAO EXISTENTE"
+                    Exit Function
             End Select
 
             ChecaCCFECF = True
@@ -318,6 +319,7 @@ Partial Public Class ClassesFiscais
 
                 Case Else
                     RetornoErro = "MODELO NAO EXISTENTE"
+                    Exit Function
             End Select
 
             OperacoesNaoFiscalNumeroECF = True
@@ -455,6 +457,7 @@ Partial Public Class ClassesFiscais
 
                 Case Else
                     RetornoErro = "MODELO NAO EXISTENTE"
+                    Exit Function
             End Select
 
             CreditoDebitoNumeroECF = True
@@ -592,6 +595,7 @@ Partial Public Class ClassesFiscais
 
                 Case Else
                     RetornoErro = "MODELO NAO EXISTENTE"
+                    Exit Function
             End Select
 
             RelatorioGerencialNumeroECF = True
