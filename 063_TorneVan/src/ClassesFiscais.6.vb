@@ -2,7 +2,7 @@ Partial Public Class ClassesFiscais
 
     ''' <summary>
     ''' Asks the printer for the last item sold and leaves its trimmed text in RetornoTexto. There
-    ''' are three ways out. A failed driver call returns False with RetornoErro set, G-ECF returns
+    ''' are three ways out. A failed driver call or an unknown model returns False with RetornoErro set, G-ECF returns
     ''' the ValidaGECF result, and every other branch returns True.
     ''' </summary>
     Public Function UltimoItemVendidoECF(ByVal ModeloECF As String) As Boolean
@@ -72,6 +72,7 @@ Partial Public Class ClassesFiscais
                     End If
                 Case Else
                     RetornoErro = "MODELO NAO EXISTENTE"
+                    Return False
             End Select
             ' Every branch that did not leave early reaches this line, including those with no
             ' driver call, so all of them report True.
@@ -86,7 +87,7 @@ Partial Public Class ClassesFiscais
     End Function
 
     ''' <summary>
-    ''' Same contract as UltimoItemVendidoECF. A driver failure gives False with RetornoErro, G-ECF
+    ''' Same contract as UltimoItemVendidoECF. A driver failure or an unknown model gives False with RetornoErro, G-ECF
     ''' returns ValidaGECF, and everything else ends as True. Its Catch has no KeyBloqueado call.
     ''' </summary>
     Public Function CupomSubtotalECF(ByVal ModeloECF As String) As Boolean
@@ -153,6 +154,7 @@ Partial Public Class ClassesFiscais
                     End If
                 Case Else
                     RetornoErro = "MODELO NAO EXISTENTE"
+                    Return False
             End Select
             Retorno = True
         Catch ex As Exception
