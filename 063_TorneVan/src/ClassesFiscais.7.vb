@@ -294,8 +294,8 @@ Partial Public Class ClassesFiscais
             End Select
 
         Catch ex As Exception
-            ' Because the result starts True, an exception thrown before any assignment still
-            ' returns True after the message box.
+            ' An exception here is shown in a message box and the function returns False.
+            RetornoEstendidoHabilitaECF = False
             MsgBox(ex.Message)
         End Try
 
