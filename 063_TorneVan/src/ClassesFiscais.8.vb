@@ -371,7 +371,7 @@ Partial Public Class ClassesFiscais
                 Case Else
 
                     RetornoErro = "MODELO NAO EXISTENTE"
-                    FormaAliquotaECF = False
+                    FormaAliquotaECF = Nullo
             End Select
 
         Catch Excec As Exception
