@@ -432,7 +432,10 @@ finalizaFunc:
                 If ComCLS.VerificarSocioTorcedor Then
                     ' The member discount is a per-row amount, taken only when
                     ' VerificarSocioTorcedor is on; otherwise it stays 0.
-                    decVlrDescontoSocio = ds.Tables(0).Rows(i)("descontoSocioTorcedor")
+                    decVlrDescontoSocio = 0
+                    If Not IsDBNull(ds.Tables(0).Rows(i)("descontoSocioTorcedor")) Then
+                        decVlrDescontoSocio = ds.Tables(0).Rows(i)("descontoSocioTorcedor")
+                    End If
                 End If
                 Select Case UCase(ds.Tables(0).Rows(i)("Tipo Produto"))
 
@@ -442,7 +445,6 @@ finalizaFunc:
                         ' 10.00, quantity 2 and discount 3.00 add 17.00.
                         ValorProdutos = ValorProdutos + (ds.Tables(0).Rows(i)("Preço") * ds.Tables(0).Rows(i)("Quantidade")) - decVlrDescontoSocio
                     Case "2-FRACIONADOS"
-                        contInteiroAnterior = 0
                         valorAcrescimoFrac = "0"
                         If Not HighCusto Then
                             'FRACIONADOS NORMAL
@@ -582,6 +584,7 @@ SaidaFunc:
                     ' The member discount is read for a G-ECF sale or when VerificarSocioTorcedor
                     ' is on.
                     If G_ECF Or ComCLS.VerificarSocioTorcedor Then
+                        decVlrDescontoSocio = 0
                         If Not IsDBNull(ds.Tables(0).Rows(itemECF)("descontoSocioTorcedor")) Then
                             decVlrDescontoSocio = ds.Tables(0).Rows(itemECF)("descontoSocioTorcedor")
                         End If
