@@ -221,7 +221,7 @@ Partial Public Class ClassesFiscais
                         Exit Function
                     End If
                     ok = True
-                    RetornoTexto = DARUMA32.ExibeErro
+                    RetornoTexto = DARUMA32.ExibeRetorno
                 Case "DARUMA318"
                     Exit Function
                 Case "BEMATECH MP20", "BEMATECH MP25", "BEMATECH MP2000", "BEMATECH MP4000", "BEMATECH MP4200", "BEMATECH RESTAURANTE"
