@@ -207,9 +207,11 @@ Partial Public Class ClassesFiscais
                         Call ComCLS.WriteConfig("ECF", "Gravou Mapa Resumo", "1", "C:\ms\sellerionet\sellerionet.ini")
                     End If
                 Case Else
+                    RetornaDadosUltimaZ = False
                     Me.RetornoErro = "MODELO NAO EXISTENTE"
             End Select
         Catch ex As Exception
+            RetornaDadosUltimaZ = False
             MsgBox(ex.Message)
         End Try
     End Function
@@ -287,9 +289,11 @@ Partial Public Class ClassesFiscais
                     End If
                     RetornaDadosZEspecifica = True
                 Case Else
+                    RetornaDadosZEspecifica = False
                     Me.RetornoErro = "MODELO NAO EXISTENTE"
             End Select
         Catch ex As Exception
+            RetornaDadosZEspecifica = False
             MsgBox(ex.Message)
         End Try
     End Function
