@@ -32,8 +32,8 @@ Partial Module ClassesSweda
             If iRET <> 1 Then
                 SwedaRetornoErro = SwedaRetornoECF(True)
                 If ErroLeve = True Then
-                    ' On a light error this returns True without loading SwedaRetornoTexto, so
-                    ' callers may see the value left by an earlier call.
+                    ' On a light error the code is still read from the buffer before returning True.
+                    SwedaRetornoTexto = Trim(Mid(par, ((num - 1) * 22) + 1, 4))
                     Return True
                 End If
                 Return False
@@ -309,7 +309,8 @@ Partial Module ClassesSweda
             ' totals, so it must run after the ISS loop above. DAV_COO goes in ByRef as
             ' retValorLiquido and comes back holding the net total, which MapaResumoInsert then
             ' receives in that position.
-            ValorBruto = SwedaValorBrutoECF(DadosUltimaReducao, TemVB, DAV_COO)
+            Dim ValorBrutoECF As String = SwedaValorBrutoECF(DadosUltimaReducao, TemVB, DAV_COO)
+            If TemVB = False Then ValorBruto = ValorBrutoECF
 
             p = 1
             c2 = 1
@@ -420,13 +421,14 @@ Partial Module ClassesSweda
                 If c > 16 OrElse ComCLS.Aliquota(c).Tipo = "T" Then
                     ' Entries 17 to 22 have no rate slot and always count as net. Among the first
                     ' 16, only "T" rates count, so ISS ("S") sales are left out of the net.
-                    ValorLiquido = CDbl2(ValorLiquido) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 308), ",", ""), p, 14)))
+                    ValorLiquido = CDbl2(ValorLiquido) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 314), ",", ""), p, 14)))
                 End If
                 If TemVB = False Then
-                    ' Gross adds all 22 entries of 14 characters from position 335 (22*14 = 308).
+                    ' Gross adds all 22 entries of 14 characters from position 335 (22*14 = 308
+                    ' once the separating commas are removed).
                     ' When TemVB is True this and the cancellation and discount total are skipped,
                     ' ValorBruto stays Nothing and Nothing is returned.
-                    ValorBruto = CDbl2(ValorBruto) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 308), ",", ""), p, 14)))
+                    ValorBruto = CDbl2(ValorBruto) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 314), ",", ""), p, 14)))
                 End If
                 p = p + 14
             Next
