@@ -162,7 +162,7 @@ Partial Module ClassesSweda
             End If
 
             iRET = 0
-            iRET = DeclaracoesSweda.ECF_ReproduzirMemoriaFiscalMFD("2", Data1ECF, Data2ECF, ArquivoMFD, "")
+            iRET = DeclaracoesSweda.ECF_ReproduzirMemoriaFiscalMFD(eTipo, Data1ECF, Data2ECF, ArquivoMFD, "")
 
             If iRET <> 1 Then
                 SwedaRetornoErro = SwedaRetornoECF(True)
@@ -266,9 +266,8 @@ Partial Module ClassesSweda
 
             Texto = ComSEG.PAFGeraEAD("C:\Sweda\" & ArquivoMFD)
 
-            ' Retorno is set before the copy, move and File.Copy below, so an exception from any
-            ' of them shows its message and the method still returns True.
-            Retorno = True
+            ' Retorno is set after the copy, move and File.Copy below, so an exception from any
+            ' of them shows its message and the method returns False.
 
             ComCLS.CopyPath("C:\Sweda\" & ArquivoMFD, "C:\Ms\MisterChefNet\")
 
@@ -279,6 +278,8 @@ Partial Module ClassesSweda
             If Not String.IsNullOrEmpty(nomeArquivo) Then
                 File.Copy(nomeArquivoBackup, nomeArquivo)
             End If
+
+            Retorno = True
 
             If mostrarMensagemConclusao Then
                 MsgBox("O arquivo (" & nomeArquivoBackup & ") foi gerado !", MsgBoxStyle.Information, Config.paf_nome)
@@ -408,8 +409,8 @@ Partial Module ClassesSweda
     Public Function SwedaAcionaGuilhotina() As Boolean
         Try
 
-            ' The result is never assigned, so callers always get False.
-            DeclaracoesSweda.ECF_AtivaDesativaCorteProximoMFD(1)
+            ' Success is reported when the driver returns 1.
+            Return DeclaracoesSweda.ECF_AtivaDesativaCorteProximoMFD(1) = 1
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -606,14 +607,14 @@ Partial Module ClassesSweda
                 End If
             End If
 
-            Retorno = True
-
-            ' The copy overwrites any previous file. Retorno is already True, so a failure from
-            ' here on still returns True after the message.
+            ' The copy overwrites any previous file. Retorno is set only after the copy and the
+            ' signing succeed; a later failure still returns True after the message.
             System.IO.File.Copy(nomeArquivoBinario, arquivoFinal, True)
 
             Dim segurancaInterna As New ClasseSegurancaInterna
             segurancaInterna.PAFGeraArquivoTextoAssinado(arquivoFinal, arquivoFinalSemFormatacao)
+
+            Retorno = True
 
             Dim mensagem As String = String.Format("O arquivo binário foi gerado com sucesso em {0}.", arquivoFinal) & vbNewLine & "Deseja abrir o local do arquivo?"
 
