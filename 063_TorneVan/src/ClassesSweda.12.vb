@@ -14,7 +14,7 @@ Partial Module ClassesSweda
 
             If ComCLS.MontaMsgBox("A impressora não responde, tentar novamente ?", vbYesNo, "TEF") = vbNo Then Return False
 
-            SwedaImprimeTef(tipoPagamento, viasCliente, viasEstabelecimento, valor, coo)
+            Return SwedaImprimeTef(tipoPagamento, viasCliente, viasEstabelecimento, valor, coo)
         End If
 
         'Fecha Comprovante Não Fiscal
@@ -34,6 +34,7 @@ Partial Module ClassesSweda
         For Each VCliente In viasCliente
             iRET = 0
             iRET = ECF_UsaComprovanteNaoFiscalVinculadoTEF(VCliente)
+            If SwedaTrataErro(True) = False Then Return False
             iRET = 0
             ' Turns on a paper cut after each customer copy. The 200 ms pause gives the printer
             ' time before the next command.
@@ -53,13 +54,15 @@ Partial Module ClassesSweda
         Next
 
         'IMPRIME VIA DO ESTABELECIMENTO
+        Dim posVia As Integer = 0
         For Each VEstabelecimento In viasEstabelecimento
+            posVia += 1
             iRET = 0
             iRET = ECF_UsaComprovanteNaoFiscalVinculado(VEstabelecimento)
 
-            ' Cuts only between store copies, never after the last one. The check compares text,
-            ' so any copy whose text equals the last copy's also gets no cut.
-            If viasEstabelecimento.Count > 1 And Not VEstabelecimento = viasEstabelecimento(viasEstabelecimento.Count - 1) Then
+            ' Cuts only between store copies, never after the last one. The check compares the
+            ' copy's position, so copies with equal text are still cut.
+            If viasEstabelecimento.Count > 1 And posVia < viasEstabelecimento.Count Then
                 iRET = 0
                 iRET = ECF_AtivaDesativaCorteProximoMFD(1)
                 Sleep(200)
@@ -83,7 +86,7 @@ Partial Module ClassesSweda
 
             If ComCLS.MontaMsgBox("A impressora não responde, tentar novamente ?", vbYesNo, "TEF") = vbNo Then Return False
 
-            SwedaImprimeTef(tipoPagamento, viaCliente, viaEstabelecimento, valor, coo)
+            Return SwedaImprimeTef(tipoPagamento, viaCliente, viaEstabelecimento, valor, coo)
         End If
 
         'Fecha Comprovante Não Fiscal
@@ -99,6 +102,7 @@ Partial Module ClassesSweda
         'VIA DO CLIENTE
         iRET = 0
         iRET = ECF_UsaComprovanteNaoFiscalVinculadoTEF(viaCliente)
+        If SwedaTrataErro(True) = False Then Return False
 
         'IMPRIME VIA DO ESTABELECIMENTO
         If Not String.IsNullOrEmpty(viaEstabelecimento) Then
@@ -272,8 +276,8 @@ Partial Module ClassesSweda
             ViaCliente = sb.ToString
             sb.Clear()
 
-            ' Starts at the marker line itself, so that line is checked again here.
-            For A As Integer = i To linhasTmp.Length - 1
+            ' Starts on the line after the marker line.
+            For A As Integer = i + 1 To linhasTmp.Length - 1
                 If Not linhasTmp(A).Contains("(Sitef)") And Not linhasTmp(A).ToUpper.Contains("AUTTAR") Then
                     sb.AppendLine(linhasTmp(A))
                 Else
