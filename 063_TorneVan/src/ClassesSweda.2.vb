@@ -55,6 +55,7 @@ Partial Module ClassesSweda
                 Case 6 'TOTALIZADOR NÃO FISCAL JÁ PROGRAMADO.
                     ConverteErroMsgSweda = "TOTALIZADOR NÃO FISCAL JÁ PROGRAMADO."
                 Case 7 'POSIÇÃO NÃO PERMITIDA NO GT.
+                    ConverteErroMsgSweda = "POSIÇÃO NÃO PERMITIDA NO GT."
 
                 Case 8 'Cupom fiscal fechado
                     ConverteErroMsgSweda = "CUPOM FISCAL FECHADO."
@@ -69,6 +70,7 @@ Partial Module ClassesSweda
                 Case 13 'Impressora offline
                     ConverteErroMsgSweda = "IMPRESSORA OFF LINE."
                 Case 14 'Timeout
+                    ConverteErroMsgSweda = "TIMEOUT."
 
                 Case 15 'Terminador de string faltando
                     ConverteErroMsgSweda = "TERMINADOR DE STRING FALTANDO."
