@@ -58,7 +58,7 @@ Partial Module ClassesSweda
                 iRET = ECF_ReproduzirMemoriaFiscalMFD(2, DadoInicial, DadoFinal, "C:\Sweda\Cotepe.txt", "")
             Else
                 iRET = ECF_DownloadMFD("DOWNLOAD.TXT", Tipo, DadoInicial, DadoFinal, "1")
-                iRET = ECF_ReproduzirMemoriaFiscalMFD(2, DadoInicial, DadoFinal, "C:\Sweda\Cotepe.txt", "")
+                If iRET = 1 Then iRET = ECF_ReproduzirMemoriaFiscalMFD(2, DadoInicial, DadoFinal, "C:\Sweda\Cotepe.txt", "")
             End If
 
             ' A result of 1 means success. Trim turns the code into text, so the cases below
@@ -191,7 +191,7 @@ Partial Module ClassesSweda
             Dim stCMCSemPapel As Boolean = False
 
             iRET = 0
-            iRET = ECF_StatusEstendidoMFD(iRET)
+            iRET = ECF_StatusEstendidoMFD(ECFStatusByte)
 
             ' Removing the higher flags from the top down leaves a value below 8, so >= 4 means
             ' flag 4 (no paper) is set. For example, 164 = 128 + 32 + 4 leaves 4.
