@@ -506,13 +506,13 @@ GeraMD5:
             Dim p1 As String
             Dim q1 As String
             ' Pega Valor dos Itens
-            v1 = (FormatNumber(ValorDescontoECF, 2).Replace(",", "").PadLeft(9, "0"c))
+            v1 = (FormatNumber(ValorDescontoECF, 2, , , TriState.False).Replace(",", "").PadLeft(9, "0"c))
             ' The price uses DecimaisECF places and is padded to 9 digits, e.g. "12,50" with 2
             ' places becomes "000001250".
-            p1 = (FormatNumber(PrecoECF, CInt(DecimaisECF)).Replace(",", "").PadLeft(9, "0"c))
+            p1 = (FormatNumber(PrecoECF, CInt(DecimaisECF), , , TriState.False).Replace(",", "").PadLeft(9, "0"c))
             ' The quantity uses the same places and is padded to 7 digits, e.g. 2 with 3 places
             ' gives "2,000", then "0002000".
-            q1 = (FormatNumber(QuantidadeECF, CInt(DecimaisECF)).Replace(",", "").PadLeft(7, "0"c))
+            q1 = (FormatNumber(QuantidadeECF, CInt(DecimaisECF), , , TriState.False).Replace(",", "").PadLeft(7, "0"c))
 
             iRET = 0
             ' The description is cut to 29 characters.
@@ -585,11 +585,11 @@ GeraMD5:
                 End If
 
                 ' Each outer pass gathers up to 10 lines, each ended with vbCrLf, into textaoTmp.
-                ' The pass that reads no line leaves it empty and ends the loop.
+                ' The pass that reads no line ends the loop.
                 Dim contaLinha As Integer = 0, linhasBuffer As Integer = 0
                 Dim textaoTmp As String = ""
                 Dim objReader As New System.IO.StreamReader(path)
-                ' textaoTmp is never Nothing here, so the loop only ends through the empty-block
+                ' textaoTmp is never Nothing here, so the loop only ends through the no-line
                 ' check or a hard error.
                 Do While textaoTmp IsNot Nothing
                     contaLinha = 1
@@ -609,7 +609,7 @@ GeraMD5:
                         contaLinha += 1
                     Loop
 
-                    If textaoTmp = "" Then
+                    If contaLinha = 1 Then
                         Exit Do
                     End If
 
