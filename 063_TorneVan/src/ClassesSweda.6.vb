@@ -66,7 +66,8 @@ Partial Module ClassesSweda
                End If
             ElseIf Len(Texto) > TxtI - 1 Then
                Cont += 1
-               zi = zi + InStr(Mid(LinhaCorte, zi), ",") - 1
+               za = 1
+               zi = zi + InStr(Mid(LinhaCorte, zi + 1), ",")
                If InStr(Mid(LinhaCorte, zi + 1), ",") = 0 Then
                   zf = Mid(LinhaCorte, zi + 1)
                Else
