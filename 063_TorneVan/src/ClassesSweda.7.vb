@@ -22,7 +22,8 @@ Partial Friend Module ClassesSweda
             If Not SITEFComplet Then
                 Dim Resp As Double = ComCLS.MontaMsgBox("Problemas com a impressão do TEF, tentar novamente ?", 4, "TEF")
                 If Resp <> vbNo Then
-                    SwedaImprimeTEFECF(arqTEF, ViasTEF, ValorTEF, tpPagamento, valor, coo)
+                    sRetorno = SwedaImprimeTEFECF(arqTEF, ViasTEF, ValorTEF, tpPagamento, valor, coo)
+                    Exit Try
                 Else
                     sRetorno = False
                     Exit Try
@@ -290,7 +291,7 @@ PROX1:
                         GoTo proximo
                     End If
                     ' The file is read in blocks of up to 12 lines. A leading line break precedes
-                    ' the first line, and the tenth line gets no trailing break. A cut marker ends
+                    ' the first line. A cut marker ends
                     ' the block early and arms the cutter once that block has printed.
                     Do Until textoVia Is Nothing
                         vx = 1
@@ -306,7 +307,7 @@ PROX1:
                                 Case 1
                                     textoVia = textoVia & vbCrLf & msgx & vbCrLf
                                 Case 10
-                                    textoVia = textoVia & msgx
+                                    textoVia = textoVia & msgx & vbCrLf
                                 Case Else
                                     textoVia = textoVia & msgx & vbCrLf
                             End Select
