@@ -20,13 +20,15 @@ Partial Module ClassesSweda
 
         SwedaImprimeTEFADMECF = False
 
+        Dim ArquivoTEF As StreamReader = Nothing
+
         Try
 
             Dim i As Integer
             Dim TEFVinc As String
             Dim Proxlinha As String
 
-            Dim ArquivoTEF As StreamReader = New StreamReader(arqTEF)
+            ArquivoTEF = New StreamReader(arqTEF)
             Dim TEF As String = Nullo
             Dim TEFCliente As String = ""
             Dim TEFEstabelec As String = ""
@@ -285,7 +287,7 @@ hot:
                                         Case 1
                                             strLinhaTEFHot &= vbCrLf & linhaHot & vbCrLf
                                         Case 10
-                                            strLinhaTEFHot &= linhaHot
+                                            strLinhaTEFHot &= linhaHot & vbCrLf
                                         Case Else
                                             strLinhaTEFHot &= linhaHot & vbCrLf
                                     End Select
@@ -374,6 +376,9 @@ CompH1:
                 End If
             End While
         Catch ex As Exception
+            If ArquivoTEF IsNot Nothing Then
+                ArquivoTEF.Close()
+            End If
             MsgBox(ex.Message)
         End Try
     End Function
