@@ -65,7 +65,7 @@ Partial Module ClassesSweda
 
                 If SwedaRetornaUltimaZ(NumeroCaixa, NumeroLoja, StringConnR, StringConnL, Now, 0, True, False, ModoBackGround) Then
                     Retorno1 = ComCLS.Retorno1
-                    Retorno2 = ComCLS.Retorno1
+                    Retorno2 = ComCLS.Retorno2
                     ' CooUltimaReducaoZ ends the MFD range read for SE below.
                     CooUltimaReducaoZ = ComCLS.Retorno3
                 Else
