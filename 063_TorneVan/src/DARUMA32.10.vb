@@ -23,7 +23,7 @@ Partial Module DARUMA32
         Try
             Dim ECFData, ECFHora, Barra, Dois_Pontos, Separador, DataECF, PCData, PCHora As String
             Dim minutosPC, minutosECF As Integer
-            ECFData = Space(6)
+            ECFData = Space(8)
             ECFHora = Space(6)
             iRet = 0
 
@@ -340,15 +340,15 @@ Partial Module DARUMA32
                     ' These codes get their own messages. Every other failure code is handled by
                     ' DarumaRetornoECF.
                     If RetMFD = "-2" Then
-                        MsgBox("Parâmetro Inválido!", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
+                        MsgBox("Parâmetro Inválido!", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
                     ElseIf RetMFD = "-100" Then
-                        MsgBox("Arquivo .MFD Corrompido", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
+                        MsgBox("Arquivo .MFD Corrompido", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
                     ElseIf RetMFD = "-110" Then
-                        MsgBox("Período sem movimento", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
+                        MsgBox("Período sem movimento", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
                     ElseIf RetMFD = "-109" Then
-                        MsgBox("Data final é maior que a data do movimento da última Redução Z emitida", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
+                        MsgBox("Data final é maior que a data do movimento da última Redução Z emitida", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
                     ElseIf RetMFD = "-108" Then
-                        MsgBox("Data inicial e data final é menor que o 1º documento emitido", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
+                        MsgBox("Data inicial e data final é menor que o 1º documento emitido", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
                     Else
                         DarumaRetornoErro = DarumaRetornoECF(True)
                     End If
@@ -398,15 +398,15 @@ Partial Module DARUMA32
             If iRet <> 1 Then
                 Dim RetMFD As String = Trim(iRet)
                 If RetMFD = "-2" Then
-                    MsgBox("Parâmetro Inválido!", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
+                    MsgBox("Parâmetro Inválido!", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
                 ElseIf RetMFD = "-100" Then
-                    MsgBox("Arquivo .MFD Corrompido", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
+                    MsgBox("Arquivo .MFD Corrompido", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
                 ElseIf RetMFD = "-110" Then
-                    MsgBox("Período sem movimento", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
+                    MsgBox("Período sem movimento", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
                 ElseIf RetMFD = "-109" Then
-                    MsgBox("Data final é maior que a data do movimento da última Redução Z emitida", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
+                    MsgBox("Data final é maior que a data do movimento da última Redução Z emitida", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
                 ElseIf RetMFD = "-108" Then
-                    MsgBox("Data inicial e data final é menor que o 1º documento emitido", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
+                    MsgBox("Data inicial e data final é menor que o 1º documento emitido", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, ClassesSelleRioNet.Configuracoes.Config.paf_aplicativo)
                 Else
                     DarumaRetornoErro = DarumaRetornoECF(True)
                 End If
@@ -508,7 +508,7 @@ Partial Module DARUMA32
         frmClear(-1)
         Try
             Dim ECFData, ECFHora, Barra, Dois_Pontos, Separador As String
-            ECFData = Space(6)
+            ECFData = Space(8)
             ECFHora = Space(6)
             iRet = 0
 
