@@ -715,8 +715,9 @@ GeraSerieSeguranca:
             For Each linha In linhas
                 iRet = 0
                 iRet = DeclaracoesDaruma.iCCDImprimirTexto_ECF_Daruma(linha)
-                ' A failed line returns at once, without reaching the closing call further down.
+                ' A failed line closes the linked slip and returns at once.
                 If Not TratarRetorno() Then
+                    DeclaracoesDaruma.iCCDFechar_ECF_Daruma()
                     Return False
                 End If
             Next
@@ -740,6 +741,7 @@ GeraSerieSeguranca:
                 iRet = 0
                 iRet = DeclaracoesDaruma.iCCDImprimirTexto_ECF_Daruma(linha)
                 If Not TratarRetorno() Then
+                    DeclaracoesDaruma.iCCDFechar_ECF_Daruma()
                     Return False
                 End If
             Next
