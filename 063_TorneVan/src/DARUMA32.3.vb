@@ -17,7 +17,7 @@ Partial Module DARUMA32
             Else
                 Call DeclaracoesDaruma.regAlterarValor_Daruma("ECF\LMFCompleta", "1")
             End If
-            If File.Exists("C:\Daruma\Retorno.txt") Then File.Delete("C:\Daruma\Retorno.txt")
+            If File.Exists("C:\Retorno.txt") Then File.Delete("C:\Retorno.txt")
             ' Dates arrive as dd/mm/yyyy, and this keeps characters 1-2, 4-5 and 7-10 to give
             ' ddmmyyyy.
             Data1ECF = Mid(Data1ECF, 1, 2) & Mid(Data1ECF, 4, 2) & Mid(Data1ECF, 7, 4)
@@ -224,7 +224,7 @@ Continua:
             'REALIZA A REDUCAO Z
             iRet = 0
             ' The Z closing is sent with today's date as day/month/year without zero padding.
-            iRet = iReducaoZ_ECF_Daruma(String.Format("{0}/{1}/{2}", Now.Day, Now.Month, Now.Year), String.Format("{0}:{1}:{1}", Now.Hour, Now.Minute))
+            iRet = iReducaoZ_ECF_Daruma(String.Format("{0}/{1}/{2}", Now.Day, Now.Month, Now.Year), String.Format("{0}:{1}:{2}", Now.Hour, Now.Minute, Now.Second))
             If iRet <> 1 Then
                 DarumaRetornoErro = DarumaRetornoECF(True)
                 If ErroLeve = True Then
@@ -299,7 +299,10 @@ Final:
         DarumaRetornoVendaBruta = False
         Try
             iRet = 0
-            iRet = rRetornarInformacao_ECF_Daruma("1", DarumaRetornoTexto) - rRetornarInformacao_ECF_Daruma("2", DarumaRetornoTexto)
+            Dim Texto2 As String = Space(Len(DarumaRetornoTexto))
+            iRet = rRetornarInformacao_ECF_Daruma("1", DarumaRetornoTexto)
+            If iRet = 1 Then iRet = rRetornarInformacao_ECF_Daruma("2", Texto2)
+            If iRet = 1 Then DarumaRetornoTexto = (CDec(Trim(Replace(DarumaRetornoTexto, vbNullChar, ""))) - CDec(Trim(Replace(Texto2, vbNullChar, "")))).ToString()
 
             If iRet <> 1 Then
                 DarumaRetornoErro = DarumaRetornoECF(True)
