@@ -66,7 +66,7 @@ Partial Module DARUMA32
             End If
 
             If Not IsDate(strDataReducao) Then
-                If strDataReducao = "00/00/00" Then
+                If strDataReducao = "00/00/0000" Then
                 Else
                     MsgBox("A data retornada pelo ECF não é valida...", vbCritical, "ECF")
                     Exit Function
