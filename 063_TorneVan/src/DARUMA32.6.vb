@@ -208,15 +208,20 @@ Partial Module DARUMA32
                     ' This blocks the calling thread for 500 ms per newly registered name. With
                     ' all 19 names missing, loading stalls for about 9.5 s.
                     Sleep(500)
+                    Retorno = Space(500)
+                    iRet = rLerRG_ECF_Daruma(Retorno)
+                    If iRet = 1 Then
+                        LenAux = InStr(UCase(Retorno), ";" + UCase(RG))
+                    End If
                 Else
                     DarumaVerificaRelatorioGerencialECF = False
                     Exit Function
                 End If
             End If
-            ' The stored index is LenAux / 16 + 1, using floating division. A match at position 33
-            ' stores 3.0625. Retorno is not read again after registering, so a name that was just
-            ' created (LenAux = 0) always stores 1.
-            If Not Util.ConfigFile.Gravar("ECF Gerencial", UCase(RG), CStr(LenAux / 16 + 1), "c:\ms\misterchefnet\PDV\ECF.ini") Then
+            ' The stored index is LenAux \ 16 + 1, using integer division. A match at position 33
+            ' stores 3. Retorno is read again after registering, so a name that was just
+            ' created stores its position in the new list.
+            If Not Util.ConfigFile.Gravar("ECF Gerencial", UCase(RG), CStr(LenAux \ 16 + 1), "c:\ms\misterchefnet\PDV\ECF.ini") Then
                 DarumaVerificaRelatorioGerencialECF = False
                 Exit Function
             End If
