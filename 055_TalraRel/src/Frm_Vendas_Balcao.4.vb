@@ -428,9 +428,8 @@ Partial Public Class FRM_Vendas_Balcao
 
             AtendenteNome = UsarCLS.Retorno1
             PBExibicao.Text = AtendenteNome
-            ' Returns True even when no employee matched; the display then shows whatever Retorno1
-            ' holds.
-            Return True
+            ' An empty name means no employee matched that code.
+            Return AtendenteNome <> ""
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message, True)
             UsarCLS.MontaInsertErro(ex.Message)
