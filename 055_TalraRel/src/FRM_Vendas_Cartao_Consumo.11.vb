@@ -419,7 +419,7 @@ Sai:
             Produto = UsarCLS.Retorno1
 
             PBExibicao.Text = Produto
-            Cancela = True
+            Cancela = (Produto <> "")
 Sai:
         Catch ex As Exception
             UsarCLS.MontaMsgErro(ex.Message)
