@@ -199,7 +199,11 @@ Partial Public Class FRM_Vendas_Especiais
     Private Sub GridView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView1.DoubleClick
         Try
 
-            ' A double-click confirms with the same validation as OK.
+            ' A double-click confirms with the same validation as OK, except on the + and - columns.
+            Select Case GridView1.FocusedColumn.FieldName
+                Case "Mais", "Menos"
+                    Exit Sub
+            End Select
             FinalizaEspecial()
 
         Catch ex As System.Exception
