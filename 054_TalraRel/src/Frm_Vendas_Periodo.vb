@@ -1195,8 +1195,8 @@ Partial Public Class Frm_Vendas_Periodo
                 SQL += "	[Tmp].[Aliquota] "
                 SQL += "ORDER BY "
                 SQL += "	[Tmp].[Data Movimento], "
-                SQL += "	[Tmp].[Numero Inicial de Ordem], "
-                SQL += "	[Tmp].[Numero Final de Ordem]"
+                SQL += "	[Numero Inicial de Ordem], "
+                SQL += "	[Numero Final de Ordem]"
 
                 If Not (dados Is Nothing) Then
                     dados.Dispose()
