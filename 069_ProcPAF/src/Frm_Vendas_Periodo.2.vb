@@ -1076,8 +1076,8 @@ Partial Public Class Frm_Vendas_Periodo
                 SQL = SQL & "	[Tmp].[Aliquota] "
                 SQL = SQL & "ORDER BY "
                 SQL = SQL & "	[Tmp].[Data Movimento], "
-                SQL = SQL & "	[Tmp].[Numero Inicial de Ordem], "
-                SQL = SQL & "	[Tmp].[Numero Final de Ordem]"
+                SQL = SQL & "	[Numero Inicial de Ordem], "
+                SQL = SQL & "	[Numero Final de Ordem]"
 
                 If dsRetorno IsNot Nothing Then dsRetorno.Dispose()
                 If RetornaConsulta(dsRetorno, Config.ConexaoDados, SQL, False) = False Then
