@@ -120,6 +120,7 @@ Public Class Frm_Calculadora
             ' Keys other than Enter and the keypad operators fall through PressionaTecla without
             ' effect.
             PressionaTecla(CInt(e.KeyCode))
+            If e.KeyCode = Keys.Add Or e.KeyCode = Keys.Subtract Or e.KeyCode = Keys.Multiply Or e.KeyCode = Keys.Divide Then e.SuppressKeyPress = True
         Catch ex As Exception
         End Try
     End Sub
@@ -169,6 +170,10 @@ Public Class Frm_Calculadora
 
                 If txtInputDado.Text = "" Then
                     txtInputDado.Text = Valor_Anterior
+                End If
+
+                If CDblMister(txtInputDado.Text) = 0 Then
+                    Return False
                 End If
 
                 AdicionaLista(Me.ListaCalculadora, FormatNumber(txtInputDado.Text, 2, , , ), "/", 0)
