@@ -93,7 +93,13 @@ Public Class Frm_Grafico_Geral
             Case "0002 - Faturamento Líquido"
                 GraficoBarraVertical("Execute GraficoFaturamentoAno 0,100,0", "Total", "Ano", cboGrafico.SelectedItem, "Total: ", "<label>", "Ano: <label> - <value>", "###,###,##0.00", 2, 0, 0, 1)
             Case "0003 - Faturamento Comparativo 3 anos"
-                GraficoFaturamento3Anos()
+                Try
+                    GraficoFaturamento3Anos()
+                Catch ex As Exception
+                    ComCLS.cErro.GravaLogErro(ex, Me, ex.ToString, True)
+                    Grafico1.Clear()
+                    Grafico1.Refresh()
+                End Try
             Case "0004 - Faturamento Mensal"
                 ' Val reads leading digits and Fix drops any fraction, so "2023" gives 2023 and
                 ' non-numeric text gives 0.
