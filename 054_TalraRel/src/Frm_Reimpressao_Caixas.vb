@@ -204,7 +204,7 @@ Public Class Frm_Reimpressao_Caixas
             ' The timer is disabled before loading so that PageLoad runs only once.
             Me.Timer1.Enabled = False
             If PageLoad() = False Then
-                Me.Close()
+                CloseFRM()
                 Exit Sub
             End If
 
@@ -215,8 +215,8 @@ Public Class Frm_Reimpressao_Caixas
     End Sub
     Private Sub FRM_Reimpressao_Caixas_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
-            ' Closing is cancelled unless CloseFRM set AllowCloseFRM first. Escape and Fim are the
-            ' only paths that set it, and the form has no control box.
+            ' Closing is cancelled unless CloseFRM set AllowCloseFRM first. Escape, Fim and a failed
+            ' load are the only paths that set it, and the form has no control box.
             If AllowCloseFRM Then
                 e.Cancel = False
             Else
