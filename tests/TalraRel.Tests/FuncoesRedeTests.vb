@@ -68,6 +68,22 @@ Public Class FuncoesRedeTests
         Assert.Contains("Valor superior ao do total...", mensagens)
     End Sub
 
+    ' Function 037: dividing by zero is refused, and the total stays
+    <Fact>
+    Public Sub CalculadoraRecusaDivisaoPorZero()
+        Dim total As String = ""
+        Tela.Abre(Of Frm_Calculadora)(Sub() FuncoesDados.AbreTelaCalculadora(),
+            Sub(t)
+                Dim entrada = CType(Tela.Membro(t, "txtInputDado"), Control)
+                For Each passo In {("12", Keys.Add), ("0", Keys.Divide)}
+                    entrada.Text = passo.Item1
+                    t.PressionaTecla(passo.Item2)
+                Next
+                total = CType(Tela.Membro(t, "txtTotal"), Control).Text
+            End Sub)
+        Assert.Equal("12,00", total)
+    End Sub
+
     ' Function 060: the TEF's VPN client is started from where the settings leave it (here the
     ' code's own default, a path with spaces)
     <Fact>
