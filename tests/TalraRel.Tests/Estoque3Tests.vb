@@ -187,4 +187,11 @@ Public Class Estoque3Tests
         Assert.Contains("TESTE I31B PRODUTO 1", texto)
         Assert.Contains("P3", texto)
     End Sub
+
+    ' A label name with an inch mark keeps its quote inside the printer command's text field
+    <Fact>
+    Public Sub EtiquetaComAspasNoNome()
+        Dim etiquetas = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FRM_Etiqueta_Codigo_Barras)), FRM_Etiqueta_Codigo_Barras)
+        Assert.Equal("""TV 32\""""", etiquetas.Formata_Texto_Barras("TV 32"""))
+    End Sub
 End Class
