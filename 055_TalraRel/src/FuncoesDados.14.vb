@@ -50,6 +50,7 @@ Partial Module FuncoesDados
             ' password block would check the previous user.
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE CARTÕES DE CRÉDITO", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -104,6 +105,7 @@ Partial Module FuncoesDados
 
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE CLIENTES", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -147,6 +149,7 @@ Partial Module FuncoesDados
 
             If Not UsarCLS.ChecaDireitoAcesso("RELATÓRIOS DESCRITIVOS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -197,6 +200,7 @@ Partial Module FuncoesDados
 
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE CONTAS A PAGAR", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -245,6 +249,7 @@ Partial Module FuncoesDados
             ' message. Style 48 is the exclamation icon.
             If Not UsarCLS.acessoConfirma("CADASTRO DE DESCONTOS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1, False) Then
                 MsgBox("Acesso negado !", 48, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -294,6 +299,7 @@ Partial Module FuncoesDados
 
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE FORNECEDORES", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -334,6 +340,7 @@ Partial Module FuncoesDados
             ' Passes Nothing as the third argument where the other routines pass an empty string.
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE FUNCIONÁRIOS", UsarCLS.ConfigUsuarioCodigo, Nothing, 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado !", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -422,6 +429,7 @@ Partial Module FuncoesDados
 
             If Not UsarCLS.ChecaDireitoAcesso("LIVRO CAIXA", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -475,6 +483,7 @@ Partial Module FuncoesDados
 
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE FORMAS DE PAGAMENTO", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -519,6 +528,7 @@ Partial Module FuncoesDados
 
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE LOJAS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -566,6 +576,7 @@ Partial Module FuncoesDados
             ' every routine here. Keep them the same when renaming a screen.
             If Not UsarCLS.ChecaDireitoAcesso("CADASTRO DE MOTIVOS DE CANCELAMENTO", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
