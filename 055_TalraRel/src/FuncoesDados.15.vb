@@ -54,6 +54,7 @@ Partial Module FuncoesDados
             ' holder's rights that are checked, not the original user's.
             If UsarCLS.ChecaDireitoAcesso("CADASTRO DE OBSERVAÇÕES", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -194,6 +195,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso("VISUALIZA PRODUTOS VENDIDOS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -275,6 +277,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso("VISUALIZA PROMOTORES", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -317,6 +320,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso("VISUALIZA COMISSÕES", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -397,6 +401,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso("VISUALIZA CAIXAS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -439,6 +444,7 @@ Partial Module FuncoesDados
             ' denial message is shown by this function.
             If UsarCLS.acessoConfirma("REIMPRESSÃO DE CAIXAS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1, False) = False Then
                 MsgBox("Acesso negado!", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -610,6 +616,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso("FUNÇÕES ADMINISTRATIVAS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MsgBox("Acesso negado !", MsgBoxStyle.Exclamation, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -660,6 +667,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso("CADASTRO DE TICKETS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
