@@ -134,6 +134,7 @@ Partial Module FuncoesDados
 
             If Not UsarCLS.ChecaDireitoAcesso("SERVIÇO DE VALETES", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 ' Falls through to the function's default False.
                 Exit Try
             End If
@@ -175,6 +176,7 @@ Partial Module FuncoesDados
 
             If Not UsarCLS.ChecaDireitoAcesso("EMISSÃO DE ETIQUETAS DE COD. BARRAS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Try
             ElseIf Not ValorTemOriginalWEB() Then
                 Return False
