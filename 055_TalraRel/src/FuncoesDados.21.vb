@@ -210,6 +210,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso("RELAÇÃO DE PONTOS DE FRANQUIAS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -230,6 +231,7 @@ Partial Module FuncoesDados
             _FormLancamentoPontos.Excluir = CBool(UsarCLS.Retorno3)
 
             _FormLancamentoPontos.ShowDialog()
+            _FormLancamentoPontos.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -279,6 +281,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso("CADASTRO DE RUAS E CEP", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -301,6 +304,7 @@ Partial Module FuncoesDados
             _FormCadastroRuas.CloseFinalArz = CloseFinalArz
 
             _FormCadastroRuas.ShowDialog()
+            _FormCadastroRuas.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
@@ -431,6 +435,7 @@ Partial Module FuncoesDados
 
             If UsarCLS.ChecaDireitoAcesso("REAJUSTE DE PREÇO DOS PRODUTOS", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Function
             End If
 
@@ -447,6 +452,7 @@ Partial Module FuncoesDados
             Dim _FormAjustePreco As New FRM_Ajuste_Preco_Produto
 
             _FormAjustePreco.ShowDialog()
+            _FormAjustePreco.Dispose()
 
             If TrocaLojaPadrao() = False Then
                 Return False
