@@ -152,6 +152,7 @@ Partial Module FuncoesDados
             ' user who typed the password.
             If UsarCLS.ChecaDireitoAcesso("SINTEGRA", UsarCLS.ConfigUsuarioCodigo, "", "0", "0", "0", "1") = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Try
             End If
             ' ValorTemOriginalWEB is called before TemWEB is overwritten with WebS.
@@ -262,6 +263,7 @@ ProximoGrupo:
             End If
             If UsarCLS.ChecaDireitoAcesso("LANÇAMENTO DE PRODUTOS CORTESIA", UsarCLS.ConfigUsuarioCodigo, "", "0", "0", "0", "1") = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Try
             End If
             If ValorTemOriginalWEB() = False Then YRetorno = False : Exit Try
@@ -355,6 +357,7 @@ ProximoGrupo:
             End If
             If UsarCLS.ChecaDireitoAcesso("VISUALIZA PEDIDOS DE ENTREGA", UsarCLS.ConfigUsuarioCodigo, "", "0", "0", "0", "1") = False Then
                 MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
+                VoltaUsuarioLogado()
                 Exit Try
             End If
             Dim usarFormVisualiza As New FRM_Visualiza_Cupons_Geral
