@@ -148,7 +148,7 @@ Partial Public Module FuncoesDados
             ' captura sub-grupos
             Ds = ComCLS.RetornaDataSet(Config.ConexaoDados, "Execute Subgrupos_Desconto_Carrega_Grade " & crtNumero(CodigoDesconto))
             For conta = 0 To Ds.Tables(0).Rows.Count - 1
-                If conta = 0 Then
+                If Codigo = "" Then
                     If Not IsDBNull(Ds.Tables(0).Rows(conta).Item("Subgrupo")) Then
                         ' Subgroups become a quoted IN list with embedded quotes doubled, for
                         ' example 'A', 'B'.
@@ -165,7 +165,7 @@ Partial Public Module FuncoesDados
             ' captura códigos
             Ds = ComCLS.RetornaDataSet(Config.ConexaoDados, "Execute Produtos_Desconto_Carrega_Grade " & crtNumero(CodigoDesconto))
             For conta = 0 To Ds.Tables(0).Rows.Count - 1
-                If conta = 0 Then
+                If Codigo2 = "" Then
                     If Not IsDBNull(Ds.Tables(0).Rows(conta).Item("Código Produto")) Then
                         ' Product codes are joined unquoted, for example 10,20.
                         Codigo2 = Convert.ToString(Ds.Tables(0).Rows(conta).Item("Código Produto"))
