@@ -358,6 +358,7 @@ Partial Public Module FuncoesDados
             TelaVisualizaCupons = True
 
         Catch Ex As Exception
+            VoltaUsuarioLogado()
             Dim msgret As String
             msgret = Ex.Message
             MsgBox(msgret)
