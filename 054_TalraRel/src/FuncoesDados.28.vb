@@ -476,7 +476,7 @@ Partial Module FuncoesDados
 
     ''' <summary>
     ''' This does not touch TemWEB or the store. With no explicit assignment the result defaults to
-    ''' False, and exceptions are swallowed, which also returns False.
+    ''' False, and exceptions are shown and logged, which also returns False.
     ''' </summary>
     Function TelaValetesEstacionamento(ByVal Password As Boolean) As Boolean
         Try
@@ -507,6 +507,8 @@ Partial Module FuncoesDados
             Else : TelaValetesEstacionamento = False
             End If
         Catch ex As Exception
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+            ClassesMisterChefNet.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
         End Try
     End Function
 
