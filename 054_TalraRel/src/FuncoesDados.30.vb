@@ -51,6 +51,7 @@ Partial Module FuncoesDados
             frmM.Gravar = ComCLS.Retorno2
             frmM.Excluir = ComCLS.Retorno3
             frmM.ShowDialog()
+            frmM.Dispose()
 
             If TrocaLojaPadrao() = False Then TelaCadastroMotivosPontosFranquia = False : Exit Function
             If VoltaTemOriginalWEB() = False Then TelaCadastroMotivosPontosFranquia = False : Exit Function
@@ -88,6 +89,7 @@ Partial Module FuncoesDados
             frmM.Gravar = ComCLS.Retorno2
             frmM.Excluir = ComCLS.Retorno3
             frmM.ShowDialog()
+            frmM.Dispose()
 
             If TrocaLojaPadrao() = False Then TelaLancamentoPontosFranquias = False : Exit Function
             If VoltaTemOriginalWEB() = False Then TelaLancamentoPontosFranquias = False : Exit Function
@@ -125,6 +127,7 @@ Partial Module FuncoesDados
             frmM.Excluir = ComCLS.Retorno3
             frmM.CloseFinalArz = CloseFinalArz
             frmM.ShowDialog()
+            frmM.Dispose()
 
             If TrocaLojaPadrao() = False Then TelaCadastroRuasCEP = False : Exit Function
             If VoltaTemOriginalWEB() = False Then TelaCadastroRuasCEP = False : Exit Function
@@ -208,6 +211,7 @@ Partial Module FuncoesDados
 
             Dim frmM As New FRM_Ajuste_Preco_Produto()
             frmM.ShowDialog()
+            frmM.Dispose()
 
             If TrocaLojaPadrao() = False Then TelaReajustePrecoProduto = False : Exit Function
             If VoltaTemOriginalWEB() = False Then TelaReajustePrecoProduto = False : Exit Function
