@@ -386,13 +386,17 @@ Partial Public Module FuncoesDados
             If Not TrocaLojaPadrao() Then
                 Exit Function
             End If
-            ' Errors from the report form are swallowed here, so the store, web flag and user are
-            ' still restored.
+            ' Errors from the report form are shown and logged here, so the store, web flag and user
+            ' are still restored, and the method then returns False.
+            Dim ErroRelatorio As Boolean = False
             Try
                 tela = New FRM_Relatorios
                 tela.ShowDialog()
                 tela.Dispose()
             Catch ex As Exception
+                ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+                ClasseFuncoesGerais.MontaInsertErro(ex.Message)
+                ErroRelatorio = True
             End Try
             If Not TrocaLojaPadrao() Then
                 Exit Function
@@ -404,7 +408,7 @@ Partial Public Module FuncoesDados
             If Not VoltaUsuarioLogado() Then
                 Exit Function
             End If
-            TelaRelatoriosDescritivos = True
+            TelaRelatoriosDescritivos = Not ErroRelatorio
         Catch ex As Exception
             ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
             ClasseFuncoesGerais.MontaInsertErro(ex.Message)
