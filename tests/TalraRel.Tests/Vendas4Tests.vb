@@ -29,6 +29,7 @@ Public Class Vendas4Tests
                           "DELETE FROM [Transferencia Mesa] WHERE [Mesa Origem] IN ('" & Origem & "','" & Destino & "'); " &
                           "DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
                           "DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = " & Caixa & "; " &
+                          "DELETE FROM [Subgrupos Desconto] WHERE [DESCONTO] = 9948; " &
                           "DELETE FROM [Estoque] WHERE [Código Produto] IN (" & Produto1 & "," & Produto2 & ") OR ([Código Produto] = 999 AND [Nome Produto] = 'TESTE SERVICO')")
     End Sub
 
@@ -139,6 +140,28 @@ Public Class Vendas4Tests
         Assert.Equal("10,00", reais)
         Assert.True(aceito, String.Join(" / ", mensagens))
         Assert.Equal(10D, CDec(ComCLS.DescontoNormal))
+    End Sub
+
+    ' A registered discount of 10 % on the subgroup of a table's items, where the discount also
+    ' holds a row with no subgroup (listed first): 10 % of the 8,00 item is 0,80
+    <Fact>
+    Public Sub DescontoPorSubgrupoIgnoraSubgrupoNulo()
+        Ambiente.Consulta("INSERT INTO [Subgrupos Desconto] ([DESCONTO], [Subgrupo]) VALUES (9948, NULL), (9948, 'TESTE SUB48')")
+        Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Loja Cliente], [Encerrado]) VALUES (" & Origem & ", " & Produto1 & ", 'TESTE VENDAS4', 1, 8, 1, 1, 0)")
+        ComCLS.ValorDesconto = "10"
+        Dim mensagens As New List(Of String)
+        Dim caixas As New Timer With {.Interval = 300}
+        AddHandler caixas.Tick, Sub()
+                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                        mensagens.Add(CStr(Membro(f, "msgbox_text")))
+                                        f.Close()
+                                    Next
+                                End Sub
+        caixas.Start()
+        Dim aceito = FuncoesDados.ValidaSubgrupoDesconto(CStr(Origem), "9948", "1")
+        caixas.Dispose()
+        Assert.True(aceito, String.Join(" / ", mensagens))
+        Assert.Equal(0.8D, CDec(ComCLS.DescontoObtido))
     End Sub
 
     ' The counter sale's "−" (cancel the last item) with no row chosen on the list: the
