@@ -41,16 +41,16 @@ Partial Module FuncoesDados
   Public Declare Function Bematech_CD_ApagaCursor Lib "BemaCD32.dll" () As Integer
 
   Public Declare Function InternetDial Lib "wininet.dll" Alias "InternetDialA" (ByVal hwndParent As Integer, ByVal lpszConnectoid As String, ByVal dwFlags As Integer, ByRef lpdwConnection As Integer, ByVal dwReserved As Integer) As Integer
-  Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Long
-  Public Declare Function ShowWindow Lib "user32" (ByVal hwnd As Long, ByVal nCmdShow As Long) As Long
-  Private Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As Long) As Long
+  Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
+  Public Declare Function ShowWindow Lib "user32" (ByVal hwnd As Integer, ByVal nCmdShow As Integer) As Integer
+  Private Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As Integer) As Integer
   Public Declare Function GetWindow Lib "user32" (ByVal hwnd As Integer, ByVal wCmd As Short) As Integer
   ''' <summary>
   ''' cch includes the terminating null, so pass GetWindowTextLength + 1 to get the full title.
   ''' </summary>
   Public Declare Function GetWindowText Lib "user32" Alias "GetWindowTextA" (ByVal hwnd As Integer, ByVal lpString As String, ByVal cch As Integer) As Integer
   Public Declare Function GetWindowTextLength Lib "user32" Alias "GetWindowTextLengthA" (ByVal hwnd As Integer) As Integer
-  Public Declare Function GetActiveWindow Lib "user32" () As Short
+  Public Declare Function GetActiveWindow Lib "user32" () As Integer
   Public Declare Function SetFocus Lib "user32" (ByVal hwnd As Integer) As Integer
   Public Declare Function SetActiveWindow Lib "user32" (ByVal hwnd As Integer) As Integer
   ''' <summary>
@@ -284,7 +284,7 @@ Partial Module FuncoesDados
     ''' With pooling off, every Open logs in to the server afresh and every Close drops that
     ''' physical connection.
     ''' </summary>
-    Public ConexaoSemTimeOutLocal As String = "data source=" & UsarCLS.ServidorDadosLocal & ";DataBase=" & BancoDadosLocal & ";UID=" & UsarCLS.UsuarioDadosLocal & "; pwd=" & UsarCLS.SenhaDadosLocal & ";" & _
+    Public ConexaoSemTimeOutLocal As String = "data source=" & UsarCLS.ServidorDadosLocal & ";DataBase=" & UsarCLS.BancoDadosLocal & ";UID=" & UsarCLS.UsuarioDadosLocal & "; pwd=" & UsarCLS.SenhaDadosLocal & ";" & _
       "Pooling = false;"
 
     ''' <summary>
