@@ -43,9 +43,9 @@ Partial Public Module FuncoesDados
     Public ComCLS As New ClassesMisterChefNet.ClasseFuncoesGerais
 
     ' Module fields the screens read and set, declared as the older edition declares them
-    Declare Function SwitchToThisWindow Lib "user32" (ByVal hWnd As Long, ByVal chState As Long) As Long
-    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Long
-    Private Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As Long) As Long
+    Declare Function SwitchToThisWindow Lib "user32" (ByVal hWnd As Integer, ByVal chState As Integer) As Integer
+    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
+    Private Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As Integer) As Integer
     Public Declare Function SetActiveWindow Lib "user32" (ByVal hwnd As Integer) As Integer
     Public ArmazenaEnderecoMapa As String
     Public ArmazenaProdutoCardapio As String
