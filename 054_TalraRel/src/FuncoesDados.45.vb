@@ -218,7 +218,7 @@ ACESSO_OK:
 
     Function Primeira_Maiscula(ByVal Texto As String) As String
         Try
-            Primeira_Maiscula = UCase(Texto)
+            Primeira_Maiscula = UCase(Left(Texto, 1)) & Mid(Texto, 2)
         Catch exErro As Exception
             Primeira_Maiscula = Texto
         End Try
@@ -234,6 +234,7 @@ ACESSO_OK:
             End If
             Dim xFRM As New FRM_Ajusta_Numeracao_BNF
             xFRM.ShowDialog()
+            TelaAjustaNumeroBNF = True
         Catch exErro As Exception
             MsgBox(exErro.Message)
         End Try
