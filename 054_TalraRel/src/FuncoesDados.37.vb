@@ -20,9 +20,6 @@ Partial Public Module FuncoesDados
 
         '==========================================================================================
         Dim StrSql As String = Nullo
-        ' The argument is overwritten here, so the sold-items query is always built and the value
-        ' passed for arzNaoCanceado has no effect.
-        arzNaoCanceado = True
         Try
             '==========================================================================================
             '01
