@@ -483,7 +483,7 @@ Partial Public Module FuncoesDados
 
                     ticket_1a1 = Util.Texto.le_linha(ComCLS.TextoCaixaECF, it)
 
-                    If Trim(ticket_1a1) = "998" Or (it = total_linhas And ticket_1a1_aux <> "") Then
+                    If Trim(ticket_1a1) = "998" Or (it = total_linhas And ticket_1a1_aux & ticket_1a1 <> "") Then
 
                         If Trim(ticket_1a1) <> "998" Then ticket_1a1_aux = ticket_1a1_aux + ticket_1a1 + vbCrLf
 
