@@ -52,12 +52,14 @@ Partial Public Module FuncoesDados
             ' VoltaTemOriginalWEB restores it after the form closes.
             If ValorTemOriginalWEB() Then
                 ClassesDraveDex.Configuracoes.Config.TemWEB = web
-            Else : telaCadastroUnidade = False : Exit Function
+            Else : VoltaUsuarioLogado() : telaCadastroUnidade = False : Exit Function
             End If
 
 
             '---TROCA LOJA
             If TrocaLojaPadrao() = False Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 telaCadastroUnidade = False
                 Exit Function
             End If
@@ -72,6 +74,8 @@ Partial Public Module FuncoesDados
 
             '---VOLTA LOJA ORIGINAL SE ESTIVER UMA FILIAL
             If TrocaLojaPadrao() = False Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 telaCadastroUnidade = False
                 Exit Function
             End If
