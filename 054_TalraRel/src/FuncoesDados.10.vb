@@ -506,7 +506,7 @@ Partial Public Module FuncoesDados
                 Return False
             End If
             Dim conta As Integer = 0
-' The closing form is retried once after an exception. A second exception leaves the result False.
+' The closing form is retried once after an exception. A second exception is shown and logged.
 TentaNovamente:
             Try
                 Dim FrmFechamentoCaixa As New FRM_Fechamento_Caixa_New
@@ -525,6 +525,9 @@ TentaNovamente:
                 If conta = 0 Then
                     conta = 1
                     GoTo TentaNovamente
+                Else
+                    ClassesDraveDex.ClasseFuncoesGerais.MontaMsgErro(ex.Message, True)
+                    ClassesDraveDex.ClasseFuncoesGerais.MontaInsertErro(ex.Message)
                 End If
             End Try
 
