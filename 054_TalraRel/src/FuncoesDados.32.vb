@@ -210,6 +210,7 @@ Proximo:
             End If
             Dim Frm_Envia_Nota As New FRM_Visualiza_Resumo
             Frm_Envia_Nota.ShowDialog()
+            Frm_Envia_Nota.Dispose()
             ' If restoring the previous user returns False, the function returns False even
             ' though the screen was already shown.
             If VoltaUsuarioLogado() = False Then
@@ -296,6 +297,7 @@ Proximo:
             End If
             Dim FRMControleTablita As New FRM_Controle_Tablita
             FRMControleTablita.ShowDialog()
+            FRMControleTablita.Dispose()
             If VoltaUsuarioLogado() = False Then
                 TelaControleTablita = False
                 Exit Function
