@@ -102,38 +102,50 @@ Partial Module FuncoesDados
 
                     Case "DARUMA DS600"
                         Controle.Open(UsarCLS.ReadConfig("IMPRESSORA CAIXA", "Porta", "COM1", UsarCLS.arqConfig), "")
-                        Controle.Sleep(50)
-                        Controle.WriteString(Chr(27) & "p")
-                        Controle.WriteString(Chr(27) & "p")
-                        Controle.Sleep(50)
-                        Controle.Close()
+                        Try
+                            Controle.Sleep(50)
+                            Controle.WriteString(Chr(27) & "p")
+                            Controle.WriteString(Chr(27) & "p")
+                            Controle.Sleep(50)
+                        Finally
+                            Controle.Close()
+                        End Try
                         Controle.Sleep(500)
 
                     Case "DARUMA DUAL"
                         Controle.Open(UsarCLS.ReadConfig("IMPRESSORA CAIXA", "Porta", "COM1", UsarCLS.arqConfig), "")
-                        Controle.Sleep(50)
-                        Controle.WriteString(Chr(27) & "p")
-                        Controle.WriteString(Chr(27) & "p")
-                        Controle.Sleep(50)
-                        Controle.Close()
+                        Try
+                            Controle.Sleep(50)
+                            Controle.WriteString(Chr(27) & "p")
+                            Controle.WriteString(Chr(27) & "p")
+                            Controle.Sleep(50)
+                        Finally
+                            Controle.Close()
+                        End Try
                         Controle.Sleep(500)
 
                     Case "MECAF 423"
                         Controle.Open(UsarCLS.ReadConfig("IMPRESSORA CAIXA", "Porta", "COM1", UsarCLS.arqConfig), "")
-                        Controle.Sleep(50)
-                        Controle.WriteString(Chr(27) & "&" & Chr(48) & Chr(12) & Chr(48))
-                        Controle.WriteString(Chr(27) & "&" & Chr(48) & Chr(12) & Chr(48))
-                        Controle.Sleep(50)
-                        Controle.Close()
+                        Try
+                            Controle.Sleep(50)
+                            Controle.WriteString(Chr(27) & "&" & Chr(48) & Chr(12) & Chr(48))
+                            Controle.WriteString(Chr(27) & "&" & Chr(48) & Chr(12) & Chr(48))
+                            Controle.Sleep(50)
+                        Finally
+                            Controle.Close()
+                        End Try
                         Controle.Sleep(500)
 
                     Case "EPSON", "MECAF MATRICIAL"
                         Controle.Open(UsarCLS.ReadConfig("IMPRESSORA CAIXA", "Porta", "COM1", UsarCLS.arqConfig), "")
-                        Controle.Sleep(50)
-                        Controle.WriteString(Chr(27) & "p" & Chr(48))
-                        Controle.WriteString(Chr(27) & "p" & Chr(48))
-                        Controle.Sleep(50)
-                        Controle.Close()
+                        Try
+                            Controle.Sleep(50)
+                            Controle.WriteString(Chr(27) & "p" & Chr(48))
+                            Controle.WriteString(Chr(27) & "p" & Chr(48))
+                            Controle.Sleep(50)
+                        Finally
+                            Controle.Close()
+                        End Try
                         Controle.Sleep(500)
 
                     Case "ZPM"
@@ -180,9 +192,12 @@ Partial Module FuncoesDados
                     ' The first write sends 40 spaces, one full pass over two 20-character lines
                     ' as built by PreparaDisplay2. The second write sends the text to the same
                     ' position.
-                    Ferramenta.WriteString(Chr(27) + "P" + Chr(1) + Chr(1) + Space(40))
-                    Ferramenta.WriteString(Chr(27) + "P" + Chr(1) + Chr(1) + Linha1 & Linha2)
-                    Ferramenta.Close()
+                    Try
+                        Ferramenta.WriteString(Chr(27) + "P" + Chr(1) + Chr(1) + Space(40))
+                        Ferramenta.WriteString(Chr(27) + "P" + Chr(1) + Chr(1) + Linha1 & Linha2)
+                    Finally
+                        Ferramenta.Close()
+                    End Try
 
                 Case "GERTEC USB"
 
@@ -199,17 +214,23 @@ Partial Module FuncoesDados
                     System.Windows.Forms.Application.DoEvents()
                     ' Each line goes in its own write with its own position prefix, so the two
                     ' lines are not joined as in the other models.
-                    Ferramenta.WriteString(Chr(12) + Chr(9) + Chr(1) + Chr(1) + Linha1)
-                    Ferramenta.WriteString(Chr(9) + Chr(1) + Chr(2) + Linha2)
-                    Ferramenta.Close()
+                    Try
+                        Ferramenta.WriteString(Chr(12) + Chr(9) + Chr(1) + Chr(1) + Linha1)
+                        Ferramenta.WriteString(Chr(9) + Chr(1) + Chr(2) + Linha2)
+                    Finally
+                        Ferramenta.Close()
+                    End Try
                     System.Windows.Forms.Application.DoEvents()
 
                 Case "ELO"
 
                     Resp = Ferramenta.Open(UsarCLS.Config_Perifericos_Display_Torre_Serial, "baud=9600 parity=8 data=n stop=1")
 
-                    Ferramenta.WriteString(Chr(31) & Chr(17) & Linha1 & Linha2)
-                    Ferramenta.Close()
+                    Try
+                        Ferramenta.WriteString(Chr(31) & Chr(17) & Linha1 & Linha2)
+                    Finally
+                        Ferramenta.Close()
+                    End Try
 
                 Case "BEMATECH VC-10"
                     Bematech_CD_AbrePortaSerial(UsarCLS.Config_Perifericos_Display_Torre_Serial)
