@@ -12,6 +12,17 @@ Public Class PerifericosTests
         Assert.True(GalreVia.GavetaDeDinheiro.AbrirGaveta("COM1"))
     End Sub
 
+    ' A Bematech drawer whose port cannot be opened (the driver stand-in cannot make its port file)
+    ' is not reported as opened; one whose port opens is
+    <Fact>
+    Public Sub GavetaBematechSemPortaNaoAbre()
+        Ambiente.Prepara()
+        File.WriteAllText("C:/Ms/SelleRioNet/sellerionet.ini", "[IMPRESSORA CAIXA]" & vbCrLf & "Modelo=BEMATECH 2500 TH" & vbCrLf)
+        Directory.CreateDirectory("MP2032_COM5.txt")
+        Assert.False(GalreVia.GavetaDeDinheiro.AbrirGaveta("COM5"))
+        Assert.True(GalreVia.GavetaDeDinheiro.AbrirGaveta("COM6"))
+    End Sub
+
     <Fact>
     Public Sub ImpressoraLptRespondeAoEsc()
         Ambiente.Prepara()
