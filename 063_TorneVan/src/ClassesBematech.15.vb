@@ -52,8 +52,12 @@ Partial Public Class ClassesBematech
         'lê os dados da ultima redução 0909 em formato de aliquotas *2
         Retorno = BemaFI32.Bematech_FI_DadosUltimaReducaoCV0909(GTreinicio)
 
-        ' The reply is read by position and needs at least 16 comma-separated fields; a shorter
-        ' reply throws on the index before the return code is checked.
+        If Retorno <> 1 Then
+            MsgBox("Erro ao ler os dados da ultima redução Z do ECF !", MsgBoxStyle.Critical, "ECF")
+            Exit Function
+        End If
+
+        ' The reply is read by position and needs at least 16 comma-separated fields.
         Linhas = GTreinicio.Split(",")
 
         'adaptação para variável
@@ -73,11 +77,6 @@ Partial Public Class ClassesBematech
         Fim = Linhas(13) 'CRZ
         COO = Linhas(14) 'COO
         CupomF = Linhas(15) 'CupomF
-
-        If Retorno <> 1 Then
-            MsgBox("Erro ao ler os dados da ultima redução Z do ECF !", MsgBoxStyle.Critical, "ECF")
-            Exit Function
-        End If
 
         ' ComCLS state lives across calls, so its base and rate arrays are cleared before they are
         ' filled again.
@@ -261,7 +260,7 @@ Partial Public Class ClassesBematech
 
             'Gravando dados para livro fiscal
             'Preparando dados para gravação do Movimento G
-            NUM_CUP_FISC_MODIF = VB
+            NUM_CUP_FISC_MODIF = NComprovante1
 
             Numer = ComCLS.Retorno3
 
@@ -324,7 +323,7 @@ Partial Public Class ClassesBematech
         cmd = cmd & crtTexto(Space(20)) & "," 'Modelo Impressora Fiscal - 4
         cmd = cmd & crtTexto(Trim(SerieECF)) & "," 'Nº Serie ECF - 5
         cmd = cmd & crtTexto(NUM_CUP_FISC_MODIF) & "," 'Nº COO Inicial - 6
-        cmd = cmd & crtTexto(GT) & "," 'Nº do Ultimo Cupom Fiacal - 7
+        cmd = cmd & crtTexto(COO) & "," 'Nº do Ultimo Cupom Fiacal - 7
         cmd = cmd & crtTexto(Space(54)) & "," 'Cupoms Cancelados - 8
         cmd = cmd & crtTexto(NReducoes) & "," 'Numero de Reduções - 9
         cmd = cmd & crtTexto(Space(24)) & "," 'Sequencia de Totalizadores não fiscais - 10
