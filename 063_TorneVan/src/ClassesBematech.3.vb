@@ -69,8 +69,14 @@ Partial Public Class ClassesBematech
             ' Only this call's result is checked below. The result of the MFD call above is
             ' overwritten.
             iRet = ECF.Bematech.BemaFI32.Bematech_FI_DadosUltimaReducao(sLeitura15)
-            ' Fields 0 to 15 are read before iRet is checked. A reply with fewer fields throws,
-            ' lands in the Catch and returns False.
+            ' A result of -1 is handled before any field is read. Otherwise fields 0 to 15 are
+            ' read before iRet is checked, and a reply with fewer fields throws, lands in the
+            ' Catch and returns False.
+            If iRet = -1 Then
+                MsgBox("Seus dados fiscais serão gravados a partir de hoje, lembre-se de mudar a configuração do ECF para efetuar a Z somente pelo software !", MsgBoxStyle.Exclamation, "ECF")
+                BematechChecaDadosUltimaReducao07 = True
+                Exit Function
+            End If
             sRetorno10 = Split(sLeitura15, ",")
             sRetorno13 = sRetorno10(1)
             sRetorno4 = sRetorno10(0)
