@@ -27,7 +27,7 @@ Partial Public Class ClassesBematech
             If Acrescimo Then : TipoAcreDesc = "A" : Else : TipoAcreDesc = "D" : End If
 
             iRet = 0
-            iRet = ECF.Bematech.BemaFI32.Bematech_FIR_FechaConferenciaMesa(TipoAcreDesc, "$", FormatNumber(ValorAcrescimoDesconto, 2))
+            iRet = ECF.Bematech.BemaFI32.Bematech_FIR_FechaConferenciaMesa(TipoAcreDesc, "$", FormatNumber(ValorAcrescimoDesconto, 2, , , TriState.False))
             If iRet <> 1 Then
                 BematechRetornoErro = BematechRetornoECF(True)
                 ' A non-blocking error while closing still reports success.
@@ -82,7 +82,7 @@ SaiImprime:
             ' the price with 2.
             iRet = ECF.Bematech.BemaFI32.Bematech_FIR_CancelaVenda(arzMesa, CodigoProdutoECF, Left$(DescricaoECF, 15), _
                                                             AliquotaECF, FormatNumber(QuantidadeECF, 3), _
-                                                            FormatNumber(PrecoECF, 2), "A", "0")
+                                                            FormatNumber(PrecoECF, 2, , , TriState.False), "A", "0")
             ' BematechRetornoECF is consulted even when iRet is 1, so a non-empty status text also
             ' counts as a failure.
             If iRet <> 1 Or BematechRetornoECF(True) <> "" Then
@@ -125,7 +125,7 @@ SaiImprime:
             iRet = 0
             iRet = ECF.Bematech.BemaFI32.Bematech_FIR_RegistraVenda(arzMesa, CodigoProdutoECF, Left$(DescricaoECF, 15), _
                                                             AliquotaECF, FormatNumber(QuantidadeECF, 3), _
-                                                            FormatNumber(PrecoECF, 2), "A", "0")
+                                                            FormatNumber(PrecoECF, 2, , , TriState.False), "A", "0")
             If iRet <> 1 Or BematechRetornoECF(True) <> "" Then
                 If ErroLeve = True Then
                     BematechImprimeItemECFRestaurante = True
@@ -236,7 +236,7 @@ SaiImprime:
             ' The description is cut to 29 characters here, while table items are cut to 15.
             Dim desc1 As String = Left$(DescricaoECF, 29)
             ' CInt throws if DecimaisECF is not numeric. The catch then logs it and returns False.
-            Dim preco As String = FormatNumber(PrecoECF, CInt(DecimaisECF))
+            Dim preco As String = FormatNumber(PrecoECF, CInt(DecimaisECF), , , TriState.False)
             Dim qtd As String = FormatNumber(QuantidadeECF, CInt(DecimaisECF))
             Dim valdesc As String = ComCLS.FormataCasasDecimais(ValorDescontoECF, 2)
             Dim unid As String = FuncoesGeraisECF.PrimeiroDigitoUP(UnidadeECF)
@@ -251,7 +251,7 @@ SaiImprime:
                     iRet = 0
                     If Configuracoes.Config.MODO_SISTEMA <> Configuracoes.ModoSistema.CXCONF Then
                         iRet = ECF.Bematech.BemaFI32.Bematech_FI_VendeItemDepartamento(CodigoProdutoECF, Left$(DescricaoECF, 29),
-                                                                       AliquotaECF, FormatNumber(PrecoECF, CInt(DecimaisECF)),
+                                                                       AliquotaECF, FormatNumber(PrecoECF, CInt(DecimaisECF), , , TriState.False),
                                                                        FormatNumber(QuantidadeECF, CInt(DecimaisECF)),
                                                                        "0",
                                                                        valdesc, "01", FuncoesGeraisECF.PrimeiroDigitoUP(UnidadeECF))
@@ -320,9 +320,9 @@ SaiImprime:
         Try
             iRet = 0
             If Configuracoes.Config.ValidaVersaoV7_CV0909() Then
-                iRet = ECF.Bematech.BemaFI32.Bematech_FI_Sangria(FormatNumber(ValorECF, 2))
+                iRet = ECF.Bematech.BemaFI32.Bematech_FI_Sangria(FormatNumber(ValorECF, 2, , , TriState.False))
             Else
-                iRet = ECF.Bematech.BemaFI32.Bematech_FI_Sangria(FormatNumber(ValorECF, 2))
+                iRet = ECF.Bematech.BemaFI32.Bematech_FI_Sangria(FormatNumber(ValorECF, 2, , , TriState.False))
             End If
 
             If iRet <> 1 Then
@@ -355,10 +355,10 @@ SaiImprime:
             ' The CV0909 variant of the float top-up is used only when ValidaVersaoV7_CV0909 is
             ' True.
             If Configuracoes.Config.ValidaVersaoV7_CV0909() Then
-                iRet = ECF.Bematech.BemaFI32.Bematech_FI_SuprimentoCV0909(FormatNumber(ValorECF, 2), TipoPagamentoECF)
+                iRet = ECF.Bematech.BemaFI32.Bematech_FI_SuprimentoCV0909(FormatNumber(ValorECF, 2, , , TriState.False), TipoPagamentoECF)
 
             Else
-                iRet = ECF.Bematech.BemaFI32.Bematech_FI_Suprimento(FormatNumber(ValorECF, 2), TipoPagamentoECF)
+                iRet = ECF.Bematech.BemaFI32.Bematech_FI_Suprimento(FormatNumber(ValorECF, 2, , , TriState.False), TipoPagamentoECF)
 
             End If
 
