@@ -83,4 +83,13 @@ Public Class BematechTests
         Assert.Equal(antes(8) + 1, Memoria()(8))
     End Sub
 
+    <Fact>
+    Public Sub SerieDeOutraImpressoraNaoConfere()
+        ' a configured serial that merely contains the printer's one is a different printer
+        Dim serie As String = If(File.Exists("BemaFI32.ecf"), File.ReadAllText("BemaFI32.ecf").Split(" "c)(0), "BE091010100011234567")
+        Dim ok As Boolean = True
+        Assert.NotEmpty(Ambiente.FechandoMensagens(Sub() ok = ecf.BematechChecaSerieECF(serie & "9", "0", True, False)))
+        Assert.False(ok)
+    End Sub
+
 End Class
