@@ -85,7 +85,8 @@ SaiImprime:
                                                             FormatNumber(PrecoECF, 2, , , TriState.False), "A", "0")
             ' BematechRetornoECF is consulted even when iRet is 1, so a non-empty status text also
             ' counts as a failure.
-            If iRet <> 1 Or BematechRetornoECF(True) <> "" Then
+            BematechRetornoErro = BematechRetornoECF(True)
+            If iRet <> 1 Or BematechRetornoErro <> "" Then
                 ' When ErroLeve is set, the error is treated as non-blocking and the item counts
                 ' as cancelled.
                 If ErroLeve = True Then
@@ -126,7 +127,8 @@ SaiImprime:
             iRet = ECF.Bematech.BemaFI32.Bematech_FIR_RegistraVenda(arzMesa, CodigoProdutoECF, Left$(DescricaoECF, 15), _
                                                             AliquotaECF, FormatNumber(QuantidadeECF, 3), _
                                                             FormatNumber(PrecoECF, 2, , , TriState.False), "A", "0")
-            If iRet <> 1 Or BematechRetornoECF(True) <> "" Then
+            BematechRetornoErro = BematechRetornoECF(True)
+            If iRet <> 1 Or BematechRetornoErro <> "" Then
                 If ErroLeve = True Then
                     BematechImprimeItemECFRestaurante = True
                     GoTo SaiImprime
