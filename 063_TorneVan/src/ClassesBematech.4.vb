@@ -475,7 +475,8 @@ Txt:
             ' A close that returns 1 still counts as failed when the error read-back yields any
             ' text; other return codes go on to the retries below. The read-back is called here
             ' only after a return of 1, with display on.
-            If iRet = 1 AndAlso BematechRetornoECF(True) <> "" Then
+            If iRet = 1 Then BematechRetornoErro = BematechRetornoECF(True)
+            If iRet = 1 AndAlso BematechRetornoErro <> "" Then
                 If ErroLeve Then
                     BematechRetornoTexto = Trim(BematechRetornoTexto)
                     bSucesso = True
