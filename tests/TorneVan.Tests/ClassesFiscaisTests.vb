@@ -222,4 +222,13 @@ Public Class ClassesFiscaisTests
         End Try
     End Sub
 
+    ' Elgin, SiTef: the first copy takes as many lines as the first count of the cut list (028
+    ' values), whatever commas the receipt text holds
+    <Fact>
+    Public Sub ElginSeparaVinculadoContaAsLinhasPelaListaDeCorte()
+        Dim separado As String = Nothing
+        Assert.Empty(Ambiente.FechandoMensagens(Sub() separado = New ClassesElgin().SeparaVinculado("2,3", "A" & vbCrLf & "B" & vbCrLf & "C" & vbCrLf & "D" & vbCrLf & "E" & vbCrLf)))
+        Assert.Equal("A" & vbCrLf & "B" & vbCrLf, separado)
+    End Sub
+
 End Class
