@@ -67,15 +67,15 @@ Partial Module ClassesSweda
                 SwedaRetornoErro = SwedaRetornoECF(True)
                 Select Case Trim(iRET)
                     Case "-1"
-                        MsgBox("Falta movimento em um dos arquivos binários", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Config.paf_aplicativo)
+                        MsgBox("Falta movimento em um dos arquivos binários", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Config.paf_aplicativo)
                     Case "-2"
-                        MsgBox("Parâmetro inválido na função", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Config.paf_aplicativo)
+                        MsgBox("Parâmetro inválido na função", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Config.paf_aplicativo)
                     Case "-3"
-                        MsgBox("Não existe movimento", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Config.paf_aplicativo)
+                        MsgBox("Não existe movimento", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Config.paf_aplicativo)
                     Case "-27"
-                        MsgBox("Status do ECF diferente de 6,0,0,0 (ACK, ST1, ST2 e ST3)", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Config.paf_aplicativo)
+                        MsgBox("Status do ECF diferente de 6,0,0,0 (ACK, ST1, ST2 e ST3)", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Config.paf_aplicativo)
                     Case "-30"
-                        MsgBox("Função não implementada no ECF matricial", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Config.paf_aplicativo)
+                        MsgBox("Função não implementada no ECF matricial", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Config.paf_aplicativo)
                 End Select
                 ' Both branches exit; the result is True only when ErroLeve is set.
                 If ErroLeve = True Then
