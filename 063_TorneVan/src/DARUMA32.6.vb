@@ -581,11 +581,11 @@ Partial Module DARUMA32
                 ' Only these five codes get a specific message; any other failure relies on the
                 ' text from DarumaRetornoECF.
                 Select Case Trim(CStr(iRet))
-                    Case "-2" : MsgBox("Parâmetro Inválido!", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Configuracoes.Config.paf_aplicativo)
-                    Case "-100" : MsgBox("Arquivo .MFD Corrompido", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Configuracoes.Config.paf_aplicativo)
-                    Case "-110" : MsgBox("Período sem movimento", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Configuracoes.Config.paf_aplicativo)
-                    Case "-109" : MsgBox("Data final é maior que a data do movimento da última Redução Z emitida", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Configuracoes.Config.paf_aplicativo)
-                    Case "-108" : MsgBox("Data inicial e data final é menor que o 1º documento emitido", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Configuracoes.Config.paf_aplicativo)
+                    Case "-2" : MsgBox("Parâmetro Inválido!", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Configuracoes.Config.paf_aplicativo)
+                    Case "-100" : MsgBox("Arquivo .MFD Corrompido", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Configuracoes.Config.paf_aplicativo)
+                    Case "-110" : MsgBox("Período sem movimento", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Configuracoes.Config.paf_aplicativo)
+                    Case "-109" : MsgBox("Data final é maior que a data do movimento da última Redução Z emitida", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Configuracoes.Config.paf_aplicativo)
+                    Case "-108" : MsgBox("Data inicial e data final é menor que o 1º documento emitido", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Configuracoes.Config.paf_aplicativo)
                 End Select
 
                 If ErroLeve Then
