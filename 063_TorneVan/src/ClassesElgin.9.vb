@@ -55,10 +55,10 @@ Partial Public Class ClassesElgin
             End If
             For X As Integer = 1 To 22
                 If X > 16 OrElse ComCLS.Aliquota(X).Tipo = "T" Then
-                    vLiquido = CDbl2(vLiquido) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 308), ",", ""), inicio, 14)))
+                    vLiquido = CDbl2(vLiquido) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 314), ",", ""), inicio, 14)))
                 End If
                 If Not TemVB Then
-                    vBrutoDF = CDbl2(vBrutoDF) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 308), ",", ""), inicio, 14)))
+                    vBrutoDF = CDbl2(vBrutoDF) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 314), ",", ""), inicio, 14)))
                 End If
                 inicio = inicio + 14
             Next
