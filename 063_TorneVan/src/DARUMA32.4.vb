@@ -214,7 +214,8 @@ Partial Module DARUMA32
 
             ' ValorBruto is passed ByVal, so this value reaches only the insert below.
             ' strCRZUltimaReducao receives the T-type total through the ByRef argument.
-            ValorBruto = DarumaValorBrutoECF(strDadosUltimaReducao, TemVB, strCRZUltimaReducao)
+            Dim ValorBrutoECF As String = DarumaValorBrutoECF(strDadosUltimaReducao, TemVB, strCRZUltimaReducao)
+            If TemVB = False Then ValorBruto = ValorBrutoECF
 
             i = 1
             j = 1
