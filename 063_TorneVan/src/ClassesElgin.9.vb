@@ -158,7 +158,8 @@ Partial Public Class ClassesElgin
                 ComCLS.CalculoBase(i).Valor = ComCLS.VirgulaColoca(ComCLS.SomenteNumeros(Mid(Mid(strValorBruto, 335, 224), (i - 1) * 14 + 1, 14)))
                 idxStr += 5
             Next
-            ValorBruto = ElginValorBrutoECF(strValorBruto, TemVB, ValAcDec)
+            Dim ValorBrutoECF As String = ElginValorBrutoECF(strValorBruto, TemVB, ValAcDec)
+            If Not TemVB Then ValorBruto = ValorBrutoECF
             For i As Integer = 0 To 27
                 reducao = CDbl2(reducao) + CDbl2(ComCLS.VirgulaColoca(Mid(Mid(strValorBruto, 740, 392), i * 14 + 1, 14)))
             Next
