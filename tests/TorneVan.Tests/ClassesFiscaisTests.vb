@@ -231,4 +231,14 @@ Public Class ClassesFiscaisTests
         Assert.Equal("A" & vbCrLf & "B" & vbCrLf, separado)
     End Sub
 
+    ' The gross of the last Z counts all 22 totalizers from position 335, the 22nd
+    ' (at 635, after six separating commas) too
+    <Fact>
+    Public Sub ValorBrutoDaUltimaZContaO22oTotalizador()
+        Dim r = (Space(334) & New String("0"c, 224) & "," & String.Join(",", Enumerable.Repeat(New String("0"c, 14), 5)) & ",00000000012345,").PadRight(1278)
+        Assert.Equal(123.45, CDbl(ecf.ValorBrutoECF("SWEDA MFD", r)), 2)
+        Assert.Equal(123.45, CDbl(ecf.ValorBrutoECF("ELGIN LOGGER", r)), 2)
+        Assert.Equal(123.45, CDbl(ecf.ValorBrutoECF("BEMATECH MP4200", r)), 2)
+    End Sub
+
 End Class
