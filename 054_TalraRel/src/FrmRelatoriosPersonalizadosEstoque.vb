@@ -108,7 +108,7 @@ Public Class FrmRelatoriosPersonalizadosEstoque
     ''' page.
     ''' </summary>
     Public Sub Link_CreateInnerPageHeaderArea(ByVal sender As Object, ByVal e As DevExpress.XtraPrinting.CreateAreaEventArgs)
-        CreatePageHeader(e.Graph, "Vendas de Produtos", Figura, Color.Black)
+        CreatePageHeader(e.Graph, "Estoque de Produtos", Figura, Color.Black)
         CreatePageFooter(e.Graph)
     End Sub
 
@@ -188,10 +188,10 @@ Public Class FrmRelatoriosPersonalizadosEstoque
 
         ' intCont is never assigned and stays 0, so the loop covers every row.
         For intCont2 = intCont To GridView5.RowCount - 1
-            ' A row whose display text reads "Checked" is set to False, and every other row is set
+            ' A row whose display text reads "Checked" stays True, and every other row is set
             ' to True.
             If GridView5.GetRowCellDisplayText(intCont2, "Marcar") = "Checked" Then
-                GridView5.SetRowCellValue(intCont2, "Marcar", False)
+                GridView5.SetRowCellValue(intCont2, "Marcar", True)
             Else
                 GridView5.SetRowCellValue(intCont2, "Marcar", True)
             End If
