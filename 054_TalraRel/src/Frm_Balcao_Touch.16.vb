@@ -268,8 +268,9 @@ Partial Public Class Frm_Balcao_Touch
         Try
 
             ' Mais Vendido has no subgroup name, so the selection is set to Nullo and the products
-            ' load from that value. Unlike the group buttons, IndexProduto is not reset here.
+            ' load from that value. As with the group buttons, IndexProduto starts from the first.
             txtSubgrupoSelect.Text = Nullo
+            IndexProduto = 0
 
             If Config.Config_Vendas_Usar_Observacoes_Por_Subgrupo Then
                 ' Restarts the observation list from its first entry before loading the most-sold
