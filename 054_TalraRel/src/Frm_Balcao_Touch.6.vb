@@ -508,8 +508,8 @@ Partial Public Class Frm_Balcao_Touch
 
             ' The mesa is released only when its field holds a number above zero.
             If C_dblCampo(txtMesa.Text) > 0 Then
-                EmBranco(txtMesa)
                 ComCLS.StatusNumeroDelete(strCon, txtMesa.Text, Config.TerminalNumero, ComCLS.FrmVenda, False, False)
+                EmBranco(txtMesa)
             End If
             FrmEvento()
 
