@@ -31,10 +31,10 @@ Partial Public Class Frm_Balcao_Touch
 
             If Not ClassesMisterChefNet.Configuracoes.Config.Config_Controle_Contabilizar_Ticket_Medio_Produto Then
                 ' Covers mode: the average is the sales of non-composition items on this register
-                ' divided by the covers recorded for this register. When no cover rows exist the
-                ' divisor is NULL and ISNULL gives 0.
+                ' divided by the covers recorded for this register. When no cover rows exist, or
+                ' they hold zero people, the divisor is NULL and ISNULL gives 0.
                 qdr = "SELECT ISNULL((SELECT SUM([Número Pessoas]) FROM [Caixa Local] Where [Nº Caixa] = " & Util.Numero.banco(ClassesMisterChefNet.Configuracoes.Config.CaixaNumero) & "), 0) 'Pessoas', "
-                qdr = qdr & "ISNULL(SUM(R.Quantidade * R.[Preço]) / (SELECT SUM([Número Pessoas]) FROM [Caixa Local] Where [Nº Caixa] = " & Util.Numero.banco(ClassesMisterChefNet.Configuracoes.Config.CaixaNumero) & "), 0) 'Valor TM' "
+                qdr = qdr & "ISNULL(SUM(R.Quantidade * R.[Preço]) / NULLIF((SELECT SUM([Número Pessoas]) FROM [Caixa Local] Where [Nº Caixa] = " & Util.Numero.banco(ClassesMisterChefNet.Configuracoes.Config.CaixaNumero) & "), 0), 0) 'Valor TM' "
                 qdr = qdr & "FROM [Produto Local] R "
                 qdr = qdr & "WHERE R.[Composição] = 0 And"
                 qdr = qdr & "[Nº Caixa] = " & Util.Numero.banco(ClassesMisterChefNet.Configuracoes.Config.CaixaNumero)
