@@ -111,6 +111,7 @@ Partial Public Class Frm_Balcao_Touch
     ''' </summary>
     Private Function FrmConferencia() As Boolean
         FrmConferencia = False
+        Dim contaGravada As Boolean = False
         Try
             If Config.Config_Conta_NaoPermitir_Fechamento_F4 Then
                 MsgBox("Não permitido !", MsgBoxStyle.Exclamation, Config.paf_nome)
@@ -262,6 +263,7 @@ Nopers:
                 Call apagaConta()
                 Exit Function
             End If
+            contaGravada = True
 
             ' COO/CER numbers are updated only on the fiscal-printer path. LanPed, FastFood and
             ' report-printer setups skip it.
@@ -395,10 +397,12 @@ Nopers:
             End If
 
             ' Clears the screen only after every print step has passed.
+            contaGravada = False
             FrmErase(False)
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
+            If contaGravada Then Call apagaConta()
         End Try
 
     End Function
