@@ -118,6 +118,35 @@ Public Class VisualizaTests
         Assert.Equal(5D * caixas, CDec(pessoas))
     End Sub
 
+    ' Online sales: when the last open sale has ended, the rebuilt terminal list is empty and
+    ' the next refresh clears the terminal still chosen and its total
+    <Fact>
+    Public Sub VendasOnLineLimpaAVendaEncerrada()
+        Dim antes = ComCLS.FrmVenda
+        ComCLS.FrmVenda = "Balcão"
+        Dim terminal As String = Nothing, total As String = Nothing
+        Try
+            Dim mensagens = Tela.Abre(Of FRM_Visualiza_Vendas_OnLine)(
+                Sub()
+                    Dim f As New FRM_Visualiza_Vendas_OnLine
+                    f.ShowDialog()
+                End Sub,
+                Sub(t)
+                    CType(Membro(t, "Timer1"), Timer).Enabled = False
+                    CType(Membro(t, "ListViewMapaTerminais"), ListView).Items.Clear()
+                    CType(Membro(t, "txtTerminal"), Control).Text = "57"
+                    CType(Membro(t, "txtTotalProdutos"), Control).Text = "12,50"
+                    t.GetType().GetMethod("Timer2_Tick", Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                    terminal = CType(Membro(t, "txtTerminal"), Control).Text
+                    total = CType(Membro(t, "txtTotalProdutos"), Control).Text
+                End Sub)
+            Assert.True(terminal = "", terminal & ": " & String.Join(" / ", mensagens))
+            Assert.NotEqual("12,50", total)
+        Finally
+            ComCLS.FrmVenda = antes
+        End Try
+    End Sub
+
     ' the screen's grid once it has rows, or after 20 s
     Private Shared Function GradeComLinhas(ByVal t As Object) As DevExpress.XtraGrid.Views.Grid.GridView
         Dim grade = CType(Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
