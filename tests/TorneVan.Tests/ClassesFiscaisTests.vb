@@ -241,4 +241,35 @@ Public Class ClassesFiscaisTests
         Assert.Equal(123.45, CDbl(ecf.ValorBrutoECF("BEMATECH MP4200", r)), 2)
     End Sub
 
+    ' A model name no case knows is refused, not reported as read or done
+    <Fact>
+    Public Sub ModeloDesconhecidoRecusado()
+        Const Outro As String = "MODELO DESCONHECIDO"
+        Assert.False(ecf.ChecaCCFECF(Outro, True))
+        Assert.False(ecf.OperacoesNaoFiscalNumeroECF(Outro, True))
+        Assert.False(ecf.CreditoDebitoNumeroECF(Outro, True))
+        Assert.False(ecf.RelatorioGerencialNumeroECF(Outro, True))
+        Assert.False(ecf.UltimoItemVendidoECF(Outro))
+        Assert.False(ecf.ValidaDiaECF(Outro))
+        Assert.False(ecf.PeriodoInicializaECF(Outro, "0", False))
+        Assert.False(ecf.ChecaCERECF(Outro, "X", True))
+        Assert.False(ecf.RetornaDadosUltimaZ(Outro, "1"))
+        Assert.Equal("", ecf.FormaAliquotaECF(Outro, "18,00", "T"))
+    End Sub
+
+    ' Without the till's log (comTempECF off) a printed receipt is reported done
+    <Fact>
+    Public Sub RecebimentoSemLogConcluido()
+        Assert.True(ecf.LogECF(Modelo, False, "5,00", "", Config.ConexaoDados, "", "1", "1", "1"))
+    End Sub
+
+    ' The printer's rates: each listed once among the valid ones, the preparation reported done
+    <Fact>
+    Public Sub AliquotasPreparadasUmaVezCada()
+        Dim ok As Boolean
+        Assert.Empty(Ambiente.FechandoMensagens(Sub() ok = ecf.PreparaAliquotaECF(Modelo, "1800,1200", "SP", False, "", Config.ConexaoDados, "", "1", "1", "1")))
+        Assert.True(ok)
+        Assert.Equal({"18,00", "12,00"}, ecf.ComCLS.ListaAliquotasValidasECF)
+    End Sub
+
 End Class
