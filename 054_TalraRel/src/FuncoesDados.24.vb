@@ -209,6 +209,8 @@ Partial Public Module FuncoesDados
             Config.TemWEB = WEB
 
             If TrocaLojaPadrao() = False Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 Return False
             End If
 
@@ -217,10 +219,13 @@ Partial Public Module FuncoesDados
             Tela.Dispose()
 
             If TrocaLojaPadrao() = False Then
+                VoltaTemOriginalWEB()
+                VoltaUsuarioLogado()
                 Return False
             End If
 
             If VoltaTemOriginalWEB() = False Then
+                VoltaUsuarioLogado()
                 Return False
             End If
 
