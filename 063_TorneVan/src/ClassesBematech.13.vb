@@ -87,13 +87,13 @@ Partial Public Class ClassesBematech
                 ' Slots 17 to 22 always count toward the net total. Slots 1 to 16 count only when
                 ' the matching ComCLS.Aliquota entry has Tipo "T".
                 If X > 16 OrElse ComCLS.Aliquota(X).Tipo = "T" Then
-                    ' Commas are removed from the 308-character block first. The result is then
+                    ' Commas are removed from the 314-character block first. The result is then
                     ' read as consecutive 14-character fields: slot 1 starts at 1, slot 2 at 15,
                     ' slot 22 at 295.
-                    vLiquido = CDbl2(vLiquido) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 308), ",", ""), inicio, 14)))
+                    vLiquido = CDbl2(vLiquido) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 314), ",", ""), inicio, 14)))
                 End If
                 If Not TemVB Then
-                    vBrutoDF = CDbl2(vBrutoDF) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 308), ",", ""), inicio, 14)))
+                    vBrutoDF = CDbl2(vBrutoDF) + CDbl2(ComCLS.VirgulaColoca(Mid(Replace(Mid(strDadosUltimaReducao, 335, 314), ",", ""), inicio, 14)))
                 End If
                 inicio = inicio + 14
             Next
