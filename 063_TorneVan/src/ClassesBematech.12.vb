@@ -419,11 +419,13 @@ Partial Public Class ClassesBematech
             End If
             '
             'Ver 1.0.31
+            Dim ValorBrutoECF As String
             If Not confVersao Then
-                ValorBruto = BematechValorBrutoECF(strValorBruto, TemVB, ValAcDec)
+                ValorBrutoECF = BematechValorBrutoECF(strValorBruto, TemVB, ValAcDec)
             Else
-                ValorBruto = BematechValorBrutoECFCV0909(strValorAdicional, TemVB, ValAcDec)
+                ValorBrutoECF = BematechValorBrutoECFCV0909(strValorAdicional, TemVB, ValAcDec)
             End If
+            If Not TemVB Then ValorBruto = ValorBrutoECF
             'Fim Ver 1.0.31
             '
             idxStr = 1
