@@ -199,9 +199,10 @@ Partial Module ClassesEpson
 
                 ' This call must stay after the rate loop, because it reads
                 ' ComCLS.Aliquota(n).Tipo. It must also stay before the "?" replacement below, so
-                ' it parses the raw buffer. It overwrites the ValorBruto argument with the gross
-                ' figure, and fills oArzFilial (ByRef) with the net figure.
-                ValorBruto = EpsonValorBrutoECF(sbRetn, TemVB, oArzFilial)
+                ' it parses the raw buffer. Without TemVB it overwrites the ValorBruto argument with the
+                ' gross figure, and it fills oArzFilial (ByRef) with the net figure.
+                Dim ValorBrutoECF As String = EpsonValorBrutoECF(sbRetn, TemVB, oArzFilial)
+                If Not TemVB Then ValorBruto = ValorBrutoECF
 
                 conta = 1
                 Loop1 = 1
