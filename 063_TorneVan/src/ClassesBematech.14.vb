@@ -154,7 +154,7 @@ Partial Public Class ClassesBematech
 
         Try
 
-            BemaFI32.Bematech_FI_AcionaGuilhotinaMFD(0)
+            Return BemaFI32.Bematech_FI_AcionaGuilhotinaMFD(0) = 1
 
         Catch ex As Exception
 
