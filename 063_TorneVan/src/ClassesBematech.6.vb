@@ -403,6 +403,7 @@ Partial Public Class ClassesBematech
                             Next
                             ' An empty chunk means the file is exhausted for this copy.
                             If LinhaArqDiscadoTXTTEF = "" Then
+                                If Not ArquivoTEFGer.EndOfStream And LinhasPularPós < 10 Then Continue Do
                                 Exit Do
                             End If
 
