@@ -335,7 +335,8 @@ Partial Public Class ClassesBematech
                                 Next
 
                                 ' Blank lines are never added, so a chunk of only blank lines also
-                                ' comes out empty and ends this copy.
+                                ' comes out empty; it ends this copy only at the end of the file.
+                                If RetImpres1 = "" And Not arqReadIni1.EndOfStream And EstouraPilha < 10 Then Continue Do
                                 If RetImpres1 = "" Then Exit Do
 
                                 If Bematech_FI_RelatorioGerencial(RetImpres1) <> 1 Then
