@@ -285,6 +285,7 @@ Partial Public Class ClassesElgin
                                     ' Nothing, so the Do Until condition never ends the loop; an
                                     ' empty chunk at end of file is the only exit.
                                     If SalvArqGer1 = "" Then
+                                        If Not reader.EndOfStream And qtd < 10 Then Continue Do
                                         Exit Do
                                     End If
                                     If Not DeclaracoesElgin.Elgin_RelatorioGerencial(SalvArqGer1) = 1 Then
