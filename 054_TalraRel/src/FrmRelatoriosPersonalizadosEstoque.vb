@@ -188,13 +188,7 @@ Public Class FrmRelatoriosPersonalizadosEstoque
 
         ' intCont is never assigned and stays 0, so the loop covers every row.
         For intCont2 = intCont To GridView5.RowCount - 1
-            ' A row whose display text reads "Checked" stays True, and every other row is set
-            ' to True.
-            If GridView5.GetRowCellDisplayText(intCont2, "Marcar") = "Checked" Then
-                GridView5.SetRowCellValue(intCont2, "Marcar", True)
-            Else
-                GridView5.SetRowCellValue(intCont2, "Marcar", True)
-            End If
+            GridView5.SetRowCellValue(intCont2, "Marcar", True)
         Next
 
     End Sub
