@@ -264,9 +264,8 @@ Partial Public Class FRM_Relatorio_Analise_Produto
             PrintableComponentLink.CreateDocument()
             PrintableComponentLink.ShowPreviewDialog()
 
-            Dim SistemaImpressao As DevExpress.XtraPrinting.PrintingSystem = PrintableComponentLink.PrintingSystem
+            PrintableComponentLink.PrintingSystem.Dispose()
             PrintableComponentLink.Dispose()
-            If SistemaImpressao IsNot Nothing Then SistemaImpressao.Dispose()
 
             Return True
         Catch ex As Exception
