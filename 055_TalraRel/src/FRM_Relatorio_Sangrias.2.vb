@@ -421,7 +421,6 @@ Partial Public Class FRM_Relatorio_Sangrias
             ' Show the document's print preview.
             PrintableComponentLink1.ShowPreviewDialog()
 
-            RemoveHandler PrintableComponentLink1.CreatePageHeaderArea, AddressOf Link_CreatePageHeaderArea
             PrintableComponentLink1.PrintingSystem.Dispose()
             PrintableComponentLink1.Dispose()
 
