@@ -202,8 +202,6 @@ Public Class FRM_Visualiza_Resumo
                             ' workstation that fails adds no rows and the loop moves on to the
                             ' next one.
                             DataReader2 = cmd2.ExecuteReader()
-
-                            ConnectionDB2.Close()
                         Catch ex As Exception
                         Finally
                             ConnectionDB2.Close()
