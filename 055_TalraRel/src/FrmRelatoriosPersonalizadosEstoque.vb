@@ -192,14 +192,8 @@ Public Class FrmRelatoriosPersonalizadosEstoque
     Private Sub btMarcarTodos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btMarcarTodos.Click
         Dim i As Integer
         For i = 0 To GridView5.RowCount - 1
-            ' Each row is marked on its own. A row whose display text is "Checked" stays marked,
-            ' and any other row, including an unset one, is marked. A mixed list therefore ends
-            ' all marked.
-            If GridView5.GetRowCellDisplayText(i, "Marcar") = "Checked" Then
-                GridView5.SetRowCellValue(i, "Marcar", True)
-            Else
-                GridView5.SetRowCellValue(i, "Marcar", True)
-            End If
+            ' Every row is marked, whatever it held, so a mixed list ends all marked.
+            GridView5.SetRowCellValue(i, "Marcar", True)
         Next
     End Sub
 
