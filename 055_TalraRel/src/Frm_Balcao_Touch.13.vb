@@ -509,10 +509,8 @@ ProximoRegistro:
                     Exit While
                 End If
             End While
-            ' Closes the reader and connection left from the last pass of the outer loop.
-            If Not dr.IsClosed Then dr.Close()
-            If connection.State = ConnectionState.Open Then connection.Close()
         Finally
+            ' Closes the reader and connection left from the last pass of the outer loop.
             If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
             If connection IsNot Nothing Then connection.Close()
         End Try
