@@ -286,10 +286,6 @@ Partial Module FuncoesDados
                 End If
 
             End If
-            ' The connection is closed here on success and in Finally on every other path.
-            If local_conexao.State = ConnectionState.Open Then
-                local_conexao.Close()
-            End If
             PropertyNumeroLista = True
         Catch ex As Exception
             MsgBox(ex.Message)
