@@ -425,7 +425,7 @@ Partial Module FuncoesDados
             End If
 
             If UsarCLS.ChecaDireitoAcesso("CADASTRO DE COMPOSIÇÕES", UsarCLS.ConfigUsuarioCodigo, "", 0, 0, 0, 1) = False Then
-                MsgBox("Acesso negado!", MsgBoxStyle.Information, UsarCLS.paf_nome)
+                MontaMsgBox("Acesso negado!", 3, UsarCLS.paf_nome)
                 VoltaUsuarioLogado()
                 Exit Function
             End If
