@@ -21,7 +21,6 @@ Public Class FRM_Teclado_Input_Padrao
     Private Function Pageload() As Boolean
         Pageload = False
         Try
-            Fechando = False
             Timer1.Enabled = True
             ' Cleared first so a value left by an earlier dialog is not returned when this one
             ' closes without an entry.
