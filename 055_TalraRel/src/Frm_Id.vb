@@ -237,12 +237,6 @@ Partial Public Class Frm_Id
         Next
 
         If bRet Then
-            ' Removing from the last selected row down keeps the remaining indexes valid as the
-            ' selection shrinks.
-            For i = Me.listSearchDB.SelectedItems.Count - 1 To 0 Step -1
-                Me.listSearchDB.SelectedItems(i).Remove()
-            Next
-
             MessageBox.Show("Remove data success!")
         Else
             DisplayErrorMsg(Ret)
