@@ -418,7 +418,6 @@ Partial Module FuncoesDados
                 End If
             End While
             DR.Close()
-            Conexao.Close()
             SelecionaTipoDesconto = True
         Catch ex As Exception
             MsgBox(ex.Message)
