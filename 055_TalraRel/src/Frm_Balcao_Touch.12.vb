@@ -455,8 +455,6 @@ Partial Public Class Frm_Balcao_Touch
                     Exit Do
                 End If
             Loop
-            If dr.IsClosed = False Then dr.Close()
-            If cn.State = ConnectionState.Open Then cn.Close()
 
             CarregaObservação = True
 
