@@ -114,7 +114,6 @@ Public Class FRM_Visualiza_Vendas_OnLine
                 End If
             End While
             DR.Close()
-            conexao_sql.Close()
             End Using
             facesrv_res = True
         Catch ex As Exception
