@@ -90,7 +90,6 @@ Public Class FRM_Visualiza_Promotores
                         Try
                             ConInsertVisualizaProdutosVendidos.Open()
                             drInsertVisualizaProdutosVendidos = cmInsertVisualizaProdutosVendidos.ExecuteReader()
-                            ConInsertVisualizaProdutosVendidos.Close()
                         Catch ex As Exception
                         Finally
                             ConInsertVisualizaProdutosVendidos.Dispose()
