@@ -201,9 +201,8 @@ Public Class FRM_RelatorioProdutoAcompanhamento
             MyImprimeGrafico.PrintingSystem.ShowMarginsWarning = False
             MyImprimeGrafico.CreateDocument()
             MyImprimeGrafico.ShowPreviewDialog()
-            Dim SistemaImpressao As IDisposable = MyImprimeGrafico.PrintingSystem
+            MyImprimeGrafico.PrintingSystem.Dispose()
             MyImprimeGrafico.Dispose()
-            SistemaImpressao.Dispose()
             PrintRelatorio = True
         Catch Ex As Exception
             UsarCLS.MontaMsgErro(Ex.Message, True)
