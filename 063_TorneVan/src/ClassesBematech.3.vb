@@ -73,6 +73,7 @@ Partial Public Class ClassesBematech
             ' read before iRet is checked, and a reply with fewer fields throws, lands in the
             ' Catch and returns False.
             If iRet = -1 Then
+                ' Returning True lets the caller continue with no book entry written.
                 MsgBox("Seus dados fiscais serão gravados a partir de hoje, lembre-se de mudar a configuração do ECF para efetuar a Z somente pelo software !", MsgBoxStyle.Exclamation, "ECF")
                 BematechChecaDadosUltimaReducao07 = True
                 Exit Function
@@ -109,11 +110,6 @@ Partial Public Class ClassesBematech
 
                 'Data
                 sLeitura03 = sRetorno1.Substring(0, 2) & "/" & sRetorno1.Substring(2, 2) & "/" & sRetorno1.Substring(4, 2)
-            ElseIf iRet = -1 Then
-                ' Returning True lets the caller continue with no book entry written.
-                MsgBox("Seus dados fiscais serão gravados a partir de hoje, lembre-se de mudar a configuração do ECF para efetuar a Z somente pelo software !", MsgBoxStyle.Exclamation, "ECF")
-                BematechChecaDadosUltimaReducao07 = True
-                Exit Function
             Else
                 MsgBox("Erro ao executar leitura de dados da última redução, lembre-se de mudar a configuração do ECF para efetuar a Z somente pelo software !", MsgBoxStyle.Exclamation, "ECF")
                 BematechChecaDadosUltimaReducao07 = False
