@@ -401,7 +401,7 @@ Partial Public Class ClassesBematech
                                     Exit For
                                 End If
                             Next
-                            ' An empty chunk means the file is exhausted for this copy.
+                            ' An empty chunk ends this copy only at the end of the file.
                             If LinhaArqDiscadoTXTTEF = "" Then
                                 If Not ArquivoTEFGer.EndOfStream And LinhasPularPós < 10 Then Continue Do
                                 Exit Do
