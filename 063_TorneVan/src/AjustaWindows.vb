@@ -62,21 +62,21 @@ Public Class AjustaWindows
         key = "SYSTEM\CurrentControlSet\Control\TimeZoneInformation"
         regKeyLocalMachineTimeZoneInformation = regKeyLocalMachine.OpenSubKey(key, True)
         Try
-        ' Create subkeys if not exists
-        regKeyLocalMachineTimeZoneInformation.CreateSubKey("DynamicDaylightTimeDisabled").Close()
-        regKeyLocalMachineTimeZoneInformation.CreateSubKey("DisableAutoDaylightTimeSet").Close()
-        regKeyLocalMachineW32Time = regKeyLocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\W32Time\Parameters", True)
-        ' With daylight saving on, both disable flags are 0 and W32Time is set to NoSync so time
-        ' sync does not move the clock; off sets the flags to 1 and restores NTP.
-        If (flgAtiva) Then
-            regKeyLocalMachineTimeZoneInformation.SetValue("DynamicDaylightTimeDisabled", CType(0, Integer))
-            regKeyLocalMachineTimeZoneInformation.SetValue("DisableAutoDaylightTimeSet", CType(0, Integer))
-            regKeyLocalMachineW32Time.SetValue("Type", "NoSync")
-        Else
-            regKeyLocalMachineTimeZoneInformation.SetValue("DynamicDaylightTimeDisabled", CType(1, Integer))
-            regKeyLocalMachineTimeZoneInformation.SetValue("DisableAutoDaylightTimeSet", CType(1, Integer))
-            regKeyLocalMachineW32Time.SetValue("Type", "NTP")
-        End If
+            ' Create subkeys if not exists
+            regKeyLocalMachineTimeZoneInformation.CreateSubKey("DynamicDaylightTimeDisabled").Close()
+            regKeyLocalMachineTimeZoneInformation.CreateSubKey("DisableAutoDaylightTimeSet").Close()
+            regKeyLocalMachineW32Time = regKeyLocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\W32Time\Parameters", True)
+            ' With daylight saving on, both disable flags are 0 and W32Time is set to NoSync so time
+            ' sync does not move the clock; off sets the flags to 1 and restores NTP.
+            If (flgAtiva) Then
+                regKeyLocalMachineTimeZoneInformation.SetValue("DynamicDaylightTimeDisabled", CType(0, Integer))
+                regKeyLocalMachineTimeZoneInformation.SetValue("DisableAutoDaylightTimeSet", CType(0, Integer))
+                regKeyLocalMachineW32Time.SetValue("Type", "NoSync")
+            Else
+                regKeyLocalMachineTimeZoneInformation.SetValue("DynamicDaylightTimeDisabled", CType(1, Integer))
+                regKeyLocalMachineTimeZoneInformation.SetValue("DisableAutoDaylightTimeSet", CType(1, Integer))
+                regKeyLocalMachineW32Time.SetValue("Type", "NTP")
+            End If
         Finally
             If regKeyLocalMachineW32Time IsNot Nothing Then regKeyLocalMachineW32Time.Close()
             If regKeyLocalMachineTimeZoneInformation IsNot Nothing Then regKeyLocalMachineTimeZoneInformation.Close()
