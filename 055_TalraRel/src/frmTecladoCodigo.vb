@@ -122,7 +122,7 @@ Public Class frmTecladoCodigo
             MsgBox(ex.Message)
             teclado.setOk(False)
             teclado.setCodigo("")
-            If Not Me.IsDisposed Then Me.Show()
+            Me.Show()
         End Try
     End Sub
 
