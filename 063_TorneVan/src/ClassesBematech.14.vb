@@ -336,14 +336,14 @@ Partial Public Class ClassesBematech
                 Flags = Flags - 128    ' Bit 7 - Memória fiscal lotada 
             End If
             If Flags >= 64 Then
-                Flags = Flags - 64
+                Flags = Flags - 64    ' Bit 6 - Não utilizado
             End If
             If Flags >= 32 Then
                 strResultado = strResultado & "Permite o cancelamento do cupom" & vbCr
                 Flags = Flags - 32    ' Bit 5 - Permite o cancelamento do cupom 
             End If
             If Flags >= 16 Then
-                Flags = Flags - 16
+                Flags = Flags - 16    ' Bit 4 - Não utilizado
             End If
             If Flags >= 8 Then
                 strResultado = strResultado & "Já houve redução 'Z' no dia" & vbCr
