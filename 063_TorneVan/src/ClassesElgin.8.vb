@@ -163,8 +163,7 @@ Partial Public Class ClassesElgin
     End Function
     Public Function ElginVerificaJaHouveReducaoZNoDia() As Boolean
         Dim flags As Short
-        Dim rc = Elgin_FlagsFiscais(flags)
-        iRET = rc
+        iRET = Elgin_FlagsFiscais(flags)
         If Not ElginTrataErro(True) Then Throw New InvalidOperationException("Elgin: " & ElginRetornoErro)
         Dim f As BematechFlagsFiscais = flags
         Return f.HasFlag(BematechFlagsFiscais.JaHouveReducaoZNoDia)
