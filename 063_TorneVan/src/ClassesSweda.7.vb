@@ -306,8 +306,6 @@ PROX1:
                             Select Case (vx)
                                 Case 1
                                     textoVia = textoVia & vbCrLf & msgx & vbCrLf
-                                Case 10
-                                    textoVia = textoVia & msgx & vbCrLf
                                 Case Else
                                     textoVia = textoVia & msgx & vbCrLf
                             End Select
