@@ -286,8 +286,6 @@ hot:
                                     Select Case vez
                                         Case 1
                                             strLinhaTEFHot &= vbCrLf & linhaHot & vbCrLf
-                                        Case 10
-                                            strLinhaTEFHot &= linhaHot & vbCrLf
                                         Case Else
                                             strLinhaTEFHot &= linhaHot & vbCrLf
                                     End Select
