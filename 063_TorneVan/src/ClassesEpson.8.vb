@@ -709,13 +709,8 @@ fim:
 
             If iRET <> 0 Then
                 EpsonRetornoErro = EpsonRetornoECF(True)
-                If ErroLeve Then
-                    retornoFun = False
-                    GoTo Fim
-                Else
-                    retornoFun = False
-                    GoTo Fim
-                End If
+                retornoFun = False
+                GoTo Fim
             End If
 
             ' A zero return is not taken alone as success; the error text is also checked for
