@@ -303,8 +303,6 @@ Partial Public Class ClassesFiscais
                     End If
                 End While
 
-            Catch ex As Exception
-                Throw
             Finally
                 rd.Close()
                 cnn.Close()
