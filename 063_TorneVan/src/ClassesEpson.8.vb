@@ -104,8 +104,6 @@ InicioRG:
                 End If
             End If
 
-            st.Close()
-
             retornoFun = True
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex)
