@@ -163,17 +163,6 @@ Fin:
                 End If
             Next
 
-            If iRET <> 0 Then
-                EpsonRetornoErro = EpsonRetornoECF(True)
-                If ErroLeve Then
-                    retornoFun = True
-                    GoTo Fin
-                Else
-                    retornoFun = False
-                    GoTo Fin
-                End If
-            End If
-
             EpsonRetornoTexto = Trim(EpsonRetornoTexto)
             retornoFun = True
 
@@ -214,18 +203,6 @@ Fin:
                 End If
 
             Next
-
-            If iRET <> 0 Then
-
-                EpsonRetornoErro = EpsonRetornoECF(True)
-                If ErroLeve Then
-                    retornoFun = True
-                    GoTo Fin
-                Else
-                    retornoFun = False
-                    GoTo Fin
-                End If
-            End If
 
             EpsonRetornoTexto = Trim(EpsonRetornoTexto)
             retornoFun = True
