@@ -449,7 +449,6 @@ JMP4:
                     Else
                         RetornoErro = Trim(ClassesSweda.ExibeRetorno)
                         Ret = False
-                        Dinheiro = True
                         Return Ret
                     End If
                 Case Is = "ZPM"
@@ -465,7 +464,6 @@ JMP4:
                     Else
                         RetornoErro = _ecfElgin.ExibeErro
                         Ret = False
-                        Dinheiro = True
                         Return Ret
                     End If
                 Case Else
