@@ -149,17 +149,8 @@ Public Class Vendas4Tests
         Ambiente.Consulta("INSERT INTO [Subgrupos Desconto] ([DESCONTO], [Subgrupo]) VALUES (9948, NULL), (9948, 'TESTE SUB48')")
         Ambiente.Consulta("INSERT INTO [Movimentação] ([MESA], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Loja Cliente], [Encerrado]) VALUES (" & Origem & ", " & Produto1 & ", 'TESTE VENDAS4', 1, 8, 1, 1, 0)")
         ComCLS.ValorDesconto = "10"
-        Dim mensagens As New List(Of String)
-        Dim caixas As New Timer With {.Interval = 300}
-        AddHandler caixas.Tick, Sub()
-                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                        mensagens.Add(CStr(Membro(f, "msgbox_text")))
-                                        f.Close()
-                                    Next
-                                End Sub
-        caixas.Start()
-        Dim aceito = FuncoesDados.ValidaSubgrupoDesconto(CStr(Origem), "9948", "1")
-        caixas.Dispose()
+        Dim aceito As Boolean
+        Dim mensagens = Ambiente.FechandoMensagens(Sub() aceito = FuncoesDados.ValidaSubgrupoDesconto(CStr(Origem), "9948", "1"))
         Assert.True(aceito, String.Join(" / ", mensagens))
         Assert.Equal(0.8D, CDec(ComCLS.DescontoObtido))
     End Sub
