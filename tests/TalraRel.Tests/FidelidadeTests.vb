@@ -483,7 +483,7 @@ Public Class FidelidadeTests
         ComCLS.FrmVenda = "Entrega"
         Using t As New FRM_Visualiza_Comissoes_Pendentes()
             Assert.Equal("Controle de Entregadores", t.Text)
-            Assert.False(CType(t.GetType().GetField("_ColTotalProdutos", Flags).GetValue(t), DevExpress.XtraGrid.Columns.GridColumn).Visible)
+            Assert.False(CType(Membro(t, "ColTotalProdutos"), DevExpress.XtraGrid.Columns.GridColumn).Visible)
         End Using
     End Sub
 
