@@ -30,6 +30,7 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Nome Produto] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Nome Produto] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Caixa] WHERE [Nº Caixa] = 93")
+        Ambiente.Consulta("DELETE FROM [Conta Corrente Assinada] WHERE [Nº Caixa] = 93 AND [Nº Cupom] = 93203")
         Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Plano de Contas] WHERE [Nome Conta] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Fornecedores] WHERE [Nome Fornecedor] LIKE 'TESTE I32%'")
@@ -1296,18 +1297,14 @@ Public Class RelatoriosTests
         Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Período], [COO], [Valor Total], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, 93203, 'NOITE', 4323, 30, 0, 0)")
         Ambiente.Consulta("INSERT INTO [Caixa] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Período], [COO], [Valor Total], [Sangria], [Repique]) VALUES (1, '" & Dia & "', 93, 93203, 'NOITE', 4323, 20, 0, 0)")
         Ambiente.Consulta("INSERT INTO [Conta Corrente Assinada] ([Loja], [Data Caixa], [Nº Caixa], [Nº Cupom], [Período], [Saida]) VALUES (1, '" & Dia & "', 93, 93203, 'NOITE', 15)")
-        Try
-            Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Cupom_ECF_NFD)("65",
-                Sub(t)
-                    Filtra(t, CDate(Dia), CDate(Dia))
-                    Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
-                    Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nº Cupom")) = "93203")
-                    Assert.Equal(65D, CDec(vista.GetRowCellValue(linha, "Valor Total")))
-                End Sub)
-            Assert.Empty(mensagens)
-        Finally
-            Ambiente.Consulta("DELETE FROM [Conta Corrente Assinada] WHERE [Nº Caixa] = 93 AND [Nº Cupom] = 93203")
-        End Try
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Cupom_ECF_NFD)("65",
+            Sub(t)
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Nº Cupom")) = "93203")
+                Assert.Equal(65D, CDec(vista.GetRowCellValue(linha, "Valor Total")))
+            End Sub)
+        Assert.Empty(mensagens)
     End Sub
 
     ' Report 55 again: Imprimir ▸ Transferências Estoques - Entradas previews the product's
