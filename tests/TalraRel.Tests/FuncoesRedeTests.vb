@@ -84,6 +84,20 @@ Public Class FuncoesRedeTests
         Assert.Equal("12,00", total)
     End Sub
 
+    ' Function 037: the calculator, once closed, is disposed by the till's opener itself and
+    ' leaves no window behind
+    <Fact>
+    Public Sub CalculadoraDescartadaAoFechar()
+        Dim calculadora As Form = Nothing
+        Dim descartada As Boolean
+        Tela.Abre(Of Frm_Calculadora)(Sub()
+                                          FuncoesDados.AbreTelaCalculadora()
+                                          descartada = calculadora IsNot Nothing AndAlso calculadora.IsDisposed
+                                      End Sub,
+            Sub(t) calculadora = t)
+        Assert.True(descartada)
+    End Sub
+
     ' Function 060: the TEF's VPN client is started from where the settings leave it (here the
     ' code's own default, a path with spaces)
     <Fact>
@@ -143,19 +157,5 @@ Public Class FuncoesRedeTests
         Next
         Return False
     End Function
-
-    ' Function 037: the calculator, once closed, is disposed by the till's opener itself and
-    ' leaves no window behind
-    <Fact>
-    Public Sub CalculadoraDescartadaAoFechar()
-        Dim calculadora As Form = Nothing
-        Dim descartada As Boolean
-        Tela.Abre(Of Frm_Calculadora)(Sub()
-                                          FuncoesDados.AbreTelaCalculadora()
-                                          descartada = calculadora IsNot Nothing AndAlso calculadora.IsDisposed
-                                      End Sub,
-            Sub(t) calculadora = t)
-        Assert.True(descartada)
-    End Sub
 
 End Class
