@@ -403,7 +403,7 @@ class Executor : IDisposable
         NullLiteral => DBNull.Value,
         StringLiteral s => s.Value,
         IntegerLiteral i => long.Parse(i.Value),
-        VariableReference v when e.Vars.TryGetValue(v.Name, out var x2) => x2.Valor,
+        VariableReference v when e.Vars.TryGetValue(v.Name, out var variavel) => variavel.Valor,
         _ => Escalar("SELECT " + tr.T(x), tr, e)
     };
 
