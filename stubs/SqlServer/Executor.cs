@@ -423,7 +423,7 @@ class Executor : IDisposable
                 var m = Regex.Match(tipo, @"char\s*\((\d+)\)", RegexOptions.IgnoreCase);
                 return m.Success && s.Length > int.Parse(m.Groups[1].Value) ? s[..int.Parse(m.Groups[1].Value)] : s;
             }
-            if (t == typeof(bool)) return v is string s2 ? s2.Trim() is "1" or "true" or "True" : Convert.ToDecimal(v) != 0;
+            if (t == typeof(bool)) return v is string texto ? texto.Trim() is "1" or "true" or "True" : Convert.ToDecimal(v) != 0;
             if (t == typeof(byte[]) || t == typeof(Guid)) return v;
             if (t == typeof(TimeSpan)) return v is TimeSpan ? v : TimeSpan.Parse(v.ToString());
             if (t == typeof(DateTime) && v is string ds) return DateTime.Parse(ds, System.Globalization.CultureInfo.InvariantCulture);
