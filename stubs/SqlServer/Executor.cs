@@ -794,11 +794,11 @@ class Executor : IDisposable
         var corpo = ((TSqlScript)raiz).Batches.SelectMany(b => b.Statements).OfType<ProcedureStatementBody>().First();
         var pe = new Escopo { Proc = true };
         var ps = corpo.Parameters;
-        var tr2 = new Tradutor(raiz, this);
+        var trCorpo = new Tradutor(raiz, this);
         foreach (var p in ps)
         {
             pe.Vars[p.VariableName.Value] = new Var { Tipo = Fonte(p.DataType) };
-            if (p.Value != null) Atribuir(pe, p.VariableName.Value, Avaliar(p.Value, tr2, pe));
+            if (p.Value != null) Atribuir(pe, p.VariableName.Value, Avaliar(p.Value, trCorpo, pe));
         }
         var mapa = new Dictionary<int, string>();
         for (int i = 0; i < args.Count; i++)
@@ -808,7 +808,7 @@ class Executor : IDisposable
             if (!(args[i].valor is DBNull && args[i].saida)) Atribuir(pe, n, args[i].valor);
             mapa[i] = n;
         }
-        Lista(corpo.StatementList?.Statements ?? new List<TSqlStatement>(), tr2, pe);
+        Lista(corpo.StatementList?.Statements ?? new List<TSqlStatement>(), trCorpo, pe);
         foreach (var (i, n) in mapa) if (args[i].saida) saidas[i] = pe.Vars[n].Valor;
         return (pe.Retorno, saidas);
     }
