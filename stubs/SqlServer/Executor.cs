@@ -980,10 +980,10 @@ class Executor : IDisposable
             case AlterTableAlterColumnStatement ac:
                 {
                     if (ac.DataType == null) return;
-                    var atual2 = Colunas(ac.SchemaObjectName.BaseIdentifier.Value).GetValueOrDefault(ac.ColumnIdentifier.Value, "");
+                    var tipoAtual = Colunas(ac.SchemaObjectName.BaseIdentifier.Value).GetValueOrDefault(ac.ColumnIdentifier.Value, "");
                     string nulo = ac.AlterTableAlterColumnOption == AlterTableAlterColumnOption.NotNull ? " NOT NULL" : ac.AlterTableAlterColumnOption == AlterTableAlterColumnOption.Null ? " NULL" : "";
                     sql = $"ALTER TABLE {tr.Nome(ac.SchemaObjectName)} MODIFY COLUMN {Tradutor.Q(ac.ColumnIdentifier.Value)} {Tipos.Ddl(ac.DataType)}{nulo}" +
-                        (atual2.EndsWith(" identity") ? " AUTO_INCREMENT" : "") + " COMMENT " + Tradutor.L(Fonte(ac.DataType).Replace("[", "").Replace("]", "").ToLowerInvariant());
+                        (tipoAtual.EndsWith(" identity") ? " AUTO_INCREMENT" : "") + " COMMENT " + Tradutor.L(Fonte(ac.DataType).Replace("[", "").Replace("]", "").ToLowerInvariant());
                     break;
                 }
             case AlterTableDropTableElementStatement ad:
