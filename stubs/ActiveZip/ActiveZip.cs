@@ -103,8 +103,8 @@ namespace ActiveZip
 
         public int TestFile(string Filename)
         {
-            using (ZipFile teste = new ZipFile(Filename) { Password = Password })
-                return teste.TestArchive(true) ? 0 : 1;
+            using (ZipFile arquivo = new ZipFile(Filename) { Password = Password })
+                return arquivo.TestArchive(true) ? 0 : 1;
         }
 
         public int FileCount() { return (int)zip.Count; }
