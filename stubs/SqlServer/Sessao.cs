@@ -184,7 +184,7 @@ class Sessao
         int tipo = p.U16();
         switch (tipo)
         {
-            case 5: { int iso = p.B(); ex.Comecar(iso); break; }
+            case 5: ex.Comecar(p.B()); break;
             case 7: case 8:
                 {
                     string nome = p.BVarchar(); bool nova = !p.Fim && p.B() != 0;
