@@ -82,8 +82,7 @@ namespace Ftp
             {
                 if (!contas.TryGetValue(username, out var conta) || password != conta.Key)
                     return Task.FromResult(new MemberValidationResult(MemberValidationStatus.InvalidLogin));
-                ClaimsPrincipal usuario = new ClaimsPrincipal(new ClaimsIdentity(new[] { new Claim(ClaimTypes.Name, username) }, "ftp"));
-                return Task.FromResult(new MemberValidationResult(MemberValidationStatus.AuthenticatedUser, usuario));
+                return Task.FromResult(new MemberValidationResult(MemberValidationStatus.AuthenticatedUser, new ClaimsPrincipal(new ClaimsIdentity(new[] { new Claim(ClaimTypes.Name, username) }, "ftp"))));
             }
 
             // the user's own root folder
