@@ -394,7 +394,7 @@ namespace DevExpress.XtraPrinting
     // Files written from the shown cells: SpreadsheetML for .xls, a plain PDF, HTML.
     static class Export
     {
-        static string X(string s) => System.Security.SecurityElement.Escape(s ?? "");
+        static string Escape(string s) => System.Security.SecurityElement.Escape(s ?? "");
         internal static void Xls(string path, string[] headers, IEnumerable<string[]> lines, string[] totals)
         {
             var sb = new StringBuilder("<?xml version=\"1.0\"?>\n<?mso-application progid=\"Excel.Sheet\"?>\n<Workbook xmlns=\"urn:schemas-microsoft-com:office:spreadsheet\" xmlns:ss=\"urn:schemas-microsoft-com:office:spreadsheet\">\n<Worksheet ss:Name=\"Plan1\"><Table>\n");
@@ -404,7 +404,7 @@ namespace DevExpress.XtraPrinting
                 foreach (var c in l)
                 {
                     var number = decimal.TryParse(c, System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.CurrentCulture, out var d);
-                    sb.Append(number ? "<Cell><Data ss:Type=\"Number\">" + d.ToString(System.Globalization.CultureInfo.InvariantCulture) : "<Cell><Data ss:Type=\"String\">" + X(c)).Append("</Data></Cell>");
+                    sb.Append(number ? "<Cell><Data ss:Type=\"Number\">" + d.ToString(System.Globalization.CultureInfo.InvariantCulture) : "<Cell><Data ss:Type=\"String\">" + Escape(c)).Append("</Data></Cell>");
                 }
                 sb.Append("</Row>\n");
             }
@@ -414,9 +414,9 @@ namespace DevExpress.XtraPrinting
         internal static void Html(string path, string[] headers, IEnumerable<string[]> lines, string[] totals)
         {
             var sb = new StringBuilder("<html><head><meta charset=\"utf-8\"></head><body><table border=\"1\">\n<tr>");
-            foreach (var h in headers) sb.Append("<th>").Append(X(h)).Append("</th>");
+            foreach (var h in headers) sb.Append("<th>").Append(Escape(h)).Append("</th>");
             sb.Append("</tr>\n");
-            foreach (var l in lines.Concat(new[] { totals })) sb.Append("<tr>").Append(string.Concat(l.Select(c => "<td>" + X(c) + "</td>"))).Append("</tr>\n");
+            foreach (var l in lines.Concat(new[] { totals })) sb.Append("<tr>").Append(string.Concat(l.Select(c => "<td>" + Escape(c) + "</td>"))).Append("</tr>\n");
             File.WriteAllText(path, sb.Append("</table></body></html>\n").ToString(), Encoding.UTF8);
         }
 
