@@ -441,12 +441,12 @@ namespace DevExpress.XtraPrinting
             using (var f = new FileStream(path, FileMode.Create))
             {
                 var offsets = new List<long>();
-                void W(string t) { var b = enc.GetBytes(t); f.Write(b, 0, b.Length); }
-                W("%PDF-1.4\n");
-                for (int i = 0; i < objs.Count; i++) { offsets.Add(f.Position); W((i + 1) + " 0 obj\n" + objs[i] + "\nendobj\n"); }
+                void Write(string t) { var b = enc.GetBytes(t); f.Write(b, 0, b.Length); }
+                Write("%PDF-1.4\n");
+                for (int i = 0; i < objs.Count; i++) { offsets.Add(f.Position); Write((i + 1) + " 0 obj\n" + objs[i] + "\nendobj\n"); }
                 var xref = f.Position;
-                W("xref\n0 " + (objs.Count + 1) + "\n0000000000 65535 f \n" + string.Concat(offsets.Select(o => o.ToString("D10") + " 00000 n \n")));
-                W("trailer\n<< /Size " + (objs.Count + 1) + " /Root 1 0 R >>\nstartxref\n" + xref + "\n%%EOF\n");
+                Write("xref\n0 " + (objs.Count + 1) + "\n0000000000 65535 f \n" + string.Concat(offsets.Select(o => o.ToString("D10") + " 00000 n \n")));
+                Write("trailer\n<< /Size " + (objs.Count + 1) + " /Root 1 0 R >>\nstartxref\n" + xref + "\n%%EOF\n");
             }
         }
     }
