@@ -12,7 +12,7 @@ case "$tipo" in
   balanca)
     exec socat pty,raw,echo=0,link="$link" SYSTEM:"exec '$0' peso $3" ;;
   peso)
-    while IFS= read -r -n1 -d '' c; do [ "$c" != $'\005' ] || printf '\002%05d\003' "$((10#$link))"; done ;;
+    while IFS= read -r -n1 -d '' c; do [ "$c" != $'\005' ] || printf '\002%05d\003' "$((10#$2))"; done ;;
   display)
     exec socat -u pty,raw,echo=0,link="$link" OPEN:"$3",creat,append ;;
 esac
