@@ -117,10 +117,10 @@ static class Tipos
             case ScalarSubquery q when q.QueryExpression is QuerySpecification qs && qs.SelectElements.Count == 1 && qs.SelectElements[0] is SelectScalarExpression s:
                 return De(s.Expression, t);
             case BinaryExpression b:
-                char a = De(b.FirstExpression, t), c2 = De(b.SecondExpression, t);
-                if (b.BinaryExpressionType == BinaryExpressionType.Add && (a == 't' || c2 == 't')) return 't';
-                if ((b.BinaryExpressionType is BinaryExpressionType.Add or BinaryExpressionType.Subtract) && (a == 'd') != (c2 == 'd')) return 'd';
-                return a == 'i' && c2 == 'i' ? 'i' : a == '?' || c2 == '?' ? '?' : 'n';
+                char esquerda = De(b.FirstExpression, t), direita = De(b.SecondExpression, t);
+                if (b.BinaryExpressionType == BinaryExpressionType.Add && (esquerda == 't' || direita == 't')) return 't';
+                if ((b.BinaryExpressionType is BinaryExpressionType.Add or BinaryExpressionType.Subtract) && (esquerda == 'd') != (direita == 'd')) return 'd';
+                return esquerda == 'i' && direita == 'i' ? 'i' : esquerda == '?' || direita == '?' ? '?' : 'n';
             case FunctionCall f:
                 string n = f.FunctionName.Value;
                 if (funcoesTexto.Contains(n)) return 't';
