@@ -29,7 +29,7 @@ Public Class CadastroProcedimentosTests
         Ambiente.Consulta("DELETE FROM [Cartões Crédito] WHERE [GUID] LIKE 'teste-loja-%'")
     End Sub
 
-    ' J-054 Cadastros ▸ Cartões de Crédito: the register opens with its store's cards only
+    ' Cadastros ▸ Cartões de Crédito: the register opens with its store's cards only
     <Fact>
     Public Sub CartoesAbreComOsDaLoja()
         ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja = "1"
