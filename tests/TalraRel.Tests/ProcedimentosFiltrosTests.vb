@@ -57,7 +57,7 @@ Public Class ProcedimentosFiltrosTests
         Assert.Equal({"Nenhum registro encontrado!"}, mensagens)
     End Sub
 
-    ' J-054 Cadastros ▸ Área de Loja: a new area is saved with its description, and the search by
+    ' Cadastros ▸ Área de Loja: a new area is saved with its description, and the search by
     ' description finds it
     <Fact>
     Public Sub AreaNovaGravadaComDescricao()
