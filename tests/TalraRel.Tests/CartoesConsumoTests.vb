@@ -39,8 +39,8 @@ Public Class CartoesConsumoTests
                           "DELETE FROM [pedido] WHERE [ID_CLIENTE] = " & Cliente & " AND [ID_LOJA] = 1")
     End Sub
 
-    ' The consumption cards' range through the library (CartaoSequenciaInsert), found at the door
-    ' J-054: cards 99261 to 99263 generated for men with an entrance ticket, 99262 being blocked: the
+    ' The consumption cards' range through the library (CartaoSequenciaInsert), found at the door:
+    ' cards 99261 to 99263 generated for men with an entrance ticket, 99262 being blocked: the
     ' two others are generated, carry the ticket (its order ended) and the range is listed; the door
     ' finds 99263 by its number, not blocked, with the range's event
     <Fact>
