@@ -3,7 +3,7 @@ Imports System.Data
 Imports Xunit
 
 ''' <summary>
-''' The rest of the stock and finance jobs (#31): a transfer of stock to another store,
+''' The rest of the stock and finance jobs: a transfer of stock to another store,
 ''' the franchise stores' royalty invoices and a quote sent by e-mail, each
 ''' from the screen's own opener, behind the licence check, on rows the test seeds (store 99341,
 ''' products 99341001.., customer 99341).
