@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' #28's counter sale with NFC-e: the till in PDV mode with NFC-e (as a passed licence check leaves
+''' The counter sale with NFC-e: the till in PDV mode with NFC-e (as a passed licence check leaves
 ''' it), a counter sale of two seeded products paid in cash, its note sent through FiscalManager (the
 ''' stand-in on its default address and folder, with SEFAZ's stand-in behind it), signed with the
 ''' store's own test certificate.
