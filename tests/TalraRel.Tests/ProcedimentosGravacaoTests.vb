@@ -2,8 +2,8 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' Jobs of the back office that rest on the procedures of database/ mended for issue 26 (second
-''' half): a product register filtered by its criterion, the store-model register saving and
+''' Jobs of the back office that rest on the procedures of database/ that save and filter its
+''' registers: a product register filtered by its criterion, the store-model register saving and
 ''' filtering, a quote approved into a sales order that
 ''' is read back whole, on a customer and products of store 1 the tests seed.
 ''' </summary>
