@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>
-''' The fiscal jobs of 054's part F not covered by FiscalTests and Fiscal2Tests: the SPED PIS/COFINS
+''' The fiscal jobs not covered by FiscalTests and Fiscal2Tests: the SPED PIS/COFINS
 ''' pre-file (report 86), the De Olho no Imposto update, TEF ADM, the Leitura X of the sales
 ''' screen's fiscal menu, the SAT check and the manual note entry, behind the licence check, on
 ''' rows the tests seed and remove.
