@@ -87,7 +87,7 @@ Public Class Entrega2Tests
     ' its items
     <Fact>
     Public Sub VisaoGeralDosPedidos()
-        Dim mensagens = Tela.Abre(Of FRM_Visualiza_Cupons_Geral)(Sub() CType(New FRM_Visualiza_Cupons_Geral, Form).ShowDialog(),
+        Dim mensagens = Tela.Abre(Of FRM_Visualiza_Cupons_Geral)(Sub() Call New FRM_Visualiza_Cupons_Geral().ShowDialog(),
             Sub(t)
                 Dim pedidos = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
                 Dim linha = Enumerable.Range(0, pedidos.DataRowCount).Single(Function(i) Convert.ToString(pedidos.GetRowCellValue(i, "Pedido")) = "99902")
@@ -204,7 +204,7 @@ Public Class Entrega2CaixaTests
                                 End Sub
         motivo.Start()
         Try
-            Return Tela.Abre(Of FRM_Retirada_Caixa)(Sub() CType(New FRM_Retirada_Caixa, Form).ShowDialog(),
+            Return Tela.Abre(Of FRM_Retirada_Caixa)(Sub() Call New FRM_Retirada_Caixa().ShowDialog(),
                 Sub(t)
                     Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
                     Dim dinheiro = Enumerable.Range(0, grade.DataRowCount).Single(Function(i) grade.GetRowCellDisplayText(i, "Tipo Pagamento") = "DINHEIRO")
@@ -251,7 +251,7 @@ Public Class Entrega2CaixaTests
                                          Next
                                      End Sub
         conciliacao.Start()
-        Dim mensagens = Tela.Abre(Of FRM_Conciliacoes_Pendentes)(Sub() CType(New FRM_Conciliacoes_Pendentes, Form).ShowDialog(),
+        Dim mensagens = Tela.Abre(Of FRM_Conciliacoes_Pendentes)(Sub() Call New FRM_Conciliacoes_Pendentes().ShowDialog(),
             Sub(t)
                 Dim pendentes = CType(Tela.Membro(t, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
                 Dim linha = Enumerable.Range(0, pendentes.DataRowCount).Single(Function(i) Convert.ToString(pendentes.GetRowCellValue(i, "Nº Fechamento")) = "92930")
