@@ -77,7 +77,7 @@ Public Class Relatorios3Tests
     ''' <summary>The rows of the grid whose <paramref name="campo"/> is <paramref name="valor"/>.</summary>
     Private Shared Function Linhas(ByVal t As Form, ByVal grade As String, ByVal campo As String, ByVal valor As String) As List(Of Integer)
         Dim vista = CType(Tela.Membro(t, grade), GridView)
-        Return Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CStr(vista.GetRowCellDisplayText(i, campo)) = valor).ToList()
+        Return Enumerable.Range(0, vista.DataRowCount).Where(Function(i) vista.GetRowCellDisplayText(i, campo) = valor).ToList()
     End Function
 
     Private Shared Function Valor(ByVal t As Form, ByVal grade As String, ByVal linha As Integer, ByVal campo As String) As Object
