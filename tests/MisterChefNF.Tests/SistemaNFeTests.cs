@@ -22,7 +22,7 @@ namespace MisterChefNF.Tests
 
         static object Chama(object dono, string nome) => dono.GetType().GetMethod(nome, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(dono, null);
 
-        static object Membro(object dono, string nome) => (object)dono.GetType().GetProperty(nome, Flags)?.GetValue(dono) ?? dono.GetType().GetField(nome, Flags).GetValue(dono);
+        static object Membro(object dono, string nome) => dono.GetType().GetProperty(nome, Flags)?.GetValue(dono) ?? dono.GetType().GetField(nome, Flags).GetValue(dono);
 
         /// <summary>The issuer as carregarComCLS and autenticarUsuario leave it (mode NFe, operator 1 in store 1), its host screens wired.</summary>
         static void Inicia()
