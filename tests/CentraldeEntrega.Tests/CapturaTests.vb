@@ -28,7 +28,7 @@ Public Class CapturaTests
         End If
     End Sub
 
-    Private Shared Function Central_(ByVal sql As String) As DataTable
+    Private Shared Function ConsultaCentral(ByVal sql As String) As DataTable
         Dim tabela As New DataTable
         Using cn As New SqlClient.SqlConnection("data source=localhost;database=" & Central & "; UID=sa; pwd=;Pooling = false")
             Using da As New SqlClient.SqlDataAdapter(sql, cn)
@@ -38,7 +38,7 @@ Public Class CapturaTests
         Return tabela
     End Function
 
-    Private Shared Function Local_(ByVal sql As String) As DataTable
+    Private Shared Function ConsultaLocal(ByVal sql As String) As DataTable
         Dim tabela As New DataTable
         Using cn As New SqlClient.SqlConnection("data source=localhost;database=MISTERCHEFNET; UID=sa; pwd=;Pooling = false")
             Using da As New SqlClient.SqlDataAdapter(sql, cn)
@@ -80,8 +80,8 @@ Public Class CapturaTests
     ' with its item, and an order already captured is not
     <Fact>
     Public Sub PedidoDaCentralLidoPeloServico()
-        Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
-        Central_("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros]) VALUES " &
+        ConsultaCentral("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
+        ConsultaCentral("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros]) VALUES " &
                  "(-1, " & Cupom & ", " & Produto & ", 'PIZZA ENTREGA', 1, 42.5, 'ENTREGA ABERTA', 0, 1, 1, " & Cupom & ", 1, 1), " &
                  "(-1, " & Cupom + 1 & ", " & Produto & ", 'PIZZA ENTREGA', 2, 42.5, 'ENTREGA ABERTA', 1, 1, 1, " & Cupom & ", 1, 1)")
         Dim tela = Principal()
@@ -97,31 +97,31 @@ Public Class CapturaTests
             Assert.Equal("PIZZA ENTREGA", CStr(pedidos(0)("Nome Produto")))
         Finally
             tela.Dispose()
-            Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
+            ConsultaCentral("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
         End Try
     End Sub
 
     ' a central order (one item, its customer) waiting for this store; the store's rows of it cleared
     Private Shared Sub SemeiaPedido()
         LimpaPedido()
-        Central_("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone], [Endereço], [Numero], [Bairro]) VALUES (" & Cupom & ", 1, 'MARIA ENTREGA', '32220000', 'RUA A', 10, 'CENTRO')")
-        Central_("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros], [Entrega Dinheiro]) VALUES " &
+        ConsultaCentral("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Telefone], [Endereço], [Numero], [Bairro]) VALUES (" & Cupom & ", 1, 'MARIA ENTREGA', '32220000', 'RUA A', 10, 'CENTRO')")
+        ConsultaCentral("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros], [Entrega Dinheiro]) VALUES " &
                  "(-1, " & Cupom & ", " & Produto & ", 'PIZZA ENTREGA', 1, 42.5, 'ENTREGA ABERTA', 0, 1, 1, " & Cupom & ", 1, 1, 42.5)")
-        Local_("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
+        ConsultaLocal("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Imposto], [Tributo], [Cobrar Serviço], [Cobrar Consumação], [Quantidade Estoque], [Produto Composto], [Processado], [Estoque OnLine], [Quantidade Venda], [Menor de Idade], [Pesável], [Permitir Venda Fracionada], [Unidade], [Créditos], [Pontos]) " &
                "VALUES (" & Produto & ", 'PIZZA ENTREGA', 42.5, 1, 0, 'F', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 'UN', 0, 0)")
     End Sub
 
     Private Shared Sub LimpaPedido()
-        Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
-        Central_("DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cupom & " AND [Loja] = 1")
-        Central_("DELETE FROM [Pedidos Cancelados Central Entrega] WHERE [Cupom] = " & Cupom)
-        Central_("DELETE FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & Cupom)
-        Local_("DELETE FROM [Movimentação] WHERE [MESA] = -105 OR [Nº Cupom Entrega central] = " & Cupom)
-        Local_("DELETE FROM [Contas Fechadas] WHERE [Mesa] = -105 OR [Nº Cupom Central] = " & Cupom)
-        Local_("DELETE FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA'")
-        Local_("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
-        Local_("DELETE FROM [Contas Canceladas] WHERE [Mesa] = -105")
-        Local_("DELETE FROM [Operacao Central de Entrega] WHERE [Loja Destino] = 1 AND [Saida de Motoqueiro] = 1")
+        ConsultaCentral("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
+        ConsultaCentral("DELETE FROM [Clientes] WHERE [Código Cliente] = " & Cupom & " AND [Loja] = 1")
+        ConsultaCentral("DELETE FROM [Pedidos Cancelados Central Entrega] WHERE [Cupom] = " & Cupom)
+        ConsultaCentral("DELETE FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & Cupom)
+        ConsultaLocal("DELETE FROM [Movimentação] WHERE [MESA] = -105 OR [Nº Cupom Entrega central] = " & Cupom)
+        ConsultaLocal("DELETE FROM [Contas Fechadas] WHERE [Mesa] = -105 OR [Nº Cupom Central] = " & Cupom)
+        ConsultaLocal("DELETE FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA'")
+        ConsultaLocal("DELETE FROM [Estoque] WHERE [Código Produto] = " & Produto)
+        ConsultaLocal("DELETE FROM [Contas Canceladas] WHERE [Mesa] = -105")
+        ConsultaLocal("DELETE FROM [Operacao Central de Entrega] WHERE [Loja Destino] = 1 AND [Saida de Motoqueiro] = 1")
     End Sub
 
     ' runs one step of the capture pass (PedidoCarrega, PedidoDelete ...) on the form, closing its messages
@@ -140,12 +140,12 @@ Public Class CapturaTests
         Dim tela = Principal()
         Try
             Passo(tela, "PedidoCarrega")
-            Assert.Equal(1, Local_("SELECT * FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA' AND [Telefone] = '32220000'").Rows.Count)
-            Dim vendidos = Local_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom & " AND [Código Produto] = " & Produto)
+            Assert.Equal(1, ConsultaLocal("SELECT * FROM [Clientes] WHERE [Nome Cliente] = 'MARIA ENTREGA' AND [Telefone] = '32220000'").Rows.Count)
+            Dim vendidos = ConsultaLocal("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom & " AND [Código Produto] = " & Produto)
             Assert.Equal(1, vendidos.Rows.Count)
             Assert.Equal(-8888, CInt(vendidos.Rows(0)("MESA")))
-            Assert.Equal(1, Local_("SELECT * FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom & " AND [Mesa] = -8888").Rows.Count)
-            Assert.Equal(1, Central_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom & " AND [Capturado] = 1").Rows.Count)
+            Assert.Equal(1, ConsultaLocal("SELECT * FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom & " AND [Mesa] = -8888").Rows.Count)
+            Assert.Equal(1, ConsultaCentral("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom & " AND [Capturado] = 1").Rows.Count)
         Finally
             tela.Dispose()
             LimpaPedido()
@@ -158,19 +158,19 @@ Public Class CapturaTests
     <Fact>
     Public Sub IngredienteRetiradoCapturadoComAQuantidadeDaCentral()
         SemeiaPedido()
-        Central_("UPDATE [Movimentação] SET [Quantidade] = 2, [Terminal] = 5 WHERE [Nº Cupom Entrega] = " & Cupom)
-        Central_("INSERT INTO [Vendas Especiais] ([Mesa], [Terminal], [ContadorUnicoMovimentacao], [Quantidade], [Cupom Entrega], [Código Produto], [Contador Inteiros], [Encerrado]) " &
+        ConsultaCentral("UPDATE [Movimentação] SET [Quantidade] = 2, [Terminal] = 5 WHERE [Nº Cupom Entrega] = " & Cupom)
+        ConsultaCentral("INSERT INTO [Vendas Especiais] ([Mesa], [Terminal], [ContadorUnicoMovimentacao], [Quantidade], [Cupom Entrega], [Código Produto], [Contador Inteiros], [Encerrado]) " &
                  "SELECT -1, 5, [Contador Unico], -2, '" & Cupom & "', " & Produto + 1 & ", 1, 0 FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
         Dim tela = Principal()
         Try
             Passo(tela, "PedidoCarrega")
-            Dim especiais = Local_("SELECT [Quantidade] FROM [Vendas Especiais] WHERE [Código Produto] = " & Produto + 1 & " AND [Cupom Balcão] = '" & Cupom & "'")
+            Dim especiais = ConsultaLocal("SELECT [Quantidade] FROM [Vendas Especiais] WHERE [Código Produto] = " & Produto + 1 & " AND [Cupom Balcão] = '" & Cupom & "'")
             Assert.Equal(1, especiais.Rows.Count)
             Assert.Equal(-2D, CDec(especiais.Rows(0)(0)))
         Finally
             tela.Dispose()
-            Central_("DELETE FROM [Vendas Especiais] WHERE [Cupom Entrega] = '" & Cupom & "'")
-            Local_("DELETE FROM [Vendas Especiais] WHERE [Cupom Balcão] = '" & Cupom & "'")
+            ConsultaCentral("DELETE FROM [Vendas Especiais] WHERE [Cupom Entrega] = '" & Cupom & "'")
+            ConsultaLocal("DELETE FROM [Vendas Especiais] WHERE [Cupom Balcão] = '" & Cupom & "'")
             LimpaPedido()
         End Try
     End Sub
@@ -180,22 +180,22 @@ Public Class CapturaTests
     ' the orders after it are still brought over
     <Fact>
     Public Sub PagamentoAlteradoNaCentralMesmoAposPedidoNaoCapturado()
-        Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
-        Central_("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros], [PagamentoAlteradoCentralEntrega]) VALUES " &
+        ConsultaCentral("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
+        ConsultaCentral("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros], [PagamentoAlteradoCentralEntrega]) VALUES " &
                  "(-1, " & Cupom + 1 & ", " & Produto & ", 'PIZZA ENTREGA', 1, 42.5, 'ENTREGA ABERTA', 1, 1, 1, " & Cupom & ", 1, 1, 1)")
         SemeiaPedido()
-        Central_("INSERT INTO [Contas Fechadas] ([Nº Cupom], [Valor Desconto]) VALUES (" & Cupom & ", 0)")
+        ConsultaCentral("INSERT INTO [Contas Fechadas] ([Nº Cupom], [Valor Desconto]) VALUES (" & Cupom & ", 0)")
         Dim tela = Principal()
         Try
             Passo(tela, "PedidoCarrega")
-            Central_("UPDATE [Movimentação] SET [PagamentoAlteradoCentralEntrega] = 1 WHERE [Nº Cupom Entrega] = " & Cupom)
+            ConsultaCentral("UPDATE [Movimentação] SET [PagamentoAlteradoCentralEntrega] = 1 WHERE [Nº Cupom Entrega] = " & Cupom)
             Passo(tela, "AtualizaPedidoRecebimentoLoja")
-            Assert.False(CBool(Central_("SELECT [PagamentoAlteradoCentralEntrega] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom).Rows(0)(0)))
-            Assert.True(CBool(Central_("SELECT [PagamentoAlteradoCentralEntrega] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1).Rows(0)(0)))
+            Assert.False(CBool(ConsultaCentral("SELECT [PagamentoAlteradoCentralEntrega] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom).Rows(0)(0)))
+            Assert.True(CBool(ConsultaCentral("SELECT [PagamentoAlteradoCentralEntrega] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1).Rows(0)(0)))
         Finally
             tela.Dispose()
-            Central_("DELETE FROM [Contas Fechadas] WHERE [Nº Cupom] = " & Cupom)
-            Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
+            ConsultaCentral("DELETE FROM [Contas Fechadas] WHERE [Nº Cupom] = " & Cupom)
+            ConsultaCentral("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
             LimpaPedido()
         End Try
     End Sub
@@ -205,25 +205,25 @@ Public Class CapturaTests
     <Fact>
     Public Sub PagamentoAlteradoNaCentralSemDinheiroDoPedidoAnterior()
         SemeiaPedido()
-        Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
-        Central_("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros], [Entrega Cartao]) VALUES " &
+        ConsultaCentral("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
+        ConsultaCentral("INSERT INTO [Movimentação] ([MESA], [Nº Cupom Entrega], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Capturado], [Loja Destino Pedido], [Encerrado], [Código Cliente], [Loja Cliente], [Contador Inteiros], [Entrega Cartao]) VALUES " &
                  "(-1, " & Cupom + 1 & ", " & Produto & ", 'PIZZA ENTREGA', 1, 42.5, 'ENTREGA ABERTA', 0, 1, 1, " & Cupom & ", 1, 1, 42.5)")
-        Central_("INSERT INTO [Contas Fechadas] ([Nº Cupom], [Valor Desconto]) VALUES (" & Cupom & ", 0), (" & Cupom + 1 & ", 0)")
+        ConsultaCentral("INSERT INTO [Contas Fechadas] ([Nº Cupom], [Valor Desconto]) VALUES (" & Cupom & ", 0), (" & Cupom + 1 & ", 0)")
         Dim tela = Principal()
         Try
             Passo(tela, "PedidoCarrega")
-            Central_("UPDATE [Movimentação] SET [PagamentoAlteradoCentralEntrega] = 1 WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
+            ConsultaCentral("UPDATE [Movimentação] SET [PagamentoAlteradoCentralEntrega] = 1 WHERE [Nº Cupom Entrega] IN (" & Cupom & ", " & Cupom + 1 & ")")
             Passo(tela, "AtualizaPedidoRecebimentoLoja")
-            Dim segundo = Local_("SELECT [Entrega Dinheiro], [Entrega Cartao] FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom + 1)
+            Dim segundo = ConsultaLocal("SELECT [Entrega Dinheiro], [Entrega Cartao] FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom + 1)
             Assert.Equal(1, segundo.Rows.Count)
             Assert.Equal(0D, CDec(segundo.Rows(0)("Entrega Dinheiro")))
             Assert.Equal(42.5D, CDec(segundo.Rows(0)("Entrega Cartao")))
         Finally
             tela.Dispose()
-            Central_("DELETE FROM [Contas Fechadas] WHERE [Nº Cupom] IN (" & Cupom & ", " & Cupom + 1 & ")")
-            Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
-            Local_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom + 1)
-            Local_("DELETE FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom + 1)
+            ConsultaCentral("DELETE FROM [Contas Fechadas] WHERE [Nº Cupom] IN (" & Cupom & ", " & Cupom + 1 & ")")
+            ConsultaCentral("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom + 1)
+            ConsultaLocal("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom + 1)
+            ConsultaLocal("DELETE FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom + 1)
             LimpaPedido()
         End Try
     End Sub
@@ -236,13 +236,13 @@ Public Class CapturaTests
         Dim tela = Principal()
         Try
             Passo(tela, "PedidoCarrega")
-            Central_("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
-            Central_("INSERT INTO [Pedidos Cancelados Central Entrega] ([Cupom], [Loja Destino], [Contador Inteiro], [Motivo], [Operador], [Data/Hora Exclusao]) VALUES (" & Cupom & ", 1, 1, 'CLIENTE DESISTIU', '1', GETDATE())")
+            ConsultaCentral("DELETE FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
+            ConsultaCentral("INSERT INTO [Pedidos Cancelados Central Entrega] ([Cupom], [Loja Destino], [Contador Inteiro], [Motivo], [Operador], [Data/Hora Exclusao]) VALUES (" & Cupom & ", 1, 1, 'CLIENTE DESISTIU', '1', GETDATE())")
             Passo(tela, "PedidoDelete")
-            Assert.Equal(0, Local_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom & " AND [MESA] IN (-105, -8888)").Rows.Count)
-            Assert.Equal(0, Local_("SELECT * FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom).Rows.Count)
-            Assert.Equal(1, Local_("SELECT * FROM [Contas Canceladas] WHERE [Mesa] = -105 AND [Motivo] = 'CLIENTE DESISTIU'").Rows.Count)
-            Assert.Equal(0, Central_("SELECT * FROM [Pedidos Cancelados Central Entrega] WHERE [Cupom] = " & Cupom).Rows.Count)
+            Assert.Equal(0, ConsultaLocal("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom & " AND [MESA] IN (-105, -8888)").Rows.Count)
+            Assert.Equal(0, ConsultaLocal("SELECT * FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom).Rows.Count)
+            Assert.Equal(1, ConsultaLocal("SELECT * FROM [Contas Canceladas] WHERE [Mesa] = -105 AND [Motivo] = 'CLIENTE DESISTIU'").Rows.Count)
+            Assert.Equal(0, ConsultaCentral("SELECT * FROM [Pedidos Cancelados Central Entrega] WHERE [Cupom] = " & Cupom).Rows.Count)
         Finally
             tela.Dispose()
             LimpaPedido()
@@ -257,9 +257,9 @@ Public Class CapturaTests
         Dim tela = Principal()
         Try
             Passo(tela, "PedidoCarrega")
-            Central_("INSERT INTO [Operacao Central de Entrega] ([Nº Cupom], [Loja Destino], [Bloqueio do Pedido], [Desbloqueio do Pedido]) VALUES (" & Cupom & ", 1, 1, 0)")
+            ConsultaCentral("INSERT INTO [Operacao Central de Entrega] ([Nº Cupom], [Loja Destino], [Bloqueio do Pedido], [Desbloqueio do Pedido]) VALUES (" & Cupom & ", 1, 1, 0)")
             Passo(tela, "PedidoBloqueia")
-            Dim operacoes = Central_("SELECT * FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & Cupom)
+            Dim operacoes = ConsultaCentral("SELECT * FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & Cupom)
             Assert.Equal(1, operacoes.Rows.Count)
             Assert.True(CBool(operacoes.Rows(0)("Pedido Bloqueado")))
             Assert.False(CBool(operacoes.Rows(0)("Bloqueio do Pedido")))
@@ -277,14 +277,14 @@ Public Class CapturaTests
         Dim tela = Principal()
         Try
             Passo(tela, "PedidoCarrega")
-            Dim local = CInt(Local_("SELECT [Nº Cupom Entrega] FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom).Rows(0)(0))
-            Local_("UPDATE [Movimentação] SET [Garçom] = 7, [Horário Saída] = GETDATE(), [Tempo Viagem] = 25 WHERE [Nº Cupom Entrega] = " & local)
-            Local_("INSERT INTO [Operacao Central de Entrega] ([Nº Cupom], [Loja Destino], [Saida de Motoqueiro]) VALUES (" & local & ", 1, 1)")
+            Dim local = CInt(ConsultaLocal("SELECT [Nº Cupom Entrega] FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom).Rows(0)(0))
+            ConsultaLocal("UPDATE [Movimentação] SET [Garçom] = 7, [Horário Saída] = GETDATE(), [Tempo Viagem] = 25 WHERE [Nº Cupom Entrega] = " & local)
+            ConsultaLocal("INSERT INTO [Operacao Central de Entrega] ([Nº Cupom], [Loja Destino], [Saida de Motoqueiro]) VALUES (" & local & ", 1, 1)")
             Passo(tela, "PedidoOperacao")
-            Dim central = Central_("SELECT [Nome Funcionário], [Tempo Viagem] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
+            Dim central = ConsultaCentral("SELECT [Nome Funcionário], [Tempo Viagem] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom)
             Assert.Equal("7", CStr(central.Rows(0)("Nome Funcionário")))
             Assert.Equal(25, CInt(central.Rows(0)("Tempo Viagem")))
-            Assert.Equal(0, Local_("SELECT * FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & local).Rows.Count)
+            Assert.Equal(0, ConsultaLocal("SELECT * FROM [Operacao Central de Entrega] WHERE [Nº Cupom] = " & local).Rows.Count)
         Finally
             tela.Dispose()
             LimpaPedido()
@@ -294,17 +294,17 @@ Public Class CapturaTests
     ' The status pass records this store's status at the central and at the store
     <Fact>
     Public Sub StatusDaLojaGravadoNaCentralENaLoja()
-        Central_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
-        Local_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+        ConsultaCentral("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+        ConsultaLocal("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
         Dim tela = Principal()
         Try
             Passo(tela, "PedidoStatus")
-            Assert.Equal(1, Central_("SELECT * FROM [Status CE] WHERE [Config Loja] = 1").Rows.Count)
-            Assert.Equal(1, Local_("SELECT * FROM [Status CE] WHERE [Config Loja] = 1").Rows.Count)
+            Assert.Equal(1, ConsultaCentral("SELECT * FROM [Status CE] WHERE [Config Loja] = 1").Rows.Count)
+            Assert.Equal(1, ConsultaLocal("SELECT * FROM [Status CE] WHERE [Config Loja] = 1").Rows.Count)
         Finally
             tela.Dispose()
-            Central_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
-            Local_("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+            ConsultaCentral("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
+            ConsultaLocal("DELETE FROM [Status CE] WHERE [Config Loja] = 1")
         End Try
     End Sub
 
@@ -312,8 +312,8 @@ Public Class CapturaTests
     ' the program's
     <Fact>
     Public Sub CaixaAbertoAdotadoNoInicio()
-        Local_("DELETE FROM [Abertura Caixa] WHERE [Operador Abertura] = 'CAIXA CE'")
-        Local_("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(day, 1, GETDATE()), 10, 'CAIXA CE', '3', 105)")
+        ConsultaLocal("DELETE FROM [Abertura Caixa] WHERE [Operador Abertura] = 'CAIXA CE'")
+        ConsultaLocal("INSERT INTO [Abertura Caixa] ([Data/Hora Abertura], [Troco], [Operador Abertura], [Período Abertura], [Nº Caixa]) VALUES (DATEADD(day, 1, GETDATE()), 10, 'CAIXA CE', '3', 105)")
         Dim tela = Principal()
         Try
             Config.ConfigPeriodo = "1"
@@ -323,7 +323,7 @@ Public Class CapturaTests
             Assert.Equal("105", CStr(Config.ConfigCxUnificado))
         Finally
             tela.Dispose()
-            Local_("DELETE FROM [Abertura Caixa] WHERE [Operador Abertura] = 'CAIXA CE'")
+            ConsultaLocal("DELETE FROM [Abertura Caixa] WHERE [Operador Abertura] = 'CAIXA CE'")
         End Try
     End Sub
     ' An order captured from the central and received at the store (054's delivery receipt
@@ -333,21 +333,21 @@ Public Class CapturaTests
     <Fact>
     Public Sub PedidoRecebidoNaLojaCompensadoNaCentral()
         SemeiaPedido()
-        Central_("DELETE FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = " & Cupom)
+        ConsultaCentral("DELETE FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = " & Cupom)
         Dim tela = Principal()
         Try
             Passo(tela, "PedidoCarrega")
-            Dim local = CStr(Local_("SELECT [Nº Cupom] FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom).Rows(0)(0))
+            Dim local = CStr(ConsultaLocal("SELECT [Nº Cupom] FROM [Contas Fechadas] WHERE [Nº Cupom Central] = " & Cupom).Rows(0)(0))
             Dim comCls = CType(GetType(Central_de_Entrega.FRM_Principal).Assembly.GetType("Central_de_Entrega.Modulo").GetField("ComCLS").GetValue(Nothing), ClasseFuncoesGerais)
             Assert.True(comCls.PedidoRecediboCEInsert(Config.ConexaoDados, local, False, ""))
             Passo(tela, "PedidoCompensa")
-            Assert.Equal(-105, CInt(Central_("SELECT [MESA] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom).Rows(0)(0)))
-            Assert.Equal(Produto, CInt(Central_("SELECT [Código Produto] FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = " & Cupom).Rows(0)(0)))
-            Assert.Equal(0, Local_("SELECT * FROM [Pedidos Recebidos Central Entrega] WHERE [Nº Cupom Central] = " & Cupom).Rows.Count)
+            Assert.Equal(-105, CInt(ConsultaCentral("SELECT [MESA] FROM [Movimentação] WHERE [Nº Cupom Entrega] = " & Cupom).Rows(0)(0)))
+            Assert.Equal(Produto, CInt(ConsultaCentral("SELECT [Código Produto] FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = " & Cupom).Rows(0)(0)))
+            Assert.Equal(0, ConsultaLocal("SELECT * FROM [Pedidos Recebidos Central Entrega] WHERE [Nº Cupom Central] = " & Cupom).Rows.Count)
         Finally
             tela.Dispose()
-            Central_("DELETE FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = " & Cupom)
-            Local_("DELETE FROM [Pedidos Recebidos Central Entrega] WHERE [Nº Cupom Central] = " & Cupom)
+            ConsultaCentral("DELETE FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = " & Cupom)
+            ConsultaLocal("DELETE FROM [Pedidos Recebidos Central Entrega] WHERE [Nº Cupom Central] = " & Cupom)
             LimpaPedido()
         End Try
     End Sub
@@ -359,9 +359,9 @@ Public Class CapturaTests
     Public Sub CapturarDo9999EFimComSenha()
         SemeiaPedido()
         Dim cripto As New ClasseSegurancaInterna
-        Local_("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
-        Local_("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'CENTRAL DE ENTREGAS'")
-        Local_("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Excluir], [Visualizar]) VALUES (1, 1, 'RETAGUARDA', 'CENTRAL DE ENTREGAS', 1, 0)")
+        ConsultaLocal("UPDATE [Funcionários] SET [Senha] = '" & cripto.CriptografaMisterChef("4321", True) & "' WHERE [Código Funcionário] = 1")
+        ConsultaLocal("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'CENTRAL DE ENTREGAS'")
+        ConsultaLocal("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Excluir], [Visualizar]) VALUES (1, 1, 'RETAGUARDA', 'CENTRAL DE ENTREGAS', 1, 0)")
         Dim modulo = GetType(Central_de_Entrega.FRM_Principal).Assembly.GetType("Central_de_Entrega.Modulo")
         modulo.GetField("ConfigUsuarioCodigo").SetValue(Nothing, "9999")
         Dim tela = Principal()
@@ -396,7 +396,7 @@ Public Class CapturaTests
             Dim capturar = CType(membro(tela, "spbCapturar"), DevExpress.XtraEditors.SimpleButton)
             Assert.True(capturar.Enabled, "Capturar")
             Ambiente.FechandoMensagens(Sub() capturar.PerformClick())
-            Assert.Equal(1, Local_("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom).Rows.Count)
+            Assert.Equal(1, ConsultaLocal("SELECT * FROM [Movimentação] WHERE [Nº Cupom Entrega central] = " & Cupom).Rows.Count)
             relogio.Start()
             CType(membro(tela, "btnFim"), DevExpress.XtraEditors.SimpleButton).PerformClick()
             Assert.True(tela.IsDisposed OrElse Not tela.Visible, String.Join(" / ", mensagens))
@@ -404,7 +404,7 @@ Public Class CapturaTests
             relogio.Dispose()
             tela.Dispose()
             modulo.GetField("ConfigUsuarioCodigo").SetValue(Nothing, Nothing)
-            Local_("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'CENTRAL DE ENTREGAS'")
+            ConsultaLocal("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'CENTRAL DE ENTREGAS'")
             LimpaPedido()
         End Try
     End Sub
