@@ -57,7 +57,7 @@ Public Class TerminaisTests
     End Function
 
     ' one pass of the timer for each request in the hub's queue
-    Private Shared Function Terminal_(ByVal ParamArray pedidos As String()) As String
+    Private Shared Function AtendePedidos(ByVal ParamArray pedidos As String()) As String
         Dim log = Path.Combine(Ambiente.Pasta, "RioCom.log")
         File.Delete(log)
         File.WriteAllLines(Path.Combine(Ambiente.Pasta, "RioCom.txt"), pedidos)
@@ -96,7 +96,7 @@ Public Class TerminaisTests
         Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] = 'LANÇAMENTO'")
         Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO', 1, 1)")
         Try
-            Dim log = Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2")
+            Dim log = AtendePedidos("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2")
             Assert.True(log.Contains("Habilitado"), log)
             Dim itens = Ambiente.Consulta("SELECT [Código Produto], [Quantidade], [Encerrado], [Garçom] FROM [Movimentação] WHERE [Mesa] = " & Mesa)
             Assert.True(itens.Rows.Count = 1, log)
@@ -129,7 +129,7 @@ Public Class TerminaisTests
         Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
         Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO', 1, 1, 1, 1), (1, 1, 'PDV', 'TRANSFERÊNCIA', 1, 1, 1, 1)")
         Try
-            Dim log = Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "84 " & Terminal & " " & Mesa & " " & Destino)
+            Dim log = AtendePedidos("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "84 " & Terminal & " " & Mesa & " " & Destino)
             Assert.True(log.Contains("Transf. OK"), log)
             Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Movimentação] WHERE [Mesa] = " & Mesa).Rows.Count)
             Assert.Equal(1, Ambiente.Consulta("SELECT * FROM [Movimentação] WHERE [Mesa] = " & Destino & " AND [Código Produto] = " & Produto).Rows.Count)
@@ -156,7 +156,7 @@ Public Class TerminaisTests
         Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
         Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO', 1, 1, 1, 1), (1, 1, 'PDV', 'TRANSFERÊNCIA', 1, 1, 1, 1)")
         Try
-            Dim log = Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "83 " & Terminal & " " & Mesa)
+            Dim log = AtendePedidos("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "83 " & Terminal & " " & Mesa)
             Dim conferencia = log.Substring(log.IndexOf("funcao 83"))
             Assert.True(conferencia.Contains("MESA:" & Mesa) AndAlso conferencia.Contains("Total:19,00"), log)
         Finally
@@ -183,7 +183,7 @@ Public Class TerminaisTests
         Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'TRANSFERÊNCIA')")
         Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO', 1, 1, 1, 1), (1, 1, 'PDV', 'TRANSFERÊNCIA', 1, 1, 1, 1)")
         Try
-            Dim log = Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "65 " & Terminal & " " & Mesa & " 0 " & Produto & ":2")
+            Dim log = AtendePedidos("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "65 " & Terminal & " " & Mesa & " 0 " & Produto & ":2")
             Dim cancelamento = log.Substring(log.IndexOf("funcao 65"))
             Assert.True(cancelamento.Contains("Cancel enviado !MESA:" & Mesa), log)
         Finally
@@ -210,7 +210,7 @@ Public Class TerminaisTests
         Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 1 AND [Tela] IN ('LANÇAMENTO', 'FECHAMENTO')")
         Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Loja], [Modulo], [Tela], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (1, 1, 'PDV', 'LANÇAMENTO', 1, 1, 1, 1), (1, 1, 'PDV', 'FECHAMENTO', 1, 1, 1, 1)")
         Try
-            Dim log = Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "67 " & Terminal & " " & Mesa & " 2", "67 " & Terminal & " " & Mesa & " 2")
+            Dim log = AtendePedidos("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2", "67 " & Terminal & " " & Mesa & " 2", "67 " & Terminal & " " & Mesa & " 2")
             Assert.True(Ambiente.Consulta("SELECT * FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa).Rows.Count = 1, log)
             Assert.True(log.Substring(log.LastIndexOf("funcao 67")).Contains("Conta Fechada"), log)
             Assert.Equal(0, Ambiente.Consulta("SELECT * FROM [Status Mesa] WHERE [arz Numero] = " & Mesa).Rows.Count)
@@ -239,7 +239,7 @@ Public Class TerminaisTests
         Ambiente.Consulta("INSERT INTO [Conta Corrente Assinada] ([Código Cliente], [Loja], [Entrada], [Saida], [Deletado]) VALUES (" & Cartao & ", 1, 50, 0, 0)")
         Ambiente.Consulta("INSERT INTO [Movimentação] ([Mesa], [Encerrado], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros]) VALUES (" & Cartao & ", 1, '101', 'CHOPP 300ML', 2, 8.5, 1)")
         Try
-            Dim log = Terminal_("71 " & Terminal & " " & Cartao)
+            Dim log = AtendePedidos("71 " & Terminal & " " & Cartao)
             Assert.True(log.Contains("Saldo: 33,00"), log)
         Finally
             Configuracoes.Config.Config_Cartao_Pre_Pago = prePago
@@ -333,7 +333,7 @@ Public Class TerminaisTests
         Try
             Dim tipo = tela.GetType()
             tipo.GetMethod("PreparaDataset", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing)
-            Terminal_("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2")
+            AtendePedidos("80 " & Terminal & " 0 1:4660 9998:1", "80 " & Terminal & " " & Mesa & " 0 " & Produto & ":2")
             Assert.True(CBool(Campo("AdicionarLista").GetValue(Nothing)))
             tipo.GetMethod("AdicionaItemLista", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, {"ColetorAdiciona", "SetorAdiciona", "MesaCartaoAdiciona", "OperacaoAdiciona", "AtendenteAdiciona", "ItensAdiciona"}.Select(Function(n) CStr(Campo(n).GetValue(Nothing))).ToArray())
             Dim pedidos = Membro(tela, "GridView1")
