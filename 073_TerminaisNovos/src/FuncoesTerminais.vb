@@ -242,18 +242,15 @@ Partial Module FuncoesTerminais
     End Function
 
     Public Function ProcuraMesaAgrupada(ByRef mesa As String) As String
-        Dim Retorno As String = ComCLS.ValidaNumeroAgrupada(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, mesa)
-        Return Retorno
+        Return ComCLS.ValidaNumeroAgrupada(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, mesa)
     End Function
 
     Public Function ProcuraMaximoContador(ByRef mesa As String) As String
-        Dim Retorno As String = ComCLS.ValidaContadorMaximo(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, mesa)
-        Return Retorno
+        Return ComCLS.ValidaContadorMaximo(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, mesa)
     End Function
 
     Public Function ProcuraMesaFechada(ByRef mesa As String) As Boolean
-        Dim Retorno As Boolean = ComCLS.ValidaNumeroFechado(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, mesa)
-        Return Retorno
+        Return ComCLS.ValidaNumeroFechado(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, mesa)
     End Function
 
     Public Function ProcuraMesa(ByRef mesa As String, ByRef Encerrado As Boolean) As Boolean
