@@ -1589,8 +1589,7 @@ ENCERRADO:
 
         If tabela = "Estoque" Then
             'traz a coluna com valor tratado, evita erro no insert
-            Dim str1 As String = str.Replace("[PER_REDUCAO_BC_ICMS]", "ISNULL([PER_REDUCAO_BC_ICMS], 0)")
-            Return str1
+            Return str.Replace("[PER_REDUCAO_BC_ICMS]", "ISNULL([PER_REDUCAO_BC_ICMS], 0)")
         End If
 
         Return str
