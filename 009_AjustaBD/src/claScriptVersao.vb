@@ -560,8 +560,7 @@ Public Class claScriptVersao
         Try
             If Not (myStream Is Nothing) Then
                 Dim sR As New System.IO.StreamReader(myStream, System.Text.Encoding.Default)
-                Dim strTExto As String = sR.ReadToEnd
-                Return strTExto
+                Return sR.ReadToEnd
             End If
         Catch ex As Exception
             m_ComCLS.cErro.GravaLogErro(ex, Me, "", True)
