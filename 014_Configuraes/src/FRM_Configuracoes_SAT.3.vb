@@ -127,7 +127,7 @@ Partial Public Class FRM_Configuracoes_SAT
 
         If Not cbTipoDaLan.Text = "DHCP" Then
             'faz a verificacao dos ips somente se nao for DHCP
-            Dim teste As Boolean
+            Dim ipValido As Boolean
             For Each controle As Control In gbIntefaceRede.Controls
                 If controle.IsTypeOf(GetType(TextoNumerico)) Then
                     ' Only TextoNumerico fields whose Tag starts with "IP" are checked. The Tag
@@ -137,8 +137,8 @@ Partial Public Class FRM_Configuracoes_SAT
                     ' Empty IP fields are skipped, so optional addresses such as DNS2 may stay
                     ' blank.
                     If Not CType(controle, TextoNumerico).Text = "" Then
-                        teste = ValidarMascara(controle.Text)
-                        If teste = False Then
+                        ipValido = ValidarMascara(controle.Text)
+                        If ipValido = False Then
                             controle.Focus()
                             MessageBox.Show(Me, "O campo " & controle.Tag.ToString.Split("-"c)(1) & " está com formato de IP inválido.", Config.paf_nome, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Return False
