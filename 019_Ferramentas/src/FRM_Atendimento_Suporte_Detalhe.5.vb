@@ -10,7 +10,7 @@ Partial Public Class FRM_Atendimento_Suporte_Detalhe
     ''' </summary>
     Private Function SolucionaAtendimentoTELSAREX() As Boolean
 
-        Dim aux As Boolean = False
+        Dim solucionado As Boolean = False
 
         Try
             ' A ticket can be solved only after it has been finalized, which ArmazenaBloqueado
@@ -23,15 +23,15 @@ Partial Public Class FRM_Atendimento_Suporte_Detalhe
             ' Validation also fills the blank hardware defaults, so it must run before the save
             ' below reads those controls.
             If VerificaTxtObrigatorio() = False Then
-                aux = False
+                solucionado = False
                 Exit Function
             End If
 
-            Dim aux1 As Double = Frm_FuncoesFerramentas.MontaMsgBoxLocal("Solucionar atendimento ?", 4, "Master.net")
+            Dim resposta As Double = Frm_FuncoesFerramentas.MontaMsgBoxLocal("Solucionar atendimento ?", 4, "Master.net")
             ' Only an explicit No cancels. Any other result from the message box goes on to the
             ' save.
-            If aux1 = Windows.Forms.DialogResult.No Then
-                aux = False
+            If resposta = Windows.Forms.DialogResult.No Then
+                solucionado = False
                 Exit Function
             End If
 
@@ -51,30 +51,30 @@ Partial Public Class FRM_Atendimento_Suporte_Detalhe
                 ' solution screen or the reload below fails afterwards.
                 Me.ArmazenaAtendimentoOK = True
             Else
-                aux = False
+                solucionado = False
                 Exit Function
             End If
 
             If Frm_FuncoesFerramentas.TelaSolucaoAtendimento(txtCodigoAtendimento.Text, txtCodigoAtendimentoInterno.Text, ArmazenaDiretoTELSAREX) = False Then
-                aux = False
+                solucionado = False
                 Exit Function
             End If
 
             ' The ticket is reloaded by its internal code before closing. A failed reload keeps
             ' the form open and returns False.
             If CarregaAtendimentoTELSAREX(txtCodigoAtendimentoInterno.Text) = False Then
-                aux = False
+                solucionado = False
                 Exit Function
             End If
 
-            aux = True
+            solucionado = True
             Me.Close()
 
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
 
-        Return aux
+        Return solucionado
 
     End Function
 
