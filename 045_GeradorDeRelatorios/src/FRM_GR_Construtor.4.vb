@@ -72,8 +72,7 @@ Partial Public Class FRM_GR_Construtor
                 Exit Function
             End If
 
-            ' 7 is the MsgBoxResult value for No.
-            If MontaMsgBox("Deseja excluir o Relatório:" & txtTitulo.Text & "?", 4, Config.paf_nome) = 7 Then
+            If MontaMsgBox("Deseja excluir o Relatório:" & txtTitulo.Text & "?", 4, Config.paf_nome) = MsgBoxResult.No Then
                 retorno = False
                 Exit Function
             End If
@@ -122,8 +121,7 @@ Partial Public Class FRM_GR_Construtor
             If VariavelGravacao = False Then
                 ' Processes pending window messages before the modal prompt opens.
                 Application.DoEvents()
-                ' 6 is the MsgBoxResult value for Yes.
-                If MontaMsgBox("Deseja encerrar a tela?", 4, Config.paf_nome) = 6 Then Me.Close()
+                If MontaMsgBox("Deseja encerrar a tela?", 4, Config.paf_nome) = MsgBoxResult.Yes Then Me.Close()
             Else
                 MontaMsgBox("Conclua ou cancele a inclusão do novo item antes de encerrar a tela!", 2, Config.paf_nome)
             End If
