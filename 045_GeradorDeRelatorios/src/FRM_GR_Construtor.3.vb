@@ -502,9 +502,9 @@ Partial Public Class FRM_GR_Construtor
                 ' This processes pending window messages before the question is shown.
                 Application.DoEvents()
 
-                ' When MontaMsgBox returns 6, entry mode stays on (VariavelGravacao is still True)
+                ' When MontaMsgBox returns Yes, entry mode stays on (VariavelGravacao is still True)
                 ' with cleared fields for the next record. Any other answer leaves entry mode.
-                If FuncoesDados.MontaMsgBox("Deseja cadastrar mais fichas?", 4, Config.paf_nome) = 6 Then
+                If FuncoesDados.MontaMsgBox("Deseja cadastrar mais fichas?", 4, Config.paf_nome) = MsgBoxResult.Yes Then
                     LimpaCampos()
 
                     If Not Config.TemWEB Then
