@@ -84,7 +84,7 @@ Partial Public Class FRM_Configuracoes_Terminais
             ' MsgBox returns 6 for Yes. Only Yes goes on. DataGravaINI takes the current date and
             ' time as a string and is passed to every ConfiguracaoIniInsert call in the network
             ' branch. Choosing No returns False before anything is written.
-            If MsgBox("Gravar as configurações ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Gravar") = 6 Then DataGravaINI = Now Else ConfiguracaoUpdateBD = False : Exit Function
+            If MsgBox("Gravar as configurações ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Gravar") = MsgBoxResult.Yes Then DataGravaINI = Now Else ConfiguracaoUpdateBD = False : Exit Function
 
             '---------------------------------
 
