@@ -36,11 +36,9 @@ namespace ScriptRunner
 
         private void execute(string script)
         {
-            string lscriptToExecute = script;
-
             // Splits on lines that begin with the word GO, ignoring case and leading whitespace.
             // Text after GO on that line stays in the next batch.
-            string[] scripts = Regex.Split(lscriptToExecute, "^\\s*GO\\b[\\s$]*", RegexOptions.Multiline | RegexOptions.IgnoreCase);
+            string[] scripts = Regex.Split(script, "^\\s*GO\\b[\\s$]*", RegexOptions.Multiline | RegexOptions.IgnoreCase);
 
             for (int i = 0; i < scripts.Length; i++)
             {
