@@ -98,12 +98,9 @@ Module FuncoesGradual
     ''' Dll_Display call per character.
     ''' </summary>
     Public Sub EnviaTextoTerminalGradual(ByVal Terminal As String, ByVal Texto As String)
-        Dim Teste As String
-
         Select Case ConfigModeloTerminal
             Case "GRADUAL TCP/IP"
-                Teste = Chr(254) & Formata_Numero_Fixo(Terminal, 2, 0) & "D" & Texto
-                Dll_Acesso(Teste)
+                Dll_Acesso(Chr(254) & Formata_Numero_Fixo(Terminal, 2, 0) & "D" & Texto)
             Case Else
                 Dim Cont As Integer
                 Cont = 1
