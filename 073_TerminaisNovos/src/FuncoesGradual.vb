@@ -105,7 +105,7 @@ Module FuncoesGradual
                 Dim Cont As Integer
                 Cont = 1
                 Do Until Cont > Texto.Length
-                    Dll_Display(Terminal, CStr(Mid(Texto, Cont, 1)))
+                    Dll_Display(Terminal, Mid(Texto, Cont, 1))
                     Cont = Cont + 1
                 Loop
         End Select
