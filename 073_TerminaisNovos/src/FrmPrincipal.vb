@@ -2,8 +2,8 @@ Imports ClassesMisterChefNet
 Imports ClassesMisterChefNet.Configuracoes
 
 ''' <summary>
-''' The host of the wired terminals, written from what FuncoesTerminais, FuncoesColleter and
-''' FuncoesGradual use of it: the working row of each terminal (ListTerminais, one row a channel,
+''' The host of the wired terminals, as FuncoesTerminais, FuncoesColleter and FuncoesGradual use
+''' it: the working row of each terminal (ListTerminais, one row a channel,
 ''' the columns the dialogue reads and writes), the list of the terminals connected (at most
 ''' Licenca_MT), one list of the table's items per terminal (ListProdutos) and the polling its
 ''' timer does; the terminals are started on the port Terminais.ini names and shut on close.
