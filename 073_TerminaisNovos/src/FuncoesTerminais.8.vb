@@ -1,9 +1,9 @@
 Imports ClassesMisterChefNet.Configuracoes
 Imports Util.Conversoes.Converters
 
-' What the terminal dialogue (FuncoesTerminais, FuncoesGradual) calls and no file of the folder
-' holds, written from its callers; the fraction, quantity, bill-check and sign-in helpers are
-' those of the RF host (028's FuncoesComandas) for the wired terminals.
+' The helpers the terminal dialogue (FuncoesTerminais, FuncoesGradual) calls: the fraction,
+' quantity, bill-check and sign-in helpers are those of the RF host (028's FuncoesComandas) for
+' the wired terminals.
 Partial Module FuncoesTerminais
 
     Public Function ExibeQuantidade(ByRef Texto As String) As String
