@@ -156,8 +156,7 @@ Partial Public Class FRM_Configuracoes_Comandas
             End If
 
         Catch ex As Exception
-            Dim md As String = ex.Message
-            MsgBox(md)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -168,8 +167,7 @@ Partial Public Class FRM_Configuracoes_Comandas
             End If
 
         Catch ex As Exception
-            Dim md As String = ex.Message
-            MsgBox(md)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
