@@ -35,8 +35,8 @@ Public Class TecladoVirtual
         Try
             Dim teclas(2) As String 'Primeiro Item = Numero Concatenado /// Segundo Item = LocalBtn /// Terceiro Item = Numero Separado por OU
             Dim i As Integer = 0
-            Dim aux As String = ""
-            Dim linha As String = ""
+            Dim posicaoLocal As String = ""
+            Dim posicaoNumero As String = ""
 
             Dim rnd As New Random()
 
@@ -55,15 +55,15 @@ Public Class TecladoVirtual
             ' digit drawn closes a pair and gives it to a button not yet used.
             For i = 0 To numeros.Count - 1
                 Dim valor As Integer = rnd.Next(0, numeros.Count) 'sorteia numero
-                linha = valor.ToString
-                teclas(0) &= numeros.Item(linha) 'Concatena Numeros 
-                numeros.RemoveAt(linha) 'Remove Numero p/ que não sorteie 2x
+                posicaoNumero = valor.ToString
+                teclas(0) &= numeros.Item(posicaoNumero) 'Concatena Numeros 
+                numeros.RemoveAt(posicaoNumero) 'Remove Numero p/ que não sorteie 2x
 
                 If teclas(0).Length = 2 Then 'Se Tiver 2 Dígitos, Sorteia Local
 
                     valor = rnd.Next(0, locais.Count) 'sorteia local
-                    aux = valor.ToString
-                    teclas(1) = locais.Item(aux) 'Monta o Local
+                    posicaoLocal = valor.ToString
+                    teclas(1) = locais.Item(posicaoLocal) 'Monta o Local
 
                     teclas(2) = Mid(teclas(0), 1, 1) & "  ou  " & Mid(teclas(0), 2, 1) 'Separa Numeros por ou
 
@@ -93,7 +93,7 @@ Public Class TecladoVirtual
 
                     End Select
 
-                    locais.RemoveAt(aux) 'Remove Local para não sorteiar 2x
+                    locais.RemoveAt(posicaoLocal) 'Remove Local para não sorteiar 2x
 
                     teclas(0) = ""
                     teclas(2) = ""
