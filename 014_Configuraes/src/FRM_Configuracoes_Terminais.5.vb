@@ -31,8 +31,8 @@ Partial Public Class FRM_Configuracoes_Terminais
         Try
             ' DefaultButton2 makes No the default answer, so pressing Enter leaves the current
             ' file in place.
-            Dim cancela As MsgBoxResult = MsgBox("Deseja eliminar a configuração atual e recriar uma configuração padrão ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, Config.paf_nome)
-            If cancela = vbYes Then
+            Dim resposta As MsgBoxResult = MsgBox("Deseja eliminar a configuração atual e recriar uma configuração padrão ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, Config.paf_nome)
+            If resposta = vbYes Then
                 If System.IO.File.Exists(ConfigIniPadrao) Then
                     System.IO.File.Delete(ConfigIniPadrao)
                 End If
@@ -56,8 +56,8 @@ Partial Public Class FRM_Configuracoes_Terminais
             Else
                 ' The count entered is read from ComCLS.RespostaInputBox only when this call
                 ' returns True. Any other result skips the test.
-                Dim cancela As Boolean = ComCLS.TelaInputBoxPadrao("Quantos testes deseja imprimir?", "Teste de impressora", "1", "50")
-                If cancela Then
+                Dim respondeu As Boolean = ComCLS.TelaInputBoxPadrao("Quantos testes deseja imprimir?", "Teste de impressora", "1", "50")
+                If respondeu Then
                     Dim qtd As String = ComCLS.RespostaInputBox
                     ' The message shown depends only on TesteImpressora's return value. An
                     ' exception is shown by the Catch with its own message.
@@ -169,8 +169,8 @@ Partial Public Class FRM_Configuracoes_Terminais
     ''' </summary>
     Private Sub btnMenuConfigPadrao_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuConfigPadrao.ItemClick
         Try
-            Dim cancela As MsgBoxResult = MsgBox("Deseja eliminar a configuração atual e recriar uma configuração padrão ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, Config.paf_nome)
-            If cancela = vbYes Then
+            Dim resposta As MsgBoxResult = MsgBox("Deseja eliminar a configuração atual e recriar uma configuração padrão ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, Config.paf_nome)
+            If resposta = vbYes Then
                 If System.IO.File.Exists(ConfigIniPadrao) Then
                     System.IO.File.Delete(ConfigIniPadrao)
                 End If
