@@ -29,10 +29,10 @@ Public Class Form1
 
         Dim arquivo As String
         arquivo = "c:\ms\misterchefnet\UpdateFLI.txt"
-        Dim caciga As Integer
+        Dim NumFile As Integer
         ' If Util.File.tranca returns False for this file, the process ends before the form is
         ' ever shown.
-        If Not Util.File.tranca(arquivo, caciga) Then End
+        If Not Util.File.tranca(arquivo, NumFile) Then End
 
     End Sub
 
