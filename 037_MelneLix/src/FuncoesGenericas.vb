@@ -80,13 +80,13 @@ Module FuncoesGenericas
     Public Function ValidaLink(link As String) As Boolean
         Try
             Dim oRequest As HttpWebRequest
-            Dim reponse As HttpWebResponse
+            Dim oResponse As HttpWebResponse
             oRequest = HttpWebRequest.Create(link)
             If Trim(strUsuarioProxy) <> "" Or Trim(strSenhaProxy) <> "" Then
                 oRequest.Proxy.Credentials = New NetworkCredential(strUsuarioProxy, strSenhaProxy, strdominioProxy)
             End If
-            reponse = oRequest.GetResponse
-            reponse.Close()
+            oResponse = oRequest.GetResponse
+            oResponse.Close()
             Return True
         Catch ex As System.Net.WebException
             GravaLogErro(ex)
