@@ -1158,7 +1158,7 @@ PULA:
         Dim j As Integer
         Dim linhaPocket, P_Serv, P_QtdPes, P_QtdItem, Codigo, Qtde, servicoPocket As String
         Dim servPr, servRg, tempo_R, minuto As String
-        Dim t_, servPercent As Boolean
+        Dim menorIdade, servPercent As Boolean
         Dim dsAuxExisteNumctrl As DataSet
         Dim TotalItens As Decimal = 0
         Try
@@ -1201,7 +1201,7 @@ PULA:
                         Next
                     Else
                         If ComCLS.ProcuraCampos15("Código Cliente", "Nome Cliente", "Valor Consumação Homem", "Valor Consumação Mulher", "Consumido", "Limite", "Homem", "Consumação", "Loja Cliente", "Pre Pago", "Menor de Idade", "", "", "", "", Configuracoes.Config.ConexaoDados, "Execute Vendas_Seleciona_Infos_Cartao_Gerado " & Util.Conversoes.Converters.crtNumero(nC), False) Then
-                            t_ = Util.Conversoes.Converters.CBool2(ComCLS.Retorno11)
+                            menorIdade = Util.Conversoes.Converters.CBool2(ComCLS.Retorno11)
                             servRg = ComCLS.Retorno9
                             tempo_R = ComCLS.Retorno6
                             servPr = ComCLS.Retorno1
@@ -1239,7 +1239,7 @@ PULA:
                             Contador_Inteiros_Atual = Contador_Inteiros_Atual + 1
                             If P_QtdPes = "" Then P_QtdPes = "0"
                             MensagemErro = ""
-                            If Not ProdutoInsert(GPocket, nC, P_QtdPes, P_QtdItem, Codigo, Qtde, Contador_Inteiros_Atual, servPr, servRg, produtos, tempo_R, servicoPocket, servPercent, t_) Then
+                            If Not ProdutoInsert(GPocket, nC, P_QtdPes, P_QtdItem, Codigo, Qtde, Contador_Inteiros_Atual, servPr, servRg, produtos, tempo_R, servicoPocket, servPercent, menorIdade) Then
                                 CancelaTudo(GPocket)
                                 If MensagemErro = "" Then MensagemErro = "Erro ao gravar !"
                                 Exit Function
