@@ -421,19 +421,19 @@ VOLTA:
                     Exit Function
                 End If
             End If
-            Dim contad1 As String
-            contad1 = ""
-            contad1 = "  SELECT max([contador unico]) AS contador FROM [Movimentação] "
-            contad1 = contad1 & " WHERE [Mesa]=" & Util.Conversoes.Converters.crtNumero(Vmesa)
+            Dim sql As String
+            sql = ""
+            sql = "  SELECT max([contador unico]) AS contador FROM [Movimentação] "
+            sql = sql & " WHERE [Mesa]=" & Util.Conversoes.Converters.crtNumero(Vmesa)
 
-            If Not ComCLS.ProcuraCampos1("contador", ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, contad1, False) Then
+            If Not ComCLS.ProcuraCampos1("contador", ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, sql, False) Then
                 Throw New Exception()
             Else
                 contador_fracao_atual = ComCLS.Retorno1
             End If
-            contad1 = ""
-            contad1 = "Execute Movimentacao_Update_ImpressoPendente " & contador_fracao_atual
-            Call ClassesMisterChefNet.BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, contad1, False, True, False)
+            sql = ""
+            sql = "Execute Movimentacao_Update_ImpressoPendente " & contador_fracao_atual
+            Call ClassesMisterChefNet.BancoDados.Util.DBUtil.QueryExecuteBD(Config.ConexaoDados, sql, False, True, False)
 
             If ParteAtual <> "" Then
                 If ClassesMisterChefNet.Configuracoes.Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior = True Then
