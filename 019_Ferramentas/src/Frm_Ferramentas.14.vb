@@ -125,14 +125,14 @@ Partial Public Class Frm_Ferramentas
     Private Sub btnMenuSQLAtacha_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuSQLAtacha.ItemClick
         Try
 
-            Dim flam As Boolean = False
+            Dim MisterChefNet As Boolean = False
             Dim MisterChefNetFotos As Boolean = False
 
 
             If Not DBUtil.AtacharSQL(Config.dtBaseMDB, "C:\Ms\MisterChefNet\Dados\MISTERCHEFNET.MDF", "C:\Ms\MisterChefNet\Dados\MISTERCHEFNET_log.LDF") Then
                 MsgBox("Erro ao tentar atachar MISTERCHEFNET !", MsgBoxStyle.Critical, "Ferramentas.net")
             Else
-                flam = True
+                MisterChefNet = True
             End If
 
             ' The photo database is attached whether or not the main one succeeded. Each outcome
@@ -145,11 +145,11 @@ Partial Public Class Frm_Ferramentas
 
             ' If both attaches fail, only the individual error boxes appear and no summary is
             ' shown.
-            If flam And MisterChefNetFotos Then
+            If MisterChefNet And MisterChefNetFotos Then
                 MsgBox("(MISTERCHEFNET) e (MISTERCHEFNETFOTOS) ATACHADOS com sucesso !", MsgBoxStyle.Information, "Ferramentas.net")
-            ElseIf flam And Not MisterChefNetFotos Then
+            ElseIf MisterChefNet And Not MisterChefNetFotos Then
                 MsgBox("(MISTERCHEFNET) ATACHADO com sucesso !", MsgBoxStyle.Information, "Ferramentas.net")
-            ElseIf Not flam And MisterChefNetFotos Then
+            ElseIf Not MisterChefNet And MisterChefNetFotos Then
                 MsgBox("(MISTERCHEFNETFOTOS) ATACHADO com sucesso !", MsgBoxStyle.Information, "Ferramentas.net")
             End If
 
@@ -160,7 +160,7 @@ Partial Public Class Frm_Ferramentas
     Private Sub btnMenuSQLDesatacha_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuSQLDesatacha.ItemClick
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim flam As Boolean = False
+            Dim MisterChefNet As Boolean = False
             Dim MisterChefNetFotos As Boolean = False
 
             ' The main database is detached before its files are copied. SQL Server keeps the
@@ -194,7 +194,7 @@ Partial Public Class Frm_Ferramentas
                     Exit Sub
                 End Try
 
-                flam = True
+                MisterChefNet = True
 
             End If
 
@@ -210,11 +210,11 @@ Partial Public Class Frm_Ferramentas
             ' they wait for the user. The Finally block covers the error paths.
             Me.Cursor = Cursors.Default
 
-            If flam And MisterChefNetFotos Then
+            If MisterChefNet And MisterChefNetFotos Then
                 MsgBox("(MISTERCHEFNET) e (MISTERCHEFNETFOTOS) DESATACHADOS com sucesso !", MsgBoxStyle.Information, "Ferramentas.net")
-            ElseIf flam And Not MisterChefNetFotos Then
+            ElseIf MisterChefNet And Not MisterChefNetFotos Then
                 MsgBox("(MISTERCHEFNET) DESATACHADO com sucesso !", MsgBoxStyle.Information, "Ferramentas.net")
-            ElseIf Not flam And MisterChefNetFotos Then
+            ElseIf Not MisterChefNet And MisterChefNetFotos Then
                 MsgBox("(MISTERCHEFNETFOTOS) DESATACHADO com sucesso !", MsgBoxStyle.Information, "Ferramentas.net")
             End If
 
