@@ -143,24 +143,24 @@ Partial Public Class FRM_Configuracoes_Comandas
             ' Each combo is bound to the list from its own call. Binding one list object to
             ' several combos would make them share a single selection.
             Arraylist = ComCLS.CarregaDominioPC
-            Dim VENDO As New ArrayList
-            VENDO = ComCLS.CarregaDominioPC
+            Dim ArraylistPadrao As New ArrayList
+            ArraylistPadrao = ComCLS.CarregaDominioPC
 
             ArraylistAUX = ComCLS.CarregaDominioPC
             PreencheCombo(Me.CbNome, 0, Arraylist)
-            PreencheCombo(Me.CbPadraoComputador, 0, VENDO)
+            PreencheCombo(Me.CbPadraoComputador, 0, ArraylistPadrao)
             PreencheCombo(Me.CbAuxiliarComputador, 0, ArraylistAUX)
 
             ' With no computers listed, the local machine name is used, so CbNome always has at
             ' least one entry.
             If CbNome.Items.Count = 0 Then
-                Dim ARYILANDO As New ArrayList
-                With ARYILANDO
+                Dim ArraylistLocal As New ArrayList
+                With ArraylistLocal
 
                     .Add(ConsultaNomePC)
 
                 End With
-                CbNome.DataSource = ARYILANDO
+                CbNome.DataSource = ArraylistLocal
             End If
 
 
