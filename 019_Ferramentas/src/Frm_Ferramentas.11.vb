@@ -87,30 +87,30 @@ Partial Public Class Frm_Ferramentas
                 End Try
 
 
-                Dim c1v As String = excel.Range("A1").Value
-                Dim a1v As String = excel.Range("B1").Value
-                Dim n1v As String = excel.Range("C1").Value
-                Dim b1v As String = excel.Range("D1").Value
-                Dim v1v As String = excel.Range("E1").Value
-                Dim p1v As String = excel.Range("F1").Value
-                Dim i1v As String = excel.Range("G1").Value
+                Dim celulaA1 As String = excel.Range("A1").Value
+                Dim celulaB1 As String = excel.Range("B1").Value
+                Dim celulaC1 As String = excel.Range("C1").Value
+                Dim celulaD1 As String = excel.Range("D1").Value
+                Dim celulaE1 As String = excel.Range("E1").Value
+                Dim celulaF1 As String = excel.Range("F1").Value
+                Dim celulaG1 As String = excel.Range("G1").Value
 
 
                 ' Headers are checked in column order, ignoring case, and only the first mismatch
                 ' is reported.
-                If UCase(c1v) <> UCase("Código Produto") Then
+                If UCase(celulaA1) <> UCase("Código Produto") Then
                     MsgBox("Coluna [Código Produto] é de importação obrigatória, verifique sua planilha!", MsgBoxStyle.Information, "Ferramentas.net")
                     Return Retorno
-                ElseIf UCase(a1v) <> UCase("Nome Produto") Then
+                ElseIf UCase(celulaB1) <> UCase("Nome Produto") Then
                     MsgBox("Coluna [Nome Produto] é de importação obrigatória, verifique sua planilha!", MsgBoxStyle.Information, "Ferramentas.net")
                     Return Retorno
-                ElseIf UCase(n1v) <> UCase("Unidade") Then
+                ElseIf UCase(celulaC1) <> UCase("Unidade") Then
                     MsgBox("Coluna [Unidade] é de importação obrigatória, verifique sua planilha!", MsgBoxStyle.Information, "Ferramentas.net")
                     Return Retorno
-                ElseIf UCase(b1v) <> UCase("Grupo") Then
+                ElseIf UCase(celulaD1) <> UCase("Grupo") Then
                     MsgBox("Coluna [Grupo] é de importação obrigatória, verifique sua planilha!", MsgBoxStyle.Information, "Ferramentas.net")
                     Return Retorno
-                ElseIf UCase(v1v) <> UCase("SubGrupo") Then
+                ElseIf UCase(celulaE1) <> UCase("SubGrupo") Then
                     MsgBox("Coluna [SubGrupo] é de importação obrigatória, verifique sua planilha!", MsgBoxStyle.Information, "Ferramentas.net")
                     Return Retorno
                 End If
