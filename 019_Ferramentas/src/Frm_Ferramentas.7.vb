@@ -28,8 +28,8 @@ Partial Public Class Frm_Ferramentas
     Private Function LimparCaixasUso() As Boolean
         LimparCaixasUso = False
         Try
-            ' A reply of 7 ends the routine before anything is read or deleted.
-            If MontaMsgBoxLocal("Eliminar o registro dos caixas invalidos que estao em uso ?", 5, "Ferramentas.net") = 7 Then Exit Function
+            ' A No ends the routine before anything is read or deleted.
+            If MontaMsgBoxLocal("Eliminar o registro dos caixas invalidos que estao em uso ?", 5, "Ferramentas.net") = MsgBoxResult.No Then Exit Function
 
             Dim oDs As DataSet
             Dim I As Integer
@@ -317,7 +317,7 @@ Partial Public Class Frm_Ferramentas
                 PeriodoFinalDaruma = PreencheZeros(CStr(CDate(PeriodoFinal).Day()), 2, False) & PreencheZeros(CStr(CDate(PeriodoFinal).Month()), 2, False) & Mid(CStr(CDate(PeriodoFinal).Year()), 3, 2)
             Else
                 ' When unprogramming, both period strings stay Nothing and are passed that way.
-                If MontaMsgBoxLocal("Desprogramar controle automatico de horario de verao ?", 5, "Ferramentas.net") = 7 Then
+                If MontaMsgBoxLocal("Desprogramar controle automatico de horario de verao ?", 5, "Ferramentas.net") = MsgBoxResult.No Then
                     ProgramaHoraVeraoDARUMA = False
                     Exit Function
                 End If
@@ -369,7 +369,7 @@ Partial Public Class Frm_Ferramentas
 
         Try
 
-            If MontaMsgBoxLocal("Deseja converter a taxa de entrega para quantidade ?", 5, "Ferramentas.net") = 7 Then
+            If MontaMsgBoxLocal("Deseja converter a taxa de entrega para quantidade ?", 5, "Ferramentas.net") = MsgBoxResult.No Then
                 Exit Function
             End If
 
@@ -383,7 +383,7 @@ Partial Public Class Frm_Ferramentas
                     Exit Function
                 Else
                     If CBoolMister(ComCLS.Retorno1) = True Then
-                        If MontaMsgBoxLocal("Tem certeza que realmente deseja converter, pois no banco de dados consta que ja foi convertido ?", 5, "Ferramentas.net") = 7 Then
+                        If MontaMsgBoxLocal("Tem certeza que realmente deseja converter, pois no banco de dados consta que ja foi convertido ?", 5, "Ferramentas.net") = MsgBoxResult.No Then
                             Exit Function
                         End If
                     End If
@@ -458,7 +458,7 @@ Partial Public Class Frm_Ferramentas
 
         Try
 
-            If MontaMsgBoxLocal("Deseja desconverter a taxa de entrega ?", 5, "Ferramentas.net") = 7 Then
+            If MontaMsgBoxLocal("Deseja desconverter a taxa de entrega ?", 5, "Ferramentas.net") = MsgBoxResult.No Then
                 Exit Function
             End If
 
@@ -472,7 +472,7 @@ Partial Public Class Frm_Ferramentas
                     Exit Function
                 Else
                     If CBoolMister(ComCLS.Retorno1) = False Then
-                        If MontaMsgBoxLocal("Tem certeza que realmente deseja desconverter, pois no banco de dados consta que ja foi desconvertido ?", 5, "Ferramentas.net") = 7 Then
+                        If MontaMsgBoxLocal("Tem certeza que realmente deseja desconverter, pois no banco de dados consta que ja foi desconvertido ?", 5, "Ferramentas.net") = MsgBoxResult.No Then
                             Exit Function
                         End If
                     End If
