@@ -20,7 +20,7 @@ Partial Public Class Frm_Ferramentas
 
         Try
 
-            If MontaMsgBoxLocal("Importar os Grupos do Colibri Windows?", 4, "Ferramentas.net") = 7 Then
+            If MontaMsgBoxLocal("Importar os Grupos do Colibri Windows?", 4, "Ferramentas.net") = MsgBoxResult.No Then
                 ImportaGruposColibriWin = False
                 Exit Function
             End If
