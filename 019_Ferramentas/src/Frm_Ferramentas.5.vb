@@ -23,7 +23,7 @@ Partial Public Class Frm_Ferramentas
             Dim QryAux As SqlClient.SqlDataReader
 
             ' Declining either prompt returns False before anything is attached or deleted.
-            If MontaMsgBoxLocal("Importar os Produtos do Colibri Windows?", 4, "Ferramentas.net") = 7 Then
+            If MontaMsgBoxLocal("Importar os Produtos do Colibri Windows?", 4, "Ferramentas.net") = MsgBoxResult.No Then
                 ImportaProdutosColibriWin = False
                 Exit Function
             End If
