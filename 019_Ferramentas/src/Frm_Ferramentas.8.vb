@@ -254,13 +254,13 @@ Partial Public Class Frm_Ferramentas
 
         Try
 
-            ' The import runs only after two confirmations, and a 7 from either stops it before
+            ' The import runs only after two confirmations, and a No from either stops it before
             ' anything is changed.
-            If MontaMsgBoxLocal("Importar os Clientes do Colibri DOS?", 4, "Ferramentas.net") = 7 Then
+            If MontaMsgBoxLocal("Importar os Clientes do Colibri DOS?", 4, "Ferramentas.net") = MsgBoxResult.No Then
                 Return False
             End If
 
-            If MontaMsgBoxLocal("Essa rotina apaga os Clientes que já estão cadastrados!" + Chr(13) + "Continuar assim mesmo?", 5, "Ferramentas.net") = 7 Then
+            If MontaMsgBoxLocal("Essa rotina apaga os Clientes que já estão cadastrados!" + Chr(13) + "Continuar assim mesmo?", 5, "Ferramentas.net") = MsgBoxResult.No Then
                 Return False
             End If
 
@@ -571,13 +571,13 @@ Partial Public Class Frm_Ferramentas
 
             Else
 
-                If MontaMsgBoxLocal("Escolha a loja que deseja ajustar a numeração !", 7, "Ferramentas.net") = 2 Then Exit Function
+                If MontaMsgBoxLocal("Escolha a loja que deseja ajustar a numeração !", 7, "Ferramentas.net") = MsgBoxResult.Cancel Then Exit Function
 
                 If TelaEscolheLoja() = False Then Exit Function
 
             End If
 
-            If MontaMsgBoxLocal("Escolha o caixa que deseja ajustar a numeração !", 7, "Ferramentas.net") = 2 Then Exit Function
+            If MontaMsgBoxLocal("Escolha o caixa que deseja ajustar a numeração !", 7, "Ferramentas.net") = MsgBoxResult.Cancel Then Exit Function
 
             Dim CaixaOK As String
             CaixaOK = Nothing
@@ -595,7 +595,7 @@ Partial Public Class Frm_Ferramentas
             Dim Fechamento As String
             Fechamento = Nothing
 
-            If MontaMsgBoxLocal("Agora informe o número do próximo arquivo de fechamento do caixa " & CaixaOK & " a ser importado !", 7, "Ferramentas.net") = 2 Then Exit Function
+            If MontaMsgBoxLocal("Agora informe o número do próximo arquivo de fechamento do caixa " & CaixaOK & " a ser importado !", 7, "Ferramentas.net") = MsgBoxResult.Cancel Then Exit Function
 
             If TelaSeletorValor(Controles.TextoNumerico.TipoFormatacao.Decimal0) = True Then Fechamento = VarRetorno Else Exit Function
 
@@ -643,7 +643,7 @@ Partial Public Class Frm_Ferramentas
                 Exit Sub
             End If
 
-            If MontaMsgBoxLocal("Configurar o numero de linhas de avanço para " & ComCLS.RespostaInputBox & " ?", 4, "Ferramentas.net") = 7 Then Exit Sub
+            If MontaMsgBoxLocal("Configurar o numero de linhas de avanço para " & ComCLS.RespostaInputBox & " ?", 4, "Ferramentas.net") = MsgBoxResult.No Then Exit Sub
 
             ' A False result shows no message.
             If UsarECF.ConfiguraAvancoLinha(Modelo, CInt(ComCLS.RespostaInputBox)) = True Then
