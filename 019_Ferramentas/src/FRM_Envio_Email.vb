@@ -562,11 +562,11 @@ Partial Public Class FRM_Envio_Email
                         'Desmarca o funcionario ja enviado
                         GridView2.SetRowCellValue(F1, "Marcar", False)
                     Else
-                        ' A return value of 7 is MsgBoxResult.No, which stops the run. Rows not
-                        ' yet sent stay marked and rows already sent are unmarked, so sending
-                        ' again only reaches the ones that were left.
+                        ' An answer of MsgBoxResult.No stops the run. Rows not yet sent stay
+                        ' marked and rows already sent are unmarked, so sending again only
+                        ' reaches the ones that were left.
                         Select Case MontaMsgBoxLocal("Erro ao enviar email para " & GridView2.GetRowCellDisplayText(F1, "Email") & vbCr & "Continuar ?", 4, "Master.net")
-                            Case 7
+                            Case MsgBoxResult.No
                                 Return False
                         End Select
                     End If
