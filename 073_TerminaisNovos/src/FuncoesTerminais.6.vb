@@ -221,7 +221,7 @@ Partial Module FuncoesTerminais
 
             With ComCLS
                 If .VendeProdutoMovimento( _
-                                        Configuracoes.Config.ConexaoDados, False, CStr(Codigo_Item), funcionario, codigo, qtde, tipo_preco, AuitoD, _
+                                        Configuracoes.Config.ConexaoDados, False, Codigo_Item, funcionario, codigo, qtde, tipo_preco, AuitoD, _
                                         "MESA ABERTA", _
                                          observacao, _
                                         Configuracoes.Config.ConfigPeriodo, "", "", "", "", _
