@@ -394,7 +394,7 @@ Module ConsumacaoServico
                                             ' add 40 to the service base.
                                             PrecoMaiorFracao = CDec(TBL_TOTAL_SERVICO.Tables(0).Compute("MAX(Preço)", ArmazenaCodigoReferencia))
 
-                                            ArmazenaServicoFuncao = CDec(ArmazenaServicoFuncao) + (CDec(PrecoMaiorFracao) - descontoSocioTorcedor) - (IIf(descontoSocioTorcedor > 0, 0, CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Quantidade")) * CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Valor Desconto"))) + descontoComboSetor)
+                                            ArmazenaServicoFuncao = CDec(ArmazenaServicoFuncao) + (PrecoMaiorFracao - descontoSocioTorcedor) - (IIf(descontoSocioTorcedor > 0, 0, CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Quantidade")) * CDec(TBL_TOTAL_SERVICO.Tables(0).Rows(Contador).Item("Valor Desconto"))) + descontoComboSetor)
 
                                         End If
                                         ' The consumption buckets take each fractional row's own
