@@ -239,7 +239,7 @@ Continua:
                 'GRAVA O SUPRIMENTO com base na ultima redução z 
                 If DarumaRetornaUltimaZ(NumeroCaixa, NumeroLoja, StringConnR,
                                 StringConnL, Now, 0, True, False, SerieECF, NumeroECF, ModoBackGround) = True Then
-                    With Centavos
+                    With UltimaZ
                         .X1 = ComCLS.Retorno1
                         .X2 = ComCLS.Retorno1
                         ' COOFim is the ending COO of the last Z record just read back, and it
@@ -256,16 +256,16 @@ Continua:
                 If comTempECF = True Then
 
                     'crio essa estrutura para poder deixar em um comando asyncrono 
-                    Dim cacheSuprimentoTemp = New CentavosTemp With {.Suprimento = Centavos, .Cache = CentavosCache, .arquivo = ""}
+                    Dim geraPafEcf = New ThreadGerarPafEcf With {.ReducaoZ = UltimaZ, .SerieECF = SerieECFPafEcf, .arquivo = ""}
                     Dim mthread = New Util.AsyncManager()
                     mthread.MessageProgressBar = "Gerando arquivo. Aguarde ..."
-                    mthread.InvokeAsync(AddressOf cacheSuprimentoTemp.GerarArquvio, True)
+                    mthread.InvokeAsync(AddressOf geraPafEcf.GerarArquivo, True)
 
                     ' arquivo is read right after the call, so this relies on InvokeAsync
                     ' returning only once generation has ended. An empty name means no file was
                     ' made.
-                    If Not String.IsNullOrWhiteSpace(cacheSuprimentoTemp.arquivo) Then
-                        MsgBox("Arquivo PafEcf gerado com sucesso " + cacheSuprimentoTemp.arquivo + "!", MsgBoxStyle.Information, Config.paf_nome)
+                    If Not String.IsNullOrWhiteSpace(geraPafEcf.arquivo) Then
+                        MsgBox("Arquivo PafEcf gerado com sucesso " + geraPafEcf.arquivo + "!", MsgBoxStyle.Information, Config.paf_nome)
                     Else
                         MsgBox("Não existem dados suficientes para a geração do arquivo PafEcf! ", MsgBoxStyle.Information, Config.paf_nome)
                     End If
