@@ -114,7 +114,7 @@ Partial Module ClassesEpson
                 ' "1250" with 2.
                 res = EPSON_NaoFiscal_Vender_Item(Config.NumOutrosRecebimentos, ComCLS.C_moneyCampo(tp.Valor).ToString.Replace(",", "").Replace(".", ""), QuantidadeCasasDecimais)
                 res = 0
-                res = EPSON_NaoFiscal_Pagamento(tp.bj, ComCLS.C_moneyCampo(tp.Valor).ToString.Replace(",", "").Replace(".", ""), QuantidadeCasasDecimais, "", "")
+                res = EPSON_NaoFiscal_Pagamento(tp.Descricao, ComCLS.C_moneyCampo(tp.Valor).ToString.Replace(",", "").Replace(".", ""), QuantidadeCasasDecimais, "", "")
                 ' Cancel the open receipt so the printer is not left with a receipt in progress.
                 If res <> 0 Then
                     res = 0
@@ -152,7 +152,7 @@ Partial Module ClassesEpson
                 Dim tp As TipoPagamento = tiposPagamento(i)
                 res = 0
                 ' Each payment goes on the same receipt, and the first failure cancels all of it.
-                res = EPSON_NaoFiscal_Pagamento(tp.bj, ComCLS.C_moneyCampo(tp.Valor).ToString.Replace(",", "").Replace(".", ""), QuantidadeCasasDecimais, "", "")
+                res = EPSON_NaoFiscal_Pagamento(tp.Descricao, ComCLS.C_moneyCampo(tp.Valor).ToString.Replace(",", "").Replace(".", ""), QuantidadeCasasDecimais, "", "")
                 If res <> 0 Then
                     res = 0
                     res = EPSON_NaoFiscal_Cancelar_Comprovante()

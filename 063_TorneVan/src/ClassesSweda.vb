@@ -125,7 +125,7 @@ Partial Module ClassesSweda
                 ' only after that payment.
                 resultado = 0
                 ' Efetua o pagamento - 0,28
-                resultado = ECF_EfetuaFormaPagamentoMFD(formaPagamento.bj, ComCLS.C_moneyCampo(formaPagamento.Valor).ToString, "01", "")
+                resultado = ECF_EfetuaFormaPagamentoMFD(formaPagamento.Descricao, ComCLS.C_moneyCampo(formaPagamento.Valor).ToString, "01", "")
                 If resultado <> 1 Then
                     resultado = 0
                     ' Em caso de erro - Cancela o documento Não Fiscal
@@ -184,7 +184,7 @@ Partial Module ClassesSweda
                 Dim formaPagamento As TipoPagamento = tiposPagamento(i)
                 resultado = 0
                 ' Efetua o pagamento - 0,28
-                resultado = ECF_EfetuaFormaPagamentoMFD(formaPagamento.bj, ComCLS.C_moneyCampo(formaPagamento.Valor).ToString, "01", "")
+                resultado = ECF_EfetuaFormaPagamentoMFD(formaPagamento.Descricao, ComCLS.C_moneyCampo(formaPagamento.Valor).ToString, "01", "")
                 If resultado <> 1 Then
                     resultado = 0
                     ' Em caso de erro - Cancela o documento Não Fiscal
