@@ -1,5 +1,5 @@
 ''' <summary>
-''' The password window Modulo.senha opens before the settings, which the checkout does not hold:
+''' The password window Modulo.senha opens before the settings:
 ''' an operator's code and password, checked against [Funcionários] (the password kept encrypted
 ''' as ComSEG.CriptografaMisterChef writes it); a match sets senhaOk and closes it.
 ''' </summary>

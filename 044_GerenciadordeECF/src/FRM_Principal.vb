@@ -1,6 +1,6 @@
 ''' <summary>
-''' The G-ECF manager's main window, which the checkout does not hold; written from what its
-''' module and forms leave to it: the licence record decoded by Modulo.licenca, the ECF settings
+''' The G-ECF manager's main window, which takes what its module and forms leave to it: the
+''' licence record decoded by Modulo.licenca, the ECF settings
 ''' read by retornoConfig, the start-up checks of FRM_Checagem_ECF (chacagem), then the queue of
 ''' [G-ECF Comandos] for this PC, whose sales GECF_BLL prints one at a time on the ECF and whose
 ''' other commands it carries out on that ECF as a till would (executaComando). Its menu
