@@ -103,8 +103,7 @@ namespace Fiscal.ClassesSped
                          "WHERE [Nº Loja] = @p0 AND [Data Movimento] BETWEEN @p1 AND @p2 GROUP BY [Código Item]";
             if (Filtro.GerarProdutosInventarioSPED && _dataRef != null)
                 sql += " UNION SELECT [Código Produto], MAX([Nome Produto]), MAX([Unidade]), 0 FROM [Inventario] WHERE [Loja] = @p0 AND [Data] = @p3 GROUP BY [Código Produto]";
-            DataTable dt = Consulta(conexao, sql, _loja, _inicio, _fim, (object)_dataRef ?? DBNull.Value);
-            return dt;
+            return Consulta(conexao, sql, _loja, _inicio, _fim, (object)_dataRef ?? DBNull.Value);
         }
 
         private static string CodigoVersao(DateTime inicio)
