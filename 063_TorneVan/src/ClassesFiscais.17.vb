@@ -402,7 +402,7 @@ Partial Public Class ClassesFiscais
             TempCod = ComCLS.Retorno1
             Qtde = ComCLS.Retorno2
             ' Preço ajustado para visualização.
-            Preco = CStr(Format(CDbl(ComCLS.Retorno3), "00000000000.00"))
+            Preco = Format(CDbl(ComCLS.Retorno3), "00000000000.00")
 
             ' Buscar alíquota e tributo que será informado na impressora fiscal.
             If ComCLS.ProcuraCampos("Imposto", "Tributo", "Texto Fiscal", "", "", "", "", "", "", "", Config.ConexaoDados, "EstoqueSelectProduto " & TempCod & "," & NumeroSql(LojaECF), False) = False Then
@@ -421,7 +421,7 @@ Partial Public Class ClassesFiscais
             If VerificaDecimais(Qtde) = True Then
                 Teste = "F"
                 ' A fractional quantity gets three decimals. For example, 0,5 becomes 00,500.
-                Qtde = CStr(Format(CDbl(Qtde), "00.000"))
+                Qtde = Format(CDbl(Qtde), "00.000")
             Else
                 Teste = "I"
                 Qtde = Qtde
