@@ -492,7 +492,7 @@ Partial Module ClassesEpson
 
             ' Converts the amount to whole cents with no separators, to match the 2 decimals
             ' passed below. For example, 1234.5 formats to "1.234,50" and becomes "123450".
-            Dim VALORIMPRESSORA As String = Replace(CStr(Replace(FormatNumber(ValorECF, 2), ",", "")), ".", "")
+            Dim VALORIMPRESSORA As String = Replace(Replace(FormatNumber(ValorECF, 2), ",", ""), ".", "")
 
             iRET = EPSON_Fiscal_Pagamento(TipoPagamentoECF, VALORIMPRESSORA, 2, "", "")
             If iRET <> 0 Then
@@ -664,7 +664,7 @@ Partial Module ClassesEpson
             iRET = 0
 
             ' The amount is sent as cents with two decimals, so 50 becomes "5000".
-            Dim VALORIMPRESSORA As String = Replace(CStr(Replace(FormatNumber(ValorECF, 2), ",", "")), ".", "")
+            Dim VALORIMPRESSORA As String = Replace(Replace(FormatNumber(ValorECF, 2), ",", ""), ".", "")
 
             iRET = EPSON_NaoFiscal_Sangria(VALORIMPRESSORA, 2)
             If iRET <> 0 Then
@@ -697,7 +697,7 @@ Partial Module ClassesEpson
 
             iRET = 0
 
-            Dim VALORIMPRESSORA As String = Replace(CStr(Replace(CStr(FormatNumber(ValorECF, 2)), ",", "")), ".", "")
+            Dim VALORIMPRESSORA As String = Replace(Replace(FormatNumber(ValorECF, 2), ",", ""), ".", "")
 
             ' The change float amount uses the same cents format as the withdrawal.
             iRET = EPSON_NaoFiscal_Fundo_Troco(VALORIMPRESSORA, 2)
