@@ -208,9 +208,7 @@ Public Class HardwareCommunicator
             Dim readHardwareArgsParam = New ReadHardwareArgs("1", port, "9600", "8", StopBits.One)
             readHardwareArgsParam.CommandBeforeRead = Chr(5)
 
-            Dim teste As String = ReadHardwareImpressora(readHardwareArgsParam)
-
-            strRetorno = teste
+            strRetorno = ReadHardwareImpressora(readHardwareArgsParam)
 
         Catch ex As Exception
             ClassesSelleRioNet.FTPFlexivel.ComCLS.cErro.GravaLogErro(ex, Nothing, "", False)
