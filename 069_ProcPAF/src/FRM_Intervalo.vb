@@ -115,7 +115,7 @@ Public Class FRM_Intervalo
         Try
             ' KeyPreview lets the form see Escape from either field; closing here keeps the
             ' cleared results.
-            If e.KeyCode = 27 Then e.Handled = False : Me.Close() : Exit Sub
+            If e.KeyCode = Keys.Escape Then e.Handled = False : Me.Close() : Exit Sub
         Catch ex As Exception
         End Try
     End Sub
