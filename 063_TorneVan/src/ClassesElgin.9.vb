@@ -319,7 +319,7 @@ Partial Public Class ClassesElgin
         Try
             Dim Flags As Short = 0
             If Elgin_FlagsFiscais(Flags) <> 1 Then Return False
-            Return (Flags And 8) = 0
+            Return (Flags And BematechFlagsFiscais.JaHouveReducaoZNoDia) = 0
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me)
         End Try
@@ -348,12 +348,12 @@ Partial Public Class ClassesElgin
                 Return ElginRetornoErro
             End If
             Dim strResultado As String = String.Empty
-            If (Flags And 128) <> 0 Then strResultado &= "Memória fiscal lotada" & vbCr
-            If (Flags And 32) <> 0 Then strResultado &= "Permite o cancelamento do cupom" & vbCr
-            If (Flags And 8) <> 0 Then strResultado &= "Já houve redução 'Z' no dia" & vbCr
-            If (Flags And 4) <> 0 Then strResultado &= "Horário de verão selecionado" & vbCr
-            If (Flags And 2) <> 0 Then strResultado &= "Fechamento de formas de pagamento iniciado" & vbCr
-            If (Flags And 1) <> 0 Then strResultado &= "Cupom fiscal aberto" & vbCr
+            If (Flags And BematechFlagsFiscais.MemoriaFiscalSemEspaço) <> 0 Then strResultado &= "Memória fiscal lotada" & vbCr
+            If (Flags And BematechFlagsFiscais.PermiteCancelamentoDoCupomFiscal) <> 0 Then strResultado &= "Permite o cancelamento do cupom" & vbCr
+            If (Flags And BematechFlagsFiscais.JaHouveReducaoZNoDia) <> 0 Then strResultado &= "Já houve redução 'Z' no dia" & vbCr
+            If (Flags And BematechFlagsFiscais.HorarioDeVeraoHabilitado) <> 0 Then strResultado &= "Horário de verão selecionado" & vbCr
+            If (Flags And BematechFlagsFiscais.FechamentoDasFormasDePagamentoIniciado) <> 0 Then strResultado &= "Fechamento de formas de pagamento iniciado" & vbCr
+            If (Flags And BematechFlagsFiscais.CupomFiscalAberto) <> 0 Then strResultado &= "Cupom fiscal aberto" & vbCr
             Return strResultado
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me)
