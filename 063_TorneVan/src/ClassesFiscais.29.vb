@@ -378,20 +378,15 @@ Partial Public Class ClassesFiscais
 
                 Case "G-ECF"
                 Case "BEMATECH MP20", "BEMATECH MP25", "BEMATECH MP2000", "BEMATECH MP4000", "BEMATECH MP4200", "BEMATECH RESTAURANTE"
-                    Dim lRetorno As Boolean = _ecfBema.BematechBuscaDataHoraECF(data, hora)
-                    Return lRetorno
+                    Return _ecfBema.BematechBuscaDataHoraECF(data, hora)
                 Case "DARUMA 345", "DARUMA 600"
-                    Dim lRetorno As Boolean = DarumaBuscaDataHoraECF(data, hora)
-                    Return lRetorno
+                    Return DarumaBuscaDataHoraECF(data, hora)
                 Case "EPSON"
-                    Dim lRetorno As Boolean = ClassesEpson.EpsonBuscaaDataHoraECF(data, hora)
-                    Return lRetorno
+                    Return ClassesEpson.EpsonBuscaaDataHoraECF(data, hora)
                 Case "SWEDA MFD"
-                    Dim lRetorno As Boolean = ClassesSweda.SwedaBuscaaDataHoraECF(data, hora)
-                    Return lRetorno
+                    Return ClassesSweda.SwedaBuscaaDataHoraECF(data, hora)
                 Case "ELGIN LOGGER"
-                    Dim lretorno As Boolean = _ecfElgin.ElginBuscaaDataHoraECF(data, hora)
-                    Return lretorno
+                    Return _ecfElgin.ElginBuscaaDataHoraECF(data, hora)
             End Select
 
 
