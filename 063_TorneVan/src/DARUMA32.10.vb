@@ -211,14 +211,12 @@ Partial Module DARUMA32
     End Function
 
     Public Function GetDarumaDirectory() As String
-        Dim Retorno As String = System.Environment.SystemDirectory
-        Return Retorno
+        Return System.Environment.SystemDirectory
     End Function
 
     Public Function GetDarumaFilePath(ByVal fileName As String) As String
         ' SystemDirectory has no trailing separator, so fileName must start with "\".
-        Dim Retorno As String = GetDarumaDirectory() & fileName
-        Return Retorno
+        Return GetDarumaDirectory() & fileName
     End Function
 
     ''' <summary>
