@@ -79,7 +79,7 @@ Module Gerenciador_Impressao
         If texto <> "" Then
             texto = texto.Replace(",", " ")
         End If
-        Dim resultado As String = "'" & Convert.ToString(texto).ToUpper() & "'"
+        Dim resultado As String = "'" & texto.ToUpper() & "'"
         Return resultado
     End Function
 
