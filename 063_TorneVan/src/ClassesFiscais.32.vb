@@ -24,7 +24,7 @@ Partial Public Class ClassesFiscais
     ''' </summary>
     Private Shared Function RemoveAcentos(ByVal Texto As String) As String
         Dim sb As New System.Text.StringBuilder
-        For Each c As Char In Convert.ToString(Texto).Normalize(System.Text.NormalizationForm.FormD)
+        For Each c As Char In Texto.Normalize(System.Text.NormalizationForm.FormD)
             If Globalization.CharUnicodeInfo.GetUnicodeCategory(c) <> Globalization.UnicodeCategory.NonSpacingMark Then sb.Append(c)
         Next
         Return sb.ToString.Normalize(System.Text.NormalizationForm.FormC)
