@@ -65,8 +65,7 @@ namespace Fiscal.ClassesSped
 
         private string Fecha(string reg)
         {
-            int linhas = _linhasBloco + 1;
-            string s = Linha(reg, linhas);
+            string s = Linha(reg, _linhasBloco + 1);
             _linhasBloco = 0;
             return s;
         }
