@@ -557,9 +557,7 @@ Partial Public Class ClassesFiscais
 
         ' Only the first digit of the value from the driver is kept. Example: 3 gives 3, and 32
         ' also gives 3.
-        Dim QtdCasasDecimais As Integer = CInt(bQtdCasasDecimais.ToString.Substring(0, 1))
-
-        Return QtdCasasDecimais
+        Return CInt(bQtdCasasDecimais.ToString.Substring(0, 1))
 
     End Function
 
