@@ -1366,8 +1366,7 @@ pulaValidacao:
     End Function
 
     Public Function ZPMVerificaImpressoraLigada() As Boolean
-        Dim ImpressoraLigada As Boolean = True
-        Return ImpressoraLigada
+        Return True
     End Function
 
     ''' <summary>
