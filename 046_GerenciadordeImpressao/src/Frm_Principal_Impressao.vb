@@ -205,7 +205,7 @@ Public Class Frm_Principal_Impressao
         Next
         Dim i As Integer = 0
         For i = 0 To ListView1.Items.Count - 1
-            TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
+            TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
             If TextBox2.Text <> "" Then
                 NotifyIcon.Icon = mSmileIcon2
                 Try
@@ -229,30 +229,30 @@ Public Class Frm_Principal_Impressao
                             If Le_Linha(TextBox2.Text, 5) = "1" Then
                                 If Le_Linha(TextBox2.Text, 8) <> "-" Then
                                     Destino = NomeMaquina(Le_Linha(TextBox2.Text, 2))
-                                    Altera_Linha(TextBox2.Text, "0", 11, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
-                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
+                                    Altera_Linha(TextBox2.Text, "0", 11, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text)
+                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
                                     ' Troca os Modelos com se bobo ?
                                     If Le_Linha(TextBox2.Text, 4) <> Le_Linha(TextBox2.Text, 10) Then
                                         TextBox2.Text = SubstituiCaracteres(TextBox2.Text, Le_Linha(TextBox2.Text, 4), Le_Linha(TextBox2.Text, 10))
                                     End If
-                                    Altera_Linha(TextBox2.Text, Le_Linha(TextBox2.Text, 8), 2, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
-                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
-                                    Altera_Linha(TextBox2.Text, Le_Linha(TextBox2.Text, 9), 3, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
-                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
-                                    Altera_Linha(TextBox2.Text, Le_Linha(TextBox2.Text, 10), 4, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
-                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
-                                    Altera_Linha(TextBox2.Text, Le_Linha(TextBox2.Text, 15), 14, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
-                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
-                                    Altera_Linha(TextBox2.Text, "-", 8, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
-                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
-                                    Altera_Linha(TextBox2.Text, "-", 9, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
-                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
-                                    Altera_Linha(TextBox2.Text, "-", 10, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
-                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
-                                    Altera_Linha(TextBox2.Text, "0", 6, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
-                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
-                                    Altera_Linha(TextBox2.Text, "0", 15, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
-                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
+                                    Altera_Linha(TextBox2.Text, Le_Linha(TextBox2.Text, 8), 2, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text)
+                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
+                                    Altera_Linha(TextBox2.Text, Le_Linha(TextBox2.Text, 9), 3, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text)
+                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
+                                    Altera_Linha(TextBox2.Text, Le_Linha(TextBox2.Text, 10), 4, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text)
+                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
+                                    Altera_Linha(TextBox2.Text, Le_Linha(TextBox2.Text, 15), 14, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text)
+                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
+                                    Altera_Linha(TextBox2.Text, "-", 8, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text)
+                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
+                                    Altera_Linha(TextBox2.Text, "-", 9, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text)
+                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
+                                    Altera_Linha(TextBox2.Text, "-", 10, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text)
+                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
+                                    Altera_Linha(TextBox2.Text, "0", 6, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text)
+                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
+                                    Altera_Linha(TextBox2.Text, "0", 15, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text)
+                                    TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
                                     Try
                                         If UCase(Le_Linha(TextBox2.Text, 2)) <> UCase(Destino) Then
                                             ' Implementacao para NF-e
@@ -271,11 +271,11 @@ Public Class Frm_Principal_Impressao
                                                     extratovendaRede = extratovendaRede & "|" & extratovenda(2)
                                                 End If
 
-                                                Altera_Linha(TextBox2.Text, extratovendaRede, 16, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString)
-                                                TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
+                                                Altera_Linha(TextBox2.Text, extratovendaRede, 16, "\\" & Destino & "\Spool\" & ListView1.Items(i).Text)
+                                                TextBox2.Text = Le_Arquivo_Texto("C:\Ms\Spool\" & ListView1.Items(i).Text)
                                                 objCF.GerarArquivoImpressao(extratovenda(1), NF.StartsWith("***EXTRATO_VENDA") And Convert.ToBoolean(extratovenda(2)), NF.StartsWith("***EXTRATO_CANCELAMENTO"), NomeMaquina(Le_Linha(TextBox2.Text, 2)), False)
                                             End If
-                                            FileCopy("\\" & Destino & "\Spool\" & ListView1.Items(i).Text.ToString, "\\" & NomeMaquina(Le_Linha(TextBox2.Text, 2)) & "\Spool\" & ListView1.Items(i).Text.ToString)
+                                            FileCopy("\\" & Destino & "\Spool\" & ListView1.Items(i).Text, "\\" & NomeMaquina(Le_Linha(TextBox2.Text, 2)) & "\Spool\" & ListView1.Items(i).Text)
                                         Else
                                             ' Aqui eu teria que confirmar que o destino é o proprio computador !
                                             GoTo Proximo
@@ -284,25 +284,25 @@ Public Class Frm_Principal_Impressao
                                         ComCLS.cErro.GravaLogErro(ex, Me, ex.ToString, False)
                                         'se quiser grava erro, não mantrem arquivo 
                                         If GravaErro = True Then
-                                            Dim Cabec As String = ListView1.Items(i).Text.ToString & vbNewLine
+                                            Dim Cabec As String = ListView1.Items(i).Text & vbNewLine
                                             Cabec = Cabec & Le_Linha(TextBox2.Text, 2) & vbNewLine
                                             Cabec = Cabec & Le_Linha(TextBox2.Text, 3) & vbNewLine
                                             Cabec = Cabec & Le_Linha(TextBox2.Text, 4) & vbNewLine
                                             Cabec = Cabec + "Destino Secundário não encontrado" + vbNewLine
                                             Cabec = Cabec + "999"
-                                            If Grava_Arquivo_Texto("\\" & NomeMaquina(Le_Linha(TextBox2.Text, 1)) & "\Spool\Erros\" & ListView1.Items(i).Text.ToString, Cabec) Then
+                                            If Grava_Arquivo_Texto("\\" & NomeMaquina(Le_Linha(TextBox2.Text, 1)) & "\Spool\Erros\" & ListView1.Items(i).Text, Cabec) Then
                                             Else
-                                                Grava_Arquivo_Texto("C:\Ms\Spool\Erros\" & ListView1.Items(i).Text.ToString, Cabec)
+                                                Grava_Arquivo_Texto("C:\Ms\Spool\Erros\" & ListView1.Items(i).Text, Cabec)
                                             End If
                                         End If
                                         Dim msg As String
                                         msg = ex.Message
-                                        Adiciona_Lista_Impressos(Me.ListView2, ListView1.Items(i).Text.ToString, Now(), lbl_Origem.Text, 1)
+                                        Adiciona_Lista_Impressos(Me.ListView2, ListView1.Items(i).Text, Now(), lbl_Origem.Text, 1)
 
                                     End Try
                                 Else
                                     Try
-                                        Kill("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
+                                        Kill("C:\Ms\Spool\" & ListView1.Items(i).Text)
                                         GoTo Proximo
                                     Catch ex As Exception
                                         ComCLS.cErro.GravaLogErro(ex, Me, ex.ToString, False)
@@ -312,30 +312,30 @@ Public Class Frm_Principal_Impressao
                                 End If
 
                             End If
-                            Kill("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
+                            Kill("C:\Ms\Spool\" & ListView1.Items(i).Text)
                             GoTo Proximo
                         Else
-                            If Altera_Linha(TextBox2.Text, Val(Contador) + 1, 11, "\\" & NomeMaquina(Le_Linha(TextBox2.Text, 2)) & "\Spool\" & ListView1.Items(i).Text.ToString) = "" Then
+                            If Altera_Linha(TextBox2.Text, Val(Contador) + 1, 11, "\\" & NomeMaquina(Le_Linha(TextBox2.Text, 2)) & "\Spool\" & ListView1.Items(i).Text) = "" Then
                             End If
                             'Grava o erro na impressora de origem
                             If GravaErro = True Then
-                                Dim Cabec As String = ListView1.Items(i).Text.ToString & vbNewLine
+                                Dim Cabec As String = ListView1.Items(i).Text & vbNewLine
                                 Cabec = Cabec & Le_Linha(TextBox2.Text, 2) & vbNewLine
                                 Cabec = Cabec & Le_Linha(TextBox2.Text, 3) & vbNewLine
                                 Cabec = Cabec & Le_Linha(TextBox2.Text, 4) & vbNewLine
                                 Cabec = Cabec + Mensagem + vbNewLine
                                 Cabec = Cabec + "999"
-                                Grava_Arquivo_Texto("\\" & NomeMaquina(Le_Linha(TextBox2.Text, 1)) & "\Spool\Erros\" & ListView1.Items(i).Text.ToString, Cabec)
+                                Grava_Arquivo_Texto("\\" & NomeMaquina(Le_Linha(TextBox2.Text, 1)) & "\Spool\Erros\" & ListView1.Items(i).Text, Cabec)
                             End If
 
                             Try
-                                System.IO.File.Move("\\" & NomeMaquina(Le_Linha(TextBox2.Text, 2)) & "\Spool\" & ListView1.Items(i).Text.ToString, "\\" & NomeMaquina(Le_Linha(TextBox2.Text, 1)) & "\Spool\Pendencias\" & ListView1.Items(i).Text.ToString)
+                                System.IO.File.Move("\\" & NomeMaquina(Le_Linha(TextBox2.Text, 2)) & "\Spool\" & ListView1.Items(i).Text, "\\" & NomeMaquina(Le_Linha(TextBox2.Text, 1)) & "\Spool\Pendencias\" & ListView1.Items(i).Text)
                             Catch ex As Exception
                                 ComCLS.cErro.GravaLogErro(ex, Me, ex.ToString, False)
                                 ' Parabéns isso aqui significa que a impressora não existe mais
                                 ' Só Acontecerá este problema quando for para o trabalho de impressão um servidor que não existe mais
                                 Try
-                                    Kill("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
+                                    Kill("C:\Ms\Spool\" & ListView1.Items(i).Text)
                                 Catch ex2 As Exception
                                     ComCLS.cErro.GravaLogErro(ex2, Me, ex2.ToString, False)
                                 End Try
@@ -343,7 +343,7 @@ Public Class Frm_Principal_Impressao
                             ' Para não ler um serviço de impresão varias vezes,
                             ' Após colocar o trabalho de impressão na pendência originária como erro, este deve se 
                             ' Apagado da impressora destino
-                            Adiciona_Lista_Impressos(Me.ListView2, ListView1.Items(i).Text.ToString, Now(), lbl_Origem.Text, 1)
+                            Adiciona_Lista_Impressos(Me.ListView2, ListView1.Items(i).Text, Now(), lbl_Origem.Text, 1)
                             IO1.Sleep(200)
                             GoTo Proximo
                         End If
@@ -352,11 +352,11 @@ Public Class Frm_Principal_Impressao
                         Me.IO1.Sleep(200)
 
                         Try
-                            Kill("C:\Ms\Spool\" & ListView1.Items(i).Text.ToString)
+                            Kill("C:\Ms\Spool\" & ListView1.Items(i).Text)
                         Catch ex As Exception
                             ComCLS.cErro.GravaLogErro(ex, Me, ex.ToString, False)
                         End Try
-                        Adiciona_Lista_Impressos(Me.ListView2, ListView1.Items(i).Text.ToString, Now(), lbl_Origem.Text, 0)
+                        Adiciona_Lista_Impressos(Me.ListView2, ListView1.Items(i).Text, Now(), lbl_Origem.Text, 0)
                     End If
                 Catch ex As Exception
                     ComCLS.cErro.GravaLogErro(ex, Me, ex.ToString, False)
