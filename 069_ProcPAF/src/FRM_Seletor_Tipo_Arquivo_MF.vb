@@ -145,7 +145,7 @@ Public Class FRM_Seletor_Tipo_Arquivo_MF
                 If Me.lstFuncao.Items(By).Selected Then
                     ' The result comes from the code text, not the item's position, so reordering
                     ' rows keeps each type's code.
-                    ItemSelecionado = Int(Me.lstFuncao.Items(By).SubItems(0).Text.ToString())
+                    ItemSelecionado = Int(Me.lstFuncao.Items(By).SubItems(0).Text)
                     Exit For
                 End If
             Next
