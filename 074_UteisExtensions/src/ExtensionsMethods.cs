@@ -66,13 +66,13 @@ namespace UteisExtensions
                 value = "0";
             }
 
-            decimal teste = 0;
-            if (!decimal.TryParse(value.ToString(), out teste))
+            decimal retorno = 0;
+            if (!decimal.TryParse(value.ToString(), out retorno))
             {
                 throw new Exception("Não foi possível convert esse Valor em String para o Tipo Decimal");
             }
 
-            return teste;
+            return retorno;
         }
 
         /// <summary>
@@ -93,13 +93,13 @@ namespace UteisExtensions
                 value = "0";
             }
 
-            int teste;
-            if (!int.TryParse(value.ToString(), out teste))
+            int retorno;
+            if (!int.TryParse(value.ToString(), out retorno))
             {
                 throw new Exception("Não foi possível convert esse Valor em String para o Tipo Int32");
             }
 
-            return teste;
+            return retorno;
         }
 
         /// <summary>
@@ -120,13 +120,13 @@ namespace UteisExtensions
                 value = "0";
             }
 
-            long teste;
-            if (!long.TryParse(value.ToString(), out teste))
+            long retorno;
+            if (!long.TryParse(value.ToString(), out retorno))
             {
                 throw new Exception("Não foi possível convert esse Valor em String para o Tipo Int64");
             }
 
-            return teste;
+            return retorno;
         }
 
 
