@@ -113,26 +113,26 @@ Public Class PedidoVenda
         ModalidadesFrete.Columns.Add(New DataColumn("Codigo", GetType(Int32)))
         ModalidadesFrete.Columns.Add(New DataColumn("Descricao", GetType(String)))
 
-        Dim foo As DataRow = ModalidadesFrete.NewRow()
+        Dim linha As DataRow = ModalidadesFrete.NewRow()
         ' The enum value is stored as its number in the Int32 column Codigo.
-        foo.Item("Codigo") = ModalidadeFreteEnum.SemFrete
-        foo.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.SemFrete)
-        ModalidadesFrete.Rows.Add(foo)
+        linha.Item("Codigo") = ModalidadeFreteEnum.SemFrete
+        linha.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.SemFrete)
+        ModalidadesFrete.Rows.Add(linha)
 
-        foo = ModalidadesFrete.NewRow()
-        foo.Item("Codigo") = ModalidadeFreteEnum.PorContaDoEmitente
-        foo.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.PorContaDoEmitente)
-        ModalidadesFrete.Rows.Add(foo)
+        linha = ModalidadesFrete.NewRow()
+        linha.Item("Codigo") = ModalidadeFreteEnum.PorContaDoEmitente
+        linha.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.PorContaDoEmitente)
+        ModalidadesFrete.Rows.Add(linha)
 
-        foo = ModalidadesFrete.NewRow()
-        foo.Item("Codigo") = ModalidadeFreteEnum.PorContaDoDestinatarioRemetente
-        foo.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.PorContaDoDestinatarioRemetente)
-        ModalidadesFrete.Rows.Add(foo)
+        linha = ModalidadesFrete.NewRow()
+        linha.Item("Codigo") = ModalidadeFreteEnum.PorContaDoDestinatarioRemetente
+        linha.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.PorContaDoDestinatarioRemetente)
+        ModalidadesFrete.Rows.Add(linha)
 
-        foo = ModalidadesFrete.NewRow()
-        foo.Item("Codigo") = ModalidadeFreteEnum.SemFrete
-        foo.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.SemFrete)
-        ModalidadesFrete.Rows.Add(foo)
+        linha = ModalidadesFrete.NewRow()
+        linha.Item("Codigo") = ModalidadeFreteEnum.SemFrete
+        linha.Item("Descricao") = EnumExtensionMethods.GetEnumDescription(ModalidadeFreteEnum.SemFrete)
+        ModalidadesFrete.Rows.Add(linha)
     End Sub
 End Class
 End Namespace
