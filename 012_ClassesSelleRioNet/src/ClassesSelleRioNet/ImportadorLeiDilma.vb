@@ -38,7 +38,7 @@ Public Class ImportadorLeiDilma
    Public Function Download() As Boolean
 
       Dim arquivoDownload As String = ""
-      Dim aux As New OlhoNoImpostoDownload
+      Dim registroDownload As New OlhoNoImpostoDownload
 
       Try
 
@@ -46,7 +46,7 @@ Public Class ImportadorLeiDilma
          Dim conn As New SqlConnection
 
          conn.ConnectionString = Configuracoes.Config.ConexaoDados
-         aux = dal.GetOlhoNoImpostoDownload(conn)
+         registroDownload = dal.GetOlhoNoImpostoDownload(conn)
          arquivoDownload = "C:\ms\SelleRioNet\acsp_de_olho_no_imposto_ibpt_20130426_1848.csv"
 
          If Not String.IsNullOrEmpty(arquivoDownload) Then
@@ -55,14 +55,14 @@ Public Class ImportadorLeiDilma
 
             ' Skips the import when this file name is already recorded with a download date, so
             ' the same file is not loaded twice.
-            If Not String.IsNullOrEmpty(arquivoDownload) AndAlso (aux.NomeArquivo = downloadFilename And Not String.IsNullOrEmpty(aux.DataDownload)) Then
+            If Not String.IsNullOrEmpty(arquivoDownload) AndAlso (registroDownload.NomeArquivo = downloadFilename And Not String.IsNullOrEmpty(registroDownload.DataDownload)) Then
                Return True
             End If
 
             Dim sr As String()
             If IO.File.Exists(arquivoDownload) Then
                sr = IO.File.ReadAllLines(arquivoDownload)
-               TransferirDados(sr, downloadFilename, aux, dal, conn)
+               TransferirDados(sr, downloadFilename, registroDownload, dal, conn)
             End If
 
          End If
@@ -78,7 +78,7 @@ Public Class ImportadorLeiDilma
    ''' The delete, all inserts and the download record share one transaction. Any failure rolls
    ''' everything back and leaves the previous rates in place.
    ''' </summary>
-   Private Sub TransferirDados(csv() As String, arquivoDownload As String, aux As OlhoNoImpostoDownload, dal As OlhoNoImpostoDAL, conn As SqlConnection)
+   Private Sub TransferirDados(csv() As String, arquivoDownload As String, registroDownload As OlhoNoImpostoDownload, dal As OlhoNoImpostoDAL, conn As SqlConnection)
 
       Try
 
@@ -138,8 +138,8 @@ Public Class ImportadorLeiDilma
 
             ' Recorded inside the transaction, so a rolled-back import keeps the old name and the
             ' next run retries.
-            aux.NomeArquivo = arquivoDownload
-            dal.GravarDataDownload(aux, conn)
+            registroDownload.NomeArquivo = arquivoDownload
+            dal.GravarDataDownload(registroDownload, conn)
 
             ' Without Complete, disposing the scope rolls back everything done above.
             scope.Complete()
