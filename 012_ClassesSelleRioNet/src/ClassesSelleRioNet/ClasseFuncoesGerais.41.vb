@@ -52,20 +52,20 @@ Namespace ClassesMisterChefNet
         End Function
 
         Public Function ProcuraArquivoNoCaminho(ByVal Caminho As String, ByVal Arquivo As String) As String
-            Dim Temp As String
+            Dim NomeEncontrado As String
             Dim arq As System.IO.FileInfo
             Dim dirs As System.IO.DirectoryInfo
 
-            Temp = ""
+            NomeEncontrado = ""
             dirs = New System.IO.DirectoryInfo(Caminho)
             ' Matches Arquivo anywhere in the name. If several files match, the last one
             ' enumerated wins. If none match, an empty string is returned. A missing folder
             ' throws, because there is no Try here.
             For Each arq In dirs.GetFiles("*" & Arquivo & "*")
-                Temp = arq.Name
+                NomeEncontrado = arq.Name
             Next
 
-            ProcuraArquivoNoCaminho = Temp
+            ProcuraArquivoNoCaminho = NomeEncontrado
         End Function
 
 
