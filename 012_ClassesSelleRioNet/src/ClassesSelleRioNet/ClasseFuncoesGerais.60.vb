@@ -187,18 +187,18 @@ Partial Public Class ClasseFuncoesGerais
                                 ' 02:00. The dates come from the checked date (dataAtual) for every origem.
                                 If CDate(HoraFinal) < CDate(HoraInicio) Then
                                     If CDate(horaAtual) <= CDate("23:59") And CDate(horaAtual) > CDate(HoraInicio) Then
-                                        HoraInicio = CStr(CDate(dataAtual).Date) & " " & CStr(HoraInicio)
-                                        HoraFinal = CStr(DateAdd(DateInterval.Day, 1, CDate(dataAtual).Date)) & " " & CStr(HoraFinal)
+                                        HoraInicio = CStr(CDate(dataAtual).Date) & " " & HoraInicio
+                                        HoraFinal = CStr(DateAdd(DateInterval.Day, 1, CDate(dataAtual).Date)) & " " & HoraFinal
                                     ElseIf CDate(horaAtual) >= CDate("00:00") And CDate(horaAtual) < CDate(HoraFinal) Then
-                                        HoraInicio = CStr(DateAdd(DateInterval.Day, -1, CDate(dataAtual).Date)) & " " & CStr(HoraInicio)
-                                        HoraFinal = CStr(CDate(dataAtual).Date) & " " & CStr(HoraFinal)
+                                        HoraInicio = CStr(DateAdd(DateInterval.Day, -1, CDate(dataAtual).Date)) & " " & HoraInicio
+                                        HoraFinal = CStr(CDate(dataAtual).Date) & " " & HoraFinal
                                     Else
-                                        HoraInicio = CStr(CDate(dataAtual).Date) & " " & CStr(HoraInicio)
-                                        HoraFinal = CStr(CDate(dataAtual).Date) & " " & CStr(HoraFinal)
+                                        HoraInicio = CStr(CDate(dataAtual).Date) & " " & HoraInicio
+                                        HoraFinal = CStr(CDate(dataAtual).Date) & " " & HoraFinal
                                     End If
                                 Else
-                                    HoraInicio = CStr(CDate(dataAtual).Date) & " " & CStr(HoraInicio)
-                                    HoraFinal = CStr(CDate(dataAtual).Date) & " " & CStr(HoraFinal)
+                                    HoraInicio = CStr(CDate(dataAtual).Date) & " " & HoraInicio
+                                    HoraFinal = CStr(CDate(dataAtual).Date) & " " & HoraFinal
                                 End If
 
                                 If CDate(DataAtual_) >= CDate(HoraInicio) And (CDate(DataAtual_) <= CDate(HoraFinal)) Then
