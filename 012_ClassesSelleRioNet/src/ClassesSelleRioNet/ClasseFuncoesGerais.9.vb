@@ -379,8 +379,7 @@ Partial Public Class ClasseFuncoesGerais
             If RetornaDados("[Versão Sistema]", "[Configurações Geral]", "", ConexaoDadosLocal, False) AndAlso Not Retorno Is Nothing Then
                 ' Scales the version by 100, so "2.5" becomes 250. A value Val cannot read gives
                 ' 0.
-                Dim VersaoF As Integer = Val(Retorno(1)) * 100
-                Return VersaoF
+                Return Val(Retorno(1)) * 100
 
             End If
         Catch ex As Exception
