@@ -448,8 +448,7 @@ Partial Public Class ClasseFuncoesGerais
     End Function
 
     Private Function GetValorEfetivo(pValorAcrescimo As Decimal, pValorDesconto As Decimal) As Decimal
-        Dim valorEfetivo As Decimal = pValorAcrescimo - pValorDesconto
-        Return valorEfetivo
+        Return pValorAcrescimo - pValorDesconto
     End Function
 
     ''' <summary>
