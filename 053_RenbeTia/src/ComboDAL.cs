@@ -247,8 +247,7 @@ namespace RenbeTia
             };
 
             var conn = new ConnectionManager(strCon);
-            DataTable arquivoResultado = conn.GetDataTable(SQL, parametros, true);
-            return arquivoResultado;
+            return conn.GetDataTable(SQL, parametros, true);
         }
 
     }
