@@ -346,11 +346,11 @@ namespace RenbeTia {
                                 rowSubgrupos["SubgrupoCompleto"] = false;
 
                                 // Procura os produtos por subgrupo na venda
-                                string s = "CodigoSubgrupo = " + rowSubgrupos["CodigoSubgrupo"].ToString();
+                                string filtroSubgrupo = "CodigoSubgrupo = " + rowSubgrupos["CodigoSubgrupo"].ToString();
                                 // FiltrarDataTable returns copies, so flags set on these rows
                                 // would not reach dtProdutosCombo. The real rows are updated
                                 // through Rows.Find below.
-                                DataTable dtProdutosPorSubgrupo = FiltrarDataTable(s, dtProdutosCombo);
+                                DataTable dtProdutosPorSubgrupo = FiltrarDataTable(filtroSubgrupo, dtProdutosCombo);
 
                                 int qtdeItensAchados = 0;
                                 foreach (DataRow rowProdutosPorSubgrupo in dtProdutosPorSubgrupo.Rows) {
