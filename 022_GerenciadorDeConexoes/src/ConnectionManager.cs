@@ -104,22 +104,22 @@ namespace GerenciadorDeConexoes
             // whenever the connection was closed and reopened.
             string ComandoD = " IF OBJECT_ID('tempdb..#PAFECF_BLOCOVII') IS NULL CREATE TABLE #PAFECF_BLOCOVII (CAMPO1 CHAR(1)) ";
 
-            SqlCommand comando1 = new SqlCommand(ComandoD, _conn);
-            comando1.Transaction = _transacao;
-            comando1.ExecuteNonQuery();
+            SqlCommand comando = new SqlCommand(ComandoD, _conn);
+            comando.Transaction = _transacao;
+            comando.ExecuteNonQuery();
 
             // The same command object is reused for the caller's SQL, so it keeps the transaction
             // assigned above.
-            comando1.CommandText = sql;
+            comando.CommandText = sql;
             if (parametros != null)
             {
                 foreach (SqlParameter parametro in parametros)
                 {
-                    comando1.Parameters.Add(parametro);
+                    comando.Parameters.Add(parametro);
                 }
             }
 
-            comando1.ExecuteNonQuery();
+            comando.ExecuteNonQuery();
 
             if (fecharConexao)
             {
@@ -134,20 +134,20 @@ namespace GerenciadorDeConexoes
 
             string ComandoD = " IF OBJECT_ID('tempdb..#PAFECF_BLOCOVII') IS NULL CREATE TABLE #PAFECF_BLOCOVII (CAMPO1 CHAR(1)) ";
 
-            SqlCommand comando1 = new SqlCommand(ComandoD, _conn);
-            comando1.Transaction = _transacao;
-            comando1.ExecuteNonQuery();
+            SqlCommand comando = new SqlCommand(ComandoD, _conn);
+            comando.Transaction = _transacao;
+            comando.ExecuteNonQuery();
 
-            comando1.CommandText = sql;
+            comando.CommandText = sql;
             if (parametros != null)
             {
                 foreach (SqlParameter parametro in parametros)
                 {
-                    comando1.Parameters.Add(parametro);
+                    comando.Parameters.Add(parametro);
                 }
             }
 
-            SqlParameterCollection parameters = comando1.Parameters;
+            SqlParameterCollection parameters = comando.Parameters;
             // An output parameter @Id is always appended, so the SQL text must not declare its own
             // @Id parameter.
             SqlParameter saidaParamObj = new SqlParameter();
@@ -158,7 +158,7 @@ namespace GerenciadorDeConexoes
 
             // The id comes from the first column of the first row of the result, not from the @Id
             // output value; a null or DBNull result converts to 0.
-            object resultado = comando1.ExecuteScalar();
+            object resultado = comando.ExecuteScalar();
             id = Convert.IsDBNull(resultado) ? 0 : Convert.ToInt32(resultado);
 
             if (fecharConexao)
