@@ -239,7 +239,7 @@ namespace DAL
         /// </summary>
         public void GetViasCliente(Venda venda)
         {
-            SqlDataReader sql = null;
+            SqlDataReader sqlReader = null;
             List<string> viasCliente = new List<string>();
             List<string> viasEstabelecimento = new List<string>();
             try
@@ -255,11 +255,11 @@ namespace DAL
                     Value = (object)venda.GuidVendaGravar ?? DBNull.Value
                 });
 
-                sql = Conn.GetDataReader(ssql.ToString(), listaParametros);
-                while (sql.Read())
+                sqlReader = Conn.GetDataReader(ssql.ToString(), listaParametros);
+                while (sqlReader.Read())
                 {
-                    viasCliente.Add(ExtensionsMethods.ToStringDBNull(sql["ComprovanteCliente"]));
-                    viasEstabelecimento.Add(ExtensionsMethods.ToStringDBNull(sql["ComprovanteEstabelecimento"]));
+                    viasCliente.Add(ExtensionsMethods.ToStringDBNull(sqlReader["ComprovanteCliente"]));
+                    viasEstabelecimento.Add(ExtensionsMethods.ToStringDBNull(sqlReader["ComprovanteEstabelecimento"]));
                 }
                 venda.ViasCliente = viasCliente;
                 venda.ViasEstabelecimento = viasEstabelecimento;
@@ -270,7 +270,7 @@ namespace DAL
             }
             finally
             {
-                if (sql != null) sql.Close();
+                if (sqlReader != null) sqlReader.Close();
             }
         }
 
@@ -280,7 +280,7 @@ namespace DAL
         /// </summary>
         private List<Cartao> GetCartoes(int nsu)
         {
-            SqlDataReader sql = null;
+            SqlDataReader sqlReader = null;
             List<Cartao> cartoes = new List<Cartao>();
 
             try
@@ -290,9 +290,9 @@ namespace DAL
 
                 ssql.AppendFormat("SELECT * FROM [GECFCartoes] WHERE [NSU] = {0}", nsu.ToString().crtNumero());
 
-                sql = odbc.GetDataReader(ssql.ToString(), null);
+                sqlReader = odbc.GetDataReader(ssql.ToString(), null);
 
-                while (sql.Read())
+                while (sqlReader.Read())
                 {
                     Cartao cartao = new Cartao();
 
@@ -300,8 +300,8 @@ namespace DAL
                     cartao.NSU = nsu;
                     // This uses ToString rather than ToStringDBNull, so a NULL name becomes
                     // DBNull's string form instead of going through the helper.
-                    cartao.NomeCartao = sql["NomeCartao"].ToString();
-                    cartao.ValorCartao = ExtensionsMethods.ToDecimal(sql["ValorCartao"]);
+                    cartao.NomeCartao = sqlReader["NomeCartao"].ToString();
+                    cartao.ValorCartao = ExtensionsMethods.ToDecimal(sqlReader["ValorCartao"]);
 
                     cartoes.Add(cartao);
                 }
@@ -314,7 +314,7 @@ namespace DAL
             }
             finally
             {
-                if (sql != null) sql.Close();
+                if (sqlReader != null) sqlReader.Close();
             }
         }
 
@@ -327,7 +327,7 @@ namespace DAL
         /// </summary>
         public List<ProdutoVenda> GetProdutosVenda(int nsu, int loja)
         {
-            SqlDataReader sql = null;
+            SqlDataReader sqlReader = null;
             List<ProdutoVenda> produtos = new List<ProdutoVenda>();
             try
             {
@@ -676,68 +676,68 @@ namespace DAL
                 ssql.AppendLine("     ) x ");
                 ssql.AppendLine(" ORDER BY x.[Contador Inteiros] ");
 
-                sql = odbc.GetDataReader(ssql.ToString(), null);
-                while (sql.Read())
+                sqlReader = odbc.GetDataReader(ssql.ToString(), null);
+                while (sqlReader.Read())
                 {
                     ProdutoVenda produto = new ProdutoVenda();
 
-                    produto.Nsu = ExtensionsMethods.ToInt32(sql["Nsu"]);
+                    produto.Nsu = ExtensionsMethods.ToInt32(sqlReader["Nsu"]);
                     // The stored boolean is turned into the "S"/"N" text that ProdutoVenda
                     // expects.
-                    produto.Cancelado = ExtensionsMethods.ToBoolean(sql["Cancelado"]) ? "S" : "N";
-                    produto.ImpostoOriginal = ExtensionsMethods.ToDecimal(sql["ImpostoOriginal"]);
-                    produto.TributoOriginal = ExtensionsMethods.ToStringDBNull(sql["TributoOriginal"]);
-                    produto.CpfSocioTorcedor = ExtensionsMethods.ToInt64(sql["cpfSocioTorcedor"]);
-                    produto.DescontoSocioTorcedor = ExtensionsMethods.ToDecimal(sql["descontoSocioTorcedor"]);
-                    produto.Valor = ExtensionsMethods.ToDecimal(sql["Valor"]);
-                    produto.CodigoProduto = ExtensionsMethods.ToInt64(sql["Código Produto"]);
-                    produto.NomeProduto = ExtensionsMethods.ToStringDBNull(sql["Nome Produto"]);
-                    produto.PerReducaoBcIcms = ExtensionsMethods.ToDecimal(sql["PER_REDUCAO_BC_ICMS"]);
-                    produto.Tributo = ExtensionsMethods.ToStringDBNull(sql["Tributo"]);
-                    produto.IsCsosn = ExtensionsMethods.ToBoolean(sql["CSOSN"]);
-                    produto.CfopVenda = ExtensionsMethods.ToStringDBNull(sql["CFOP_Venda"]);
-                    produto.CstCsosnVenda = ExtensionsMethods.ToStringDBNull(sql["CST_CSOSN_Venda"]);
-                    produto.Imposto = ExtensionsMethods.ToDecimal(sql["Imposto"]);
+                    produto.Cancelado = ExtensionsMethods.ToBoolean(sqlReader["Cancelado"]) ? "S" : "N";
+                    produto.ImpostoOriginal = ExtensionsMethods.ToDecimal(sqlReader["ImpostoOriginal"]);
+                    produto.TributoOriginal = ExtensionsMethods.ToStringDBNull(sqlReader["TributoOriginal"]);
+                    produto.CpfSocioTorcedor = ExtensionsMethods.ToInt64(sqlReader["cpfSocioTorcedor"]);
+                    produto.DescontoSocioTorcedor = ExtensionsMethods.ToDecimal(sqlReader["descontoSocioTorcedor"]);
+                    produto.Valor = ExtensionsMethods.ToDecimal(sqlReader["Valor"]);
+                    produto.CodigoProduto = ExtensionsMethods.ToInt64(sqlReader["Código Produto"]);
+                    produto.NomeProduto = ExtensionsMethods.ToStringDBNull(sqlReader["Nome Produto"]);
+                    produto.PerReducaoBcIcms = ExtensionsMethods.ToDecimal(sqlReader["PER_REDUCAO_BC_ICMS"]);
+                    produto.Tributo = ExtensionsMethods.ToStringDBNull(sqlReader["Tributo"]);
+                    produto.IsCsosn = ExtensionsMethods.ToBoolean(sqlReader["CSOSN"]);
+                    produto.CfopVenda = ExtensionsMethods.ToStringDBNull(sqlReader["CFOP_Venda"]);
+                    produto.CstCsosnVenda = ExtensionsMethods.ToStringDBNull(sqlReader["CST_CSOSN_Venda"]);
+                    produto.Imposto = ExtensionsMethods.ToDecimal(sqlReader["Imposto"]);
                     // The column is aliased [Promocao] but read as "promocao". SqlDataReader falls
                     // back to a case-insensitive name match, so the two must still differ only in
                     // case.
-                    produto.IsPromocao = ExtensionsMethods.ToBoolean(sql["promocao"]);
-                    produto.PrecoPromocao = ExtensionsMethods.ToDecimal(sql["preco_promo"]);
+                    produto.IsPromocao = ExtensionsMethods.ToBoolean(sqlReader["promocao"]);
+                    produto.PrecoPromocao = ExtensionsMethods.ToDecimal(sqlReader["preco_promo"]);
 
-                    produto.PromocaoHabilitada = ExtensionsMethods.ToBoolean(sql["PromocaoHabilitada"]);
-                    produto.PromoDataInicio = ExtensionsMethods.ToDateTime(sql["PromoDataInicio"]);
-                    produto.PromoDataFim = ExtensionsMethods.ToDateTime(sql["PromoDataFim"]);
+                    produto.PromocaoHabilitada = ExtensionsMethods.ToBoolean(sqlReader["PromocaoHabilitada"]);
+                    produto.PromoDataInicio = ExtensionsMethods.ToDateTime(sqlReader["PromoDataInicio"]);
+                    produto.PromoDataFim = ExtensionsMethods.ToDateTime(sqlReader["PromoDataFim"]);
                     // Only the time of day is kept from the stored value; its date part is
                     // discarded. The same applies to the end time below.
-                    produto.PromoHoraInicio = new TimeSpan(ExtensionsMethods.ToDateTime(sql["PromoHoraInicio"]).Hour, ExtensionsMethods.ToDateTime(sql["PromoHoraInicio"]).Minute, ExtensionsMethods.ToDateTime(sql["PromoHoraInicio"]).Second);
-                    produto.PromoHoraFim = new TimeSpan(ExtensionsMethods.ToDateTime(sql["PromoHoraFim"]).Hour, ExtensionsMethods.ToDateTime(sql["PromoHoraFim"]).Minute, ExtensionsMethods.ToDateTime(sql["PromoHoraFim"]).Second);
-                    produto.PromoPercentual = ExtensionsMethods.ToBoolean(sql["PromoPercentual"]);
-                    produto.Preco = ExtensionsMethods.ToDecimal(sql["Preço"]);
-                    produto.Quantidade = ExtensionsMethods.ToDecimal(sql["Quantidade"]);
-                    produto.ContadorInteiros = ExtensionsMethods.ToInt32(sql["Contador Inteiros"]);
-                    produto.UmTerco = ExtensionsMethods.ToBoolean(sql["1/3"]);
-                    produto.Desconto = ExtensionsMethods.ToDecimal(sql["Desconto"]);
-                    produto.Acrescimo = ExtensionsMethods.ToDecimal(sql["Acrescimo"]);
-                    produto.Tef = ExtensionsMethods.ToBoolean(sql["TEF"]);
-                    produto.TextoFiscal = ExtensionsMethods.ToStringDBNull(sql["Texto Fiscal"]);
-                    produto.Unidade = ExtensionsMethods.ToStringDBNull(sql["Unidade"]);
-                    produto.CstPis = ExtensionsMethods.ToStringDBNull(sql["CST_PIS"]);
-                    produto.PisTipoCalculo = ExtensionsMethods.ToStringDBNull(sql["PIS_Tipo_Calculo"]);
-                    produto.PisValor = ExtensionsMethods.ToDecimal(sql["PIS_valor"]);
-                    produto.Pis = ExtensionsMethods.ToDecimal(sql["PIS"]);
-                    produto.TipoItem = ExtensionsMethods.ToStringDBNull(sql["TIPO_ITEM"]);
-                    produto.CstCofins = ExtensionsMethods.ToStringDBNull(sql["CST_COFINS"]);
-                    produto.CofinsTipoCalculo = ExtensionsMethods.ToStringDBNull(sql["COFINS_Tipo_Calculo"]);
-                    produto.CofinsValor = ExtensionsMethods.ToDecimal(sql["COFINS_valor"]);
-                    produto.Cofins = ExtensionsMethods.ToDecimal(sql["COFINS"]);
-                    produto.BcIcmsStEntrada = ExtensionsMethods.ToDecimal(sql["BC_ICMSST_Entrada"]);
-                    produto.ValorIcmsStEntrada = ExtensionsMethods.ToDecimal(sql["Valor_ICMSST_Entrada"]);
-                    produto.CodFornecedorST = ExtensionsMethods.ToInt32(sql["Cod_Fornecedor_ST"]);
-                    produto.NfFornecedorST = ExtensionsMethods.ToStringDBNull(sql["NF_Fornec_ST"]);
-                    produto.SerieNfST = ExtensionsMethods.ToStringDBNull(sql["Serie_NF_ST"]);
-                    produto.IsServico = ExtensionsMethods.ToBoolean(sql["IsServico"]);
-                    produto.IsDiferencaConsumacao = ExtensionsMethods.ToBoolean(sql["IsDiferencaConsumacao"]);
-                    produto.IsEntrega = ExtensionsMethods.ToBoolean(sql["IsEntrega"]);
+                    produto.PromoHoraInicio = new TimeSpan(ExtensionsMethods.ToDateTime(sqlReader["PromoHoraInicio"]).Hour, ExtensionsMethods.ToDateTime(sqlReader["PromoHoraInicio"]).Minute, ExtensionsMethods.ToDateTime(sqlReader["PromoHoraInicio"]).Second);
+                    produto.PromoHoraFim = new TimeSpan(ExtensionsMethods.ToDateTime(sqlReader["PromoHoraFim"]).Hour, ExtensionsMethods.ToDateTime(sqlReader["PromoHoraFim"]).Minute, ExtensionsMethods.ToDateTime(sqlReader["PromoHoraFim"]).Second);
+                    produto.PromoPercentual = ExtensionsMethods.ToBoolean(sqlReader["PromoPercentual"]);
+                    produto.Preco = ExtensionsMethods.ToDecimal(sqlReader["Preço"]);
+                    produto.Quantidade = ExtensionsMethods.ToDecimal(sqlReader["Quantidade"]);
+                    produto.ContadorInteiros = ExtensionsMethods.ToInt32(sqlReader["Contador Inteiros"]);
+                    produto.UmTerco = ExtensionsMethods.ToBoolean(sqlReader["1/3"]);
+                    produto.Desconto = ExtensionsMethods.ToDecimal(sqlReader["Desconto"]);
+                    produto.Acrescimo = ExtensionsMethods.ToDecimal(sqlReader["Acrescimo"]);
+                    produto.Tef = ExtensionsMethods.ToBoolean(sqlReader["TEF"]);
+                    produto.TextoFiscal = ExtensionsMethods.ToStringDBNull(sqlReader["Texto Fiscal"]);
+                    produto.Unidade = ExtensionsMethods.ToStringDBNull(sqlReader["Unidade"]);
+                    produto.CstPis = ExtensionsMethods.ToStringDBNull(sqlReader["CST_PIS"]);
+                    produto.PisTipoCalculo = ExtensionsMethods.ToStringDBNull(sqlReader["PIS_Tipo_Calculo"]);
+                    produto.PisValor = ExtensionsMethods.ToDecimal(sqlReader["PIS_valor"]);
+                    produto.Pis = ExtensionsMethods.ToDecimal(sqlReader["PIS"]);
+                    produto.TipoItem = ExtensionsMethods.ToStringDBNull(sqlReader["TIPO_ITEM"]);
+                    produto.CstCofins = ExtensionsMethods.ToStringDBNull(sqlReader["CST_COFINS"]);
+                    produto.CofinsTipoCalculo = ExtensionsMethods.ToStringDBNull(sqlReader["COFINS_Tipo_Calculo"]);
+                    produto.CofinsValor = ExtensionsMethods.ToDecimal(sqlReader["COFINS_valor"]);
+                    produto.Cofins = ExtensionsMethods.ToDecimal(sqlReader["COFINS"]);
+                    produto.BcIcmsStEntrada = ExtensionsMethods.ToDecimal(sqlReader["BC_ICMSST_Entrada"]);
+                    produto.ValorIcmsStEntrada = ExtensionsMethods.ToDecimal(sqlReader["Valor_ICMSST_Entrada"]);
+                    produto.CodFornecedorST = ExtensionsMethods.ToInt32(sqlReader["Cod_Fornecedor_ST"]);
+                    produto.NfFornecedorST = ExtensionsMethods.ToStringDBNull(sqlReader["NF_Fornec_ST"]);
+                    produto.SerieNfST = ExtensionsMethods.ToStringDBNull(sqlReader["Serie_NF_ST"]);
+                    produto.IsServico = ExtensionsMethods.ToBoolean(sqlReader["IsServico"]);
+                    produto.IsDiferencaConsumacao = ExtensionsMethods.ToBoolean(sqlReader["IsDiferencaConsumacao"]);
+                    produto.IsEntrega = ExtensionsMethods.ToBoolean(sqlReader["IsEntrega"]);
                     produto.DadosEcf = new DadosECF();
 
                     produtos.Add(produto);
@@ -749,7 +749,7 @@ namespace DAL
             }
             finally
             {
-                if (sql != null) sql.Close();
+                if (sqlReader != null) sqlReader.Close();
             }
             return produtos;
         }
