@@ -285,12 +285,12 @@ namespace DAL
 
             try
             {
-                GerenciadorDeConexoes.ConnectionManager odbc = new GerenciadorDeConexoes.ConnectionManager();
+                GerenciadorDeConexoes.ConnectionManager conexao = new GerenciadorDeConexoes.ConnectionManager();
                 StringBuilder ssql = new StringBuilder();
 
                 ssql.AppendFormat("SELECT * FROM [GECFCartoes] WHERE [NSU] = {0}", nsu.ToString().crtNumero());
 
-                sqlReader = odbc.GetDataReader(ssql.ToString(), null);
+                sqlReader = conexao.GetDataReader(ssql.ToString(), null);
 
                 while (sqlReader.Read())
                 {
@@ -331,7 +331,7 @@ namespace DAL
             List<ProdutoVenda> produtos = new List<ProdutoVenda>();
             try
             {
-                GerenciadorDeConexoes.ConnectionManager odbc = new GerenciadorDeConexoes.ConnectionManager();
+                GerenciadorDeConexoes.ConnectionManager conexao = new GerenciadorDeConexoes.ConnectionManager();
                 StringBuilder ssql = new StringBuilder();
                 // DATEPART(weekday) depends on the server's DATEFIRST setting. The CASE below
                 // assumes 1 is Sunday, which is the default for US English. Under another
@@ -676,7 +676,7 @@ namespace DAL
                 ssql.AppendLine("     ) x ");
                 ssql.AppendLine(" ORDER BY x.[Contador Inteiros] ");
 
-                sqlReader = odbc.GetDataReader(ssql.ToString(), null);
+                sqlReader = conexao.GetDataReader(ssql.ToString(), null);
                 while (sqlReader.Read())
                 {
                     ProdutoVenda produto = new ProdutoVenda();
