@@ -1596,44 +1596,45 @@ Public Class TextoNumerico
             Next i
 
 
-            Dim s As Integer
+            Dim Soma As Integer
             Dim n As Integer
 
             'Cálculo para verificação do primeiro dígito
-            s = 0
+            Soma = 0
             For n = 1 To 9
                 ' The weights run from 10 down to 2 over the first nine digits.
-                s = s + Val(Mid(CPF, n, 1)) * (11 - n)
+                Soma = Soma + Val(Mid(CPF, n, 1)) * (11 - n)
             Next
-            Dim a As Integer
-            ' s - Int(s / 11) * 11 is s Mod 11. A remainder of 0 or 1 gives 11 or 10, which count
-            ' as 0. For example, s = 104 leaves 5, so a = 6; s = 100 leaves 1, so a = 0.
-            a = 11 - (s - Int(s / 11) * 11)
-            If a = 10 Or a = 11 Then
-                a = 0
+            Dim DV As Integer
+            ' Soma - Int(Soma / 11) * 11 is Soma Mod 11. A remainder of 0 or 1 gives 11 or 10,
+            ' which count as 0. For example, Soma = 104 leaves 5, so DV = 6; Soma = 100 leaves 1,
+            ' so DV = 0.
+            DV = 11 - (Soma - Int(Soma / 11) * 11)
+            If DV = 10 Or DV = 11 Then
+                DV = 0
             End If
 
             'Se o primeiro dígito não bater com o cálculo retorna falso
-            If a <> Val(Mid(CPF, 10, 1)) Then
+            If DV <> Val(Mid(CPF, 10, 1)) Then
                 ValidaCPF = False
                 Exit Function
             Else
 
 
                 'Cálculo para verificação do segundo dígito
-                s = 0
+                Soma = 0
                 For n = 1 To 10
                     ' The weights run from 11 down to 2 over the first ten digits, so the first
                     ' check digit is part of this sum.
-                    s = s + Val(Mid(CPF, n, 1)) * (12 - n)
+                    Soma = Soma + Val(Mid(CPF, n, 1)) * (12 - n)
                 Next
-                a = 11 - (s - Int(s / 11) * 11)
-                If a = 10 Or a = 11 Then
-                    a = 0
+                DV = 11 - (Soma - Int(Soma / 11) * 11)
+                If DV = 10 Or DV = 11 Then
+                    DV = 0
                 End If
 
                 'Se o segundo dígito não bater com o cálculo retorna falso
-                If a <> Val(Mid(CPF, 11, 1)) Then
+                If DV <> Val(Mid(CPF, 11, 1)) Then
                     ValidaCPF = False
                     Exit Function
                 Else
