@@ -23,18 +23,18 @@ Public Class Texto
     ''' Two decimals, cut rather than rounded: "1,239" gives "1,23". Empty gives "0,00".
     ''' </summary>
     Public Shared Function FormataPreco(ByVal Preco As String) As String
-        Dim Str As String = Nothing
+        Dim Formatado As String = Nothing
         Try
             If Preco <> "" Then
-                Str = FormatNumber(Preco, 11)
-                Str = Mid(Str, 1, Str.Length - 9)
+                Formatado = FormatNumber(Preco, 11)
+                Formatado = Mid(Formatado, 1, Formatado.Length - 9)
             Else
-                Str = "0,00"
+                Formatado = "0,00"
             End If
         Catch ex As Exception
             Log.GravaLogErro(ex, Nothing, "Parametro = " & Preco, True)
         End Try
-        Return Str
+        Return Formatado
     End Function
 
     Public Shared Function fixo(ByVal valor As String, ByVal tamanho As Integer, ByVal alinhamento As Integer) As String
