@@ -104,8 +104,7 @@ namespace Crypto
             cryptoStream.Close();
 
             // Return encrypted string
-            string cipherText = System.Convert.ToBase64String(cipherTextBytes);
-            return cipherText;
+            return System.Convert.ToBase64String(cipherTextBytes);
         }
 
         /// <summary>
@@ -140,8 +139,7 @@ namespace Crypto
             cryptoStream.Close();
 
             // Return decrypted string
-            string plainText = Encoding.UTF8.GetString(plainTextBytes, 0, decryptedCount);
-            return plainText;
+            return Encoding.UTF8.GetString(plainTextBytes, 0, decryptedCount);
         }
     }
 }
