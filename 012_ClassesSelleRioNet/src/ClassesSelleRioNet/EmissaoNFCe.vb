@@ -25,18 +25,18 @@ Public Class EmissaoNFCe
     Public Property TaxaEntrega As String
     Public Property Acrescimo As String
     Public Property Diferenca As String
-    '#5986 - Não cai mais para crédito de cliente e na impressão da NFC-e não apresentar o troco
+    'Não cai mais para crédito de cliente e na impressão da NFC-e não apresentar o troco
     Public Property DiferencaDinheiro As String
     Public Property Itens As DataSet
     Public Property InformacaoAdicional As String
     Public Property CpfCnpjDestinatario As String
     Public Property NomeDestinatario As String
     Public Property CodigoCliente As Integer
-    '##25621 - Sempre passar a loja do cliente
+    'Sempre passar a loja do cliente
     Public Property CodigoLojaCliente As Integer
     Public Property GuidNFCe As String
     Public Property GuidVendaGravar As String
-    '##26076 - Até o cabeçalho da DANFCE - Não setar o cliente quando não for entrega a domicilio.
+    'Até o cabeçalho da DANFCE - Não setar o cliente quando não for entrega a domicilio.
     Public Property EntregaADomicilio As Boolean
 
 End Class
