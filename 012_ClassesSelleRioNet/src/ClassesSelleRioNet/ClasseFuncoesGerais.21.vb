@@ -420,7 +420,6 @@ Partial Public Class ClasseFuncoesGerais
                     If dadosColunas IsNot Nothing Then
 
 
-                        '#26668
                         cx = New SqlConnection(ClassesSelleRioNet.Configuracoes.Config.ConexaoDados)
                         cx.Open()
 
