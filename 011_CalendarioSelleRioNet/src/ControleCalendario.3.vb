@@ -90,11 +90,11 @@ Partial Class ControleCalendario
             ClasseFuncoesGerais.ConfiguraProxy(Servico)
             Return Servico.Retorna_Selecao_1_18(UsuarioWS, SenhaWS, "DECLARE @Mes int, @Ano int SELECT @Mes = " & Mes & ", @Ano = " & Ano & " " & Sql, LojaWS).Tables(0)
         End If
-        Using Conn As New SqlConnection(Conexao), Leitor As New SqlDataAdapter(Sql, Conn)
-            Leitor.SelectCommand.Parameters.AddWithValue("@Mes", Mes)
-            Leitor.SelectCommand.Parameters.AddWithValue("@Ano", Ano)
+        Using Conn As New SqlConnection(Conexao), Adaptador As New SqlDataAdapter(Sql, Conn)
+            Adaptador.SelectCommand.Parameters.AddWithValue("@Mes", Mes)
+            Adaptador.SelectCommand.Parameters.AddWithValue("@Ano", Ano)
             Dim Tabela As New DataTable
-            Leitor.Fill(Tabela)
+            Adaptador.Fill(Tabela)
             Return Tabela
         End Using
     End Function
