@@ -45,8 +45,7 @@ namespace EmissorEletronico.Business
             erros.AddRange(this.ServiceTransporte.Validar(nota.Transporte));
             erros.AddRange(this.ServiceItemNFe.Validar<TDadosNotaFiscal>(nota.Itens, nota.DadosNotaFiscalEletronica));
             
-            var resultado = new ValidacaoNFe { Valido = erros.Count == 0, Erros = erros };
-            return resultado;
+            return new ValidacaoNFe { Valido = erros.Count == 0, Erros = erros };
         }
 
         public virtual ValidacaoNFe Emitir<TDadosNotaFiscal, TDestinatario>(IDocumentoEletronicoDTO<TDadosNotaFiscal, TDestinatario> nota)
