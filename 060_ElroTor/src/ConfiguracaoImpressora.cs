@@ -187,15 +187,13 @@ namespace ElroTor
 		private string MontaAvancoArquivoImpressao()
 		{
 			string Arquivo = "C:\\MS\\MISTERCHEFNET\\MISTERCHEFNET.INI";
-			string valor = IniHelper.LerValorIni("IMPRESSORA CAIXA", "Avanco", "8", Arquivo);
-			return valor;
+			return IniHelper.LerValorIni("IMPRESSORA CAIXA", "Avanco", "8", Arquivo);
 		}
 
 		private string MontaCorteArquivoImpressao()
 		{
 			string Arquivo = "C:\\MS\\MISTERCHEFNET\\MISTERCHEFNET.INI";
-			string valor = IniHelper.LerValorIni("IMPRESSORA CAIXA", "Corte", "0", Arquivo);
-			return valor;
+			return IniHelper.LerValorIni("IMPRESSORA CAIXA", "Corte", "0", Arquivo);
 		}
 
 		#endregion MontaArquivos
