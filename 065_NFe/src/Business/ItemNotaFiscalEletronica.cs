@@ -354,8 +354,7 @@ namespace NFe.Business
         private string ObterCFOPInterestadual(string codigoCFOP)
         {
             // Adjusts the CFOP for the destination state and the store's state.
-            string CFOP = SessionMisterChef.ComCLS.VerificaCFOPItem(codigoCFOP, SessionMisterChef.UfDestinatario, SessionMisterChef.LojaLogada.Endereco.UF);
-            return CFOP;
+            return SessionMisterChef.ComCLS.VerificaCFOPItem(codigoCFOP, SessionMisterChef.UfDestinatario, SessionMisterChef.LojaLogada.Endereco.UF);
         }
     }
 }
