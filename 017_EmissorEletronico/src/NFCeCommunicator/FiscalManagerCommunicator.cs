@@ -358,8 +358,7 @@ namespace EmissorEletronico.NFCeCommunicator
             {
                 // Aguardar o Fiscal Manager finalizar o registro da nota fiscal no Banco de Dados.
                 Thread.Sleep(1000);
-                ConsultaNotaFiscalManager retornoNotaFiscalManager = JsonWeb.Request<ConsultaNotaFiscalManager>(new Uri(UrlServicoConsultaStatusNota.ToString() + "/" + chaveAcesso));
-                return retornoNotaFiscalManager;
+                return JsonWeb.Request<ConsultaNotaFiscalManager>(new Uri(UrlServicoConsultaStatusNota.ToString() + "/" + chaveAcesso));
             }
             catch (WebException)
             {
