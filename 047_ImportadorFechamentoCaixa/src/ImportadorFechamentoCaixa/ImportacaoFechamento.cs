@@ -174,8 +174,7 @@ namespace ImportadorFechamentoCaixa
         {
             // Each closing's .mdb is opened straight from the local incoming folder using the
             // configured OLE DB provider.
-            string connectionString = string.Format(@"Provider={0};Data Source={1}{2};Persist Security Info=False", Config.ProviderMDB, DiretorioLocalFechamentos, fechamento.NomeArquivoMDB);
-            return connectionString;
+            return string.Format(@"Provider={0};Data Source={1}{2};Persist Security Info=False", Config.ProviderMDB, DiretorioLocalFechamentos, fechamento.NomeArquivoMDB);
         }
 
         /// <summary>
