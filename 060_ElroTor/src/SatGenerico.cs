@@ -38,10 +38,9 @@ namespace ElroTor
 
 		public RetornoAtivacao AtivarSAT(Ativacao ativacao)
 		{
-			// NumeroSessao is converted and then cast to int because the native functions take a
-			// 32-bit session number. A value outside the int range would not survive the cast
-			// intact.
-			var retorno = _ativarSAT((int)ativacao.NumeroSessao.ToInt(), ativacao.SubComando, ativacao.CodigoAtivacao, ativacao.CnpjContribuinte, ativacao.UF);
+			// NumeroSessao is converted to int because the native functions take a 32-bit session
+			// number.
+			var retorno = _ativarSAT(ativacao.NumeroSessao.ToInt(), ativacao.SubComando, ativacao.CodigoAtivacao, ativacao.CnpjContribuinte, ativacao.UF);
 
 			// The native call returns a pointer to a string owned by the library. It is converted
 			// to a managed string right away, before any other native call could reuse that
@@ -51,42 +50,42 @@ namespace ElroTor
 
 		public RetornoComunicacaoCertificado ComunicarCertificadoICPBrasil(ComunicacaoCertificado comunicacaoCertificado)
 		{
-			var retorno = _comunicarCertificadoICPBRASIL((int)comunicacaoCertificado.NumeroSessao.ToInt(),comunicacaoCertificado.CodigoAtivacao,comunicacaoCertificado.Certificado);
+			var retorno = _comunicarCertificadoICPBRASIL(comunicacaoCertificado.NumeroSessao.ToInt(),comunicacaoCertificado.CodigoAtivacao,comunicacaoCertificado.Certificado);
 
 			return new RetornoComunicacaoCertificado(retorno.ConverteIntPtrToString());
 		}
 
 		public RetornoEnvioDadosVenda EnviarDadosVenda(EnvioDadosVenda envioDadosVenda)
 		{
-			var retorno = _enviarDadosVenda((int)envioDadosVenda.NumeroSessao.ToInt(),envioDadosVenda.CodigoAtivacao,envioDadosVenda.DadosVendaXML);
+			var retorno = _enviarDadosVenda(envioDadosVenda.NumeroSessao.ToInt(),envioDadosVenda.CodigoAtivacao,envioDadosVenda.DadosVendaXML);
 
 			return new RetornoEnvioDadosVenda(retorno.ConverteIntPtrToString());
 		}
 
 		public RetornoCancelamentoUltimaVenda CancelarUltimaVenda(CancelamentoUltimaVenda cancelamentoUltimaVenda)
 		{
-			var retorno = _cancelarUltimaVenda((int)cancelamentoUltimaVenda.NumeroSessao.ToInt(),cancelamentoUltimaVenda.CodigoAtivacao,cancelamentoUltimaVenda.Chave,cancelamentoUltimaVenda.DadosCancelamentoXML);
+			var retorno = _cancelarUltimaVenda(cancelamentoUltimaVenda.NumeroSessao.ToInt(),cancelamentoUltimaVenda.CodigoAtivacao,cancelamentoUltimaVenda.Chave,cancelamentoUltimaVenda.DadosCancelamentoXML);
 
 			return new RetornoCancelamentoUltimaVenda(retorno.ConverteIntPtrToString());
 		}
 
 		public RetornoConsultaSat ConsultarSAT(ConsultaSat consultaSat)
 		{
-			var retorno = _consultarSAT((int)consultaSat.NumeroSessao.ToInt());
+			var retorno = _consultarSAT(consultaSat.NumeroSessao.ToInt());
 
 			return new RetornoConsultaSat(retorno.ConverteIntPtrToString());
 		}
 
 		public RetornoTesteEnvioDadosVenda TesteFimAFim(TesteEnvioDadosVenda testeEnvioDadosVenda)
 		{
-			var retorno = _testeFimAFim((int)testeEnvioDadosVenda.NumeroSessao.ToInt(),testeEnvioDadosVenda.CodigoAtivacao,testeEnvioDadosVenda.DadosVendaXML);
+			var retorno = _testeFimAFim(testeEnvioDadosVenda.NumeroSessao.ToInt(),testeEnvioDadosVenda.CodigoAtivacao,testeEnvioDadosVenda.DadosVendaXML);
 
 			return new RetornoTesteEnvioDadosVenda(retorno.ConverteIntPtrToString());
 		}
 
 		public RetornoConsultaStatusOperacional ConsultarStatusOperacional(ConsultaStatusOperacional consultaStatusOperacional)
 		{
-			var retorno = _consultarStatusOperacional((int)consultaStatusOperacional.NumeroSessao.ToInt(),consultaStatusOperacional.CodigoAtivacao);
+			var retorno = _consultarStatusOperacional(consultaStatusOperacional.NumeroSessao.ToInt(),consultaStatusOperacional.CodigoAtivacao);
 
 			return new RetornoConsultaStatusOperacional(retorno.ConverteIntPtrToString());
 		}
@@ -95,50 +94,49 @@ namespace ElroTor
 		{
 			// Two session numbers are passed here. The first identifies this request, and the
 			// second, NumeroSessaoConsulta, is the earlier session whose result is being queried.
-			// It goes in without the int cast used for the first argument.
-			var retorno = _consultarNumeroSessao((int)consultaNumeroSessao.NumeroSessao.ToInt(),consultaNumeroSessao.CodigoAtivacao,consultaNumeroSessao.NumeroSessaoConsulta.ToInt());
+			var retorno = _consultarNumeroSessao(consultaNumeroSessao.NumeroSessao.ToInt(),consultaNumeroSessao.CodigoAtivacao,consultaNumeroSessao.NumeroSessaoConsulta.ToInt());
 
 			return new RetornoConsultaNumeroSessao(retorno.ConverteIntPtrToString());
 		}
 
 		public RetornoConfiguracaoInterfaceRede ConfigurarInterfaceDeRede(ConfiguracaoInterfaceRede configuracaoInterfaceRede)
 		{
-			var retorno = _configurarInterfaceDeRede((int)configuracaoInterfaceRede.NumeroSessao.ToInt(),configuracaoInterfaceRede.CodigoAtivacao,configuracaoInterfaceRede.DadosConfiguracaoXML);
+			var retorno = _configurarInterfaceDeRede(configuracaoInterfaceRede.NumeroSessao.ToInt(),configuracaoInterfaceRede.CodigoAtivacao,configuracaoInterfaceRede.DadosConfiguracaoXML);
 
 			return new RetornoConfiguracaoInterfaceRede(retorno.ConverteIntPtrToString());
 		}
 
 		public RetornoAssociacaoAssinatura AssociarAssinatura(AssociacaoAssinatura associacaoAssinatura)
 		{
-			var retorno = _associarAssinatura((int)associacaoAssinatura.NumeroSessao.ToInt(),associacaoAssinatura.CodigoAtivacao,associacaoAssinatura.CnpjDesenvolvedoraECliente,associacaoAssinatura.AssinaturaCnpj);
+			var retorno = _associarAssinatura(associacaoAssinatura.NumeroSessao.ToInt(),associacaoAssinatura.CodigoAtivacao,associacaoAssinatura.CnpjDesenvolvedoraECliente,associacaoAssinatura.AssinaturaCnpj);
 
 			return new RetornoAssociacaoAssinatura(retorno.ConverteIntPtrToString());
 		}
 
 		public RetornoAtualizacaoSoftware AtualizarSoftwareSAT(AtualizacaoSoftware atualizacaoSoftware)
 		{
-			var retorno = _atualizarSoftwareSAT((int)atualizacaoSoftware.NumeroSessao.ToInt(),atualizacaoSoftware.CodigoAtivacao);
+			var retorno = _atualizarSoftwareSAT(atualizacaoSoftware.NumeroSessao.ToInt(),atualizacaoSoftware.CodigoAtivacao);
 
 			return new RetornoAtualizacaoSoftware(retorno.ConverteIntPtrToString());
 		}
 
 		public RetornoExtracaoLog ExtrairLogs(ExtracaoLog extracaoLog)
 		{
-			var retorno = _extrairLogs((int)extracaoLog.NumeroSessao.ToInt(),extracaoLog.CodigoAtivacao);
+			var retorno = _extrairLogs(extracaoLog.NumeroSessao.ToInt(),extracaoLog.CodigoAtivacao);
 
 			return new RetornoExtracaoLog(retorno.ConverteIntPtrToString());
 		}
 
 		public RetornoBloqueio BloquearSAT(Bloqueio bloqueio)
 		{
-			var retorno = _bloquearSAT((int)bloqueio.NumeroSessao.ToInt(),bloqueio.CodigoAtivacao);
+			var retorno = _bloquearSAT(bloqueio.NumeroSessao.ToInt(),bloqueio.CodigoAtivacao);
 
 			return new RetornoBloqueio(retorno.ConverteIntPtrToString());
 		}
 
 		public RetornoDesbloqueio DesbloquearSAT(Desbloqueio desbloqueio)
 		{
-			var retorno = _desbloquearSAT((int)desbloqueio.NumeroSessao.ToInt(),desbloqueio.CodigoAtivacao);
+			var retorno = _desbloquearSAT(desbloqueio.NumeroSessao.ToInt(),desbloqueio.CodigoAtivacao);
 
 			return new RetornoDesbloqueio(retorno.ConverteIntPtrToString());
 		}
@@ -148,7 +146,7 @@ namespace ElroTor
 			// Opcao selects how the current code in CodigoAtivacao is interpreted. NovoCodigo and
 			// ConfirmacaoCodigo are passed through as they stand, so any check that they match is
 			// left to the device.
-			var retorno = _trocarCodigoDeAtivacao((int)alteracaoCodigoAtivacao.NumeroSessao.ToInt(),alteracaoCodigoAtivacao.CodigoAtivacao,alteracaoCodigoAtivacao.Opcao,alteracaoCodigoAtivacao.NovoCodigo,alteracaoCodigoAtivacao.ConfirmacaoCodigo);
+			var retorno = _trocarCodigoDeAtivacao(alteracaoCodigoAtivacao.NumeroSessao.ToInt(),alteracaoCodigoAtivacao.CodigoAtivacao,alteracaoCodigoAtivacao.Opcao,alteracaoCodigoAtivacao.NovoCodigo,alteracaoCodigoAtivacao.ConfirmacaoCodigo);
 
 			return new RetornoAlteracaoCodigoAtivacao(retorno.ConverteIntPtrToString());
 		}
