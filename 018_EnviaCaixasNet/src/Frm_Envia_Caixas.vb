@@ -14,8 +14,8 @@ Public Class Frm_Envia_Caixas
 
     Dim ds As DataSet
     Dim dt As DataTable
-    Dim dt1 As DataTable
-    Dim dt2 As DataTable
+    Dim dtReportSummary As DataTable
+    Dim dtSalesDetail As DataTable
     Dim ArquivoXML As String = "C:\Ms\Sellerionet\Envioxml.txt"
 
     Public Sub New()
@@ -1292,9 +1292,9 @@ Public Class Frm_Envia_Caixas
                         ds.Tables.RemoveAt(0)
 
                     End If
-                    dt2 = New DataTable("SalesDetail")
+                    dtSalesDetail = New DataTable("SalesDetail")
 
-                    dt1 = New DataTable("ReportSummary")
+                    dtReportSummary = New DataTable("ReportSummary")
 
                 Else
 
@@ -1369,69 +1369,69 @@ Public Class Frm_Envia_Caixas
 
                     Password = Config.LeDadoArquivoIni("Envio XML", "Password", "PASSWORD_PLACEHOLDER", "C:\Ms\Sellerionet\Sellerionet.ini")
 
-                    ColunaDataSetADD("StoreNumber", 4, dt1)
+                    ColunaDataSetADD("StoreNumber", 4, dtReportSummary)
 
-                    ColunaDataSetADD("UserName", 2, dt1)
+                    ColunaDataSetADD("UserName", 2, dtReportSummary)
 
-                    ColunaDataSetADD("Password", 2, dt1)
+                    ColunaDataSetADD("Password", 2, dtReportSummary)
 
-                    ColunaDataSetADD("FromDate", 2, dt1)
+                    ColunaDataSetADD("FromDate", 2, dtReportSummary)
 
-                    ColunaDataSetADD("ToDate", 2, dt1)
+                    ColunaDataSetADD("ToDate", 2, dtReportSummary)
 
-                    ColunaDataSetADD("GrandTotalAmount", 1, dt1)
+                    ColunaDataSetADD("GrandTotalAmount", 1, dtReportSummary)
 
-                    ColunaDataSetADD("NAFAmount", 1, dt1)
+                    ColunaDataSetADD("NAFAmount", 1, dtReportSummary)
 
-                    ColunaDataSetADD("RoyaltyAmount", 1, dt1)
+                    ColunaDataSetADD("RoyaltyAmount", 1, dtReportSummary)
 
                     'sales detail
 
-                    ColunaDataSetADD("ReportingDate", 2, dt2)
+                    ColunaDataSetADD("ReportingDate", 2, dtSalesDetail)
 
-                    ColunaDataSetADD("NoOfSales", 4, dt2)
+                    ColunaDataSetADD("NoOfSales", 4, dtSalesDetail)
 
-                    ColunaDataSetADD("TotalSales", 1, dt2)
+                    ColunaDataSetADD("TotalSales", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("SalesTaxAmount", 1, dt2)
+                    ColunaDataSetADD("SalesTaxAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("GCIssuence", 1, dt2)
+                    ColunaDataSetADD("GCIssuence", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("HouseChargeAmount", 1, dt2)
+                    ColunaDataSetADD("HouseChargeAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("UnpaidAmount", 1, dt2)
+                    ColunaDataSetADD("UnpaidAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("CashTotalAmount", 1, dt2)
+                    ColunaDataSetADD("CashTotalAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("CheckTotalAmount", 1, dt2)
+                    ColunaDataSetADD("CheckTotalAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("CCTotalAmount", 1, dt2)
+                    ColunaDataSetADD("CCTotalAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("GCTotalAmount", 1, dt2)
+                    ColunaDataSetADD("GCTotalAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("DCTotalAmount", 1, dt2)
+                    ColunaDataSetADD("DCTotalAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("RefundedAdjustmentAmount", 1, dt2)
+                    ColunaDataSetADD("RefundedAdjustmentAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("CCVisaAmount", 1, dt2)
+                    ColunaDataSetADD("CCVisaAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("CCMasterAmount", 1, dt2)
+                    ColunaDataSetADD("CCMasterAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("CCAMEXAmount", 1, dt2)
+                    ColunaDataSetADD("CCAMEXAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("CCDiscoverAmount", 1, dt2)
+                    ColunaDataSetADD("CCDiscoverAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("CCSoloMaestroAmount", 1, dt2)
+                    ColunaDataSetADD("CCSoloMaestroAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("NoOfVoids", 4, dt2)
+                    ColunaDataSetADD("NoOfVoids", 4, dtSalesDetail)
 
-                    ColunaDataSetADD("VoidedAmount", 1, dt2)
+                    ColunaDataSetADD("VoidedAmount", 1, dtSalesDetail)
 
-                    ColunaDataSetADD("AverageTicketAmount", 1, dt2)
+                    ColunaDataSetADD("AverageTicketAmount", 1, dtSalesDetail)
 
-                    ds.Tables.Add(dt1)
+                    ds.Tables.Add(dtReportSummary)
 
-                    ds.Tables.Add(dt2)
+                    ds.Tables.Add(dtSalesDetail)
 
                     WeeklyInicio = DateAdd(DateInterval.Day, -7, DataEnvioFinal)
 
@@ -1441,7 +1441,7 @@ Public Class Frm_Envia_Caixas
 
                         Try
 
-                            dt1.Clear()
+                            dtReportSummary.Clear()
 
                         Catch ds_Clear_Ex As Exception
 
@@ -1450,7 +1450,7 @@ Public Class Frm_Envia_Caixas
 
                         Try
 
-                            dt2.Clear()
+                            dtSalesDetail.Clear()
 
                         Catch ds_Clear_Ex2 As Exception
 
