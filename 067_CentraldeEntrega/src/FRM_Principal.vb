@@ -1160,7 +1160,7 @@ Public Class FRM_Principal
 
         ''Novos Pedidos
         Try
-            Config.ConfigModoSistema = CType(10, ModoSistema)
+            Config.ConfigModoSistema = ModoSistema.PedidoCaptura
 
             'Aguarda ate atualizar
             If Not FrmBAR(False, "Aguarde, verificando pedidos...") Then
