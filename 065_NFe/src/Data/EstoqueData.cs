@@ -18,10 +18,10 @@ namespace NFe.Data
         {
             foreach (var item in _listaProdutos)
             {
-                // An enum value of 0 sends the quantity negated and any other value sends it
-                // unchanged. For example, a quantity of 2.5 with value 0 is sent as "-2.5".
+                // Entrada sends the quantity negated and any other value sends it unchanged.
+                // For example, a quantity of 2.5 with Entrada is sent as "-2.5".
                 SessionMisterChef.ComCLS.VerificaBaixaEstoque(Config.ConexaoDados.ToString(),
-                    false, item.Produto.Codigo.ToString(), (item.Quantidade * ((int)_tipoMovimentacaoEstoque == 0 ? -1 : 1)).ToString(), string.Empty, string.Empty,
+                    false, item.Produto.Codigo.ToString(), (item.Quantidade * (_tipoMovimentacaoEstoque == NFe.Enum.TipoMovimentacaoEstoque.Entrada ? -1 : 1)).ToString(), string.Empty, string.Empty,
                             SessionMisterChef.CodigoLojaSelecionada.ToString(), false, false, DateTime.Now.ToShortDateString().ToString(), false, false, false, false, false, true);
             }
 
