@@ -22,7 +22,7 @@ namespace NFe.Data
                 // For example, a quantity of 2.5 with Entrada is sent as "-2.5".
                 SessionMisterChef.ComCLS.VerificaBaixaEstoque(Config.ConexaoDados.ToString(),
                     false, item.Produto.Codigo.ToString(), (item.Quantidade * (_tipoMovimentacaoEstoque == NFe.Enum.TipoMovimentacaoEstoque.Entrada ? -1 : 1)).ToString(), string.Empty, string.Empty,
-                            SessionMisterChef.CodigoLojaSelecionada.ToString(), false, false, DateTime.Now.ToShortDateString().ToString(), false, false, false, false, false, true);
+                            SessionMisterChef.CodigoLojaSelecionada.ToString(), false, false, DateTime.Now.ToShortDateString(), false, false, false, false, false, true);
             }
 
         }
