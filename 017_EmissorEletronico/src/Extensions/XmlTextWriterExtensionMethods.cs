@@ -88,7 +88,7 @@ namespace EmissorEletronico.Extensions
         /// </summary>
         public static void WriteElement(this XmlTextWriter xml, string localName, System.Enum value)
         {
-            WriteElement(xml, localName, (long)Convert.ToInt32(value));
+            WriteElement(xml, localName, Convert.ToInt32(value));
         }
 
         /// <summary>
