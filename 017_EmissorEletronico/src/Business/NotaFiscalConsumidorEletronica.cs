@@ -15,7 +15,7 @@ namespace EmissorEletronico.Business
         public override ValidacaoNFe Validar<TDadosNotaFiscal, TDestinatario>(IDocumentoEletronicoDTO<TDadosNotaFiscal, TDestinatario> nota)
         {
             #region NFCe em operacao com entrega a domicilio
-            TDadosNotaFiscal nfceedDTO = nota.DadosNotaFiscalEletronica as TDadosNotaFiscal;
+            TDadosNotaFiscal nfceedDTO = nota.DadosNotaFiscalEletronica;
             // Home delivery needs the full recipient (address, state registration), so the
             // complete validator is installed; other sales use the short one.
             if (nfceedDTO != null && nfceedDTO.IndicadorPresencial == IndicadorPresencialEnum.NFCeEmOperacaoComEntregaADomicilio)
