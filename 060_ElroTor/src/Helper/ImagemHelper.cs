@@ -134,12 +134,11 @@ namespace ElroTor.Helper
             img.Dispose();
             graphics.Dispose();
 
-            int largura1 = altura;
-            int altura1 = 200;
+            int alturaImagem = altura;
+            int larguraImagem = 200;
 
-            // The Bitmap takes width then height, so "altura1" (200) is the width and "largura1"
-            // is the measured height.
-            img = new Bitmap(altura1, largura1);
+            // The image is 200 pixels wide and as tall as the measured text.
+            img = new Bitmap(larguraImagem, alturaImagem);
             graphics = Graphics.FromImage(img);
             graphics.Clear(corFundo);
 
@@ -149,7 +148,7 @@ namespace ElroTor.Helper
             sf.Alignment = textoCentralizado ? StringAlignment.Center : StringAlignment.Near;
             sf.LineAlignment = textoCentralizado ? StringAlignment.Center : StringAlignment.Near;
 
-            Rectangle r = new Rectangle(0, 0, altura1, largura1);
+            Rectangle r = new Rectangle(0, 0, larguraImagem, alturaImagem);
             graphics.DrawString(texto, fonte, brush, r, sf);
             graphics.Save();
 
