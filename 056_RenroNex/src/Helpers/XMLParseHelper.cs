@@ -333,9 +333,9 @@ namespace RenroNex.Helpers
             }
             else
             {
-                var obj2 = Activator.CreateInstance(tipo);
+                var obj = Activator.CreateInstance(tipo);
                 // Any other type is built recursively from the node's own children and attributes.
-                valueTemporario = converterNodeSafe(obj2, node);
+                valueTemporario = converterNodeSafe(obj, node);
             }
 
             if (tipo.IsEnum)
