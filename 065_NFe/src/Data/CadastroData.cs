@@ -122,7 +122,7 @@ namespace NFe.Data
             cmd.CommandText = "P_OBTERDADOSNFE";
             cmd.Parameters.AddWithValue("@CodigoLoja_1", numeroLoja);
             cmd.CommandType = System.Data.CommandType.StoredProcedure;
-            int _number2 = 0;
+            int _number = 0;
             DataSet ds = cn.RetornaDataSet(cmd);
 
             DadosNotaFiscalEletronicaDTO dados = new DadosNotaFiscalEletronicaDTO();
@@ -138,8 +138,8 @@ namespace NFe.Data
                             DataEmissao = DateTime.Now,
                             DataSaidaEntrada = DateTime.Now,
                             NaturezaOperacao = string.Empty,
-                            NumeroNotaFiscalEletronica = int.TryParse(dr["Num_NFe_Atual"].ToString(), out _number2) ? _number2 + 1 : 1,
-                            Regime = (RegimeEnum)(int.TryParse(dr["CRT"].ToString(), out _number2) ? _number2 : 0),
+                            NumeroNotaFiscalEletronica = int.TryParse(dr["Num_NFe_Atual"].ToString(), out _number) ? _number + 1 : 1,
+                            Regime = (RegimeEnum)(int.TryParse(dr["CRT"].ToString(), out _number) ? _number : 0),
                             Serie = dr["Serie"].ToString(),
                             TipoDocumento = TipoDocumentoEnum.Saida       
                          }).SingleOrDefault();
