@@ -450,9 +450,7 @@ namespace RenroNex.Extensions
             // the right text when the native buffer holds UTF-8 bytes.
             var y = System.Text.Encoding.Default.GetBytes(x);
 
-            var z = System.Text.Encoding.UTF8.GetString(y);
-
-            return z;
+            return System.Text.Encoding.UTF8.GetString(y);
 
         }
     }
