@@ -445,12 +445,12 @@ namespace RenroNex.Extensions
 
         public static String ConverteIntPtrToString(this IntPtr valor)
         {
-            var x = System.Runtime.InteropServices.Marshal.PtrToStringAnsi(valor);
+            var textoAnsi = System.Runtime.InteropServices.Marshal.PtrToStringAnsi(valor);
             // The native text is read as ANSI, then its bytes are read again as UTF-8, which gives
             // the right text when the native buffer holds UTF-8 bytes.
-            var y = System.Text.Encoding.Default.GetBytes(x);
+            var bytesTexto = System.Text.Encoding.Default.GetBytes(textoAnsi);
 
-            return System.Text.Encoding.UTF8.GetString(y);
+            return System.Text.Encoding.UTF8.GetString(bytesTexto);
 
         }
     }
