@@ -407,12 +407,12 @@ namespace RenroNex.Extensions
             String resultado = "0";
             // The format has 100 zero places so that no digits are rounded away before cutting;
             // decimal holds at most 28 places, so every digit shows.
-            string fortamatCasasDecimais = new string('0', 100);
+            string formatoCasasDecimais = new string('0', 100);
 
             if (!String.IsNullOrEmpty(value))
-                resultado = Convert.ToDecimal(value).ToString("0." + fortamatCasasDecimais);
+                resultado = Convert.ToDecimal(value).ToString("0." + formatoCasasDecimais);
             else
-                resultado = Convert.ToDecimal(resultado).ToString("0." + fortamatCasasDecimais);
+                resultado = Convert.ToDecimal(resultado).ToString("0." + formatoCasasDecimais);
 
             var valor = resultado.Split(new char[] { ',' });
 
