@@ -124,9 +124,9 @@ namespace RenroNex.Util
         {
             // Eleven digits after stripping means CPF. Any other length goes to the CNPJ check,
             // which rejects anything that is not 14.
-            string VLR_Temp = valor.Replace(".", "").Replace("/", "").Replace("-", "");
+            string valorSemSeparadores = valor.Replace(".", "").Replace("/", "").Replace("-", "");
 
-            if (VLR_Temp.Length == 11)
+            if (valorSemSeparadores.Length == 11)
                 return ValidacaoDados.IsCpf(valor);
             else
                 return ValidacaoDados.IsCnpj(valor);
