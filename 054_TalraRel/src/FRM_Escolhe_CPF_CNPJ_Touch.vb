@@ -109,7 +109,7 @@ Public Class FRM_Escolhe_CPF_CNPJ_Touch
 
         CPFCNPJFinaliza = False
         Try
-            Dim Teste As Boolean = False
+            Dim DocumentoValido As Boolean = False
 
             FRM1.FrmTela = Nothing
             FRM1.FrmOperacao = Operacao
@@ -123,15 +123,15 @@ Public Class FRM_Escolhe_CPF_CNPJ_Touch
 
                 If Operacao = "CPF" Then
 
-                    Teste = ComCLS.ValidaCPF(ValorDigitadoTouch)
+                    DocumentoValido = ComCLS.ValidaCPF(ValorDigitadoTouch)
 
                 Else
 
-                    Teste = ComCLS.ValidaCNPJ(ValorDigitadoTouch)
+                    DocumentoValido = ComCLS.ValidaCNPJ(ValorDigitadoTouch)
 
                 End If
 
-                If Teste = False Then
+                If DocumentoValido = False Then
 
                     If Operacao = "CPF" Then
 
