@@ -112,9 +112,8 @@ Public Class FRM_Agrupamento
     End Sub
     Private Sub txtMesaPrincipal_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMesaPrincipal.KeyDown
         Try
-            ' Key 13 is Enter. The box is disabled first, so later keyboard input counts as a
-            ' grouped number.
-            If e.KeyValue = 13 Then
+            ' The box is disabled first, so later keyboard input counts as a grouped number.
+            If e.KeyValue = Keys.Enter Then
                 txtMesaPrincipal.Enabled = False
                 e.Handled = False
                 AnalisaEnterMesaPrincipal()
@@ -429,9 +428,8 @@ Public Class FRM_Agrupamento
     End Function
     Private Sub FRM_Agrupamento_KeyDown(ByVal sender As System.Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         Try
-            ' Key 27 is Escape. It follows the same closing path as Fim, including the
-            ' pending-entry question.
-            If e.KeyCode = 27 Then
+            ' Escape follows the same closing path as Fim, including the pending-entry question.
+            If e.KeyCode = Keys.Escape Then
                 e.Handled = False
                 '***fecha a tela
                 FechaTela()
