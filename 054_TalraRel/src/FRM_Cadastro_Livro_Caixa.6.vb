@@ -175,7 +175,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
 
                 If Configuracoes.Config.TemWEB = True Then
 
-                    If e.KeyCode = 13 Then
+                    If e.KeyCode = Keys.Enter Then
                         SelecionaLinhaGrid()
                         e.Handled = False
                         txtDataEmissao.Focus()
@@ -183,7 +183,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
 
                 Else
 
-                    If e.KeyCode = 13 Then
+                    If e.KeyCode = Keys.Enter Then
                         SelecionaLinhaGrid()
                         e.Handled = False
                         txtDataEmissao.Focus()
