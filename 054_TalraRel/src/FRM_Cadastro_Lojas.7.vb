@@ -417,12 +417,11 @@ Partial Public Class FRM_Cadastro_Lojas
 
     Private Sub txtCPFCNPJProprietarioContaCorrente_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtCPFCNPJProprietarioContaCorrente.KeyUp
 
-        ' Formatting is skipped for Backspace, Delete, Space and the arrow keys (key codes 8, 46,
-        ' 32, 37 to 40), so that erasing text or moving the caret does not add the separators
-        ' back.
-        If Not e.KeyCode = 8 And Not e.KeyCode = 46 And
-            Not e.KeyCode = 32 And Not e.KeyCode = 39 And Not e.KeyCode = 37 And
-            Not e.KeyCode = 38 And Not e.KeyCode = 40 Then
+        ' Formatting is skipped for Backspace, Delete, Space and the arrow keys, so that erasing
+        ' text or moving the caret does not add the separators back.
+        If Not e.KeyCode = Keys.Back And Not e.KeyCode = Keys.Delete And
+            Not e.KeyCode = Keys.Space And Not e.KeyCode = Keys.Right And Not e.KeyCode = Keys.Left And
+            Not e.KeyCode = Keys.Up And Not e.KeyCode = Keys.Down Then
 
             ' These are the separators added while typing, counted on digits only. A dot goes
             ' after digits 3 and 6 and a dash after digit 9. At digit 12 that dash becomes a
