@@ -1023,9 +1023,9 @@ Public Class FRM_Cadastro_Observacao_Pedido
                     Exit Sub
                 End If
 
-                ' These are the key codes for Down, PageDown, Up and PageUp. KeyUp is used so the
-                ' grid has already moved its focused row before the record is loaded.
-                If e.KeyCode = 40 Or e.KeyCode = 34 Or e.KeyCode = 38 Or e.KeyCode = 33 Then
+                ' KeyUp is used so the grid has already moved its focused row before the record is
+                ' loaded.
+                If e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown Or e.KeyCode = Keys.Up Or e.KeyCode = Keys.PageUp Then
                     SelecionaLinhaGrid()
                     e.Handled = False
                     Exit Sub
