@@ -156,7 +156,7 @@ Public Class FRM_Desconto_Seleciona_Tipo
         Try
 
             ' KeyPreview is True, so Escape reaches this handler whichever control has focus.
-            If e.KeyCode = 27 Then 'ESC
+            If e.KeyCode = Keys.Escape Then 'ESC
                 FrmClose()
                 e.Handled = False
                 Exit Sub
@@ -187,7 +187,7 @@ Public Class FRM_Desconto_Seleciona_Tipo
         Try
 
             ' Enter is handled only while the list has focus, not form-wide.
-            If e.KeyCode = 13 Then 'ENTER ACIONA SELECIONAR
+            If e.KeyCode = Keys.Enter Then 'ENTER ACIONA SELECIONAR
                 FinalizaEscolha()
                 e.Handled = False
                 Exit Sub
