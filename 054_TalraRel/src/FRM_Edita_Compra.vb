@@ -406,7 +406,7 @@ Public Class FRM_Edita_Compra
     Private Sub txtPlacaVeiculo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPlacaVeiculo.KeyDown
         Try
             ' Enter in the plate field, the last one in tab order, saves.
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 CompraEdita()
                 e.Handled = False
             End If
@@ -420,17 +420,17 @@ Public Class FRM_Edita_Compra
             ' Enter opens the picker only when the field is empty, and F2 (113) always opens it.
             ' Backspace (8) or Delete (46) clears code, name, CNPJ, IE and UF together, so the
             ' name is never left half edited.
-            If e.KeyCode = 13 And txtFornecedor.Text = "" Then
+            If e.KeyCode = Keys.Enter And txtFornecedor.Text = "" Then
                 FornecedorSelect()
                 e.Handled = False
                 Exit Sub
             End If
-            If e.KeyCode = 113 Then
+            If e.KeyCode = Keys.F2 Then
                 FornecedorSelect()
                 e.Handled = False
                 Exit Sub
             End If
-            If (e.KeyCode = 8) Or (e.KeyCode = 46) Then
+            If (e.KeyCode = Keys.Back) Or (e.KeyCode = Keys.Delete) Then
                 CancelaTxtFORN()
                 e.Handled = False
                 Exit Sub
@@ -474,17 +474,17 @@ Public Class FRM_Edita_Compra
     End Sub
     Private Sub txtTransportadora_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTransportadora.KeyDown
         Try
-            If e.KeyCode = 13 And txtTransportadora.Text = "" Then
+            If e.KeyCode = Keys.Enter And txtTransportadora.Text = "" Then
                 TransportadoraSelect()
                 e.Handled = False
                 Exit Sub
             End If
-            If e.KeyCode = 113 Then
+            If e.KeyCode = Keys.F2 Then
                 TransportadoraSelect()
                 e.Handled = False
                 Exit Sub
             End If
-            If (e.KeyCode = 8) Or (e.KeyCode = 46) Then
+            If (e.KeyCode = Keys.Back) Or (e.KeyCode = Keys.Delete) Then
                 CancelaTxtTRANSP()
                 e.Handled = False
                 Exit Sub
@@ -523,7 +523,7 @@ Public Class FRM_Edita_Compra
 
     Private Sub cbFreteporConta_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbFreteporConta.KeyDown
         Try
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 ' Enter is turned into Tab to move on to the next field.
                 SendKeys.Send("{Tab}")
                 e.Handled = False
@@ -536,7 +536,7 @@ Public Class FRM_Edita_Compra
 
     Private Sub txtNumeroNotaFiscal_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNumeroNotaFiscal.KeyDown
         Try
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 If Trim(txtNumeroNotaFiscal.Text) = "" Then
                     MsgBox("Nota fiscal obrigatória !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     FuncoesDados.LimpaeFoco(txtNumeroNotaFiscal, False)
