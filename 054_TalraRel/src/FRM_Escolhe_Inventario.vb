@@ -132,8 +132,8 @@ Public Class FRM_Escolhe_Inventario
     Private Sub gcInventario_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles gcInventario.KeyDown
         Try
             ' 13 is Enter (select) and 46 is Delete (remove the pending count).
-            If e.KeyCode = 13 Then EscolhePendente() : e.Handled = False : Exit Sub
-            If e.KeyCode = 46 Then PendenteExcluir() : e.Handled = False : Exit Sub
+            If e.KeyCode = Keys.Enter Then EscolhePendente() : e.Handled = False : Exit Sub
+            If e.KeyCode = Keys.Delete Then PendenteExcluir() : e.Handled = False : Exit Sub
         Catch EX As Exception
         End Try
 
