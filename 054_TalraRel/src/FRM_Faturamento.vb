@@ -94,7 +94,7 @@ Public Class FRM_Faturamento
                 Catch ex As Exception
 
                 End Try
-            ElseIf e.KeyValue = 27 Then ' ESC
+            ElseIf e.KeyValue = Keys.Escape Then ' ESC
                 e.Handled = False
 
                 Exit Sub
@@ -103,7 +103,7 @@ Public Class FRM_Faturamento
                 Exit Sub
 
 
-            ElseIf e.KeyValue = 13 Then ' ENTER
+            ElseIf e.KeyValue = Keys.Enter Then ' ENTER
                 e.Handled = False
 
                 AnalisaEnter()
