@@ -51,7 +51,7 @@ Partial Public Class FRM_Fechamento_Caixa_New
         Try
 
             '13 enter
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 linhaUltima()
                 ' Handled stays False so the grid still processes Enter itself.
                 e.Handled = False
