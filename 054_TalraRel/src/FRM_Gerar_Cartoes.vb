@@ -716,7 +716,7 @@ Public Class FRM_Gerar_Cartoes
     End Sub
     Private Sub txtCodigoIngresso_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigoIngresso.KeyDown
         Try
-            If e.KeyValue = 13 Then
+            If e.KeyValue = Keys.Enter Then
                 ' The field is disabled while the product lookup runs, so repeated Enter presses
                 ' do not start a second lookup.
                 txtCodigoIngresso.Enabled = False
