@@ -253,14 +253,13 @@ Partial Public Class FRM_Mala_Direta_Seleciona
 
     Private Sub GridView2_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridView2.KeyUp
         Try
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 SelecionaLinhaGrid()
                 e.Handled = False
                 Exit Sub
             End If
-            ' These key codes are Down, Page Down, Up and Page Up, so the selection follows
-            ' keyboard navigation.
-            If e.KeyCode = 40 Or e.KeyCode = 34 Or e.KeyCode = 38 Or e.KeyCode = 33 Then
+            ' The selection follows keyboard navigation.
+            If e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown Or e.KeyCode = Keys.Up Or e.KeyCode = Keys.PageUp Then
                 SelecionaLinhaGrid()
                 e.Handled = False
                 Exit Sub
