@@ -124,12 +124,12 @@ Partial Public Class FRM_Orcamento
                     lstProduto.Focus()
                 Catch ex As Exception
                 End Try
-            ElseIf e.KeyValue = 27 Then 'Esc
+            ElseIf e.KeyValue = Keys.Escape Then 'Esc
                 Me.txtInputDado.Enabled = False
                 e.Handled = False
                 AnalisaEsc()
                 FuncoesDados.LimpaeFoco(Me.txtInputDado)
-            ElseIf e.KeyValue = 13 Then 'Enter
+            ElseIf e.KeyValue = Keys.Enter Then 'Enter
                 ' The box is disabled before the routine runs so further keystrokes are not taken
                 ' while it works. Only this Enter route recomputes the menus afterwards.
                 Me.txtInputDado.Enabled = False 'Sempre
@@ -137,12 +137,12 @@ Partial Public Class FRM_Orcamento
                 AnalisaEnter()
                 FuncoesDados.LimpaeFoco(Me.txtInputDado)
                 Me.HabilitaMenuOperacao()
-            ElseIf e.KeyValue = 40 Then 'Seta para baixo
+            ElseIf e.KeyValue = Keys.Down Then 'Seta para baixo
                 Me.txtInputDado.Enabled = False 'Sempre
                 e.Handled = False
                 AnalisaSetaParaBaixo()
                 FuncoesDados.LimpaeFoco(Me.txtInputDado)
-            ElseIf e.KeyValue = 32 Then 'Space
+            ElseIf e.KeyValue = Keys.Space Then 'Space
                 ' Space opens product search only in "Código" mode. In any other mode the space
                 ' reaches the text box as normal input.
                 If lblOperacoes.Text.Equals("Código") Then
@@ -359,12 +359,12 @@ Partial Public Class FRM_Orcamento
     '################ EVENTOS DA BARRA BUSCA ################
     Private Sub cbTipoNota_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbTipoNota.KeyDown
         Try
-            If e.KeyValue = 27 Then 'Esc
+            If e.KeyValue = Keys.Escape Then 'Esc
                 Me.txtInputDado.Enabled = False
                 e.Handled = False
                 AnalisaEsc()
                 FuncoesDados.LimpaeFoco(Me.txtInputDado)
-            ElseIf e.KeyValue = 13 Then 'Enter
+            ElseIf e.KeyValue = Keys.Enter Then 'Enter
                 Me.txtInputDado.Enabled = False 'Sempre
                 e.Handled = False
                 AnalisaEnter()
