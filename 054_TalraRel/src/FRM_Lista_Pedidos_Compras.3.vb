@@ -282,8 +282,7 @@ Partial Public Class FRM_Lista_Pedidos_Compras
         Try
 
             Select Case e.KeyCode
-                ' Key code 13 is Enter.
-                Case 13
+                Case Keys.Enter
                     Select Case cbPesquisa.SelectedIndex
                         Case 0
                             LimpaeFoco(txtDataInicio, False)
@@ -302,7 +301,7 @@ Partial Public Class FRM_Lista_Pedidos_Compras
     Private Sub txtBuscaRapida_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBuscaRapida.KeyDown
         Try
             Select Case e.KeyCode
-                Case 13
+                Case Keys.Enter
                     Filtrar(True, False)
                     e.Handled = False
             End Select
