@@ -257,9 +257,9 @@ Partial Public Class FRM_Etiqueta_Codigo_Barras
                 ' Codes are left-padded with zeros to 12 characters; longer codes pass through
                 ' unchanged. For example, "123" becomes "000000000123" inside double quotes. All
                 ' text is upper-cased.
-                Formata_Texto_Barras = """" & Convert.ToString(Texto.PadLeft(12, "0"c)).ToUpper.Replace("\", "\\").Replace("""", "\""") & """"
+                Formata_Texto_Barras = """" & Texto.PadLeft(12, "0"c).ToUpper.Replace("\", "\\").Replace("""", "\""") & """"
             Else
-                Formata_Texto_Barras = """" & Convert.ToString(Texto).ToUpper.Replace("\", "\\").Replace("""", "\""") & """"
+                Formata_Texto_Barras = """" & Texto.ToUpper.Replace("\", "\\").Replace("""", "\""") & """"
             End If
 
         Catch ex As Exception
