@@ -46,7 +46,7 @@ Public Class FRM_InputDados_Padrao
                     ' Keeps the text already in the field at load if it is numeric. Otherwise the
                     ' field starts empty.
                     If IsNumeric(txtInput.Text) Then
-                        NomeFrm(":: Troca Quantidade :: ", "Entre com a nova quantidade", CStr(txtInput.Text), 2, 6)
+                        NomeFrm(":: Troca Quantidade :: ", "Entre com a nova quantidade", txtInput.Text, 2, 6)
                     Else
                         NomeFrm(":: Troca Quantidade :: ", "Entre com a nova quantidade", "", 2, 6)
                     End If
