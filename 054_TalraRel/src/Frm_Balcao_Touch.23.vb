@@ -374,7 +374,7 @@ Nopers:
             ' A restaurant ECF also prints the bill without product text when product check
             ' printing is off. It uses the same failure and emergency-mode rules as above.
             If Config.Config_Perifericos_ECF_Restaurante And Config.Config_Perifericos_Imprimir_Conferencia_Produtos = False AndAlso ComCLS.UsandoECF Then
-                If UsarECF.imprimeConta(Config.Config_Perifericos_Modelo_ECF, Nullo, CStr(txtMesa.Text.Trim), CStr(Entrada), FormataPreco(CStr(Digit)), Config.Config_Perifericos_Checar_Venda_Bruta, Config.Config_Perifericos_Imprimir_Conferencia_Produtos, Config.Config_Vendas_Regime_Especial, Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior, ClienteEcfNfe.Nome, ClienteEcfNfe.EnderecoNumero, Config.ConfigEstado, ComCLS.comTempECF, Config.Config_Perifericos_Serie_ECF, Config.ConexaoDados, Config.Config_Perifericos_Numero_ECF, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, Config.ConexaoDadosLocal, ClasseFuncoesGerais.ConfigLoja) Then
+                If UsarECF.imprimeConta(Config.Config_Perifericos_Modelo_ECF, Nullo, txtMesa.Text.Trim, CStr(Entrada), FormataPreco(CStr(Digit)), Config.Config_Perifericos_Checar_Venda_Bruta, Config.Config_Perifericos_Imprimir_Conferencia_Produtos, Config.Config_Vendas_Regime_Especial, Config.Config_Vendas_Cobrar_Fracoes_Pelo_Preco_Maior, ClienteEcfNfe.Nome, ClienteEcfNfe.EnderecoNumero, Config.ConfigEstado, ComCLS.comTempECF, Config.Config_Perifericos_Serie_ECF, Config.ConexaoDados, Config.Config_Perifericos_Numero_ECF, Config.Config_Data_Movimento_ECF, Config.CaixaNumero, Config.ConexaoDadosLocal, ClasseFuncoesGerais.ConfigLoja) Then
                     ECF_OK = True
                     frmAlerta()
                 Else
