@@ -122,20 +122,20 @@ Public Class FRM_Importacao_OlhoNoImposto
 
     End Sub
 
-    Private Function CompararVersao(ByVal a As String, ByVal b As String) As Integer
-        Dim pa() As String = a.Split("."c)
-        Dim pb() As String = b.Split("."c)
-        For i As Integer = 0 To Math.Max(pa.Length, pb.Length) - 1
-            Dim x As String = If(i < pa.Length, pa(i), "")
-            Dim y As String = If(i < pb.Length, pb(i), "")
-            Dim nx, ny As Integer
-            Dim r As Integer
-            If Integer.TryParse(x, nx) AndAlso Integer.TryParse(y, ny) Then
-                r = nx.CompareTo(ny)
+    Private Function CompararVersao(ByVal versaoA As String, ByVal versaoB As String) As Integer
+        Dim partesA() As String = versaoA.Split("."c)
+        Dim partesB() As String = versaoB.Split("."c)
+        For i As Integer = 0 To Math.Max(partesA.Length, partesB.Length) - 1
+            Dim parteA As String = If(i < partesA.Length, partesA(i), "")
+            Dim parteB As String = If(i < partesB.Length, partesB(i), "")
+            Dim numeroA, numeroB As Integer
+            Dim comparacao As Integer
+            If Integer.TryParse(parteA, numeroA) AndAlso Integer.TryParse(parteB, numeroB) Then
+                comparacao = numeroA.CompareTo(numeroB)
             Else
-                r = String.Compare(x, y, StringComparison.Ordinal)
+                comparacao = String.Compare(parteA, parteB, StringComparison.Ordinal)
             End If
-            If r <> 0 Then Return r
+            If comparacao <> 0 Then Return comparacao
         Next
         Return 0
     End Function
