@@ -160,7 +160,6 @@ Partial Public Class FRM_Cadastro_Cliente_ECFNFD
     End Sub
 
     Private Sub CarregarDiasDoMes(ByVal mes As Integer, ByVal ano As Integer)
-        Dim aux As Integer = cboDia.SelectedIndex
         cboDia.Items.Clear()
 
         ' A year of 0 falls back to the current year. The year only changes the result for
