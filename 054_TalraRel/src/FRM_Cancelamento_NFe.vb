@@ -135,9 +135,7 @@ Public Class FRM_Cancelamento_NFe
     End Sub
 
     Private Function FrmLayout() As Boolean
-        Dim retorno As Boolean = True
-
-        Return retorno
+        Return True
     End Function
 
     ''' <summary>
