@@ -131,8 +131,7 @@ Public Class FRM_Gera_Fatura_Royalty
             dtInicio2 = DateAdd("d", 1, dtInicio2)
         Loop
 
-        Dim ValorRetorno As Integer = ((vPeriodoWeek * 5) + vDiasUteis)
-        Return ValorRetorno
+        Return ((vPeriodoWeek * 5) + vDiasUteis)
     End Function
 
     Public Function Validacoes() As Boolean
