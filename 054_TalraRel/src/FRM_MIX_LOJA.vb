@@ -32,8 +32,7 @@ Public Class FRM_MIX_LOJA
         ' HabilitarMenu runs after LimparTela has enabled txtLoja, so the form opens with only
         ' Consult and Cancel usable.
         Me.HabilitarMenu()
-        Dim Retorno As Boolean = True
-        Return Retorno
+        Return True
     End Function
 
     ''' <summary>
