@@ -191,9 +191,7 @@ Public Class Frm_Grafico_Geral
     ''' Same procedure and argument order as the 3-year chart: year first, then store.
     ''' </summary>
     Private Shared Function GetDataSetByYear(ByVal ano As String) As DataSet
-        Dim ds As New DataSet
-        ds = ComCLS.RetornaDataSet(ConexaoFuncoesDados, "Execute GraficoFaturamentoMesAno " & ano & "," & ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, ClassesMisterChefNet.Configuracoes.Config.TemWEB, True)
-        Return ds
+        Return ComCLS.RetornaDataSet(ConexaoFuncoesDados, "Execute GraficoFaturamentoMesAno " & ano & "," & ClassesMisterChefNet.ClasseFuncoesGerais.ConfigLoja, ClassesMisterChefNet.Configuracoes.Config.TemWEB, True)
 
     End Function
 
