@@ -417,11 +417,11 @@ Partial Public Class FRM_Conciliacao_Caixa
                     If String.IsNullOrWhiteSpace(GridView2.GetRowCellDisplayText(i, "Valor Apurado")) Then
 
                         TemDinheiro = True
-                        TmpValor = CDbl2(CStr(0)) + (CDbl2(CStr(ValorPgtoPassagem)))
+                        TmpValor = CDbl2(CStr(0)) + (CDbl2(ValorPgtoPassagem))
 
                     Else
                         TemDinheiro = True
-                        TmpValor = CDbl(GridView2.GetRowCellDisplayText(i, "Valor Apurado")) + (CDbl2(CStr(ValorPgtoPassagem)))
+                        TmpValor = CDbl(GridView2.GetRowCellDisplayText(i, "Valor Apurado")) + (CDbl2(ValorPgtoPassagem))
 
                     End If
 
