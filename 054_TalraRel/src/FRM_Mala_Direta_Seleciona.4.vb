@@ -112,7 +112,7 @@ Partial Public Class FRM_Mala_Direta_Seleciona
 
                         ' A white border with no sides reserves the 333 by 83 label area without
                         ' drawing a visible frame.
-                        .DrawRect(New RectangleF(CInt(EsperaLinha), CInt(pontoInicial), CInt(MalaDireta), CInt(heightImagem)), BorderSide.None, Color.White, .BorderColor)
+                        .DrawRect(New RectangleF(EsperaLinha, pontoInicial, MalaDireta, heightImagem), BorderSide.None, Color.White, .BorderColor)
                         ' Text is inset 3 from the label's left and top edges. The top inset is
                         ' taken back or absorbed once the label is done.
                         EsperaLinha = EsperaLinha + EscondeColuna '3
@@ -120,24 +120,24 @@ Partial Public Class FRM_Mala_Direta_Seleciona
 
                         Coluna = 1
                         'Nome do Cliente
-                        .DrawString(dv.GetRowCellDisplayText(row, "Nome Cliente"), Color.Black, New RectangleF(CInt(EsperaLinha), CInt(pontoInicial + (linhaPixel * (Coluna - 1))), CInt(MalaDireta), CInt(linhaPixel)), BorderSide.None)
+                        .DrawString(dv.GetRowCellDisplayText(row, "Nome Cliente"), Color.Black, New RectangleF(EsperaLinha, pontoInicial + (linhaPixel * (Coluna - 1)), MalaDireta, linhaPixel), BorderSide.None)
 
                         Coluna = 2
                         'Enderecos do Cliente (linha Rua, Numero e Complemento)
                         EnderecoRegua = dv.GetRowCellDisplayText(row, "Endereço") & "," & dv.GetRowCellDisplayText(row, "Numero") & "-" & dv.GetRowCellDisplayText(row, "Complemento")
-                        .DrawString(EnderecoRegua, Color.Black, New RectangleF(CInt(EsperaLinha), CInt(pontoInicial + (linhaPixel * (Coluna - 1))), CInt(MalaDireta), CInt(linhaPixel)), BorderSide.None)
+                        .DrawString(EnderecoRegua, Color.Black, New RectangleF(EsperaLinha, pontoInicial + (linhaPixel * (Coluna - 1)), MalaDireta, linhaPixel), BorderSide.None)
 
                         Coluna = 3
-                        .DrawString(dv.GetRowCellDisplayText(row, "Bairro"), Color.Black, New RectangleF(CInt(EsperaLinha), CInt(pontoInicial + (linhaPixel * (Coluna - 1))), CInt(MalaDireta), CInt(linhaPixel)), BorderSide.None)
+                        .DrawString(dv.GetRowCellDisplayText(row, "Bairro"), Color.Black, New RectangleF(EsperaLinha, pontoInicial + (linhaPixel * (Coluna - 1)), MalaDireta, linhaPixel), BorderSide.None)
 
                         Coluna = 4
                         'cidade-Estado
                         cidadeEstado = dv.GetRowCellDisplayText(row, "Cidade") & "-" & dv.GetRowCellDisplayText(row, "Estado")
-                        .DrawString(cidadeEstado, Color.Black, New RectangleF(CInt(EsperaLinha), CInt(pontoInicial + (linhaPixel * (Coluna - 1))), CInt(MalaDireta), CInt(linhaPixel)), BorderSide.None)
+                        .DrawString(cidadeEstado, Color.Black, New RectangleF(EsperaLinha, pontoInicial + (linhaPixel * (Coluna - 1)), MalaDireta, linhaPixel), BorderSide.None)
 
                         Coluna = 5
                         'Cep do Cliente
-                        .DrawString(dv.GetRowCellDisplayText(row, "CEP") & "    Cod (" & dv.GetRowCellDisplayText(row, "Código Cliente") & ")", Color.Black, New RectangleF(CInt(EsperaLinha), CInt(pontoInicial + (linhaPixel * (Coluna - 1))), CInt(MalaDireta), CInt(linhaPixel)), BorderSide.None)
+                        .DrawString(dv.GetRowCellDisplayText(row, "CEP") & "    Cod (" & dv.GetRowCellDisplayText(row, "Código Cliente") & ")", Color.Black, New RectangleF(EsperaLinha, pontoInicial + (linhaPixel * (Coluna - 1)), MalaDireta, linhaPixel), BorderSide.None)
 
                         ' The next x is 333 + 10 = 343, where the right column starts. The next
                         ' even label resets it to 0.
