@@ -153,7 +153,7 @@ Partial Public Class Frm_Balcao_Touch
                     If (lstProduto.Items(indiceProduto).ImageIndex <= 2 Or lstProduto.Items(indiceProduto).ImageIndex = 4) And IIf(lstProduto.Items(indiceProduto).SubItems(1).Text.ToString <> "", lstProduto.Items(indiceProduto).SubItems(1).Text.ToString, "") <> "" Then
                         If CDec(lstProduto.Items(indiceProduto).SubItems(8).Text.ToString) <> CDbl(lstProduto.Items(indiceProduto).SubItems(12).Text.ToString) Then
                             Descontos += CDec(lstProduto.Items(indiceProduto).SubItems(2).Text.ToString)
-                            Descontos -= CDec(CDec(lstProduto.Items(indiceProduto).SubItems(1).Text.ToString) * CDec(lstProduto.Items(indiceProduto).SubItems(12).Text.ToString))
+                            Descontos -= CDec(lstProduto.Items(indiceProduto).SubItems(1).Text.ToString) * CDec(lstProduto.Items(indiceProduto).SubItems(12).Text.ToString)
                             cod_produto = lstProduto.Items(indiceProduto).SubItems(0).Text.ToString
                             cod_produto2 = lstProduto.Items(indiceProduto).SubItems(1).Text.ToString
                             desc_produto = lstProduto.Items(indiceProduto).SubItems(2).Text.ToString
@@ -173,7 +173,7 @@ Partial Public Class Frm_Balcao_Touch
                             If (TipoProduto <= 2 Or TipoProduto = 4) And IsNumeric(complemento) Then
                                 If Valor_Produto = "1" And CDec(local_impressao) <> CDec(preco_promocional_venda) Then
                                     Descontos += CDec(desc_produto)
-                                    Descontos -= CDec(CDec(complemento) * CDec(preco_promocional_venda))
+                                    Descontos -= CDec(complemento) * CDec(preco_promocional_venda)
                                 End If
                             End If
                         End If
@@ -379,7 +379,7 @@ Partial Public Class Frm_Balcao_Touch
 
             End If
 
-            FRM1.txtServico.Text = FormataPreco(ValorServico2 + CDbl(CDec(Descontos)))
+            FRM1.txtServico.Text = FormataPreco(ValorServico2 + CDbl(Descontos))
             FRM1.txtDesconto.Text = txtDesconto.Text
 
             ' Service is zero for counter and touch contingency sales here.
