@@ -482,10 +482,10 @@ Partial Public Class FRM_Calendario_Recebimento
             For X = 0 To GridView1.DataRowCount - 1
                 ' Unmarking clears every row. Marking skips rows whose Pagamento cell is True.
                 If ClickMarcado = False Then
-                    Me.GridView1.SetRowCellValue(X, "Marcar", CBool(ClickMarcado))
+                    Me.GridView1.SetRowCellValue(X, "Marcar", ClickMarcado)
                 Else
                     If GridView1.GetRowCellValue(X, "Pagamento") = False Then
-                        Me.GridView1.SetRowCellValue(X, "Marcar", CBool(ClickMarcado))
+                        Me.GridView1.SetRowCellValue(X, "Marcar", ClickMarcado)
                     End If
                 End If
             Next
