@@ -18,46 +18,46 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             ' spaces.
             txtCodigoProduto.Text = txtCodigoProduto.Text.Trim
             If txtCodigoProduto.Text = "" Then
-                MsgBox("Formato inválido: Código em branco !", 48, Config.paf_nome)
+                MsgBox("Formato inválido: Código em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtCodigoProduto, False)
                 GoTo fim
             ElseIf Not Long.TryParse(txtCodigoProduto.Text, cpf) Then
-                MsgBox("Campo código do produto deve ser numérico e inteiro !", 48, Config.paf_nome)
+                MsgBox("Campo código do produto deve ser numérico e inteiro !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 txtCodigoProduto.Focus()
                 GoTo fim
             ElseIf Util.Numero.c_double(txtCodigoProduto.Text) = 0 Then
-                MsgBox("Código inválido !", 48, Config.paf_nome)
+                MsgBox("Código inválido !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtCodigoProduto, False)
                 GoTo fim
             ElseIf Trim(txtNomeProduto.Text) = "" Then
-                MsgBox("Formato inválido: Nome em branco !", 48, Config.paf_nome)
+                MsgBox("Formato inválido: Nome em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtNomeProduto, False)
                 GoTo fim
             ElseIf Trim(txtGrupo.Text) = "" Then
-                MsgBox("Formato inválido: Grupo em branco !", 48, Config.paf_nome)
+                MsgBox("Formato inválido: Grupo em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtGrupo, False)
                 GoTo fim
             ElseIf Trim(txtSubgrupo.Text) = "" Then
-                MsgBox("Formato inválido: Subgrupo em branco !", 48, Config.paf_nome)
+                MsgBox("Formato inválido: Subgrupo em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtSubgrupo, False)
                 GoTo fim
             ElseIf Trim(txtUnidadeVenda.Text) = "" Then
                 OutlookPanelEstoque.Collapsed = True
-                MsgBox("Unidade de venda em branco (pressione <F2> para escolher uma cadastrada) !", 48, Config.paf_nome)
+                MsgBox("Unidade de venda em branco (pressione <F2> para escolher uma cadastrada) !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtUnidadeVenda, False)
                 GoTo fim
             ElseIf Trim(txtUnidadeCompra.Text) = "" Then
                 OutlookPanelEstoque.Collapsed = True
-                MsgBox("Unidade de compra em branco (pressione <F2> para escolher uma cadastrada) !", 48, Config.paf_nome)
+                MsgBox("Unidade de compra em branco (pressione <F2> para escolher uma cadastrada) !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtUnidadeCompra, False)
                 GoTo fim
             ElseIf Trim(txtFator.Text) = "" OrElse CDbl(txtFator.Text) <= 0 Then
                 OutlookPanelEstoque.Collapsed = True
-                MsgBox("Campo fator deve ser numérico e inteiro !", 48, Config.paf_nome)
+                MsgBox("Campo fator deve ser numérico e inteiro !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtFator, False)
                 GoTo fim
             ElseIf chkProdutoHappyHour.Checked And chkAbateProdutoHappyHour.Checked Then
-                MsgBox("Formato inválido: O produto não pode ser e abater o happy hour simultaneamente !", 48, Config.paf_nome)
+                MsgBox("Formato inválido: O produto não pode ser e abater o happy hour simultaneamente !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(chkProdutoHappyHour, False)
                 GoTo fim
             End If
@@ -66,35 +66,35 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             UcDadosFiscais1.txtTextoFiscal.Text = txtNomeProduto.Text
             If IsNumeric(UcDadosFiscais1.txtTextoFiscal.Text) = True Then
                 OutlookPanelFiscal.Collapsed = True
-                MsgBox("Formato inválido: O texto fiscal não pode conter apenas números !", 48, Config.paf_nome)
+                MsgBox("Formato inválido: O texto fiscal não pode conter apenas números !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.txtTextoFiscal, False)
                 GoTo fim
             End If
             ' A maximum of 0 means no upper limit. Min 3 with max 0 passes; min 3 with max 2
             ' fails.
             If Util.Numero.c_double(txtQuantidadeMinimaAdicionais.Text) > Util.Numero.c_double(txtQuantidadeMaximaAdicionais.Text) And Util.Numero.c_double(txtQuantidadeMaximaAdicionais.Text) <> 0 Then
-                MsgBox("Quantidade mínima de adicionais não pode ser maior que a máxima!", 48, Config.paf_nome)
+                MsgBox("Quantidade mínima de adicionais não pode ser maior que a máxima!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtQuantidadeMinimaAdicionais, False)
                 GoTo fim
             End If
             If Trim(UcDadosFiscais1.cbIAT.Text) = "" Then
-                MsgBox("Formato inválido: O Indicador de Arredondamento ou Truncamento (IAT) está em branco !", 48, Config.paf_nome)
+                MsgBox("Formato inválido: O Indicador de Arredondamento ou Truncamento (IAT) está em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.cbIAT, False)
                 GoTo fim
             End If
             If Trim(UcDadosFiscais1.cbIPPT.Text) = "" Then
-                MsgBox("Formato inválido: O Indicador de Produção Própria ou de Terceiro (IPPT) está em branco !", 48, Config.paf_nome)
+                MsgBox("Formato inválido: O Indicador de Produção Própria ou de Terceiro (IPPT) está em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.cbIPPT, False)
                 GoTo fim
             End If
             'sem traduzir
             If Configuracoes.Config.Config_Perifericos_Nao_Aceitar_Preco_Zero Then
                 If Util.Numero.c_double(txtPrecoVenda.Text) <= 0 Then
-                    MsgBox("Preço zero não é aceito !", 48, Config.paf_nome)
+                    MsgBox("Preço zero não é aceito !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtPrecoVenda, False)
                     GoTo fim
                 ElseIf txtDataAtualizacaoPreco.Text <> "" AndAlso Util.Numero.c_double(txtNovoPreco.Text) <= 0 Then
-                    MsgBox("Novo preço zero não é aceito !", 48, Config.paf_nome)
+                    MsgBox("Novo preço zero não é aceito !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtNovoPreco, False)
                     GoTo fim
                 End If
@@ -105,13 +105,13 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 ' required. DateValue drops the time, so today is allowed.
                 If IsDate(txtDataAtualizacaoPreco.Text) Then
                     If DateValue(txtDataAtualizacaoPreco.Text) < DateValue(Now) Then
-                        MsgBox("A data para o ajuste do preço não pode ser menor que hoje !", 48, Config.paf_nome)
+                        MsgBox("A data para o ajuste do preço não pode ser menor que hoje !", MsgBoxStyle.Exclamation, Config.paf_nome)
                         LimpaeFoco(txtDataAtualizacaoPreco, False)
                         GoTo fim
                     End If
                 End If
                 If txtNovoPreco.Text = "" Then
-                    MsgBox("Coloque um novo preço para o produto ou apague a data de ajuste !", 48, Config.paf_nome)
+                    MsgBox("Coloque um novo preço para o produto ou apague a data de ajuste !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtNovoPreco, False)
                     GoTo fim
                 End If
@@ -121,7 +121,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             If txtDataAtualizacaoNaoExibirnoCardapio.Text <> "" Then
                 If IsDate(txtDataAtualizacaoNaoExibirnoCardapio.Text) Then
                     If DateValue(txtDataAtualizacaoNaoExibirnoCardapio.Text) < DateValue(Now) Then
-                        MsgBox("A data para alteração a não exibir no cardápio não pode ser menor que hoje !", 48, Config.paf_nome)
+                        MsgBox("A data para alteração a não exibir no cardápio não pode ser menor que hoje !", MsgBoxStyle.Exclamation, Config.paf_nome)
                         LimpaeFoco(txtDataAtualizacaoNaoExibirnoCardapio, False)
                         GoTo fim
                     End If
@@ -175,13 +175,13 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             End If
             'Valida campos a Aliquota do PIS
             If Util.Numero.c_double(UcDadosFiscais1.txtAliquotaPISPer.Text) > 100 Then
-                MsgBox("Valor informado no campo Alíquota % do PIS é superior a 100,00 !", 48, Config.paf_nome)
+                MsgBox("Valor informado no campo Alíquota % do PIS é superior a 100,00 !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.txtAliquotaPISPer, False)
                 GoTo fim
             End If
             'Valida campos a Aliquota do COFINS
             If Util.Numero.c_double(UcDadosFiscais1.txtAliquotaCOFINSPer.Text) > 100 Then
-                MsgBox("Valor informado no campo Alíquota % do COFINS é superior a 100,00 !", 48, Config.paf_nome)
+                MsgBox("Valor informado no campo Alíquota % do COFINS é superior a 100,00 !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.txtAliquotaCOFINSPer, False)
                 GoTo fim
             End If
@@ -214,7 +214,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             'Controle de fornecedor obrigatório no cadastro de produtos
             If Config.Config_Controle_Fornecedor_Obrigatorio_Cadastro_Produtos Then
                 If Trim(txtFornecedor.Text) = "" Then
-                    MsgBox("Formato inválido: Fornecedor em branco !", 48, Config.paf_nome)
+                    MsgBox("Formato inválido: Fornecedor em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtFornecedor, False)
                     GoTo fim
                 End If
@@ -223,34 +223,34 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             ' A non-saleable product must also be hidden from the menu.
             If chkNaoVendavel.Checked = True And chkNaoExibirCardapio.Checked = False Then
                 OutlookPanelProducao.Collapsed = True
-                MsgBox("Um produto não vendável deve ser marcado também o campo não exibir no cardápio !", 48, Config.paf_nome)
+                MsgBox("Um produto não vendável deve ser marcado também o campo não exibir no cardápio !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(chkNaoExibirCardapio, False)
                 GoTo fim
             End If
             'validaçao de promocao
             If Not SeVazio(txtPromoDataInicio.Text) AndAlso Not IsDate(txtPromoDataInicio.Text) Then
                 otlpnlPromocao.Collapsed = True
-                MsgBox("Campo data início promoção inválido !", 48, Config.paf_nome)
+                MsgBox("Campo data início promoção inválido !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtPromoDataInicio, False)
                 GoTo fim
             ElseIf Not SeVazio(txtPromoDataFim.Text) AndAlso Not IsDate(txtPromoDataFim.Text) Then
                 otlpnlPromocao.Collapsed = True
-                MsgBox("Campo data fim promoção inválido !", 48, Config.paf_nome)
+                MsgBox("Campo data fim promoção inválido !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtPromoDataFim, False)
                 GoTo fim
             ElseIf Not SeVazio(txtPromoDataInicio.Text) And SeVazio(txtPromoDataFim.Text) Then
                 otlpnlPromocao.Collapsed = True
-                MsgBox("Campo data início promoção foi preenchido, a data fim também deve ser !", 48, Config.paf_nome)
+                MsgBox("Campo data início promoção foi preenchido, a data fim também deve ser !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtPromoDataFim, False)
                 GoTo fim
             ElseIf SeVazio(txtPromoDataInicio.Text) And Not SeVazio(txtPromoDataFim.Text) Then
                 otlpnlPromocao.Collapsed = True
-                MsgBox("Campo data fim promoção foi preenchido, a data início também deve ser !", 48, Config.paf_nome)
+                MsgBox("Campo data fim promoção foi preenchido, a data início também deve ser !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtPromoDataInicio, False)
                 GoTo fim
             ElseIf Not SeVazio(txtPromoDataInicio.Text) And Not SeVazio(txtPromoDataFim.Text) AndAlso DateValue(txtPromoDataInicio.Text) > DateValue(txtPromoDataFim.Text) Then
                 otlpnlPromocao.Collapsed = True
-                MsgBox("Campo data início promoção não pode ser maior que a data fim !", 48, Config.paf_nome)
+                MsgBox("Campo data início promoção não pode ser maior que a data fim !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtPromoDataInicio, False)
                 GoTo fim
             End If
@@ -262,7 +262,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                     LimpaeFoco(chkPromoSegunda, False)
                 ElseIf Not ValidaTime(txtPromoHoraInicio.Text) Then
                     otlpnlPromocao.Collapsed = True
-                    MsgBox("Campo hora início promoção inválido !", 48, Config.paf_nome)
+                    MsgBox("Campo hora início promoção inválido !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtPromoHoraInicio, False)
                     GoTo fim
                 End If
@@ -272,19 +272,19 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                     LimpaeFoco(chkPromoSegunda, False)
                 ElseIf Not ValidaTime(txtPromoHoraFim.Text) Then
                     otlpnlPromocao.Collapsed = True
-                    MsgBox("Campo hora fim promoção inválido !", 48, Config.paf_nome)
+                    MsgBox("Campo hora fim promoção inválido !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtPromoHoraFim, False)
                     GoTo fim
                 End If
             End If
             If Not SeVazio(txtPromoHoraInicio.Text) And SeVazio(txtPromoHoraFim.Text) Then
                 otlpnlPromocao.Collapsed = True
-                MsgBox("Campo hora início promoção foi preenchido, a hora fim também deve ser !", 48, Config.paf_nome)
+                MsgBox("Campo hora início promoção foi preenchido, a hora fim também deve ser !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtPromoHoraFim, False)
                 GoTo fim
             ElseIf SeVazio(txtPromoHoraInicio.Text) And Not SeVazio(txtPromoHoraFim.Text) Then
                 otlpnlPromocao.Collapsed = True
-                MsgBox("Campo hora fim promoção foi preenchido, a hora início também deve ser !", 48, Config.paf_nome)
+                MsgBox("Campo hora fim promoção foi preenchido, a hora início também deve ser !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtPromoHoraInicio, False)
                 GoTo fim
             ElseIf Not SeVazio(txtPromoHoraInicio.Text) And Not SeVazio(txtPromoHoraFim.Text) Then
@@ -292,7 +292,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 ' moments are ordered as a whole, not the hours alone.
                 If (Formata_DataHora_Dados_ST(txtPromoDataInicio.Text & " " & txtPromoHoraInicio.Text, "-") > (Formata_DataHora_Dados_ST(txtPromoDataFim.Text & " " & txtPromoHoraFim.Text, "-"))) Then
                     otlpnlPromocao.Collapsed = True
-                    MsgBox("Campo hora início promoção não pode ser maior que a hora fim !", 48, Config.paf_nome)
+                    MsgBox("Campo hora início promoção não pode ser maior que a hora fim !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtPromoHoraInicio, False)
                     GoTo fim
                 End If
@@ -301,7 +301,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             ' not capped here.
             If chkPromoPercentual.Checked = True And Util.Numero.c_double(txtPromoPreco.Text) > 100 Then
                 otlpnlPromocao.Collapsed = True
-                MsgBox("Campo preço/desconto não pode ser maior que 100% !", 48, Config.paf_nome)
+                MsgBox("Campo preço/desconto não pode ser maior que 100% !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(txtPromoPreco, False)
                 GoTo fim
             ElseIf chkPromoHabilitado.Checked = True Then
@@ -309,14 +309,14 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 ' Disabled promotions skip both checks.
                 If SeVazio(txtPromoPreco.Text) Then
                     otlpnlPromocao.Collapsed = True
-                    MsgBox("Campo promoção habilitado, o preço/desconto não pode ficar em branco !", 48, Config.paf_nome)
+                    MsgBox("Campo promoção habilitado, o preço/desconto não pode ficar em branco !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtPromoPreco, False)
                     GoTo fim
                 ElseIf chkPromoDomingo.Checked = False And chkPromoSegunda.Checked = False And chkPromoTerca.Checked = False And _
                     chkPromoQuarta.Checked = False And chkPromoQuinta.Checked = False And chkPromoSexta.Checked = False And _
                     chkPromoSabado.Checked = False Then
                     otlpnlPromocao.Collapsed = True
-                    MsgBox("Campo promoção habilitado, selecione pelo menos um dia da semana para habilitar a promoção!", 48, Config.paf_nome)
+                    MsgBox("Campo promoção habilitado, selecione pelo menos um dia da semana para habilitar a promoção!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(chkPromoHabilitado, False)
                     GoTo fim
                 End If
@@ -325,12 +325,12 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             If txtLinhaWisr.Text <> "" Then
                 If Util.Numero.c_double(txtLinhaWisr.Text) = 0 Then
                     OutlookPanelIntegracao.Collapsed = True
-                    MsgBox("Linha wisr não pode ser zero !", 48, Config.paf_nome)
+                    MsgBox("Linha wisr não pode ser zero !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtLinhaWisr, False)
                     GoTo fim
                 ElseIf chkProdutoComposto.Checked Then
                     OutlookPanelIntegracao.Collapsed = True
-                    MsgBox("Produto é composto não pode entrar na WISR (Lina wisr) !", 48, Config.paf_nome)
+                    MsgBox("Produto é composto não pode entrar na WISR (Lina wisr) !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtLinhaWisr, False)
                     GoTo fim
                 End If
@@ -339,17 +339,17 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             ' Item types below 7 need an NCM.
             If CDec(UcDadosFiscais1.cbTipoItem.SelectedValue) < 7 And UcDadosFiscais1.txtNCM.Text = "" Then '7-Outras entradas
                 OutlookPanelFiscal.Collapsed = True
-                MsgBox("Formato inválido: Para o Tipo do Item selecionado é obrigatório o preenchimento do campo NCM !", 48, Config.paf_nome)
+                MsgBox("Formato inválido: Para o Tipo do Item selecionado é obrigatório o preenchimento do campo NCM !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.txtNCM, False)
                 GoTo fim
             ElseIf UcDadosFiscais1.txtNCM.Text <> "" AndAlso Not (Len(UcDadosFiscais1.txtNCM.Text) = 2 Or Len(UcDadosFiscais1.txtNCM.Text) = 8) Then
                 OutlookPanelFiscal.Collapsed = True
-                MsgBox("Formato inválido: NCM do item deve conter 2 ou 8 digitos!", 48, Config.paf_nome)
+                MsgBox("Formato inválido: NCM do item deve conter 2 ou 8 digitos!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.txtNCM, False)
                 GoTo fim
             ElseIf (C_dblCampo(UcDadosFiscais1.txtAliquotaPISPer.Text) <> 0 Or C_dblCampo(UcDadosFiscais1.txtAliquotaPISValor.Text) <> 0) And UcDadosFiscais1.txtCstPIS.Text = "" Then
                 OutlookPanelFiscal.Collapsed = True
-                MsgBox("Informe o campo CST PIS para validar a aliquota do PIS !", 48, Config.paf_nome)
+                MsgBox("Informe o campo CST PIS para validar a aliquota do PIS !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.txtCstPIS, False)
                 GoTo fim
             End If
@@ -361,62 +361,62 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 ' the nonzero-rate rules.
                 If (UcDadosFiscais1.txtCstPIS.Text = "01" Or UcDadosFiscais1.txtCstPIS.Text = "02" Or UcDadosFiscais1.txtCstPIS.Text = "03" Or UcDadosFiscais1.txtCstPIS.Text = "49" Or UcDadosFiscais1.txtCstPIS.Text = "99") AndAlso UcDadosFiscais1.cbTipoCalculoPIS.SelectedIndex = 0 Then
                     OutlookPanelFiscal.Collapsed = True
-                    MsgBox("É obrigatório selecionar um Tipo de cálculo para este CST PIS!", 48, Config.paf_nome)
+                    MsgBox("É obrigatório selecionar um Tipo de cálculo para este CST PIS!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(UcDadosFiscais1.cbTipoCalculoPIS, False)
                     GoTo fim
                 ElseIf UcDadosFiscais1.cbTipoCalculoPIS.SelectedIndex = 1 And C_dblCampo(UcDadosFiscais1.txtAliquotaPISPer.Text) = 0 And UcDadosFiscais1.txtCstPIS.Text <> "49" And UcDadosFiscais1.txtCstPIS.Text <> "99" Then
                     OutlookPanelFiscal.Collapsed = True
-                    MsgBox("É obrigatório preencher o campo Aliquota (%) do PIS!", 48, Config.paf_nome)
+                    MsgBox("É obrigatório preencher o campo Aliquota (%) do PIS!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(UcDadosFiscais1.txtAliquotaPISPer, False)
                     GoTo fim
                 ElseIf UcDadosFiscais1.cbTipoCalculoPIS.SelectedIndex = 2 And C_dblCampo(UcDadosFiscais1.txtAliquotaPISValor.Text) = 0 And UcDadosFiscais1.txtCstPIS.Text <> "49" And UcDadosFiscais1.txtCstPIS.Text <> "99" Then
                     OutlookPanelFiscal.Collapsed = True
-                    MsgBox("É obrigatório preencher o campo Aliquota (R$) do PIS!", 48, Config.paf_nome)
+                    MsgBox("É obrigatório preencher o campo Aliquota (R$) do PIS!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(UcDadosFiscais1.txtAliquotaPISValor, False)
                     GoTo fim
                 ElseIf cbTipoCalculoPisEntrada.SelectedIndex = 1 And C_dblCampo(txtAliquotaPISPerEntrada.Text) = 0 Then
                     OutlookPanelSintegra.Collapsed = True
-                    MsgBox("É obrigatório preencher o campo Aliquota (%) do PIS na compra!", 48, Config.paf_nome)
+                    MsgBox("É obrigatório preencher o campo Aliquota (%) do PIS na compra!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtAliquotaPISPerEntrada, False)
                     GoTo fim
                 ElseIf cbTipoCalculoPisEntrada.SelectedIndex = 2 And C_dblCampo(txtAliquotaPISValorEntrada.Text) = 0 Then
                     OutlookPanelSintegra.Collapsed = True
-                    MsgBox("É obrigatório preencher o campo Aliquota (R$) do PIS na compra!", 48, Config.paf_nome)
+                    MsgBox("É obrigatório preencher o campo Aliquota (R$) do PIS na compra!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtAliquotaPISValorEntrada, False)
                     GoTo fim
                 End If
                 'Cofins
                 If (C_dblCampo(UcDadosFiscais1.txtAliquotaCOFINSPer.Text) <> 0 Or C_dblCampo(UcDadosFiscais1.txtAliquotaCOFINSValor.Text) <> 0) And UcDadosFiscais1.txtCstCOFINS.Text = "" Then
                     OutlookPanelFiscal.Collapsed = True
-                    MsgBox("Informe o campo CST COFINS para validar a aliquota do COFINS !", 48, Config.paf_nome)
+                    MsgBox("Informe o campo CST COFINS para validar a aliquota do COFINS !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(UcDadosFiscais1.txtCstCOFINS, False)
                     GoTo fim
                 ElseIf (UcDadosFiscais1.txtCstCOFINS.Text = "01" Or UcDadosFiscais1.txtCstCOFINS.Text = "02" Or UcDadosFiscais1.txtCstCOFINS.Text = "03" _
                         Or UcDadosFiscais1.txtCstCOFINS.Text = "49" Or UcDadosFiscais1.txtCstCOFINS.Text = "99") AndAlso UcDadosFiscais1.cbTipoCalculoCOFINS.SelectedIndex = 0 Then
                     OutlookPanelFiscal.Collapsed = True
-                    MsgBox("É obrigatório selecionar um Tipo de cálculo para este CST COFINS!", 48, Config.paf_nome)
+                    MsgBox("É obrigatório selecionar um Tipo de cálculo para este CST COFINS!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(UcDadosFiscais1.cbTipoCalculoCOFINS, False)
                     GoTo fim
                 ElseIf UcDadosFiscais1.cbTipoCalculoCOFINS.SelectedIndex = 1 And C_dblCampo(UcDadosFiscais1.txtAliquotaCOFINSPer.Text) = 0 And _
                 (UcDadosFiscais1.txtCstCOFINS.Text <> "49" And UcDadosFiscais1.txtCstCOFINS.Text <> "99") Then
                     OutlookPanelFiscal.Collapsed = True
-                    MsgBox("É obrigatório preencher o campo Aliquota (%) do COFINS!", 48, Config.paf_nome)
+                    MsgBox("É obrigatório preencher o campo Aliquota (%) do COFINS!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(UcDadosFiscais1.txtAliquotaCOFINSPer, False)
                     GoTo fim
                 ElseIf UcDadosFiscais1.cbTipoCalculoCOFINS.SelectedIndex = 2 And C_dblCampo(UcDadosFiscais1.txtAliquotaCOFINSValor.Text) = 0 And _
                 (UcDadosFiscais1.txtCstCOFINS.Text <> "49" And UcDadosFiscais1.txtCstCOFINS.Text <> "99") Then
                     OutlookPanelFiscal.Collapsed = True
-                    MsgBox("É obrigatório preencher o campo Aliquota (R$) do COFINS!", 48, Config.paf_nome)
+                    MsgBox("É obrigatório preencher o campo Aliquota (R$) do COFINS!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(UcDadosFiscais1.txtAliquotaCOFINSValor, False)
                     GoTo fim
                 ElseIf cbTipoCalculoCofinsEntrada.SelectedIndex = 1 And C_dblCampo(txtAliquotaCOFINSPerEntrada.Text) = 0 Then
                     OutlookPanelSintegra.Collapsed = True
-                    MsgBox("É obrigatório preencher o campo Aliquota (%) do COFINS na compra!", 48, Config.paf_nome)
+                    MsgBox("É obrigatório preencher o campo Aliquota (%) do COFINS na compra!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtAliquotaCOFINSPerEntrada, False)
                     GoTo fim
                 ElseIf cbTipoCalculoCofinsEntrada.SelectedIndex = 2 And C_dblCampo(txtAliquotaCOFINSValorEntrada.Text) = 0 Then
                     OutlookPanelSintegra.Collapsed = True
-                    MsgBox("É obrigatório preencher o campo Aliquota (R$) do COFINS na compra!", 48, Config.paf_nome)
+                    MsgBox("É obrigatório preencher o campo Aliquota (R$) do COFINS na compra!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     LimpaeFoco(txtAliquotaCOFINSValorEntrada, False)
                     GoTo fim
                 End If
@@ -426,7 +426,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             ' field to a number.
             If UcDadosFiscais1.txtRedBaseICMS.Text = "" Then
                 OutlookPanelFiscal.Collapsed = True
-                MsgBox("É obrigatório preencher o campo de Redução Base de Cálculo ICMS (%) !", 48, Config.paf_nome)
+                MsgBox("É obrigatório preencher o campo de Redução Base de Cálculo ICMS (%) !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.txtRedBaseICMS, False)
                 GoTo fim
             End If
@@ -458,14 +458,14 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                         Case "00", "20"
                             If String.IsNullOrWhiteSpace(UcDadosFiscais1.txtImposto.Text) OrElse Convert.ToDouble(UcDadosFiscais1.txtImposto.Text) <= 0 Then
                                 OutlookPanelFiscal.Collapsed = True
-                                MsgBox("Para o CST selecionado a alíquota do ICMS (campo Imposto) deve ser superior a 0 (zero).", 48, Config.paf_nome)
+                                MsgBox("Para o CST selecionado a alíquota do ICMS (campo Imposto) deve ser superior a 0 (zero).", MsgBoxStyle.Exclamation, Config.paf_nome)
                                 LimpaeFoco(UcDadosFiscais1.txtImposto, False)
                                 GoTo fim
                             End If
                         Case "40", "41", "50", "60"
                             If Not String.IsNullOrWhiteSpace(UcDadosFiscais1.txtImposto.Text) AndAlso Convert.ToDouble(UcDadosFiscais1.txtImposto.Text) <> 0 Then
                                 OutlookPanelFiscal.Collapsed = True
-                                MsgBox("Para o CST selecionado a alíquota do ICMS (campo Imposto) não pode ser informada.", 48, Config.paf_nome)
+                                MsgBox("Para o CST selecionado a alíquota do ICMS (campo Imposto) não pode ser informada.", MsgBoxStyle.Exclamation, Config.paf_nome)
                                 LimpaeFoco(UcDadosFiscais1.txtImposto, False)
                                 GoTo fim
                             End If
@@ -478,14 +478,14 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                         Case "20"
                             If String.IsNullOrWhiteSpace(UcDadosFiscais1.txtRedBaseICMS.Text) OrElse Convert.ToDouble(UcDadosFiscais1.txtRedBaseICMS.Text) <= 0 Then
                                 OutlookPanelFiscal.Collapsed = True
-                                MsgBox("Para o CST selecionado a Redução de Base de Cáculo deve ser superior a 0 (zero).", 48, Config.paf_nome)
+                                MsgBox("Para o CST selecionado a Redução de Base de Cáculo deve ser superior a 0 (zero).", MsgBoxStyle.Exclamation, Config.paf_nome)
                                 LimpaeFoco(UcDadosFiscais1.txtRedBaseICMS, False)
                                 GoTo fim
                             End If
                         Case "00", "40", "41", "50", "60"
                             If Not String.IsNullOrWhiteSpace(UcDadosFiscais1.txtRedBaseICMS.Text) AndAlso Convert.ToDouble(UcDadosFiscais1.txtRedBaseICMS.Text) <> 0 Then
                                 OutlookPanelFiscal.Collapsed = True
-                                MsgBox("Para o CST selecionado a Redução de Base de Cáculo não pode ser informada.", 48, Config.paf_nome)
+                                MsgBox("Para o CST selecionado a Redução de Base de Cáculo não pode ser informada.", MsgBoxStyle.Exclamation, Config.paf_nome)
                                 LimpaeFoco(UcDadosFiscais1.txtRedBaseICMS, False)
                                 GoTo fim
                             End If
@@ -507,7 +507,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 If Not txtCso = "900" Then
                     If Not String.IsNullOrWhiteSpace(UcDadosFiscais1.txtImposto.Text) AndAlso Convert.ToDouble(UcDadosFiscais1.txtImposto.Text) <> 0 Then
                         OutlookPanelFiscal.Collapsed = True
-                        MsgBox("Para o CSOSN selecionado a alíquota do ICMS (campo Imposto) não pode ser informada.", 48, Config.paf_nome)
+                        MsgBox("Para o CSOSN selecionado a alíquota do ICMS (campo Imposto) não pode ser informada.", MsgBoxStyle.Exclamation, Config.paf_nome)
                         LimpaeFoco(UcDadosFiscais1.txtImposto, False)
                         GoTo fim
                     End If
@@ -516,7 +516,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 If Not txtCso = "900" Then
                     If Not String.IsNullOrWhiteSpace(UcDadosFiscais1.txtRedBaseICMS.Text) AndAlso Convert.ToDouble(UcDadosFiscais1.txtRedBaseICMS.Text) <> 0 Then
                         OutlookPanelFiscal.Collapsed = True
-                        MsgBox("Para o CSOSN selecionado a Redução de Base de Cáculo não pode ser informada.", 48, Config.paf_nome)
+                        MsgBox("Para o CSOSN selecionado a Redução de Base de Cáculo não pode ser informada.", MsgBoxStyle.Exclamation, Config.paf_nome)
                         LimpaeFoco(UcDadosFiscais1.txtRedBaseICMS, False)
                         GoTo fim
                     End If
@@ -543,7 +543,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
             End If
             'validando se o codigo de natureza de receita pis/cofins esta preenchido, se esta preenchido esta com 3 digitos
             If Trim(UcDadosFiscais1.txtNaturezaReceita.Text).Length > 0 And Trim(UcDadosFiscais1.txtNaturezaReceita.Text).Length < 3 Then
-                MsgBox("Formato inválido: O campo Natureza da Receita PIS/COFINS deve possuir 3 dígitos!", 48, Config.paf_nome)
+                MsgBox("Formato inválido: O campo Natureza da Receita PIS/COFINS deve possuir 3 dígitos!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 LimpaeFoco(UcDadosFiscais1.txtNaturezaReceita, False)
                 Exit Function
             End If
