@@ -204,12 +204,12 @@ fim:
             txtCodigoProduto.Text = txtCodigoProduto.Text.Trim
 
             If txtCodigoProduto.Text = "" Then
-                MsgBox("Selecione algum registro !", 48, Config.paf_nome)
+                MsgBox("Selecione algum registro !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 GoTo fim
             End If
 
             If altera = False Then
-                MsgBox("Acesso negado !", 48, Config.paf_nome)
+                MsgBox("Acesso negado !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 GoTo fim
             End If
 
@@ -250,7 +250,7 @@ fim:
 
             ' If the user declines, the order values changed by the steps above are put back so
             ' the screen matches what was loaded.
-            If MsgBox("Gravar esta ficha ?", 36, Config.paf_nome) = MsgBoxResult.No Then
+            If MsgBox("Gravar esta ficha ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Config.paf_nome) = MsgBoxResult.No Then
                 txtOrdemSubgrupo.Text = PreviousOrdemSubgrupo
                 chkMaisVendido.Checked = PreviousMaisVendido
                 txtOrdemMaisVendido.Text = PreviousOrdemMaisVendido
@@ -308,19 +308,19 @@ fim:
         Dim ret As Boolean = False
         Try
             If txtCodigoProduto.Text = "" Then
-                MsgBox("Nenhum produto selecionado!", 48, Config.paf_nome)
+                MsgBox("Nenhum produto selecionado!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 GoTo fim
             End If
 
             If deleta = False Then
-                MsgBox("Acesso negado!", 48, Config.paf_nome)
+                MsgBox("Acesso negado!", MsgBoxStyle.Exclamation, Config.paf_nome)
                 GoTo fim
             End If
 
             ' A product with movements is kept in the current store, but with a multistore license
             ' its deletion can still be copied to the other stores.
             If ProdutoComMovimentacao(txtCodigoProduto.Text, "") Then
-                MsgBox("Exclusão não efetuada na loja atual, pois há movimentações para este produto!", 48 + 0, Config.paf_nome)
+                MsgBox("Exclusão não efetuada na loja atual, pois há movimentações para este produto!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Config.paf_nome)
 
                 If Licenca_Multilojas Then
                     Dim MultilojasEscolheLoja As Boolean = False
@@ -334,9 +334,9 @@ fim:
                 GoTo fim
             End If
 
-            ' 36 + 256 shows Yes/No with a question icon and makes No the default button, so Enter
+            ' The box shows Yes/No with a question icon and makes No the default button, so Enter
             ' does not delete.
-            If MsgBox("Deseja excluir o produto de código: " & txtCodigoProduto.Text & "?", 36 + 256, Config.paf_nome) = vbNo Then : ret = False : GoTo fim : End If
+            If MsgBox("Deseja excluir o produto de código: " & txtCodigoProduto.Text & "?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, Config.paf_nome) = vbNo Then : ret = False : GoTo fim : End If
 
             ' If the stored procedure fails, nothing is replicated to other stores and the grid is
             ' left as it was.
