@@ -217,7 +217,7 @@ Partial Public Class Frm_Balcao_Touch
                 ' On an online terminal, a failed product read ends the whole application, not
                 ' just this sale.
                 If Not DadosOk And Not FTPFlexivel.ComCLS.TerminalOffLine Then
-                    MsgBox("Conexão com o servidor interrompida! O sistema será encerrado!", 48, Config.paf_nome)
+                    MsgBox("Conexão com o servidor interrompida! O sistema será encerrado!", MsgBoxStyle.Exclamation, Config.paf_nome)
                     End
                 End If
                 If Not DadosOk And Not FTPFlexivel.ExisteRegistro Then
