@@ -96,13 +96,13 @@ Partial Public Class Frm_Balcao_Touch
             If InStr(FuncoesDados.ComCLS.FrmVenda, "Balcão") > 0 _
             Or InStr(FuncoesDados.ComCLS.FrmVenda, "Contingência") > 0 Then
                 If Me.lstProduto.Items.Count > 0 Then
-                    MsgBox("Encerre o pedido antes de fechar o caixa !", 48, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
+                    MsgBox("Encerre o pedido antes de fechar o caixa !", MsgBoxStyle.Exclamation, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
                     Exit Sub
                 End If
             Else
 
                 If FuncoesDados.C_dblCampo(Me.txtMesa.Text) > 0 Then
-                    MsgBox("Encerre o pedido antes de fechar o caixa !", 48, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
+                    MsgBox("Encerre o pedido antes de fechar o caixa !", MsgBoxStyle.Exclamation, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
                     Exit Sub
                 End If
             End If
@@ -223,7 +223,7 @@ Partial Public Class Frm_Balcao_Touch
                     FuncoesDados.C_dblCampo(FuncoesDados.nFuncaoSelecionada) <> 97 And _
                     FuncoesDados.C_dblCampo(FuncoesDados.nFuncaoSelecionada) <> 5 And _
                     FuncoesDados.C_dblCampo(FuncoesDados.nFuncaoSelecionada) <> 2) Then
-                    MsgBox("Operação não permitida, ECF com problema !", 48, "Mister Chet.net")
+                    MsgBox("Operação não permitida, ECF com problema !", MsgBoxStyle.Exclamation, "Mister Chet.net")
                     Me.Timer2.Enabled = m_TimerETD
                     Exit Function
                 End If
@@ -241,7 +241,7 @@ Partial Public Class Frm_Balcao_Touch
                             FuncoesDados.C_dblCampo(FuncoesDados.nFuncaoSelecionada) <> 21 And _
                             FuncoesDados.C_dblCampo(FuncoesDados.nFuncaoSelecionada) <> 5 And _
                             FuncoesDados.C_dblCampo(FuncoesDados.nFuncaoSelecionada) <> 104) Then
-                            MsgBox("Encerre o pedido primeiro...", 48, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
+                            MsgBox("Encerre o pedido primeiro...", MsgBoxStyle.Exclamation, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
                             Me.Timer2.Enabled = m_TimerETD
                             Exit Function
                         End If
@@ -261,7 +261,7 @@ Partial Public Class Frm_Balcao_Touch
                             FuncoesDados.C_dblCampo(FuncoesDados.nFuncaoSelecionada) <> 28 And _
                             FuncoesDados.C_dblCampo(FuncoesDados.nFuncaoSelecionada) <> 47 And _
                             FuncoesDados.C_dblCampo(FuncoesDados.nFuncaoSelecionada) <> 104) Then
-                            MsgBox("Encerre o pedido primeiro...", 48, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
+                            MsgBox("Encerre o pedido primeiro...", MsgBoxStyle.Exclamation, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
                             Me.Timer2.Enabled = m_TimerETD
                             Exit Function
                         End If
@@ -404,7 +404,7 @@ Partial Public Class Frm_Balcao_Touch
                         End If
                         '----------------------------------------------------------------------------
                         If Me.comboDesconto.Resumo.ValorCombos + Me.valorDescontoTelaDeDesconto + Me.valorDescontoProdutoCombo >= Util.Conversoes.Converters.C_decCampo(Me.txtSubtotal.Text) Then
-                            MsgBox("Desconto não permitido pois é maior ou igual ao subtotal da conta !", 48, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
+                            MsgBox("Desconto não permitido pois é maior ou igual ao subtotal da conta !", MsgBoxStyle.Exclamation, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
                             Exit Function
                         End If
 
@@ -425,7 +425,7 @@ Partial Public Class Frm_Balcao_Touch
                     ' On the product path only DescontoNormal is compared with the subtotal, and
                     ' equal is rejected.
                     If Util.Conversoes.Converters.C_dblCampo(FuncoesDados.ComCLS.DescontoNormal) >= Util.Conversoes.Converters.C_dblCampo(Me.txtSubtotal.Text) Then
-                        MsgBox("Desconto não permitido pois é maior ou igual ao subtotal da conta !", 48, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
+                        MsgBox("Desconto não permitido pois é maior ou igual ao subtotal da conta !", MsgBoxStyle.Exclamation, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
                         Exit Function
                     End If
 
