@@ -296,8 +296,8 @@ Public Class FRM_RelatorioProdutosSetor
             TituloRelatorio = "Vendas por Setor"
             ' Replaces the query-formatted dates left by Filtrar with the text as shown. Filtrar
             ' reformats them before its next query.
-            FuncoesDados.arzDataUmRelatorio = CStr(txtDataInicio.Text)
-            FuncoesDados.arzDataDoisRelatorio = CStr(txtDataFim.Text)
+            FuncoesDados.arzDataUmRelatorio = txtDataInicio.Text
+            FuncoesDados.arzDataDoisRelatorio = txtDataFim.Text
             AddHandler prt.CreateMarginalHeaderArea, New CreateAreaEventHandler(AddressOf Link_CreateInnerPageHeaderArea)
             foot = New PageFooterArea
             foot.Content.Add("Página [Page #] of [Pages #]")
