@@ -853,7 +853,7 @@ Partial Public Class FRM_Vendas_Entrega_Pagamento_2
 
             ' Enter on an empty or zero value, once the grid already covers the total, moves on to
             ' the time field. With a schedule in place it moves to the pickup checkbox instead.
-            If (CStr(txtValor.Text) = "" Or CDbl2(txtValor.Text) = 0) And CDbl2(ColValor.SummaryText) >= CDbl2(FRM_Vendas_Entregas_Memoria.txtTotal.Text) Then
+            If (txtValor.Text = "" Or CDbl2(txtValor.Text) = 0) And CDbl2(ColValor.SummaryText) >= CDbl2(FRM_Vendas_Entregas_Memoria.txtTotal.Text) Then
 
                 If Not Licenca_Entrega_Programada Or Not Config.Config_Entrega_Habilitar_Entrega_Programada Or Trim(objEP.DataHoraAgendamento) = "" Then
 
