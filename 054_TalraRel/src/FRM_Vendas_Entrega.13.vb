@@ -78,7 +78,7 @@ Partial Public Class FRM_Vendas_Entrega
                         FuncoesDados.ComCLS.DescontoTrocaFidelidade = 0
                     End If
                 Else
-                    Me.FinalizaEntrega(False, False, False, False, CStr(GuidVendaGravar.ToString), False, False)
+                    Me.FinalizaEntrega(False, False, False, False, GuidVendaGravar.ToString, False, False)
                     Exit Sub
                 End If
 
@@ -254,7 +254,7 @@ Partial Public Class FRM_Vendas_Entrega
                                                         ClassesDraveDex.Configuracoes.Config.Config_Entrega_Central_de_Entrega_Central,
                                                         ClassesDraveDex.Configuracoes.Config.Config_Cartao_Happy_Hour,
                                                         False,
-                                                        CStr("0"),
+                                                        "0",
                                                         Nothing,
                                                         False,
                                                         comboDesconto,
