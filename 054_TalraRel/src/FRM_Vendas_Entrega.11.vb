@@ -190,7 +190,7 @@ Partial Public Class FRM_Vendas_Entrega
             If ComCLS.UsandoECF Then
                 If Not Config.Config_Vendas_Regime_Especial Then
                     If Config.Config_Perifericos_ECF_Restaurante Then
-                        If CDbl(FuncoesDados.C_dblCampo(ArmazenaPreco)) <= 0 Then
+                        If FuncoesDados.C_dblCampo(ArmazenaPreco) <= 0 Then
                             MsgBox("Preço zero não é permitido !", MsgBoxStyle.Exclamation, Config.paf_nome)
                             Exit Function
                         End If
