@@ -242,9 +242,9 @@ Partial Public Class FRM_Pagamento
             ' when nothing remains, or when any step returns False.
             Do While (FuncoesDados.C_decCampo(txtCartao.Text) - CalculaTotalCartao()) > 0
                 If (Config.ConfiguracaoTefDll.NomeTef.ToUpper() = "SITEF") Then
-                    tef = New Sitef(Config.DtBandeirasCartao, DirectCast(Me, System.Windows.Forms.Form), frmCalculadora)
+                    tef = New Sitef(Config.DtBandeirasCartao, Me, frmCalculadora)
                 Else
-                    tef = New Auttar(Config.DtBandeirasCartao, DirectCast(Me, System.Windows.Forms.Form), frmCalculadora)
+                    tef = New Auttar(Config.DtBandeirasCartao, Me, frmCalculadora)
                 End If
 
                 If (Not IniciarComunicacaoTefViaDll(tef)) Then
