@@ -27,10 +27,10 @@ Partial Module FuncoesDados
         ' As in the other screens, a refused password or a caught exception leaves the function
         ' returning False.
         TelaRetiradaCaixa = False
-        Dim teste As Boolean
+        Dim acessoPermitido As Boolean
         Try
-            teste = TelaPassword(False, "RETIRADA DE CAIXA", "Incluir", True)
-            If teste <> True Then
+            acessoPermitido = TelaPassword(False, "RETIRADA DE CAIXA", "Incluir", True)
+            If acessoPermitido <> True Then
                 Return False
                 Exit Function
             End If
