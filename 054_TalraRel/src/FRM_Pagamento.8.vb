@@ -150,7 +150,7 @@ Partial Public Class FRM_Pagamento
     End Function
 
     Private Function ValidaCamposSuficiente() As Boolean
-        Dim temp As Boolean = False
+        Dim retorno As Boolean = False
         Try
             Dim res = (C_decCampo(txtDinheiro.Text) + C_decCampo(txtCheque.Text) + _
                        C_decCampo(txtCartao.Text) + C_decCampo(txtTicket.Text) + _
@@ -172,13 +172,13 @@ Partial Public Class FRM_Pagamento
                 MsgBox("Valor inferior ao subtotal !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 FrmDesbloqueia()
             Else
-                temp = True
+                retorno = True
             End If
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", False)
         End Try
 
-        Return temp
+        Return retorno
     End Function
 
     ''' <summary>
@@ -211,7 +211,7 @@ Partial Public Class FRM_Pagamento
     ''' rejected, while cheque 30 plus card 30 is accepted. Cash never enters these sums.
     ''' </summary>
     Private Function ValidaCamposAceitavel() As Boolean
-        Dim temp As Boolean = False
+        Dim retorno As Boolean = False
         Try
             Dim oneRing As Boolean = False
             ' txtTroco is always 0 here, so each running sum starts from the cheque amount.
@@ -274,12 +274,12 @@ Partial Public Class FRM_Pagamento
                 End If
             End If
 
-            temp = True
+            retorno = True
         Catch ex As Exception
             ComCLS.cErro.GravaLogErro(ex, Me, "", False)
         End Try
 
-        Return temp
+        Return retorno
     End Function
 
 #End Region
