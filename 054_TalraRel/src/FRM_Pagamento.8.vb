@@ -168,7 +168,7 @@ Partial Public Class FRM_Pagamento
             Dim txtValorRecebido = C_decCampo(C_decCampo(res) + C_decCampo(txtDesconto.Text))
 
             'Se o valor recebido é menor que o valor da conta
-            If CDec(txtValorRecebido) < C_decCampo(txtSubtotal.Text) Then
+            If txtValorRecebido < C_decCampo(txtSubtotal.Text) Then
                 MsgBox("Valor inferior ao subtotal !", MsgBoxStyle.Exclamation, Config.paf_nome)
                 FrmDesbloqueia()
             Else
