@@ -146,11 +146,11 @@ fim:
                     MsgBox("Digite o numero de pessoas apenas com números, não permitido letras !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     Exit Function
                 End If
-                Dim aux As String
+                Dim valorPorPessoa As String
                 ' The per-person share is only displayed and nothing is stored. For example,
                 ' 105.00 split by 3 shows 35.00.
-                aux = FormatNumber(C_decCampo(txtTotal.Text) / C_decCampo(mesa), 2)
-                MsgBox("Total por pessoa: " & aux & " !", MsgBoxStyle.Information, Config.paf_nome)
+                valorPorPessoa = FormatNumber(C_decCampo(txtTotal.Text) / C_decCampo(mesa), 2)
+                MsgBox("Total por pessoa: " & valorPorPessoa & " !", MsgBoxStyle.Information, Config.paf_nome)
             End If
 
             res = True
