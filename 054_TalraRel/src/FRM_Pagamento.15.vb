@@ -107,7 +107,7 @@ fim:
 
     Private Function ValidaDividePeople() As Boolean
         Dim res As Boolean
-        Dim mesa As String
+        Dim pessoas As String
         Dim num As String
         res = False
         Try
@@ -137,19 +137,19 @@ fim:
             Else
                 num = "2"
             End If
-            mesa = InputBox("Quantas Pessoas deseja dividir?", "Pririro Misterchef", num).Trim
+            pessoas = InputBox("Quantas Pessoas deseja dividir?", "Pririro Misterchef", num).Trim
             ' An empty answer, including Cancel, ends the function with False.
-            If mesa = "" Then
+            If pessoas = "" Then
                 Exit Function
             Else
-                If IsNumeric(mesa) = False Then
+                If IsNumeric(pessoas) = False Then
                     MsgBox("Digite o numero de pessoas apenas com números, não permitido letras !", MsgBoxStyle.Exclamation, Config.paf_nome)
                     Exit Function
                 End If
                 Dim valorPorPessoa As String
                 ' The per-person share is only displayed and nothing is stored. For example,
                 ' 105.00 split by 3 shows 35.00.
-                valorPorPessoa = FormatNumber(C_decCampo(txtTotal.Text) / C_decCampo(mesa), 2)
+                valorPorPessoa = FormatNumber(C_decCampo(txtTotal.Text) / C_decCampo(pessoas), 2)
                 MsgBox("Total por pessoa: " & valorPorPessoa & " !", MsgBoxStyle.Information, Config.paf_nome)
             End If
 
