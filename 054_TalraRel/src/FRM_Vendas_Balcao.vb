@@ -12,7 +12,7 @@ Imports FORMS = System.Windows.Forms
 Partial Public Class FRM_Vendas_Balcao
     Inherits DevExpress.XtraEditors.XtraForm
 
-    ' the product-options screen the sale opens for a special item, as the touch counter declares it
+    ' the product-options screen the sale opens for a special item
     Public FRM_Especial As New FRM_Vendas_Especiais
 
     Friend WithEvents btnMenuFiscalRelatorioComissoesECF As DevExpress.XtraBars.BarButtonItem

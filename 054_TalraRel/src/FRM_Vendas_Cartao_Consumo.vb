@@ -12,7 +12,7 @@ Imports ClassesMisterChefNet.Helpers.FidelidadeWebMetodos
 Partial Public Class FRM_Vendas_Cartao_Consumo
     Inherits DevExpress.XtraEditors.XtraForm
 
-    ' the product-options screen the sale opens for a special item, as the touch counter declares it
+    ' the product-options screen the sale opens for a special item
     Public FRM_Especial As New FRM_Vendas_Especiais
 
     ''' <summary>

@@ -2,7 +2,7 @@
 Partial Public Class FRM_Vendas_Entrega
     Inherits DevExpress.XtraEditors.XtraForm
 
-    ' the product-options screen the sale opens for a special item, as the touch counter declares it
+    ' the product-options screen the sale opens for a special item
     Public FRM_Especial As New FRM_Vendas_Especiais
 
     'Required by the Windows Form Designer
