@@ -42,7 +42,7 @@ Partial Public Module FuncoesDados
 
     Public ComCLS As New ClassesMisterChefNet.ClasseFuncoesGerais
 
-    ' Module fields the screens read and set, declared as the older edition declares them
+    ' Module fields the screens read and set
     Declare Function SwitchToThisWindow Lib "user32" (ByVal hWnd As Integer, ByVal chState As Integer) As Integer
     Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
     Private Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As Integer) As Integer
@@ -107,7 +107,7 @@ Partial Public Module FuncoesDados
     Public ResponsavelCotacao As String
     Public Tempo_Teste As Date
     Public TotalCalculadora As String
-    ' the older edition's name for the module's library object (ComCLS): one object, so what a
+    ' a second name for the module's library object (ComCLS): one object, so what a
     ' screen sets under one name (FrmVenda, the sale screen's mode) the other reads
     Public UsarCLS As ClassesMisterChefNet.ClasseFuncoesGerais = ComCLS
     Public ecf_TerminouChecagem As Boolean
