@@ -270,7 +270,7 @@ Partial Public Class FRM_Pagamento
                 MudaFocoCorFormaPagamento(lblDinheiro, lblCheque, txtCheque)
                 e.Handled = False
                 Exit Sub
-            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = 187 Then
+            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = Keys.Oemplus Then
                 CarregaDiferenca(txtDinheiro, True)
                 e.Handled = False
                 Exit Sub
@@ -314,7 +314,7 @@ Partial Public Class FRM_Pagamento
                 MudaFocoCorFormaPagamento(lblCheque, lblCartao, txtCartao)
                 e.Handled = False
                 Exit Sub
-            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = 187 Then
+            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = Keys.Oemplus Then
                 CarregaDiferenca(txtCheque, True)
                 e.Handled = False
                 Exit Sub
@@ -359,7 +359,7 @@ Partial Public Class FRM_Pagamento
                 MudaFocoCorFormaPagamento(lblCartao, lblTicket, txtTicket)
                 e.Handled = False
                 Exit Sub
-            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = 187 Then
+            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = Keys.Oemplus Then
                 ' The card field is the only one that passes False here. All the others pass True.
                 CarregaDiferenca(txtCartao, False)
                 e.Handled = False
@@ -397,7 +397,7 @@ Partial Public Class FRM_Pagamento
                 MudaFocoCorFormaPagamento(lblTicket, lblContraVale, txtContraVale)
                 e.Handled = False
                 Exit Sub
-            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = 187 Then
+            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = Keys.Oemplus Then
                 CarregaDiferenca(txtTicket, True)
                 e.Handled = False
                 Exit Sub
@@ -431,7 +431,7 @@ Partial Public Class FRM_Pagamento
                     e.Handled = False
                     Exit Sub
                 End If
-            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = 187 Then
+            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = Keys.Oemplus Then
                 CarregaDiferenca(txtContraVale, True)
                 e.Handled = False
                 Exit Sub
@@ -469,7 +469,7 @@ Partial Public Class FRM_Pagamento
                 MudaFocoCorFormaPagamento(lblAssinada, lblCortesia, txtCortesia)
                 e.Handled = False
                 Exit Sub
-            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = 187 Then
+            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = Keys.Oemplus Then
                 CarregaDiferenca(txtAssinada, True)
                 e.Handled = False
                 Exit Sub
@@ -517,7 +517,7 @@ Partial Public Class FRM_Pagamento
                 MudaFocoCorFormaPagamento(lblCortesia, lblDinheiro, txtDinheiro)
                 e.Handled = False
                 Exit Sub
-            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = 187 Then
+            ElseIf e.KeyCode = Keys.Multiply Or e.KeyCode = Keys.Oemplus Then
                 CarregaDiferenca(txtCortesia, True)
                 e.Handled = False
                 Exit Sub
