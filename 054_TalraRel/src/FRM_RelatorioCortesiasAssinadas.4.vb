@@ -37,7 +37,7 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
     Private Sub GridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridView1.KeyDown
         Try
             ' Key code 13 is Keys.Enter.
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 CarregaProdutos(True)
             End If
         Catch ex As Exception
