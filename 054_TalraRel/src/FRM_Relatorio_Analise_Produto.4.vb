@@ -283,7 +283,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
             If txtCodigoInicio.ReadOnly = False Then
                 ' Key code 118 is F7, which opens the product lookup, but only while the field is
                 ' editable.
-                If e.KeyCode = 118 Then
+                If e.KeyCode = Keys.F7 Then
                     AbreCardapio()
                     ' The field is replaced only when the lookup produced a code.
                     If CodigoCardapio <> Nullo Then
@@ -313,7 +313,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
     Private Sub txtCodigoFim_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigoFim.KeyDown
         Try
             If txtCodigoFim.ReadOnly = False Then
-                If e.KeyCode = 118 Then
+                If e.KeyCode = Keys.F7 Then
                     AbreCardapio()
                     If CodigoCardapio <> Nullo Then
 
@@ -322,7 +322,7 @@ Partial Public Class FRM_Relatorio_Analise_Produto
                 End If
                 ' Key code 13 is Enter. Focus moves on to the filter button only when an end code
                 ' is filled in.
-                If e.KeyCode = 13 Then
+                If e.KeyCode = Keys.Enter Then
                     If txtCodigoFim.Text <> Nullo Then
                         btFiltrar.Focus()
                     End If
