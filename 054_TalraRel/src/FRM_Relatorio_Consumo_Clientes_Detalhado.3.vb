@@ -252,7 +252,7 @@ Partial Public Class FRM_Relatorio_Consumo_Clientes_Detalhado
     Private Sub FRM_Bloqueio2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             ' Key code 27 is Escape.
-            If e.KeyCode = 27 Then
+            If e.KeyCode = Keys.Escape Then
                 CloseFRM()
                 e.Handled = False
                 Exit Sub
