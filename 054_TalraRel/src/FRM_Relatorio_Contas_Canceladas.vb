@@ -186,7 +186,7 @@ Public Class FRM_Relatorio_Contas_Canceladas
     Private Sub FRM_Bloqueio2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             ' 27 is the Escape key. KeyPreview lets the form see it before any child control.
-            If e.KeyCode = 27 Then ' ESC
+            If e.KeyCode = Keys.Escape Then ' ESC
                 FechaTela()
                 e.Handled = False
                 Exit Sub
