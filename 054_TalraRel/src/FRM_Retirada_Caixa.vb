@@ -115,7 +115,7 @@ Public Class FRM_Retirada_Caixa
         Try
 
             ' 27 is the Escape key code. KeyPreview lets the form see it before the grid does.
-            If e.KeyCode = 27 Then
+            If e.KeyCode = Keys.Escape Then
 
                 Call FrmClose()
 
@@ -743,7 +743,7 @@ Public Class FRM_Retirada_Caixa
         Try
 
             ' 107 is the numeric keypad plus key; it opens the calculator for the focused row.
-            If e.KeyCode = 107 Then
+            If e.KeyCode = Keys.Add Then
 
                 e.Handled = True
 
