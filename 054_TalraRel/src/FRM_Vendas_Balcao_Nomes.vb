@@ -184,13 +184,13 @@ Public Class FRM_Vendas_Balcao_Nomes
         Try
             ' 27 is Escape. KeyPreview lets the form see it before any control does, and CloseFRM
             ' clears the returned values.
-            If e.KeyCode = 27 Then
+            If e.KeyCode = Keys.Escape Then
                 CloseFRM()
                 e.Handled = False
-            ElseIf e.KeyCode = 118 Then 'F7
+            ElseIf e.KeyCode = Keys.F7 Then 'F7
                 txtBuscaRapida.Focus()
                 e.Handled = False
-            ElseIf e.KeyCode = 117 Then 'F6
+            ElseIf e.KeyCode = Keys.F6 Then 'F6
                 cboTipoBusca.Focus()
                 e.Handled = False
             End If
