@@ -253,7 +253,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
                 LimpaeFoco(txtInputDado, False)
                 Exit Sub
-            ElseIf e.KeyValue = 187 Or e.KeyCode = Keys.Add Then
+            ElseIf e.KeyValue = Keys.Oemplus Or e.KeyCode = Keys.Add Then
                 AnalisaMais()
 
                 txtInputDado.Enabled = False
@@ -261,7 +261,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
                 LimpaeFoco(txtInputDado, False)
                 Exit Sub
-            ElseIf e.KeyValue = 189 Or e.KeyCode = Keys.Subtract Then
+            ElseIf e.KeyValue = Keys.OemMinus Or e.KeyCode = Keys.Subtract Then
 
                 txtInputDado.Enabled = False
                 e.Handled = False
@@ -269,7 +269,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
                 LimpaeFoco(txtInputDado, False)
                 Exit Sub
-            ElseIf e.KeyValue = 106 Then
+            ElseIf e.KeyValue = Keys.Multiply Then
 
                 txtInputDado.Enabled = False
                 e.Handled = False
@@ -277,7 +277,7 @@ Partial Public Class FRM_Vendas_Cartao_Consumo
 
                 LimpaeFoco(txtInputDado, False)
                 Exit Sub
-            ElseIf e.KeyValue = 111 Then
+            ElseIf e.KeyValue = Keys.Divide Then
                 AnalisaBarra()
 
                 txtInputDado.Enabled = False
