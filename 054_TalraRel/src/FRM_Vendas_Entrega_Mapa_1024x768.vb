@@ -284,17 +284,17 @@ Public Class FRM_Vendas_Entrega_Mapa_1024x768
     Private Sub FRM_Lista_Produtos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             ' KeyPreview is on, so these keys reach the form before the grid does.
-            If e.KeyCode = 27 Then ' Esc
+            If e.KeyCode = Keys.Escape Then ' Esc
                 FrmClose()
                 e.Handled = False
                 Exit Sub
             End If
-            If e.KeyCode = 118 Then ' F7
+            If e.KeyCode = Keys.F7 Then ' F7
                 e.Handled = False
                 Exit Sub
             End If
             ' Chamada para o Mapa
-            If e.KeyCode = 121 Then ' F10
+            If e.KeyCode = Keys.F10 Then ' F10
                 FrmMapa()
                 e.Handled = False
                 Exit Sub
@@ -400,7 +400,7 @@ Public Class FRM_Vendas_Entrega_Mapa_1024x768
 
     Private Sub lswPedido_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridControl1.KeyDown
         Try
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 EscolheItem()
                 e.Handled = False
                 Exit Sub
@@ -627,7 +627,7 @@ Public Class FRM_Vendas_Entrega_Mapa_1024x768
 
     Private Sub GridView2_KeyDown(sender As Object, e As KeyEventArgs) Handles GridView2.KeyDown
         Try
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 EscolheItem()
                 e.Handled = False
                 Exit Sub
