@@ -349,7 +349,7 @@ Public Class FRM_Vendas_Fracoes
 
             ' 13 is Enter and 106 is the numeric keypad *. The box is disabled during the add so a
             ' repeated Enter can't add the same line twice.
-            If e.KeyValue = 13 Then
+            If e.KeyValue = Keys.Enter Then
                 txtQtde.Enabled = False
                 e.Handled = False
                 'Enter-Executa adicionar produto
@@ -359,7 +359,7 @@ Public Class FRM_Vendas_Fracoes
 
             End If
 
-            If e.KeyValue = 106 Then
+            If e.KeyValue = Keys.Multiply Then
                 'tecla *
                 txtQtde.Enabled = False
                 e.Handled = False
