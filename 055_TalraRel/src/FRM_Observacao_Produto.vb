@@ -201,7 +201,7 @@ Public Class FRM_Observacao_Produto
     Private Sub FRM_Observacao_Produto_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             ' KeyPreview is on, so Esc closes the form whichever control has focus.
-            If e.KeyCode = 27 Then
+            If e.KeyCode = Keys.Escape Then
                 Call FechaTela()
                 e.Handled = False
             End If
@@ -279,7 +279,7 @@ Sair:
 
             ' Enter concludes only when the text holds no digits or code lookup is off. Otherwise
             ' the code is replaced and the caret moves to the end for more typing.
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 If UsarCLS.Config_Vendas_Procura_Observacao_Codigo = True Then
                     If VerificaNumerico() = True Then
                         Me.txtObservacao.SelectionStart = Me.txtObservacao.Text.Length
@@ -384,7 +384,7 @@ Sair:
 
     Private Sub ListViewObs_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListViewObs.KeyDown
         Try
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 Call Seleciona_Item_ListView()
                 e.Handled = False
             End If
