@@ -335,7 +335,7 @@ Partial Public Class FRM_RelatorioComposicoes
             ' set on FuncoesDados before that call.
             AddHandler PCL.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
             pfa = New PageFooterArea
-            pfa.Content.Add(CType("Página [Page #] of [Pages #]", String))
+            pfa.Content.Add("Página [Page #] of [Pages #]")
             pfa.LineAlignment = BrickAlignment.Near
             phf = New PageHeaderFooter(Nothing, pfa)
             FuncoesDados.Figura = PictureBox1.Image
@@ -376,7 +376,7 @@ Partial Public Class FRM_RelatorioComposicoes
             ' set on FuncoesDados before that call.
             AddHandler PCL.CreateMarginalHeaderArea, AddressOf FuncoesDados.Link_CreateInnerPageHeaderArea
             pfa = New PageFooterArea
-            pfa.Content.Add(CType("Página [Page #] of [Pages #]", String))
+            pfa.Content.Add("Página [Page #] of [Pages #]")
             pfa.LineAlignment = BrickAlignment.Near
             phf = New PageHeaderFooter(Nothing, pfa)
             FuncoesDados.Figura = PictureBox1.Image
