@@ -601,43 +601,43 @@ Sair:
             Select Case Botao
 
                 Case 1
-                    r = MsgBox(Prompt, CType(MsgBoxStyle.Information, MsgBoxStyle), Titulo)
+                    r = MsgBox(Prompt, MsgBoxStyle.Information, Titulo)
                     ' Returns the MsgBoxResult number as text, e.g. OK is "1", Yes is "6" and No
                     ' is "7". A Botao outside 1 to 9 shows nothing and returns Nothing.
                     Return CStr(r)
 
                 Case 2
-                    r = MsgBox(Prompt, CType(MsgBoxStyle.Exclamation, MsgBoxStyle), Titulo)
+                    r = MsgBox(Prompt, MsgBoxStyle.Exclamation, Titulo)
                     Return CStr(r)
 
                 Case 3
-                    r = MsgBox(Prompt, CType(MsgBoxStyle.Critical, MsgBoxStyle), Titulo)
+                    r = MsgBox(Prompt, MsgBoxStyle.Critical, Titulo)
                     Return CStr(r)
 
                 Case 4
-                    r = MsgBox(Prompt, CType(MsgBoxStyle.YesNo Or MsgBoxStyle.Question, MsgBoxStyle), Titulo)
+                    r = MsgBox(Prompt, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Titulo)
                     Return CStr(r)
 
                 Case 5
-                    r = MsgBox(Prompt, CType(MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, MsgBoxStyle), Titulo)
+                    r = MsgBox(Prompt, MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, Titulo)
                     Return CStr(r)
 
                 Case 6
                     ' OkCancel (1) OR AbortRetryIgnore (2) gives 3, which is YesNoCancel, so cases
                     ' 6, 8 and 9 show Yes, No and Cancel buttons.
-                    r = MsgBox(Prompt, CType(MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question, MsgBoxStyle), Titulo)
+                    r = MsgBox(Prompt, MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question, Titulo)
                     Return CStr(r)
 
                 Case 7
-                    r = MsgBox(Prompt, CType(MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical, MsgBoxStyle), Titulo)
+                    r = MsgBox(Prompt, MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical, Titulo)
                     Return CStr(r)
 
                 Case 8
-                    r = MsgBox(Prompt, CType(MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, MsgBoxStyle), Titulo)
+                    r = MsgBox(Prompt, MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, Titulo)
                     Return CStr(r)
 
                 Case 9
-                    r = MsgBox(Prompt, CType(MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton3, MsgBoxStyle), Titulo)
+                    r = MsgBox(Prompt, MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton3, Titulo)
 
                     Return CStr(r)
 
