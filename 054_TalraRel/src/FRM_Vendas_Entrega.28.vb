@@ -508,8 +508,7 @@ Public Class GUIDVenda
     End Property
 
     Private Function GerarGuid() As String
-        Dim novoGuid As String = Guid.NewGuid.ToString
-        Return novoGuid
+        Return Guid.NewGuid.ToString
     End Function
 
 End Class
