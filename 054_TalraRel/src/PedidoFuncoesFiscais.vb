@@ -1366,9 +1366,7 @@ Public Class PedidoFuncoesFiscais
     ''' </summary>
     Private Shared Function MontaBuscaChaveNfeSaida(notaFiscalPedido As NotaFiscalPedido) As String
 
-        Dim sql As String = String.Format(" SELECT chave_nfe FROM [ECF Log Local] WHERE coo = {0} AND [Nf-e] = 1 UNION SELECT chave_nfe FROM [ECF Log] WHERE coo = {0} AND [Nf-e] = 1", notaFiscalPedido.NumeroNF)
-
-        Return sql
+        Return String.Format(" SELECT chave_nfe FROM [ECF Log Local] WHERE coo = {0} AND [Nf-e] = 1 UNION SELECT chave_nfe FROM [ECF Log] WHERE coo = {0} AND [Nf-e] = 1", notaFiscalPedido.NumeroNF)
 
     End Function
 
@@ -1378,9 +1376,7 @@ Public Class PedidoFuncoesFiscais
     ''' </summary>
     Private Shared Function MontaBuscaNumeroNF(numeroPedido As Integer) As String
 
-        Dim sql As String = String.Format(" select p.numero_nf from pedido_nf p where(p.id_pedido = {0}) and p.id_tipo_nota = 3", numeroPedido)
-
-        Return sql
+        Return String.Format(" select p.numero_nf from pedido_nf p where(p.id_pedido = {0}) and p.id_tipo_nota = 3", numeroPedido)
 
     End Function
 
@@ -1389,16 +1385,12 @@ Public Class PedidoFuncoesFiscais
     ''' </summary>
     Private Shared Function MontaBuscaChaveNfeSaidaParaPedidoConsignacao(numeroNF As Integer) As String
 
-        Dim sql As String = String.Format(" select chave_nfe, coo from [ecf log local] WHERE coo = {0} AND [Nf-e] = 1 union select chave_nfe, coo from [ecf log] WHERE coo = {0} AND [Nf-e] = 1", numeroNF)
-
-        Return sql
+        Return String.Format(" select chave_nfe, coo from [ecf log local] WHERE coo = {0} AND [Nf-e] = 1 union select chave_nfe, coo from [ecf log] WHERE coo = {0} AND [Nf-e] = 1", numeroNF)
 
     End Function
     Private Shared Function PrepararConsultaPorChaveNFe(chaveNfe As Long) As String
 
-        Dim sql As String = String.Format(" select e.* from (select * from [ecf log local] union select * from [ecf log]) e where e.chave_nfe = '{0}'", chaveNfe)
-
-        Return sql
+        Return String.Format(" select e.* from (select * from [ecf log local] union select * from [ecf log]) e where e.chave_nfe = '{0}'", chaveNfe)
 
     End Function
 
