@@ -205,25 +205,25 @@ Partial Public Class FRM_Pagamento
     End Function
 
     ''' <summary>
-    ''' Cheque, card, ticket, contra-vale and assinada are added up in that order. oneRing marks the
-    ''' first method whose running sum reaches the total. If a later method still adds a nonzero
-    ''' amount, the check returns False. For example, with a total of 50, cheque 50 plus card 10 is
-    ''' rejected, while cheque 30 plus card 30 is accepted. Cash never enters these sums.
+    ''' Cheque, card, ticket, contra-vale and assinada are added up in that order. totalAlcancado
+    ''' marks the first method whose running sum reaches the total. If a later method still adds a
+    ''' nonzero amount, the check returns False. For example, with a total of 50, cheque 50 plus card
+    ''' 10 is rejected, while cheque 30 plus card 30 is accepted. Cash never enters these sums.
     ''' </summary>
     Private Function ValidaCamposAceitavel() As Boolean
         Dim retorno As Boolean = False
         Try
-            Dim oneRing As Boolean = False
+            Dim totalAlcancado As Boolean = False
             ' txtTroco is always 0 here, so each running sum starts from the cheque amount.
             Dim txtTroco = 0
             If (C_decCampo(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text))) >= C_decCampo(txtTotal.Text)) Then
-                oneRing = True 'Determina que a somatória da forma de pagamento é igual ou maior ao valor da conta.
+                totalAlcancado = True 'Determina que a somatória da forma de pagamento é igual ou maior ao valor da conta.
             End If
 
             If ((C_decCampo(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text))) >= C_decCampo(txtTotal.Text)) And _
                 (C_decCampo(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text))) <> C_decCampo(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text))))) Then
-                If oneRing = False Then
-                    oneRing = True
+                If totalAlcancado = False Then
+                    totalAlcancado = True
                 Else
                     Return False
                 End If
@@ -231,8 +231,8 @@ Partial Public Class FRM_Pagamento
 
             If ((C_decCampo(Decimal.Add(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text)), C_decCampo(txtTicket.Text))) >= C_decCampo(txtTotal.Text)) And _
                 (C_decCampo(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text))) <> C_decCampo(Decimal.Add(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text)), C_decCampo(txtTicket.Text))))) Then
-                If oneRing = False Then
-                    oneRing = True
+                If totalAlcancado = False Then
+                    totalAlcancado = True
                 Else
                     Return False
                 End If
@@ -240,8 +240,8 @@ Partial Public Class FRM_Pagamento
 
             If ((C_decCampo(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text)), C_decCampo(txtTicket.Text)), C_decCampo(txtContraVale.Text))) >= C_decCampo(txtTotal.Text)) And _
                 (C_decCampo(Decimal.Add(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text)), C_decCampo(txtTicket.Text))) <> C_decCampo(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text)), C_decCampo(txtTicket.Text)), C_decCampo(txtContraVale.Text))))) Then
-                If oneRing = False Then
-                    oneRing = True
+                If totalAlcancado = False Then
+                    totalAlcancado = True
                 Else
                     Return False
                 End If
@@ -249,8 +249,8 @@ Partial Public Class FRM_Pagamento
 
             If ((C_decCampo(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text)), C_decCampo(txtTicket.Text)), C_decCampo(txtContraVale.Text)), C_decCampo(txtAssinada.Text))) >= C_decCampo(txtTotal.Text)) And _
             (C_decCampo(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text)), C_decCampo(txtTicket.Text)), C_decCampo(txtContraVale.Text))) <> C_decCampo(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text)), C_decCampo(txtTicket.Text)), C_decCampo(txtContraVale.Text)), C_decCampo(txtAssinada.Text))))) Then
-                If oneRing = False Then
-                    oneRing = True
+                If totalAlcancado = False Then
+                    totalAlcancado = True
                 Else
                     Return False
                 End If
@@ -267,8 +267,8 @@ Partial Public Class FRM_Pagamento
             'Envia o txtSinal quando esta configuração for ativada!
             If ((C_decCampo(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text)), C_decCampo(txtTicket.Text)), C_decCampo(txtContraVale.Text)), C_decCampo(txtAssinada.Text)), C_decCampo(txtCortesia.Text))) >= C_decCampo(txtTotal.Text)) And _
                 (C_decCampo(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text)), C_decCampo(txtTicket.Text)), C_decCampo(txtContraVale.Text)), C_decCampo(txtAssinada.Text)), C_decCampo(txtCortesia.Text)), C_decCampo(txtSinal.Text))) <> C_decCampo(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(Decimal.Add(C_decCampo(txtTroco), C_decCampo(txtCheque.Text)), C_decCampo(txtCartao.Text)), C_decCampo(txtTicket.Text)), C_decCampo(txtContraVale.Text)), C_decCampo(txtAssinada.Text)), C_decCampo(txtSinal.Text))))) Then
-                If oneRing = False Then
-                    oneRing = True
+                If totalAlcancado = False Then
+                    totalAlcancado = True
                 Else
                     Return False
                 End If
