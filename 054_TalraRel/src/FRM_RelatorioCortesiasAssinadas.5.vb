@@ -116,18 +116,18 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
     End Sub
     Private Function AjustaFiltros() As Boolean
 
-        Dim Teste As Boolean
-        Dim Teste2 As Boolean
-        Dim Teste3 As Boolean
-        Dim Teste4 As Boolean
+        Dim totalizado As Boolean
+        Dim emAberto As Boolean
+        Dim creditos As Boolean
+        Dim detalhado As Boolean
 
 
         Try
 
-            Teste = ChkTotalizado.Checked
-            Teste2 = ChkEmAberto.Checked
-            Teste3 = chkCreditos.Checked
-            Teste4 = chkDetalhado.Checked
+            totalizado = ChkTotalizado.Checked
+            emAberto = ChkEmAberto.Checked
+            creditos = chkCreditos.Checked
+            detalhado = chkDetalhado.Checked
 
             ' Both grids are unbound and the column filters are cleared on every checkbox change,
             ' so the grids stay empty until the data is reloaded under the new filter.
@@ -135,12 +135,12 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             GridControl2.DataSource = Nothing
             GridView1.ClearColumnsFilter()
 
-            If Teste4 = True Then
+            If detalhado = True Then
 
                 GridView1.Columns("Valor Total").FilterInfo = New ColumnFilterInfo(ColumnFilterType.Value, Nothing, Nothing, Nothing)
                 ' The detailed mode never filters on Valor Total. With credits or open checked it
                 ' asks only for a start date. Otherwise it asks for a full range.
-                If Teste3 = True Or Teste2 = True Then
+                If creditos = True Or emAberto = True Then
                     lblInicio.Visible = True
                     txtDataInicio.Visible = True
                     lblFim.Visible = False
@@ -155,13 +155,13 @@ Partial Public Class FRM_RelatorioCortesiasAssinadas
             Else
                 ' With only the open box checked, just rows with a negative Valor Total show. Both
                 ' date editors are hidden because this view takes no date range.
-                If Teste3 = False And Teste2 = True Then
+                If creditos = False And emAberto = True Then
                     GridView1.Columns("Valor Total").FilterInfo = New ColumnFilterInfo(ColumnFilterType.Value, Nothing, "[Valor Total]<0", Nothing)
                     lblInicio.Visible = False
                     txtDataInicio.Visible = False
                     lblFim.Visible = False
                     txtDataFim.Visible = False
-                ElseIf Teste3 = True Then
+                ElseIf creditos = True Then
                     GridView1.Columns("Valor Total").FilterInfo = New ColumnFilterInfo(ColumnFilterType.Value, Nothing, "[Valor Total]>0", Nothing)
                     lblInicio.Visible = True
                     txtDataInicio.Visible = True
