@@ -136,13 +136,13 @@ Partial Public Module FuncoesDados
     ''' recursive call, so it reopens the cancellation screen until that screen returns False.
     ''' </summary>
     Private Function ApresentarTelaInteracaoTefViaDll(ByVal tef As ITef, ByVal pagamentoTef As BellaTo.PagamentoTefDll, ByVal listaPagamentoTef As List(Of BellaTo.PagamentoTefDll), ByVal cancelamento As Boolean, ByRef Total As Decimal) As Boolean
-        Dim testeCancelar As Boolean = False
+        Dim cancelamentoEscolhido As Boolean = False
         If cancelamento Then
             Dim cpfCliente As String = ""
 
-            testeCancelar = tef.AbrirTelaSelecionaCancelamento()
+            cancelamentoEscolhido = tef.AbrirTelaSelecionaCancelamento()
 
-            If testeCancelar = False Then
+            If cancelamentoEscolhido = False Then
                 Return False
             Else
                 Return ApresentarTelaInteracaoTefViaDll(tef, pagamentoTef, listaPagamentoTef, True, Total)
@@ -153,13 +153,13 @@ Partial Public Module FuncoesDados
             pagamentoTef.ValorPago = FormataPreco(C_decCampo(Total) - totalTefDll)
             pagamentoTef.ValorTotal = FormataPreco(C_decCampo(Total))
 
-            Dim testeInfo As Boolean = tef.AbrirTelaValorPagamento(listaPagamentoTef, pagamentoTef)
+            Dim valorInformado As Boolean = tef.AbrirTelaValorPagamento(listaPagamentoTef, pagamentoTef)
 
-            If testeInfo = False Then
+            If valorInformado = False Then
                 Return False
             Else
-                Dim testeForma As Boolean = tef.AbrirTelaSelecionaFormaPagamento(pagamentoTef)
-                If testeForma = False Then
+                Dim formaEscolhida As Boolean = tef.AbrirTelaSelecionaFormaPagamento(pagamentoTef)
+                If formaEscolhida = False Then
                     ' Cancelling the payment form selection goes back to the value screen, so the
                     ' operator can change the amount before choosing again.
                     Return ApresentarTelaInteracaoTefViaDll(tef, pagamentoTef, listaPagamentoTef, False, Total)
