@@ -50,15 +50,15 @@ Public Class FRM_Vendas_CPF_Socio_Torcedor
         End Try
     End Sub
     Private Function FrmLoad() As Boolean
-        Dim flag As Boolean = False
+        Dim retorno As Boolean = False
         Try
             FrmClear()
             AllowClose = False
-            flag = True
+            retorno = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        Return flag
+        Return retorno
     End Function
 
     Private Sub FrmClear()
