@@ -183,35 +183,27 @@ Public Class ProcessadorDebitoAutomatico
     ''' of its pair. And does not short-circuit, so every due date is parsed whatever the code.
     ''' </summary>
     Public Function GetDebitosAcimaDeCincoDiasUteis(registros As List(Of RegistroE)) As List(Of RegistroE)
-        Dim lista As List(Of RegistroE) = (From x In registros
+        Return (From x In registros
                                      Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) >= 5 And _
                                      x.CodigoMovimento = 0).ToList
-
-        Return lista
     End Function
 
     Public Function GetCancelamentosDebitosAcimaDeDoisDiasUteis(registros As List(Of RegistroE)) As List(Of RegistroE)
-        Dim lista As List(Of RegistroE) = (From x In registros
+        Return (From x In registros
                                      Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) >= 2 And _
                                      x.CodigoMovimento = 1).ToList
-
-        Return lista
     End Function
 
     Public Function GetDebitosAbaixoDeCincoDiasUteis(registros As List(Of RegistroE)) As List(Of RegistroE)
-        Dim lista As List(Of RegistroE) = (From x In registros
+        Return (From x In registros
                                      Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) < 5 And _
                                      x.CodigoMovimento = 0).ToList
-
-        Return lista
     End Function
 
     Public Function GetCancelamentosDebitosAbaixoDeDoisDiasUteis(registros As List(Of RegistroE)) As List(Of RegistroE)
-        Dim lista As List(Of RegistroE) = (From x In registros
+        Return (From x In registros
                                      Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) < 2 And _
                                      x.CodigoMovimento = 1).ToList
-
-        Return lista
     End Function
 
     ''' <summary>
