@@ -2,9 +2,9 @@ Imports ClassesMisterChefNet
 Imports ClassesMisterChefNet.Configuracoes
 
 ''' <summary>
-''' The screen's load, filter and close, written from its sibling report screens (report 7, by
-''' terminal, whose layout it shares): stores and terminals to choose, the period, and the grid
-''' filled from Proc_Rel_77_VendaAliquotaEfetiva.
+''' The screen's load, filter and close, as on report 7 (by terminal), whose layout it shares:
+''' stores and terminals to choose, the period, and the grid filled from
+''' Proc_Rel_77_VendaAliquotaEfetiva.
 ''' </summary>
 Partial Public Class FRM_RelatorioVendaAliquotaEfetiva
     Inherits DevExpress.XtraEditors.XtraForm
