@@ -23,7 +23,7 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
         Dim Detalhes As String
         Dim Rodape As String
         Dim Corte As String
-        Dim var As String
+        Dim caracterCorte As String
         Dim versao As String
         Dim quebragrupo As Boolean
         Dim I As Integer
@@ -183,9 +183,9 @@ Partial Public Class FRM_Relatorio_royalties_TalneLix
                     MontaMsgBox("Erro ao carregar o caracter de corte!", 3, UsarCLS.paf_nome)
                     Exit Function
                 End If
-                var = UsarCLS.Retorno1
+                caracterCorte = UsarCLS.Retorno1
 
-                Rodape = Rodape & "998" & var & UsarCLS.PulaLinhaImpressao
+                Rodape = Rodape & "998" & caracterCorte & UsarCLS.PulaLinhaImpressao
             End If
 
             Rodape = Rodape & "999"
