@@ -580,9 +580,9 @@ Partial Public Class FRM_Relatorio_Producao
             'controle grade
             Dim ContaGrupo As Integer
             Dim ContaColunas As Integer
-            ' i9 counts the checked stores in the store grid, and only when the store option
-            ' is visible, that is, with a multi-store licence.
-            Dim i9 As Integer
+            ' lojasMarcadas counts the checked stores in the store grid, and only when the store
+            ' option is visible, that is, with a multi-store licence.
+            Dim lojasMarcadas As Integer
             Dim i As Integer
             '--
             If CarregandoTela Then Exit Sub
@@ -601,13 +601,13 @@ Partial Public Class FRM_Relatorio_Producao
             '--
             GridView2.OptionsView.ColumnAutoWidth = True
             '--
-            i9 = 0
+            lojasMarcadas = 0
 
 
             If chkLoja.Visible Then
                 For i = 0 To (GridView5.DataRowCount - 1)
                     If GridView5.GetRowCellDisplayText(i, "Marcar") = "Checked" Then
-                        i9 += 1
+                        lojasMarcadas += 1
                     End If
                 Next
             End If
