@@ -65,16 +65,16 @@ Partial Public Class FRM_Relatorio_DRE
             Next
 
             For Each chave As String In Linhas.Keys
-                Dim m() As Double = Linhas(chave)
+                Dim valores() As Double = Linhas(chave)
                 Dim Total As Double = 0
                 For Mes As Integer = 1 To 12
                     If ComData(Format(Mes, "00")) Then
-                        Total += m(Mes - 1)
+                        Total += valores(Mes - 1)
                     Else
-                        m(Mes - 1) = 0
+                        valores(Mes - 1) = 0
                     End If
                 Next
-                FrmLinha(Nomes(chave)(0), Nomes(chave)(1), m(0), m(1), m(2), m(3), m(4), m(5), m(6), m(7), m(8), m(9), m(10), m(11), Total)
+                FrmLinha(Nomes(chave)(0), Nomes(chave)(1), valores(0), valores(1), valores(2), valores(3), valores(4), valores(5), valores(6), valores(7), valores(8), valores(9), valores(10), valores(11), Total)
             Next
 
             gcRelatorio.DataSource = dsR.Tables(0)
