@@ -168,16 +168,16 @@ Partial Public Class FRM_RelatorioContasaPagar
             ' DataRowCount counts data rows only, not group rows, so a grid that has no rows
             ' loaded is not exported.
             If GridView2.DataRowCount > 0 Then
-                Dim Aux As String
+                Dim textoAtrasado As String
                 ' The file name is built from the stored filter texts with spaces removed so it
                 ' forms a single word. For example, "A - B C" becomes "ABC", since " - " is
                 ' removed before the single spaces.
-                Aux = Microsoft.VisualBasic.Replace(ArmazenaTextoAtrasado, " ", "")
+                textoAtrasado = Microsoft.VisualBasic.Replace(ArmazenaTextoAtrasado, " ", "")
                 Dim nomeArquivo As String
                 nomeArquivo = Microsoft.VisualBasic.Replace(Microsoft.VisualBasic.Replace(ArmazenaDtEscolhida, " - ", ""), " ", "")
                 ' The name is "RLTContasPagar" followed by the overdue text, the chosen date text,
                 ' the export date and the store, then ".xls".
-                FuncoesDados.ExportaRelatoriosExcel(GridControl2, "C:\Ms\DraveDex\Relatorios\", "RLTContasPagar" & Aux & nomeArquivo & ArmazenaDataExporta & ArmazenaLojaExporta & ".xls", "Arquivos Excel (*.xls)|*.xls")
+                FuncoesDados.ExportaRelatoriosExcel(GridControl2, "C:\Ms\DraveDex\Relatorios\", "RLTContasPagar" & textoAtrasado & nomeArquivo & ArmazenaDataExporta & ArmazenaLojaExporta & ".xls", "Arquivos Excel (*.xls)|*.xls")
             Else
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, ClassesDraveDex.Configuracoes.Config.paf_nome)
             End If
@@ -189,13 +189,13 @@ Partial Public Class FRM_RelatorioContasaPagar
     Private Sub btnMenuExportaHtml_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaHtml.ItemClick
         Try
             If GridView2.DataRowCount > 0 Then
-                Dim Aux As String
-                Aux = Microsoft.VisualBasic.Replace(ArmazenaTextoAtrasado, " ", "")
+                Dim textoAtrasado As String
+                textoAtrasado = Microsoft.VisualBasic.Replace(ArmazenaTextoAtrasado, " ", "")
                 Dim nomeArquivo As String
                 nomeArquivo = Microsoft.VisualBasic.Replace(Microsoft.VisualBasic.Replace(ArmazenaDtEscolhida, " - ", ""), " ", "")
                 ' The HTML export uses the same name as the Excel export, with ".html" as the
                 ' extension.
-                FuncoesDados.ExportaRelatoriosHTML(GridView2, "C:\Ms\DraveDex\Relatorios\", "RLTContasPagar" & Aux & nomeArquivo & ArmazenaDataExporta & ArmazenaLojaExporta & ".html", "Arquivos Texto (*.html)|*.html")
+                FuncoesDados.ExportaRelatoriosHTML(GridView2, "C:\Ms\DraveDex\Relatorios\", "RLTContasPagar" & textoAtrasado & nomeArquivo & ArmazenaDataExporta & ArmazenaLojaExporta & ".html", "Arquivos Texto (*.html)|*.html")
             Else
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, ClassesDraveDex.Configuracoes.Config.paf_nome)
             End If
@@ -207,12 +207,12 @@ Partial Public Class FRM_RelatorioContasaPagar
     Private Sub btnMenuExportaTxt_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMenuExportaTxt.ItemClick
         Try
             If GridView2.DataRowCount > 0 Then
-                Dim Aux As String
-                Aux = Microsoft.VisualBasic.Replace(ArmazenaTextoAtrasado, " ", "")
+                Dim textoAtrasado As String
+                textoAtrasado = Microsoft.VisualBasic.Replace(ArmazenaTextoAtrasado, " ", "")
                 Dim nomeArquivo As String
                 nomeArquivo = Microsoft.VisualBasic.Replace(Microsoft.VisualBasic.Replace(ArmazenaDtEscolhida, " - ", ""), " ", "")
                 ' The text export uses the same name again, with ".txt" as the extension.
-                FuncoesDados.ExportaRelatoriosTXT(GridView2, "C:\Ms\DraveDex\Relatorios\", "RLTContasPagar" & Aux & nomeArquivo & ArmazenaDataExporta & ArmazenaLojaExporta & ".txt", "Arquivos Texto (*.txt)|*.txt", "", True)
+                FuncoesDados.ExportaRelatoriosTXT(GridView2, "C:\Ms\DraveDex\Relatorios\", "RLTContasPagar" & textoAtrasado & nomeArquivo & ArmazenaDataExporta & ArmazenaLojaExporta & ".txt", "Arquivos Texto (*.txt)|*.txt", "", True)
             Else
                 FuncoesDados.MontaMsgBox("Lista sem dados !", 2, ClassesDraveDex.Configuracoes.Config.paf_nome)
             End If
