@@ -184,26 +184,26 @@ Public Class ProcessadorDebitoAutomatico
     ''' </summary>
     Public Function GetDebitosAcimaDeCincoDiasUteis(registros As List(Of RegistroE)) As List(Of RegistroE)
         Return (From x In registros
-                                     Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) >= 5 And _
-                                     x.CodigoMovimento = 0).ToList
+                Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) >= 5 And _
+                x.CodigoMovimento = 0).ToList
     End Function
 
     Public Function GetCancelamentosDebitosAcimaDeDoisDiasUteis(registros As List(Of RegistroE)) As List(Of RegistroE)
         Return (From x In registros
-                                     Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) >= 2 And _
-                                     x.CodigoMovimento = 1).ToList
+                Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) >= 2 And _
+                x.CodigoMovimento = 1).ToList
     End Function
 
     Public Function GetDebitosAbaixoDeCincoDiasUteis(registros As List(Of RegistroE)) As List(Of RegistroE)
         Return (From x In registros
-                                     Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) < 5 And _
-                                     x.CodigoMovimento = 0).ToList
+                Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) < 5 And _
+                x.CodigoMovimento = 0).ToList
     End Function
 
     Public Function GetCancelamentosDebitosAbaixoDeDoisDiasUteis(registros As List(Of RegistroE)) As List(Of RegistroE)
         Return (From x In registros
-                                     Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) < 2 And _
-                                     x.CodigoMovimento = 1).ToList
+                Where GetQtdeDiasUteis(Date.Today, DesformatarData(x.DataVencimento)) < 2 And _
+                x.CodigoMovimento = 1).ToList
     End Function
 
     ''' <summary>
