@@ -90,30 +90,30 @@ Public Class FRM_Visualiza_Vendas_OnLine
             ' keeps the chosen terminal, so Timer2 keeps refreshing it.
             ListViewMapaTerminais.Items.Clear()
             Using conexao_sql As New SqlClient.SqlConnection(FuncoesDados.UsarCLS.ConexaoDados)
-            If FuncoesDados.UsarCLS.FrmVenda = "Balcão" Then
-                ' In counter mode a sale is a Movimentação row with Mesa between -8880 and 0, both
-                ' exclusive. Otherwise the terminals come from StatusMesa.
-                sqlstr = "Select distinct(Terminal) from Movimentação where Mesa<0 AND (Mesa > - 8880)"
-            Else
-                sqlstr = "Select distinct(Terminal) from StatusMesa"
-            End If
-            Sql = New SqlClient.SqlCommand(sqlstr, conexao_sql)
-            conexao_sql.Open()
-            Dim DR As SqlClient.SqlDataReader = Sql.ExecuteReader()
-            Dim nIndex As Integer
-            Dim objListItem As ListViewItem
-            iTerm = 0
-            While DR.Read
-                iTerm = iTerm + 1
-                nIndex = 0
-                objListItem = New ListViewItem(Trim(DR.Item(0)), nIndex)
-                ListViewMapaTerminais.Items.Add(objListItem)
-                ' At most 5000 terminals are listed.
-                If iTerm = 5000 Then
-                    Exit While
+                If FuncoesDados.UsarCLS.FrmVenda = "Balcão" Then
+                    ' In counter mode a sale is a Movimentação row with Mesa between -8880 and 0,
+                    ' both exclusive. Otherwise the terminals come from StatusMesa.
+                    sqlstr = "Select distinct(Terminal) from Movimentação where Mesa<0 AND (Mesa > - 8880)"
+                Else
+                    sqlstr = "Select distinct(Terminal) from StatusMesa"
                 End If
-            End While
-            DR.Close()
+                Sql = New SqlClient.SqlCommand(sqlstr, conexao_sql)
+                conexao_sql.Open()
+                Dim DR As SqlClient.SqlDataReader = Sql.ExecuteReader()
+                Dim nIndex As Integer
+                Dim objListItem As ListViewItem
+                iTerm = 0
+                While DR.Read
+                    iTerm = iTerm + 1
+                    nIndex = 0
+                    objListItem = New ListViewItem(Trim(DR.Item(0)), nIndex)
+                    ListViewMapaTerminais.Items.Add(objListItem)
+                    ' At most 5000 terminals are listed.
+                    If iTerm = 5000 Then
+                        Exit While
+                    End If
+                End While
+                DR.Close()
             End Using
             facesrv_res = True
         Catch ex As Exception
