@@ -226,10 +226,8 @@ Partial Public Class ClassesFiscais
 
             'FUNCAO PARA LIMPAR A TABELA "Visualiza Produtos Vendidos NA LOCAL
             'SEMPRE ANTES DE INSERIR NOVOS REGISTROS DA TABELA ESTOQUE
-            Try
-
-                Dim daL As SqlDataReader
-                Using cnnL As New SqlConnection(ConnL)
+            Dim daL As SqlDataReader
+            Using cnnL As New SqlConnection(ConnL)
 
                 Dim strL As String = "INSERT INTO [" & Config.ServidorDadosLocal & "].[" & Config.BancoDadosLocal & "].dbo.[Visualiza Produtos Vendidos] ([Código Produto], [Nome Produto], [Preço Venda], [Tributo], [Imposto], [Quantidade]) "
                 strL += "SELECT [Código Produto], [Nome Produto], [Preço Venda], [Tributo], [Imposto], 0 'Quantidade' "
@@ -250,11 +248,7 @@ Partial Public Class ClassesFiscais
 
                 daL = cmdL.ExecuteReader
                 cnnL.Close()
-                End Using
-
-            Catch ex As Exception
-                Throw
-            End Try
+            End Using
 
             Dim cnn As New SqlConnection(ConnR)
             If logOn Then
@@ -308,34 +302,28 @@ Partial Public Class ClassesFiscais
                 cnn.Close()
             End Try
 
-            Try
+            Dim daR As SqlDataReader
+            Dim cnnR As New SqlConnection(ConnL)
 
-                Dim daR As SqlDataReader
-                Dim cnnR As New SqlConnection(ConnL)
+            'FUNCAO PARA INSERIR OS ITENS QUE FORAM VENDIDOS NO DIA NA LOJA
+            'MAS QUE AINDA NAO FORAM "CARREGADOS" NA TABELA "Visualiza Produtos Vendidos" NA LOCAL
 
-                'FUNCAO PARA INSERIR OS ITENS QUE FORAM VENDIDOS NO DIA NA LOJA
-                'MAS QUE AINDA NAO FORAM "CARREGADOS" NA TABELA "Visualiza Produtos Vendidos" NA LOCAL
+            Dim strR As String = "INSERT INTO [" & Config.ServidorDadosLocal & "].[" & Config.BancoDadosLocal & "].dbo.[Visualiza Produtos Vendidos] ([Código Produto], [Nome Produto], [Preço Venda], [Tributo], [Imposto], [Quantidade]) "
+            strR += "SELECT [Código Produto], [Nome Produto], [Preço], [Tributo], [Imposto], SUM([Quantidade]) 'Quantidade' "
+            strR += "FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[Movimentação] "
+            strR += "GROUP BY [Código Produto], [Nome Produto], [Preço], [Tributo], [Imposto] "
+            strR += "ORDER BY [Código Produto]"
 
-                Dim strR As String = "INSERT INTO [" & Config.ServidorDadosLocal & "].[" & Config.BancoDadosLocal & "].dbo.[Visualiza Produtos Vendidos] ([Código Produto], [Nome Produto], [Preço Venda], [Tributo], [Imposto], [Quantidade]) "
-                strR += "SELECT [Código Produto], [Nome Produto], [Preço], [Tributo], [Imposto], SUM([Quantidade]) 'Quantidade' "
-                strR += "FROM [" & Config.ServidorDados & "].[" & Config.BancoDados & "].dbo.[Movimentação] "
-                strR += "GROUP BY [Código Produto], [Nome Produto], [Preço], [Tributo], [Imposto] "
-                strR += "ORDER BY [Código Produto]"
+            If logOn Then
+                logFile("TabelaEstoqueOnLineFiscal", True, strR)
+            End If
 
-                If logOn Then
-                    logFile("TabelaEstoqueOnLineFiscal", True, strR)
-                End If
+            Dim cmdR As New SqlCommand(strR, cnnR)
 
-                Dim cmdR As New SqlCommand(strR, cnnR)
+            cnnR.Open()
 
-                cnnR.Open()
-
-                daR = cmdR.ExecuteReader
-                cnnR.Close()
-
-            Catch ex As Exception
-                Throw
-            End Try
+            daR = cmdR.ExecuteReader
+            cnnR.Close()
 
             'reforço na chamada para pegar todos os itens não exibidos nos cardápios, caso exista item que foi
             'desabilitado, nao aparecerá caso vendido exceto nos cupons abertos
