@@ -94,57 +94,57 @@ Partial Module FuncoesDados
                 Cmd_Select.CommandTimeout = 0
 
                 Try
-                Conn_String_Select.Open()
-                dr = Cmd_Select.ExecuteReader()
+                    Conn_String_Select.Open()
+                    dr = Cmd_Select.ExecuteReader()
 
-                'Le o select.
-                If Not dr.Read() Then
-                    If IgualCampoBD = True Then
+                    'Le o select.
+                    If Not dr.Read() Then
+                        If IgualCampoBD = True Then
+                            result = True
+                        End If
+                    Else
+
+                        ' The columns are looked up by name on the reader's current row, with the same
+                        ' NULL and missing-column rules as the web branch above.
+                        If Campo1 <> "" AndAlso (Not IsDBNull(dr.Item(Campo1))) Then UsarCLS.Retorno1 = CStr(dr.Item(Campo1))
+                        If Campo2 <> "" AndAlso (Not IsDBNull(dr.Item(Campo2))) Then UsarCLS.Retorno2 = CStr(dr.Item(Campo2))
+                        If Campo3 <> "" AndAlso (Not IsDBNull(dr.Item(Campo3))) Then UsarCLS.Retorno3 = CStr(dr.Item(Campo3))
+                        If Campo4 <> "" AndAlso (Not IsDBNull(dr.Item(Campo4))) Then UsarCLS.Retorno4 = CStr(dr.Item(Campo4))
+                        If Campo5 <> "" AndAlso (Not IsDBNull(dr.Item(Campo5))) Then UsarCLS.Retorno5 = CStr(dr.Item(Campo5))
+                        If Campo6 <> "" AndAlso (Not IsDBNull(dr.Item(Campo6))) Then UsarCLS.Retorno6 = CStr(dr.Item(Campo6))
+                        If Campo7 <> "" AndAlso (Not IsDBNull(dr.Item(Campo7))) Then UsarCLS.Retorno7 = CStr(dr.Item(Campo7))
+                        If Campo8 <> "" AndAlso (Not IsDBNull(dr.Item(Campo8))) Then UsarCLS.Retorno8 = CStr(dr.Item(Campo8))
+                        If Campo9 <> "" AndAlso (Not IsDBNull(dr.Item(Campo9))) Then UsarCLS.Retorno9 = CStr(dr.Item(Campo9))
+                        If Campo10 <> "" AndAlso (Not IsDBNull(dr.Item(Campo10))) Then UsarCLS.Retorno10 = CStr(dr.Item(Campo10))
+                        If Campo11 <> "" AndAlso (Not IsDBNull(dr.Item(Campo11))) Then UsarCLS.Retorno11 = CStr(dr.Item(Campo11))
+                        If Campo12 <> "" AndAlso (Not IsDBNull(dr.Item(Campo12))) Then UsarCLS.Retorno12 = CStr(dr.Item(Campo12))
+                        If Campo13 <> "" AndAlso (Not IsDBNull(dr.Item(Campo13))) Then UsarCLS.Retorno13 = CStr(dr.Item(Campo13))
+                        If Campo14 <> "" AndAlso (Not IsDBNull(dr.Item(Campo14))) Then UsarCLS.Retorno14 = CStr(dr.Item(Campo14))
+                        If Campo15 <> "" AndAlso (Not IsDBNull(dr.Item(Campo15))) Then UsarCLS.Retorno15 = CStr(dr.Item(Campo15))
+                        If Campo16 <> "" AndAlso (Not IsDBNull(dr.Item(Campo16))) Then UsarCLS.Retorno16 = CStr(dr.Item(Campo16))
+                        If Campo17 <> "" AndAlso (Not IsDBNull(dr.Item(Campo17))) Then UsarCLS.Retorno17 = CStr(dr.Item(Campo17))
+                        If Campo18 <> "" AndAlso (Not IsDBNull(dr.Item(Campo18))) Then UsarCLS.Retorno18 = CStr(dr.Item(Campo18))
+                        If Campo19 <> "" AndAlso (Not IsDBNull(dr.Item(Campo19))) Then UsarCLS.Retorno19 = CStr(dr.Item(Campo19))
+                        If Campo20 <> "" AndAlso (Not IsDBNull(dr.Item(Campo20))) Then UsarCLS.Retorno20 = CStr(dr.Item(Campo20))
+                        If Campo21 <> "" AndAlso (Not IsDBNull(dr.Item(Campo21))) Then UsarCLS.Retorno21 = CStr(dr.Item(Campo21))
+                        If Campo22 <> "" AndAlso (Not IsDBNull(dr.Item(Campo22))) Then UsarCLS.Retorno22 = CStr(dr.Item(Campo22))
+                        If Campo23 <> "" AndAlso (Not IsDBNull(dr.Item(Campo23))) Then UsarCLS.Retorno23 = CStr(dr.Item(Campo23))
+                        If Campo24 <> "" AndAlso (Not IsDBNull(dr.Item(Campo24))) Then UsarCLS.Retorno24 = CStr(dr.Item(Campo24))
+                        If Campo25 <> "" AndAlso (Not IsDBNull(dr.Item(Campo25))) Then UsarCLS.Retorno25 = CStr(dr.Item(Campo25))
+                        If Campo26 <> "" AndAlso (Not IsDBNull(dr.Item(Campo26))) Then UsarCLS.Retorno26 = CStr(dr.Item(Campo26))
+                        If Campo27 <> "" AndAlso (Not IsDBNull(dr.Item(Campo27))) Then UsarCLS.Retorno27 = CStr(dr.Item(Campo27))
+                        If Campo28 <> "" AndAlso (Not IsDBNull(dr.Item(Campo28))) Then UsarCLS.Retorno28 = CStr(dr.Item(Campo28))
+                        If Campo29 <> "" AndAlso (Not IsDBNull(dr.Item(Campo29))) Then UsarCLS.Retorno29 = CStr(dr.Item(Campo29))
+                        If Campo30 <> "" AndAlso (Not IsDBNull(dr.Item(Campo30))) Then UsarCLS.Retorno30 = CStr(dr.Item(Campo30))
+
                         result = True
                     End If
-                Else
-
-                    ' The columns are looked up by name on the reader's current row, with the same
-                    ' NULL and missing-column rules as the web branch above.
-                    If Campo1 <> "" AndAlso (Not IsDBNull(dr.Item(Campo1))) Then UsarCLS.Retorno1 = CStr(dr.Item(Campo1))
-                    If Campo2 <> "" AndAlso (Not IsDBNull(dr.Item(Campo2))) Then UsarCLS.Retorno2 = CStr(dr.Item(Campo2))
-                    If Campo3 <> "" AndAlso (Not IsDBNull(dr.Item(Campo3))) Then UsarCLS.Retorno3 = CStr(dr.Item(Campo3))
-                    If Campo4 <> "" AndAlso (Not IsDBNull(dr.Item(Campo4))) Then UsarCLS.Retorno4 = CStr(dr.Item(Campo4))
-                    If Campo5 <> "" AndAlso (Not IsDBNull(dr.Item(Campo5))) Then UsarCLS.Retorno5 = CStr(dr.Item(Campo5))
-                    If Campo6 <> "" AndAlso (Not IsDBNull(dr.Item(Campo6))) Then UsarCLS.Retorno6 = CStr(dr.Item(Campo6))
-                    If Campo7 <> "" AndAlso (Not IsDBNull(dr.Item(Campo7))) Then UsarCLS.Retorno7 = CStr(dr.Item(Campo7))
-                    If Campo8 <> "" AndAlso (Not IsDBNull(dr.Item(Campo8))) Then UsarCLS.Retorno8 = CStr(dr.Item(Campo8))
-                    If Campo9 <> "" AndAlso (Not IsDBNull(dr.Item(Campo9))) Then UsarCLS.Retorno9 = CStr(dr.Item(Campo9))
-                    If Campo10 <> "" AndAlso (Not IsDBNull(dr.Item(Campo10))) Then UsarCLS.Retorno10 = CStr(dr.Item(Campo10))
-                    If Campo11 <> "" AndAlso (Not IsDBNull(dr.Item(Campo11))) Then UsarCLS.Retorno11 = CStr(dr.Item(Campo11))
-                    If Campo12 <> "" AndAlso (Not IsDBNull(dr.Item(Campo12))) Then UsarCLS.Retorno12 = CStr(dr.Item(Campo12))
-                    If Campo13 <> "" AndAlso (Not IsDBNull(dr.Item(Campo13))) Then UsarCLS.Retorno13 = CStr(dr.Item(Campo13))
-                    If Campo14 <> "" AndAlso (Not IsDBNull(dr.Item(Campo14))) Then UsarCLS.Retorno14 = CStr(dr.Item(Campo14))
-                    If Campo15 <> "" AndAlso (Not IsDBNull(dr.Item(Campo15))) Then UsarCLS.Retorno15 = CStr(dr.Item(Campo15))
-                    If Campo16 <> "" AndAlso (Not IsDBNull(dr.Item(Campo16))) Then UsarCLS.Retorno16 = CStr(dr.Item(Campo16))
-                    If Campo17 <> "" AndAlso (Not IsDBNull(dr.Item(Campo17))) Then UsarCLS.Retorno17 = CStr(dr.Item(Campo17))
-                    If Campo18 <> "" AndAlso (Not IsDBNull(dr.Item(Campo18))) Then UsarCLS.Retorno18 = CStr(dr.Item(Campo18))
-                    If Campo19 <> "" AndAlso (Not IsDBNull(dr.Item(Campo19))) Then UsarCLS.Retorno19 = CStr(dr.Item(Campo19))
-                    If Campo20 <> "" AndAlso (Not IsDBNull(dr.Item(Campo20))) Then UsarCLS.Retorno20 = CStr(dr.Item(Campo20))
-                    If Campo21 <> "" AndAlso (Not IsDBNull(dr.Item(Campo21))) Then UsarCLS.Retorno21 = CStr(dr.Item(Campo21))
-                    If Campo22 <> "" AndAlso (Not IsDBNull(dr.Item(Campo22))) Then UsarCLS.Retorno22 = CStr(dr.Item(Campo22))
-                    If Campo23 <> "" AndAlso (Not IsDBNull(dr.Item(Campo23))) Then UsarCLS.Retorno23 = CStr(dr.Item(Campo23))
-                    If Campo24 <> "" AndAlso (Not IsDBNull(dr.Item(Campo24))) Then UsarCLS.Retorno24 = CStr(dr.Item(Campo24))
-                    If Campo25 <> "" AndAlso (Not IsDBNull(dr.Item(Campo25))) Then UsarCLS.Retorno25 = CStr(dr.Item(Campo25))
-                    If Campo26 <> "" AndAlso (Not IsDBNull(dr.Item(Campo26))) Then UsarCLS.Retorno26 = CStr(dr.Item(Campo26))
-                    If Campo27 <> "" AndAlso (Not IsDBNull(dr.Item(Campo27))) Then UsarCLS.Retorno27 = CStr(dr.Item(Campo27))
-                    If Campo28 <> "" AndAlso (Not IsDBNull(dr.Item(Campo28))) Then UsarCLS.Retorno28 = CStr(dr.Item(Campo28))
-                    If Campo29 <> "" AndAlso (Not IsDBNull(dr.Item(Campo29))) Then UsarCLS.Retorno29 = CStr(dr.Item(Campo29))
-                    If Campo30 <> "" AndAlso (Not IsDBNull(dr.Item(Campo30))) Then UsarCLS.Retorno30 = CStr(dr.Item(Campo30))
-
-                    result = True
-                End If
 
                 Finally
-                ' The reader is closed before the connection because it reads through that
-                ' connection.
-                If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
-                If Conn_String_Select.State = ConnectionState.Open Then Conn_String_Select.Close()
+                    ' The reader is closed before the connection because it reads through that
+                    ' connection.
+                    If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+                    If Conn_String_Select.State = ConnectionState.Open Then Conn_String_Select.Close()
                 End Try
 
             End If
