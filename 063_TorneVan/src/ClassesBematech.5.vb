@@ -252,11 +252,9 @@ SaiImprime:
                 For i As Integer = 1 To CDbl2(ComCLS.ReadConfig("ECF", "Tentativas", "3", "C:\ms\sellerionet\sellerionet.ini"))
                     iRet = 0
                     If Configuracoes.Config.MODO_SISTEMA <> Configuracoes.ModoSistema.CXCONF Then
-                        iRet = ECF.Bematech.BemaFI32.Bematech_FI_VendeItemDepartamento(CodigoProdutoECF, Left$(DescricaoECF, 29),
-                                                                       AliquotaECF, FormatNumber(PrecoECF, CInt(DecimaisECF), , , TriState.False),
-                                                                       FormatNumber(QuantidadeECF, CInt(DecimaisECF)),
-                                                                       "0",
-                                                                       valdesc, "01", FuncoesGeraisECF.PrimeiroDigitoUP(UnidadeECF))
+                        iRet = ECF.Bematech.BemaFI32.Bematech_FI_VendeItemDepartamento(CodigoProdutoECF, desc1,
+                                                                       AliquotaECF, preco, qtd,
+                                                                       "0", valdesc, "01", unid)
                     End If
                     If iRet = 1 Then Exit For
                 Next
