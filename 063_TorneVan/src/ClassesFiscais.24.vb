@@ -1073,9 +1073,7 @@ Partial Public Class ClassesFiscais
                 ' Remote rows are merged into the local table, then a distinct pass drops
                 ' rows found in both databases, as in R02.
                 dsR04.Tables(0).Merge(dsR04a.Tables(0))
-                Dim dtR04 As Data.DataTable = dsR04.Tables(0).DefaultView.ToTable(True)
-                dsR04.Tables(0).Clear()
-                dsR04.Tables(0).Merge(dtR04)
+                RemoveLinhasRepetidas(dsR04.Tables(0))
             End If
 
             For i = 0 To dsR04.Tables(0).Rows.Count - 1
@@ -1263,9 +1261,7 @@ Partial Public Class ClassesFiscais
                 ' As in R04, remote rows are appended to the local ones, then a distinct
                 ' pass drops repeats.
                 dsR05.Tables(0).Merge(dsR05a.Tables(0))
-                Dim dtR05 As Data.DataTable = dsR05.Tables(0).DefaultView.ToTable(True)
-                dsR05.Tables(0).Clear()
-                dsR05.Tables(0).Merge(dtR05)
+                RemoveLinhasRepetidas(dsR05.Tables(0))
             End If
 
             For i = 0 To dsR05.Tables(0).Rows.Count - 1
@@ -1401,9 +1397,7 @@ Partial Public Class ClassesFiscais
             If flVendaBD Then
                 dsR06a = ComCLS.RetornaDataSet(rConn, sSQL, False, True)
                 dsR06.Tables(0).Merge(dsR06a.Tables(0))
-                Dim dtR06 As Data.DataTable = dsR06.Tables(0).DefaultView.ToTable(True)
-                dsR06.Tables(0).Clear()
-                dsR06.Tables(0).Merge(dtR06)
+                RemoveLinhasRepetidas(dsR06.Tables(0))
             End If
 
             ' Rows whose Simbolo Referente is "NC" (any case) produce no R06 line but still
@@ -1525,9 +1519,7 @@ Partial Public Class ClassesFiscais
             If flVendaBD Then
                 dsR07a = ComCLS.RetornaDataSet(rConn, sSQL, False, True)
                 dsR07.Tables(0).Merge(dsR07a.Tables(0))
-                Dim dtR07 As Data.DataTable = dsR07.Tables(0).DefaultView.ToTable(True)
-                dsR07.Tables(0).Clear()
-                dsR07.Tables(0).Merge(dtR07)
+                RemoveLinhasRepetidas(dsR07.Tables(0))
             End If
 
             ' Each row produces up to eight R07 lines, one per nonzero payment column, always
@@ -1834,6 +1826,16 @@ Partial Public Class ClassesFiscais
         End Try
 
     End Function
+
+    ''' <summary>
+    ''' Keeps each distinct row of tabela once, in the order first met: a row read from both the
+    ''' local and the remote database is counted once.
+    ''' </summary>
+    Private Shared Sub RemoveLinhasRepetidas(ByVal tabela As Data.DataTable)
+        Dim distintas As Data.DataTable = tabela.DefaultView.ToTable(True)
+        tabela.Clear()
+        tabela.Merge(distintas)
+    End Sub
 
 #End Region
 
