@@ -404,7 +404,7 @@ Sair:
             Corpo = Corpo & "O arquivo anexo está zipado, por favor descompacte o seu conteúdo em uma pasta para poder enviar os arquivos para o site.<BR>"
 
             ''Envia o arquivo para o contador
-            If ComCLSInternet.EnviarEmail(EmailContador, EmailCliente, "smtp.mailer.example", "Arquivo Cotepe Zipado", Arquivo, Corpo, "envio@mailer.example", "SMTP_PASSWORD", 25, False, True, "", False) = True Then
+            If ComCLSInternet.EnviarEmail(EmailContador, EmailCliente, ClassesSelleRioNet.Configuracoes.Config.LeDadoArquivoIni("ECF", "Servidor SMTP", "smtp.mailer.example", "C:\Ms\Sellerionet\Sellerionet.ini"), "Arquivo Cotepe Zipado", Arquivo, Corpo, ClassesSelleRioNet.Configuracoes.Config.LeDadoArquivoIni("ECF", "Usuario SMTP", "envio@mailer.example", "C:\Ms\Sellerionet\Sellerionet.ini"), ClassesSelleRioNet.Configuracoes.Config.LeDadoArquivoIni("ECF", "Senha SMTP", "SMTP_PASSWORD", "C:\Ms\Sellerionet\Sellerionet.ini"), 25, False, True, "", False) = True Then
                 ComCLS.MontaMsgBox("E-mail enviado com sucesso !", 1, "Envio de e-mail")
             Else
                 ComCLS.MontaMsgBox("Problemas ao enviar e-mail !", 3, "Envio de e-mail")

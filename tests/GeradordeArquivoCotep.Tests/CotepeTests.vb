@@ -50,6 +50,87 @@ Public Class CotepeTests
         Assert.Equal("01/12/2026", CStr(lista.Rows(0)("Data")))
         tela.Close()
     End Sub
+    ' The files of the period, marked and sent by e-mail, leave from the account that [ECF] Servidor
+    ' SMTP, Usuario SMTP and Senha SMTP of Sellerionet.ini give (here an SMTP server on this machine's
+    ' port 25, the port the screen sends to, that keeps what it is sent)
+    <Fact>
+    Public Sub EmailPelaContaDasConfiguracoes()
+        Config.Config_Perifericos_Modelo_ECF = "BEMATECH MP2000"
+        If Directory.Exists("C:/Bematech") Then Directory.Delete("C:/Bematech", True)
+        Const Ini As String = "C:/Ms/SelleRioNet/Sellerionet.ini"
+        File.WriteAllLines(Ini, {"[ECF]", "Servidor SMTP=127.0.0.1", "Usuario SMTP=cotepe@loja.example", "Senha SMTP=x"})
+        Dim ouvinte As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 25)
+        ouvinte.Start()
+        Dim recebido As New Text.StringBuilder
+        Dim servidor As New Threading.Thread(Sub()
+                                                 Try
+                                                     Using c = ouvinte.AcceptTcpClient()
+                                                         c.ReceiveTimeout = 10000
+                                                         Using st = c.GetStream(), r As New StreamReader(st), w As New StreamWriter(st) With {.AutoFlush = True, .NewLine = vbCrLf}
+                                                             w.WriteLine("220 localhost")
+                                                             Dim dados = False
+                                                             Do
+                                                                 Dim linha = r.ReadLine()
+                                                                 If linha Is Nothing Then Exit Do
+                                                                 SyncLock recebido
+                                                                     recebido.AppendLine(linha)
+                                                                 End SyncLock
+                                                                 If dados Then
+                                                                     If linha = "." Then dados = False : w.WriteLine("250 ok")
+                                                                 ElseIf linha.StartsWith("DATA") Then
+                                                                     dados = True : w.WriteLine("354 go")
+                                                                 ElseIf linha.StartsWith("QUIT") Then
+                                                                     w.WriteLine("221 bye") : Exit Do
+                                                                 Else
+                                                                     w.WriteLine("250 ok")
+                                                                 End If
+                                                             Loop
+                                                         End Using
+                                                     End Using
+                                                 Catch
+                                                     ' a timeout or the listener stopped: the send fails
+                                                 End Try
+                                             End Sub) With {.IsBackground = True}
+        servidor.Start()
+        Dim tela As New Gerador_de_Arquivo_Cotep.FRM_Bematech
+        Dim tipo = GetType(Gerador_de_Arquivo_Cotep.FRM_Bematech)
+        Dim campo = Function(nome As String) tipo.GetField("_" & nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tela)
+        ' the operator confirms the two addresses (the runtime's InputBox), answers Yes to each
+        ' question and OK to each message
+        Dim mensagens As New List(Of String)
+        Dim enderecos As New Queue(Of String)({"loja@loja.example", "contador@contabil.example"})
+        Dim relogio As New Timer With {.Interval = 100}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
+                                         If f.GetType().Name = "MessageBoxForm" Then
+                                             mensagens.Add(String.Join("|", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                                             f.DialogResult = If(mensagens.Last().Contains("?"), DialogResult.Yes, DialogResult.OK)
+                                         ElseIf f.GetType() Is GetType(Form) AndAlso enderecos.Count > 0 Then
+                                             f.Controls.OfType(Of TextBox)().Single().Text = enderecos.Dequeue()
+                                             f.Controls.OfType(Of Button)().Single(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
+                                         End If
+                                     Next
+                                 End Sub
+        Try
+            tela.Show()
+            CType(campo("txtDataInicio"), DevExpress.XtraEditors.DateEdit).DateTime = New Date(2026, 12, 1)
+            CType(campo("txtDataFim"), DevExpress.XtraEditors.DateEdit).DateTime = New Date(2026, 12, 1)
+            relogio.Start()
+            Assert.True(CBool(tipo.GetMethod("CotepArquivoBematech", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, Nothing)), String.Join(" / ", mensagens))
+            tipo.GetMethod("MenuMarcar_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, {Nothing, EventArgs.Empty})
+            tipo.GetMethod("pbMenuEnviaEmail_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, {Nothing, EventArgs.Empty})
+            servidor.Join(15000)
+            Assert.Contains(mensagens, Function(m) m.Contains("E-mail enviado com sucesso"))
+            Assert.Contains("MAIL FROM:<cotepe@loja.example>", recebido.ToString())
+            Assert.Contains("RCPT TO:<contador@contabil.example>", recebido.ToString())
+        Finally
+            relogio.Dispose()
+            ouvinte.Stop()
+            tela.Close()
+            File.Delete(Ini)
+        End Try
+    End Sub
+
     ' the start's licence check (AtribuiLicenca) refuses a record whose disk key is not this machine's
     <Fact>
     Public Sub LicencaDeOutraMaquinaRecusada()
