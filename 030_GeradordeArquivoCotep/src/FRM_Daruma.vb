@@ -326,7 +326,7 @@ Public Class FRM_Daruma
             Mensagem += "Inscricao: " & Config.ConfigIE & "<BR>"
             Mensagem += Space(1) & "<BR>"
             Mensagem += "O arquivo anexo está zipado, por favor descompacte o seu conteúdo em uma pasta para poder enviar os arquivos para o site.<BR>"
-            If ComCLSInternet.EnviarEmail(Email_Contador, Email_Cliente, "smtp.mailhost.example", "Arquivo Cotepe Zipado", Arquivo, Mensagem, "envio@mailhost.example", "YOUR_SMTP_PASSWORD", 25, False, True, "", False) Then
+            If ComCLSInternet.EnviarEmail(Email_Contador, Email_Cliente, Config.LeDadoArquivoIni("ECF", "Servidor SMTP", "smtp.mailhost.example", "C:\Ms\Sellerionet\Sellerionet.ini"), "Arquivo Cotepe Zipado", Arquivo, Mensagem, Config.LeDadoArquivoIni("ECF", "Usuario SMTP", "envio@mailhost.example", "C:\Ms\Sellerionet\Sellerionet.ini"), Config.LeDadoArquivoIni("ECF", "Senha SMTP", "YOUR_SMTP_PASSWORD", "C:\Ms\Sellerionet\Sellerionet.ini"), 25, False, True, "", False) Then
                 ComCLS.MontaMsgBox("E-mail enviado com sucesso !", 1, "Envio de e-mail")
             Else
                 ComCLS.MontaMsgBox("Problemas ao enviar e-mail !", 3, "Envio de e-mail")
