@@ -474,8 +474,8 @@ Public Class FRM_Epson
 
             ' The result is reported to the user, but the function returns True once a send was
             ' attempted, whatever the outcome.
-            If ComCLSInternet.EnviarEmail(EmailContador, EmailCLIENTE, "smtp.mailserver.example", "Arquivo Cotepe Zipado", Arquivo, Texto, _
-                "envio@mailserver.example", "<SMTP_PASSWORD>", 25, False, True, "", False) = True Then
+            If ComCLSInternet.EnviarEmail(EmailContador, EmailCLIENTE, Config.LeDadoArquivoIni("ECF", "Servidor SMTP", "smtp.mailserver.example", "C:\Ms\Sellerionet\Sellerionet.ini"), "Arquivo Cotepe Zipado", Arquivo, Texto, _
+                Config.LeDadoArquivoIni("ECF", "Usuario SMTP", "envio@mailserver.example", "C:\Ms\Sellerionet\Sellerionet.ini"), Config.LeDadoArquivoIni("ECF", "Senha SMTP", "<SMTP_PASSWORD>", "C:\Ms\Sellerionet\Sellerionet.ini"), 25, False, True, "", False) = True Then
                 ComCLS.MontaMsgBox("E-mail enviado com sucesso !", 1, "Envio de e-mail")
             Else
                 ComCLS.MontaMsgBox("Problemas ao enviar e-mail !", 3, "Envio de e-mail")
