@@ -78,4 +78,24 @@ Public Class ConfigTests
         End Try
     End Sub
 
+    ' The master user a store gets (code 9999) takes the operation password [Geral] Senha Usuario
+    ' Master of misterchefnet.ini gives, stored encrypted
+    <Fact>
+    Public Sub UsuarioMasterComSenhaDoIni()
+        Ambiente.Prepara()
+        Const Ini As String = "C:/Ms/MisterChefNet/Misterchefnet.ini"
+        Dim antes As String = File.ReadAllText(Ini)
+        Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9999 AND [Loja] = 1")
+        Try
+            Dim cls As New ClasseFuncoesGerais
+            cls.WriteFileINI("Geral", "Senha Usuario Master", "5678", "C:\Ms\MisterChefNet\Misterchefnet.ini")
+            Assert.True(cls.UsuarioMasterInsert("1"))
+            Dim senha As String = CStr(Ambiente.Consulta("SELECT [Senha] FROM [Funcionários] WHERE [Código Funcionário] = 9999 AND [Loja] = 1").Rows(0)(0))
+            Assert.Equal("5678", New ClasseSegurancaInterna().CriptografaMisterChef(senha, False))
+        Finally
+            File.WriteAllText(Ini, antes)
+            Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9999 AND [Loja] = 1")
+        End Try
+    End Sub
+
 End Class

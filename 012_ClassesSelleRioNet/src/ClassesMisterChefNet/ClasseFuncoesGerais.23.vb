@@ -130,7 +130,7 @@ Partial Public Class ClasseFuncoesGerais
             Exec_sql_GRV += "," & Converters.Formata_Texto_Dados("") ' 19 E-mail Autorização
             ' The operation password is stored encrypted and quoted by hand here, not passed
             ' through Formata_Texto_Dados.
-            Exec_sql_GRV += ",'" & UsarCPTO.CriptografaMisterChef("1234", True) & "'" ' 20 Senha Operação
+            Exec_sql_GRV += ",'" & UsarCPTO.CriptografaMisterChef(Config.LeDadoArquivoIni("Geral", "Senha Usuario Master", "1234"), True) & "'" ' 20 Senha Operação
             Exec_sql_GRV += "," & Converters.Formata_Numerico_Dados(0) ' 21 Visualização
             Exec_sql_GRV += "," & Converters.Formata_Booelano_Dados(True) ' 22 Gerente
             Exec_sql_GRV += "," & Converters.Formata_Texto_Dados("DIREITA") ' 23 Forma Digitação
