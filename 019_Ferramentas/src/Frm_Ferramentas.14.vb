@@ -229,7 +229,7 @@ Partial Public Class Frm_Ferramentas
         Try
             ' Process.Start returns as soon as setup is launched. The click does not wait for the
             ' installation to finish or check its result.
-            Dim oProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start("C:\Ms\MisterChefNet\sql2ksp3\MSDE\Setup", "SAPWD=SA_PASSWORD_PLACEHOLDER DISABLENETWORKPROTOCOLS=0 SECURITYMODE=SQL")
+            Dim oProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start("C:\Ms\MisterChefNet\sql2ksp3\MSDE\Setup", "SAPWD=" & Config.LeDadoArquivoIni("Ferramentas", "Senha SA", "SA_PASSWORD_PLACEHOLDER", "C:\Ms\MisterChefNet\Misterchefnet.ini") & " DISABLENETWORKPROTOCOLS=0 SECURITYMODE=SQL")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Ferramentas.net")
         End Try
