@@ -38,7 +38,7 @@ Partial Public Class FRM_Cadastro_Cliente_Entrega
                                           "Contador CEP", "Telefone_Comercial", "Email_Alternativo", "Data Nascimento",
                                           "e-mail", "Homem", "Taxa Entrega", "Codigo_Regiao", "CPF", "CGC", "Numero",
                                           "Complemento", "DDD_Celular", "DDD_Comercial", "Tipo_Pessoa", "DDD", "Tipo Moradia", "Tipo Midia", "FidelidadeWeb",
-                                          Nothing, Nothing, Nothing, Nothing, ConexaoDados, ComandoSql, False) Then
+                                          "Cartão de Crédito", "Nº Cartão", "Código Segurança Cartão", "Validade Cartão", ConexaoDados, ComandoSql, False) Then
                 MontaMsgBox("Erro ao carregar os dados do cliente!", 3, Config.paf_nome)
                 Exit Function
             End If
@@ -55,6 +55,10 @@ Partial Public Class FRM_Cadastro_Cliente_Entrega
                 txtDDD.Text = ComCLS.Retorno23
                 txtCNPJ.Text = ComCLS.Retorno17
                 txtCPF.Text = ComCLS.Retorno16
+                txtCartaoCredito.Text = ComCLS.Retorno27
+                txtNumeroCartaoCredito.Text = ComCLS.Retorno28
+                txtCodSegurancaCartao.Text = ComCLS.Retorno29
+                txtValidadeCartaoCredito.Text = ComCLS.Retorno30
                 If CDbl2(ComCLS.Retorno15) > 0 Then
                     cbRegiao.SelectedValue = ComCLS.Retorno15
                 Else

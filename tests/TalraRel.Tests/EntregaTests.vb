@@ -207,6 +207,26 @@ Public Class EntregaTests
         End Try
     End Sub
 
+    ' The customer's card, kept by the delivery card screen, stays on the customer when the
+    ' delivery customer screen saves a change to the address
+    <Fact>
+    Public Sub AlteracaoDoClienteMantemOCartao()
+        Ambiente.Consulta("UPDATE [Clientes] SET [Tipo_Pessoa] = 0, [Cartão de Crédito] = 'VISA', [Nº Cartão] = '4111111111111111', [Código Segurança Cartão] = '123', [Validade Cartão] = '12/30' WHERE [Código Cliente] = 99901")
+        ComCLS.FrmVenda = "Entrega"
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Cliente_Entrega)(
+            Sub() FuncoesDados.TelaClientesEntrega("1133339901", "", False, "99901", False),
+            Sub(f)
+                CType(Tela.Membro(f, "txtEndereco"), Control).Text = "RUA NOVA"
+                Tela.Clica(f, "btnMenuGravar")
+            End Sub)
+        Dim cliente = Ambiente.Consulta("SELECT [Endereço], [Cartão de Crédito], [Nº Cartão], [Código Segurança Cartão], [Validade Cartão] FROM [Clientes] WHERE [Código Cliente] = 99901").Rows(0)
+        Assert.True(CStr(cliente("Endereço")) = "RUA NOVA", String.Join(" / ", mensagens))
+        Assert.Equal("VISA", Convert.ToString(cliente("Cartão de Crédito")))
+        Assert.Equal("4111111111111111", Convert.ToString(cliente("Nº Cartão")))
+        Assert.Equal("123", Convert.ToString(cliente("Código Segurança Cartão")))
+        Assert.Equal("12/30", Convert.ToString(cliente("Validade Cartão")))
+    End Sub
+
     Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
         Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
     End Function
