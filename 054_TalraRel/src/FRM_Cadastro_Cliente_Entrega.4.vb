@@ -51,7 +51,7 @@ Partial Public Class FRM_Cadastro_Cliente_Entrega
                 txtEmailAlternativo.Text = ComCLS.Retorno10
                 txtDDDCelular.Text = ComCLS.Retorno20
                 txtDDDComercial.Text = ComCLS.Retorno21
-                cbTipoPessoa.SelectedIndex = ComCLS.Retorno22
+                If ComCLS.Retorno22 <> "" Then cbTipoPessoa.SelectedIndex = ComCLS.Retorno22
                 txtDDD.Text = ComCLS.Retorno23
                 txtCNPJ.Text = ComCLS.Retorno17
                 txtCPF.Text = ComCLS.Retorno16

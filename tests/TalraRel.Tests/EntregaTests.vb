@@ -227,6 +227,18 @@ Public Class EntregaTests
         Assert.Equal("12/30", Convert.ToString(cliente("Validade Cartão")))
     End Sub
 
+    ' A customer with no person type, as the tools' customer import leaves it, opens on the
+    ' delivery customer screen with its address
+    <Fact>
+    Public Sub ClienteSemTipoDePessoaAbreComOEndereco()
+        ComCLS.FrmVenda = "Entrega"
+        Dim bairro As String = ""
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Cliente_Entrega)(
+            Sub() FuncoesDados.TelaClientesEntrega("1133339901", "", False, "99901", False),
+            Sub(f) bairro = CType(Tela.Membro(f, "txtBairro"), Control).Text)
+        Assert.True(bairro = "TESTE BAIRRO", String.Join(" / ", mensagens))
+    End Sub
+
     Private Shared Function Membro(ByVal o As Object, ByVal nome As String) As Object
         Return o.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
     End Function
