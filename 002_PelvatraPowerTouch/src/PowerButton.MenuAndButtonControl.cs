@@ -201,13 +201,13 @@ namespace Pelvatra.PowerTouch
 			}
 			set
 			{
-				// The previous font is disposed before the new one is stored. A font shared with
-				// another control or object would be disposed under it as well.
+				// The button keeps its own copy of the font passed in, as DownFont does, and disposes
+				// the copy it held before; the caller's font stays with the caller.
 				if (m_fntMenuFont != null && m_fntMenuFont != value)
 				{
 					m_fntMenuFont.Dispose();
 				}
-				m_fntMenuFont = value;
+				m_fntMenuFont = value == null ? null : (System.Drawing.Font)value.Clone();
 			}
 		}
 

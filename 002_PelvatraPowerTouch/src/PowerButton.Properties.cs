@@ -455,13 +455,13 @@ namespace Pelvatra.PowerTouch
 		{
 			set
 			{
-				// The previous font is disposed before the new one is kept, so a Font shared with
-				// another control must not be assigned here.
+				// The button keeps its own copy of the font passed in, as DownFont does, and disposes
+				// the copy it held before; the caller's font stays with the caller.
 				if (m_fntMouseInFont != null && m_fntMouseInFont != value)
 				{
 					m_fntMouseInFont.Dispose();
 				}
-				m_fntMouseInFont = value;
+				m_fntMouseInFont = value == null ? null : (Font)value.Clone();
 				if (m_bMouseIn)
 				{
 					DrawTheButton();
@@ -496,7 +496,7 @@ namespace Pelvatra.PowerTouch
 				{
 					m_fntDisabledFont.Dispose();
 				}
-				m_fntDisabledFont = value;
+				m_fntDisabledFont = value == null ? null : (Font)value.Clone();
 				if (!base.Enabled)
 				{
 					DrawTheButton();

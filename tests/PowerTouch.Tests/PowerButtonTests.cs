@@ -119,6 +119,30 @@ public class PowerButtonTests
         }
     }
 
+    // A screen that gives the menu, mouse-over and disabled looks its own font and later another:
+    // its font still measures text
+    [Fact]
+    public void FonteDoMenuTrocadaContinuaValendoParaATela()
+    {
+        using (var f = new Form())
+        using (var fonte = new Font("Microsoft Sans Serif", 12f))
+        using (var outra = new Font("Microsoft Sans Serif", 10f))
+        using (var tela = new Bitmap(10, 10))
+        using (var g = Graphics.FromImage(tela))
+        {
+            f.Font = fonte;
+            var botao = Mostra(f, new PowerButton { Text = "Pizza" });
+            botao.MenuFont = fonte;
+            botao.MenuFont = outra;
+            botao.MouseInFont = fonte;
+            botao.MouseInFont = outra;
+            botao.DisabledFont = fonte;
+            botao.DisabledFont = outra;
+            Assert.True(g.MeasureString("Pizza", fonte).Width > 0);
+            Assert.True(g.MeasureString("Pizza", botao.MenuFont).Width > 0);
+        }
+    }
+
     // A screen that sets a button's image again to the one it already shows: the button keeps
     // the image and still paints it.
     [Fact]
