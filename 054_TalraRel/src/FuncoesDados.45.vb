@@ -189,8 +189,9 @@ Partial Module FuncoesDados
                     sistemaAbertura = True
                     Exit Function
                 End If
-                ' Either the ENTRADA screen or the named screen allowing the action is enough.
-                If Not UsarCLS.acessoConfirma("ENTRADA", operador, 1, Y, xGravar, xExcluir, xVisualizar, False) And _
+                ' At sign-in the ENTRADA screen or the named screen allowing the action is enough; a
+                ' prompt for an operation needs the named screen's own right.
+                If Not (abertura AndAlso UsarCLS.acessoConfirma("ENTRADA", operador, 1, Y, xGravar, xExcluir, xVisualizar, False)) And _
                     Not UsarCLS.acessoConfirma(tela, operador, 1, Y, xGravar, xExcluir, xVisualizar, False) Then
                     MsgBox("Acesso negado !", 48, UsarCLS.paf_nome)
                     Exit Function

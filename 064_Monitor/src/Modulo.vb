@@ -278,7 +278,9 @@ Module Modulo
                         Return True
                     End If
 
-                    If Not ComCls.acessoConfirma("ENTRADA", operador, 1, sIncluir, sGravar, sExcluir, sVisualizar, False) And _
+                    ' At sign-in the ENTRADA screen or the named screen allowing the action is enough; a
+                    ' prompt for an operation needs the named screen's own right.
+                    If Not (abertura AndAlso ComCls.acessoConfirma("ENTRADA", operador, 1, sIncluir, sGravar, sExcluir, sVisualizar, False)) And _
                        Not ComCls.acessoConfirma(tela, operador, 1, sIncluir, sGravar, sExcluir, sVisualizar, False) Then
                         MsgBox("Acesso negado !", MsgBoxStyle.Exclamation, ClassesSelleRioNet.Configuracoes.Config.paf_nome)
                         Return False

@@ -315,4 +315,20 @@ Public Class MonitorTests
         End Try
     End Sub
 
+    ' An operator who may sign in (ENTRADA) but holds no right on the KDS export is refused there
+    <Fact>
+    Public Sub SenhaSemDireitoNaTelaRecusada()
+        Try
+            Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Loja], [Nome Funcionário], [Senha], [Membro de Perfil]) VALUES (9064, 1, 'TESTE MONITOR CAIXA', '" & (New ClasseSegurancaInterna).CriptografaSelleRio("4321", True) & "', 0)")
+            Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Tela], [Modulo], [Loja], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (9064, 'ENTRADA', 'RETAGUARDA', 1, 1, 1, 1, 1)")
+            Dim acesso = GetType(Global.Monitor.FRM_Monitor).Assembly.GetType("Monitor.Modulo").GetMethod("acesso")
+            Dim aceito As Boolean = True
+            Dim mensagens = Ambiente.FechandoMensagens(Sub() aceito = CBool(acesso.Invoke(Nothing, {"EXPORTAR PRODUTOS KDS", "9064", "4321", False, "", "Visualizar", 0})))
+            Assert.False(aceito)
+            Assert.Contains(mensagens, Function(m) m.Contains("Acesso negado"))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 9064; DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9064")
+        End Try
+    End Sub
+
 End Class

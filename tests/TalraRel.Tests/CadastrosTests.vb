@@ -63,6 +63,23 @@ Public Class CadastrosTests
         Assert.Equal("ADMINISTRADOR", Config.ConfigUsuarioNome)
     End Sub
 
+    ' A password prompt for an operation (deleting the last receipt): an operator who may sign in
+    ' (ENTRADA) but holds no right on that operation is refused
+    <Fact>
+    Public Sub SenhaSemDireitoNaOperacaoRecusada()
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Loja], [Nome Funcionário], [Senha], [Membro de Perfil]) VALUES (9127, 1, 'TESTE I27 CAIXA', '" & ComSEG.CriptografaMisterChef("4321", True) & "', 0)")
+        Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Tela], [Modulo], [Loja], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (9127, 'ENTRADA', 'RETAGUARDA', 1, 1, 1, 1, 1)")
+        Dim aceito As Boolean = True
+        Dim mensagens = Tela.Abre(Of FRM_Senha)(Sub() aceito = FuncoesDados.TelaPassword(False, "DELETAR CUPOM", "Visualizar", True),
+            Sub(t)
+                For Each digitado In {"9127", "4321"}
+                    Tela.Digita(t, digitado)
+                Next
+            End Sub)
+        Assert.False(aceito)
+        Assert.Contains(mensagens, Function(m) m.StartsWith("Acesso negado"))
+    End Sub
+
     ' Cadastros ▸ Bairros: F3 starts a new neighbourhood, F3 again saves it with its store
     ' and operator, and it shows in the list
     <Fact>
