@@ -272,7 +272,8 @@ Namespace ClassesMisterChefNet
 
                 Dim Ace As Management.ManagementClass
                 Ace = New Management.ManagementClass(New System.Management.ManagementPath("Win32_Ace"), Nothing)
-                Ace("AccessMask") = 2032127
+                ' Change (read, write, delete), without changing permissions or ownership.
+                Ace("AccessMask") = 1245631
                 Ace("AceFlags") = AceFlags.ObjectInherit Or AceFlags.ContainerInherit
                 Ace("AceType") = AceType.AccessAllowed
                 Ace("Trustee") = Para
@@ -312,9 +313,10 @@ Namespace ClassesMisterChefNet
                 Dim DirInfo As DirectoryInfo = New DirectoryInfo(Caminho)
                 Dim DirSec As DirectorySecurity = DirInfo.GetAccessControl
 
-                ' Grants Everyone full control on the folder, inherited by subfolders and files,
-                ' before the network share is created.
-                DirSec.AddAccessRule(New FileSystemAccessRule(SID, FileSystemRights.FullControl, InheritanceFlags.ContainerInherit Or InheritanceFlags.ObjectInherit, PropagationFlags.None, AccessControlType.Allow))
+                ' Grants Everyone the right to change the folder's data (read, write, delete), not its
+                ' permissions or owner, inherited by subfolders and files, before the network share is
+                ' created.
+                DirSec.AddAccessRule(New FileSystemAccessRule(SID, FileSystemRights.Modify, InheritanceFlags.ContainerInherit Or InheritanceFlags.ObjectInherit, PropagationFlags.None, AccessControlType.Allow))
 
                 DirInfo.SetAccessControl(DirSec)
 
