@@ -29,7 +29,7 @@ Partial Public Module FuncoesDados
             ' the end switches back to the stored user.
             If senha = True Then
                 '---Carrega a Tela de Password
-                If TelaPassword(False, "CADASTRO DE DADOS DE REDUÇÃO Z", "Visualizar", True) = False Then
+                If TelaPassword(False, "CADASTRO DE UNIDADES", "Visualizar", True) = False Then
                     telaCadastroUnidade = False
                     Exit Function
                 End If

@@ -520,7 +520,7 @@ Partial Module FuncoesDados
             End If
 
             If senha Then
-                If Not TelaPassword(False, "CADASTRO DE DADOS DE REDUÇÃO Z", "Visualizar", True) Then
+                If Not TelaPassword(False, "CADASTRO DE UNIDADES", "Visualizar", True) Then
                     telaCadastroUnidade = False
                     Exit Function
                 End If
