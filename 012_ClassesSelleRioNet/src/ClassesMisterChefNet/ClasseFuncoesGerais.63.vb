@@ -179,7 +179,7 @@ Partial Public Class ClasseFuncoesGerais
                             mapeamentoCampos = prepararMapeamentoCampos(dtDadosTabela, conexaoSQL, nomeTabela)
 
                             If nomeTabela = "Clientes" Then
-                                AtualizaClientes(dtDadosTabela, conexaoSQL, nomeTabela)
+                                AtualizaClientes(dtDadosTabela, conexaoSQL, nomeTabela, transacao)
                             End If
 
                             If String.Equals("Clientes Local", nomeTabela, StringComparison.CurrentCultureIgnoreCase) Then
@@ -188,8 +188,11 @@ Partial Public Class ClasseFuncoesGerais
 
 
                             If String.Equals("pedido", nomeTabela, StringComparison.CurrentCultureIgnoreCase) Then
-                                AtualizaPedidoVenda(dtDadosTabela, conexaoSQL)
-                                AtualizaPedidoVenda(dtDadosTabela, ConexaoDados)
+                                ' The rows of conexaoSQL are deleted inside transacao, so a failed bulk copy
+                                ' restores them. A delete of the same database on its own connection would
+                                ' wait on those rows until the commit.
+                                AtualizaPedidoVenda(dtDadosTabela, conexaoSQL, transacao)
+                                If ConexaoDados <> conexaoSQL Then AtualizaPedidoVenda(dtDadosTabela, ConexaoDados)
                             End If
 
                             If Not mapeamentoCampos Is Nothing Then
@@ -316,7 +319,7 @@ Partial Public Class ClasseFuncoesGerais
 
     End Function
 
-    Private Sub AtualizaClientes(dadosTabela As DataTable, ConexaoSQL As String, nomeTabela As String)
+    Private Sub AtualizaClientes(dadosTabela As DataTable, ConexaoSQL As String, nomeTabela As String, Optional transacao As SqlClient.SqlTransaction = Nothing)
         Dim strComandoSql As String = ""
         For Each rowDadosTabela As DataRow In dadosTabela.Rows
             If Not IsDBNull(rowDadosTabela.Item("Código Cliente")) And Not IsDBNull(rowDadosTabela.Item("LOJA")) Then
@@ -324,7 +327,7 @@ Partial Public Class ClasseFuncoesGerais
             End If
         Next
         If Not strComandoSql = "" Then
-            InserirAtualizaRegistro(ConexaoSQL, strComandoSql)
+            If transacao Is Nothing Then InserirAtualizaRegistro(ConexaoSQL, strComandoSql) Else Call New SqlClient.SqlCommand(strComandoSql, transacao.Connection, transacao).ExecuteNonQuery()
         End If
     End Sub
 
@@ -343,7 +346,7 @@ Partial Public Class ClasseFuncoesGerais
         End Using
     End Function
 
-    Private Sub AtualizaPedidoVenda(dadosTabela As DataTable, ConexaoSQL As String)
+    Private Sub AtualizaPedidoVenda(dadosTabela As DataTable, ConexaoSQL As String, Optional transacao As SqlClient.SqlTransaction = Nothing)
         Dim strComandoSql As String = ""
         Dim strComandoSqlItem As String = ""
 
@@ -355,11 +358,11 @@ Partial Public Class ClasseFuncoesGerais
         Next
 
         If Not strComandoSqlItem = "" Then
-            InserirAtualizaRegistro(ConexaoSQL, strComandoSqlItem)
+            If transacao Is Nothing Then InserirAtualizaRegistro(ConexaoSQL, strComandoSqlItem) Else Call New SqlClient.SqlCommand(strComandoSqlItem, transacao.Connection, transacao).ExecuteNonQuery()
         End If
 
         If Not strComandoSql = "" Then
-            InserirAtualizaRegistro(ConexaoSQL, strComandoSql)
+            If transacao Is Nothing Then InserirAtualizaRegistro(ConexaoSQL, strComandoSql) Else Call New SqlClient.SqlCommand(strComandoSql, transacao.Connection, transacao).ExecuteNonQuery()
         End If
     End Sub
 

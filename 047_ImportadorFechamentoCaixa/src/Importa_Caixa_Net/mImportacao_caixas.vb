@@ -1059,12 +1059,11 @@ paraCaixa:
 
                             mapeamentoNomeCampos = prepararMapeamentoCampos(dadosTabela, conexaoSQL, item)
                             ' The comparison is case-sensitive, so only an Access table named
-                            ' exactly Clientes goes through AtualizaClientes. Its deletes run on
-                            ' their own connection outside transacao, so they stay in place even
-                            ' when the bulk copy below rolls back.
+                            ' exactly Clientes goes through AtualizaClientes. Its deletes run inside
+                            ' transacao, so a rollback of the bulk copy below restores them.
                             If (item = "Clientes") Then
                                 'Trecho de codigo para tratar duplicidade de cliente no banco de dado
-                                AtualizaClientes(dadosTabela, conexaoSQL, item)
+                                AtualizaClientes(dadosTabela, transacao, item)
                             End If
 
                             If mapeamentoNomeCampos IsNot Nothing Then
@@ -1395,20 +1394,17 @@ paraCaixa:
     ''' incoming row, so the copy inserts rather than duplicates. Rows with a null code or store
     ''' delete nothing. Errors are logged and not rethrown, so the copy goes ahead.
     ''' </summary>
-    Private Sub AtualizaClientes(dadosTabela As DataTable, conexaoSQL As String, nomeTabela As String)
+    Private Sub AtualizaClientes(dadosTabela As DataTable, transacao As SqlClient.SqlTransaction, nomeTabela As String)
         Try
-            Using conexao As New SqlClient.SqlConnection(conexaoSQL)
-                conexao.Open()
-                For Each r As DataRow In dadosTabela.Rows
-                    If (Not IsDBNull(r.Item("Código Cliente")) And Not IsDBNull(r.Item("LOJA"))) Then
-                        Using comando As New SqlClient.SqlCommand("DELETE CLIENTES WHERE [CÓDIGO CLIENTE] = @codigoCliente AND LOJA = @loja", conexao)
-                            comando.Parameters.AddWithValue("@codigoCliente", r.Item("Código Cliente"))
-                            comando.Parameters.AddWithValue("@loja", r.Item("LOJA"))
-                            comando.ExecuteNonQuery()
-                        End Using
-                    End If
-                Next
-            End Using
+            For Each r As DataRow In dadosTabela.Rows
+                If (Not IsDBNull(r.Item("Código Cliente")) And Not IsDBNull(r.Item("LOJA"))) Then
+                    Using comando As New SqlClient.SqlCommand("DELETE CLIENTES WHERE [CÓDIGO CLIENTE] = @codigoCliente AND LOJA = @loja", transacao.Connection, transacao)
+                        comando.Parameters.AddWithValue("@codigoCliente", r.Item("Código Cliente"))
+                        comando.Parameters.AddWithValue("@loja", r.Item("LOJA"))
+                        comando.ExecuteNonQuery()
+                    End Using
+                End If
+            Next
         Catch ex As Exception
             ComCls.cErro.GravaLogErro(ex, , "AtualizaClientes")
         End Try
