@@ -103,4 +103,37 @@ Public Class ContaTests
         Assert.Equal(80D, devido)
     End Sub
 
+    <Fact>
+    Public Sub ServicoDoCartaoAbaixoDoMinimoCobradoSobreOMinimo()
+        Ambiente.Prepara()
+        ' card 9431 (a man, minimum 50) has consumed 20.00, all of it within the minimum and with service
+        Ambiente.Consulta("DELETE FROM [Cartoes Gerados] WHERE [Cartão] = 9431; DELETE FROM [Movimentação] WHERE [Mesa] = 9431; DELETE FROM [Contas Fechadas] WHERE [Mesa] = 9431; " &
+                          "INSERT INTO [Cartoes Gerados] ([Cartão], [Homem], [Valor Consumação Homem], [Valor Consumação Mulher], [consumação], [Valor Consumação]) VALUES (9431, 1, 50, 30, 1, 0); " &
+                          "INSERT INTO [Movimentação] ([MESA], [Mesa Original], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Contador Inteiros], [Situação], [Loja Cliente], [Cobrar Serviço], [Cobrar Consumação]) " &
+                          "VALUES (9431, '9431', 600, 'AGUA', 1, 20, 1, 'MESA ABERTA', 1, 1, 1)")
+        Dim cls As New ClasseFuncoesGerais With {.FrmVenda = "Cartão"}
+        Dim taxa = Config.Config_Vendas_Valor_Servico
+        Dim cobrar = Config.Config_Cartao_Cobrar_Consumacao, individual = Config.Config_Cartao_Consumacao_Individual_Por_Cartao
+        Dim naoAbaixo = Config.Config_Cartao_Nao_Cobrar_Servico_Abaixo_Da_Consumacao, sobreMinimo = Config.Config_Cartao_Cobrar_Servico_Sobre_Consumacao_Minima
+        ' one shared minimum, with the service taken on the minimum when the card stays below it
+        Config.Config_Vendas_Valor_Servico = "0,1"
+        Config.Config_Cartao_Cobrar_Consumacao = True
+        Config.Config_Cartao_Consumacao_Individual_Por_Cartao = False
+        Config.Config_Cartao_Nao_Cobrar_Servico_Abaixo_Da_Consumacao = False
+        Config.Config_Cartao_Cobrar_Servico_Sobre_Consumacao_Minima = True
+        Dim taxas As TaxasConsumacao = Nothing
+        Try
+            taxas = cls.CalculaTaxaServicoConsumacao(20, 20, 0, 9431, "9431", 1)
+        Finally
+            Config.Config_Vendas_Valor_Servico = taxa
+            Config.Config_Cartao_Cobrar_Consumacao = cobrar
+            Config.Config_Cartao_Consumacao_Individual_Por_Cartao = individual
+            Config.Config_Cartao_Nao_Cobrar_Servico_Abaixo_Da_Consumacao = naoAbaixo
+            Config.Config_Cartao_Cobrar_Servico_Sobre_Consumacao_Minima = sobreMinimo
+            Ambiente.Consulta("DELETE FROM [Cartoes Gerados] WHERE [Cartão] = 9431; DELETE FROM [Movimentação] WHERE [Mesa] = 9431")
+        End Try
+        Assert.Equal(50D, taxas.ValorConsumacao)
+        Assert.Equal(5D, taxas.TaxaServico) ' 10% of the 50.00 minimum
+    End Sub
+
 End Class

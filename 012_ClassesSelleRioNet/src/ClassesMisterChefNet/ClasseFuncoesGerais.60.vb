@@ -228,6 +228,20 @@ Partial Public Class ClasseFuncoesGerais
         Dim contasGeradasConsumacao As DataSet
         Dim r As Integer
 
+        ' Outside the per-card split, the minimum adds that of each card among the account's
+        ' items, by its holder's sex, as the bill's conference adds it.
+        If Config.Config_Cartao_Cobrar_Consumacao And Not (Config.Config_Cartao_Consumacao_Individual_Por_Cartao And qtdeCartoesAgrupados > 1) Then
+            Using cn As New SqlConnection(Config.ConexaoDados), cmd As New SqlCommand("SELECT [Homem], [Valor Consumação Homem], [Valor Consumação Mulher], [Consumação] FROM [Cartoes Gerados] WHERE [Cartão] IN (SELECT [Mesa Original] FROM [Movimentação] WHERE Mesa = @cartao)", cn)
+                cmd.Parameters.AddWithValue("@cartao", numCartao)
+                cn.Open()
+                Using dr As SqlDataReader = cmd.ExecuteReader()
+                    While dr.Read()
+                        If C_boolCampo(dr("Consumação"), False) Then consumacao_f += CDec(If(CBool(dr("Homem")), dr("Valor Consumação Homem"), dr("Valor Consumação Mulher")))
+                    End While
+                End Using
+            End Using
+        End If
+
         If Config.Config_Cartao_Cobrar_Consumacao And Config.Config_Cartao_Consumacao_Individual_Por_Cartao And qtdeCartoesAgrupados > 1 Then
             Dim sCartoesAgrupados As String = String.Empty
 
@@ -304,6 +318,8 @@ Partial Public Class ClasseFuncoesGerais
             taxaServico_f = Servicos_f
 
         ElseIf Config.Config_Cartao_Cobrar_Consumacao And taxaServico > 0 And Config.Config_Cartao_Consumacao_Individual_Por_Cartao = False Then
+            ' At or above the minimum the service base stays the whole of taxaServico.
+            taxaServico_f = taxaServico
 
             If Config.Config_Cartao_Nao_Cobrar_Servico_Abaixo_Da_Consumacao = True Then
                 If Config.Config_Cartao_Cobrar_Servico_Sobre_Consumacao_Minima = False Then
