@@ -129,4 +129,40 @@ Public Module Ambiente
         End Using
         Return tabela
     End Function
+
+    ''' <summary>An SMTP server on this machine that keeps what it is sent; each read and write gives up after 10 s, so neither side waits for good.</summary>
+    Public Function ServidorSmtp(ByVal ouvinte As Net.Sockets.TcpListener, ByVal recebido As Text.StringBuilder) As Threading.Thread
+        Dim t As New Threading.Thread(Sub()
+                                          Try
+                                              Using c = ouvinte.AcceptTcpClient()
+                                                  c.ReceiveTimeout = 10000
+                                                  c.SendTimeout = 10000
+                                                  Using s = c.GetStream(), r As New IO.StreamReader(s), w As New IO.StreamWriter(s) With {.AutoFlush = True, .NewLine = vbCrLf}
+                                                      w.WriteLine("220 localhost")
+                                                      Dim dados = False
+                                                      Do
+                                                          Dim linha = r.ReadLine()
+                                                          If linha Is Nothing Then Exit Do
+                                                          SyncLock recebido
+                                                              recebido.AppendLine(linha)
+                                                          End SyncLock
+                                                          If dados Then
+                                                              If linha = "." Then dados = False : w.WriteLine("250 ok")
+                                                          ElseIf linha.StartsWith("DATA") Then
+                                                              dados = True : w.WriteLine("354 go")
+                                                          ElseIf linha.StartsWith("QUIT") Then
+                                                              w.WriteLine("221 bye") : Exit Do
+                                                          Else
+                                                              w.WriteLine("250 ok")
+                                                          End If
+                                                      Loop
+                                                  End Using
+                                              End Using
+                                          Catch
+                                              ' a timeout or the listener stopped: the connection closes, and the client's send fails
+                                          End Try
+                                      End Sub) With {.IsBackground = True}
+        t.Start()
+        Return t
+    End Function
 End Module

@@ -50,6 +50,7 @@ Public Class CotepeTests
         Assert.Equal("01/12/2026", CStr(lista.Rows(0)("Data")))
         tela.Close()
     End Sub
+
     ' The files of the period, marked and sent by e-mail, leave from the account that [ECF] Servidor
     ' SMTP, Usuario SMTP and Senha SMTP of Sellerionet.ini give (here an SMTP server on this machine's
     ' port 25, the port the screen sends to, that keeps what it is sent)
@@ -62,36 +63,7 @@ Public Class CotepeTests
         Dim ouvinte As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 25)
         ouvinte.Start()
         Dim recebido As New Text.StringBuilder
-        Dim servidor As New Threading.Thread(Sub()
-                                                 Try
-                                                     Using c = ouvinte.AcceptTcpClient()
-                                                         c.ReceiveTimeout = 10000
-                                                         Using st = c.GetStream(), r As New StreamReader(st), w As New StreamWriter(st) With {.AutoFlush = True, .NewLine = vbCrLf}
-                                                             w.WriteLine("220 localhost")
-                                                             Dim dados = False
-                                                             Do
-                                                                 Dim linha = r.ReadLine()
-                                                                 If linha Is Nothing Then Exit Do
-                                                                 SyncLock recebido
-                                                                     recebido.AppendLine(linha)
-                                                                 End SyncLock
-                                                                 If dados Then
-                                                                     If linha = "." Then dados = False : w.WriteLine("250 ok")
-                                                                 ElseIf linha.StartsWith("DATA") Then
-                                                                     dados = True : w.WriteLine("354 go")
-                                                                 ElseIf linha.StartsWith("QUIT") Then
-                                                                     w.WriteLine("221 bye") : Exit Do
-                                                                 Else
-                                                                     w.WriteLine("250 ok")
-                                                                 End If
-                                                             Loop
-                                                         End Using
-                                                     End Using
-                                                 Catch
-                                                     ' a timeout or the listener stopped: the send fails
-                                                 End Try
-                                             End Sub) With {.IsBackground = True}
-        servidor.Start()
+        Dim servidor = ServidorSmtp(ouvinte, recebido)
         Dim tela As New Gerador_de_Arquivo_Cotep.FRM_Bematech
         Dim tipo = GetType(Gerador_de_Arquivo_Cotep.FRM_Bematech)
         Dim campo = Function(nome As String) tipo.GetField("_" & nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tela)
