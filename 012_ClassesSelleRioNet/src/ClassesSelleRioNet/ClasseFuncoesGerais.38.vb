@@ -661,21 +661,21 @@ Partial Public Class ClasseFuncoesGerais
                                 unidadeServico = Convert.ToString(dsItens.Tables(0).Rows(i).Item("Unidade"))
                             End If
 
-                            tributosAproximadosServico = Convert.ToString(C_decCampo(ds.Tables(0).Rows(i).Item("ValorTributosFederais")) +
-                                C_decCampo(ds.Tables(0).Rows(i).Item("ValorTributosEstaduais")) +
-                                C_decCampo(ds.Tables(0).Rows(i).Item("ValorTributosMunicipais")))
+                            tributosAproximadosServico = Convert.ToString(C_decCampo(Convert.ToString(dsItens.Tables(0).Rows(i).Item("ValorTributosFederais"))) +
+                                C_decCampo(Convert.ToString(dsItens.Tables(0).Rows(i).Item("ValorTributosEstaduais"))) +
+                                C_decCampo(Convert.ToString(dsItens.Tables(0).Rows(i).Item("ValorTributosMunicipais"))))
 
                             Totao_vTotTrib = Converters.C_decCampo(Totao_vTotTrib) + Converters.C_decCampo(tributosAproximadosServico)
 
                             Total_ValorTributosFederais = Converters.C_decCampo(Total_ValorTributosFederais) +
-                                    Converters.C_decCampo(ds.Tables(0).Rows(i).Item("ValorTributosFederais"))
+                                    Converters.C_decCampo(Convert.ToString(dsItens.Tables(0).Rows(i).Item("ValorTributosFederais")))
                             Total_ValorTributosEstaduais = Converters.C_decCampo(Total_ValorTributosEstaduais) +
-                                    Converters.C_decCampo(ds.Tables(0).Rows(i).Item("ValorTributosEstaduais"))
+                                    Converters.C_decCampo(Convert.ToString(dsItens.Tables(0).Rows(i).Item("ValorTributosEstaduais")))
                             Total_ValorTributosMunicipais = Converters.C_decCampo(Total_ValorTributosMunicipais) +
-                                    Converters.C_decCampo(ds.Tables(0).Rows(i).Item("ValorTributosMunicipais"))
+                                    Converters.C_decCampo(Convert.ToString(dsItens.Tables(0).Rows(i).Item("ValorTributosMunicipais")))
 
-                            strFonte = CStr(ds.Tables(0).Rows(i).Item("Fonte"))
-                            strChave = CStr(ds.Tables(0).Rows(i).Item("Chave"))
+                            If Not IsDBNull(dsItens.Tables(0).Rows(i).Item("Fonte")) Then strFonte = CStr(dsItens.Tables(0).Rows(i).Item("Fonte"))
+                            If Not IsDBNull(dsItens.Tables(0).Rows(i).Item("Chave")) Then strChave = CStr(dsItens.Tables(0).Rows(i).Item("Chave"))
 
                             'Dados do preço da taxa de serviço
 
