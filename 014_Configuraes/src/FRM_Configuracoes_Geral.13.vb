@@ -88,7 +88,7 @@ Partial Public Class FRM_Configuracoes_Geral
         Me.txtCompras_SMTPSenha.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCompras_SMTPSenha.ForeColor = System.Drawing.Color.Navy
         Me.txtCompras_SMTPSenha.Formatacao = Controles.TextoNumerico.TipoFormatacao.NENHUM
-        Me.txtCompras_SMTPSenha.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.MINUSCULA
+        Me.txtCompras_SMTPSenha.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Nenhum
         Me.txtCompras_SMTPSenha.Location = New System.Drawing.Point(120, 122)
         Me.txtCompras_SMTPSenha.MaxLength = 100
         Me.txtCompras_SMTPSenha.MostrarMensagem = True

@@ -413,7 +413,7 @@ Partial Class FRM_Configuracoes_Geral
         Me.txtSenhaEMail.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtSenhaEMail.ForeColor = System.Drawing.Color.Navy
         Me.txtSenhaEMail.Formatacao = Controles.TextoNumerico.TipoFormatacao.Nenhuma
-        Me.txtSenhaEMail.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Helvetica
+        Me.txtSenhaEMail.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Nenhum
         Me.txtSenhaEMail.Location = New System.Drawing.Point(120, 104)
         Me.txtSenhaEMail.MaxLength = 100
         Me.txtSenhaEMail.MostrarMensagem = True

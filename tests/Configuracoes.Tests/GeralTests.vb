@@ -64,4 +64,20 @@ Public Class GeralTests
         End Try
     End Sub
 
+    ' the SMTP passwords (the purchases' and the e-mail settings') stay as typed when their box is left
+    <Fact>
+    Public Sub SenhaSmtpDeComprasComoDigitada()
+        Dim f = Abre()
+        Try
+            For Each nome In {"txtCompras_SMTPSenha", "txtSenhaEMail"}
+                Dim senha = CType(Tela.Campo(f, nome), Control)
+                senha.Text = "SenhaForte1"
+                Tela.Chama(senha, "OnLostFocus", EventArgs.Empty)
+                Assert.Equal("SenhaForte1", senha.Text)
+            Next
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
