@@ -85,4 +85,19 @@ Public Class VendaTests
         Assert.Equal(0, Ambiente.Consulta("SELECT 1 FROM [Status Balcao] WHERE [arz Numero] = 4711").Rows.Count)
     End Sub
 
+    ' a table's unprinted items for the kitchen and for no printing point (NENHUM): the slip lists the kitchen alone
+    <Fact>
+    Public Sub PontosDeImpressaoSemEntradaDoNenhum()
+        Ambiente.Prepara()
+        Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = 14; " &
+                          "INSERT INTO [Movimentação] ([MESA], [Mesa Original], [Terminal], [Código Produto], [Nome Produto], [Quantidade], [Preço], [Situação], [Loja Cliente], [Local Impressão]) VALUES " &
+                          "(14, '14', 1, 601, 'PIZZA MUSSARELA', 1, 25, 'MESA ABERTA', 1, 'COZINHA'), (14, '14', 1, 600, 'AGUA', 1, 3, 'MESA ABERTA', 1, 'NENHUM')")
+        Try
+            Dim cls As New ClasseFuncoesGerais
+            Assert.Equal("CZ", cls.VerificaQuaisImpressorasUsar(Config.ConexaoDados, "14", "1", "COZINHA", "NENHUM", "", "", "", False, "", "", "", "", "", "", "", Nothing))
+        Finally
+            Ambiente.Consulta("DELETE FROM [Movimentação] WHERE [Mesa] = 14")
+        End Try
+    End Sub
+
 End Class

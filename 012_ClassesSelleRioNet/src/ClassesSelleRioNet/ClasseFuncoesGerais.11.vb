@@ -298,7 +298,8 @@ Namespace ClassesMisterChefNet
                         TotalLocalImpressao = TotalLocalImpressao + 1
                         ' Labels must match exactly, uppercase, with the sector suffix. For
                         ' example, with sector "X", a row "COPA 2 X" gives "CP2", while "COPA 2"
-                        ' alone matches no case.
+                        ' alone matches no case, and such a row, like "NENHUM", adds no entry.
+                        Posicao = Nothing
                         Select Case dsDados.Tables(0).Rows(Cont).Item(0)
                             Case "COZINHA" & Setor
                                 Posicao = "CZ"
@@ -330,7 +331,9 @@ Namespace ClassesMisterChefNet
                         ' Comparing a String to Nothing with = also treats "" as equal, so no
                         ' leading comma is written. Rows "COZINHA", "BAR" give "CZ,B"; no usable
                         ' rows leave Nothing.
-                        If Retorno = Nothing Then
+                        If Posicao = Nothing Then
+
+                        ElseIf Retorno = Nothing Then
                             Retorno = Retorno & Posicao
                         Else
                             Retorno = Retorno & "," & Posicao
