@@ -1,4 +1,5 @@
 Imports ClassesMisterChefNet
+Imports ClassesMisterChefNet.Configuracoes
 Imports Xunit
 
 Public Class FiscalTests
@@ -17,6 +18,15 @@ Public Class FiscalTests
         ' the COTEPE file name packs the date one character per part (25 -> P, 12 -> C, 26 -> Q)
         Assert.Equal("EPSON654321.PCQ", cls.MontaNomeArquivoCotepe("EPSON", "EP0987654321", "EPSON", "25/12/2026"))
         Assert.Null(cls.MontaNomeArquivoCotepe("BEMATECH", "BE01", "BEMATECH MP4200", "25/12/2026"))
+    End Sub
+
+    <Fact>
+    Public Sub LogDoEcfGravado()
+        Ambiente.Prepara()
+        Ambiente.Consulta("DELETE FROM [Log ECF]")
+        Dim cls As New ClasseFuncoesGerais
+        Assert.True(cls.GravaLogbdECF(Config.ConexaoDados, False))
+        Assert.Equal(0, CInt(Ambiente.Consulta("SELECT [Código] FROM [Log ECF]").Rows(0)(0)))
     End Sub
 
 End Class

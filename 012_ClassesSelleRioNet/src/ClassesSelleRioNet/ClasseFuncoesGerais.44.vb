@@ -130,7 +130,7 @@ Partial Public Class ClasseFuncoesGerais
         End Try
     End Function
 
-    Public Function GravaLogbdECF(ByVal Conexao As Boolean, ByVal Web As Boolean) As Boolean
+    Public Function GravaLogbdECF(ByVal Conexao As String, ByVal Web As Boolean) As Boolean
 
         Dim ii As String
 
