@@ -49,8 +49,9 @@ Public Class FRM_Cadastro_CFOP
             ' Choosing index 1, the name search, raises SelectedIndexChanged. EscolheCriterio then
             ' clears the search box and lowers its MaxLength from 100 to 50.
             cBoxPesquisa.SelectedIndex = 1
-            ' Only in local mode is the grid loaded, the purpose combo filled and the first record
-            ' shown.
+            ' The purpose combo is filled in both modes, so a record saved in web mode keeps its
+            ' purpose. Only in local mode is the grid loaded and the first record shown.
+            PreencheComboFinalidadeNFe()
             If Config.TemWEB = False Then
 
 
@@ -59,7 +60,6 @@ Public Class FRM_Cadastro_CFOP
                     PageLoad = False
                     Exit Function
                 End If
-                PreencheComboFinalidadeNFe()
 
                 If GridView2.RowCount = 0 Then
                 Else

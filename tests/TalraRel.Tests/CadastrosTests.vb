@@ -330,6 +330,26 @@ Public Class CadastrosTests
         Assert.Equal(1, Ambiente.Consulta("SELECT [FinalidadeNFe] FROM [CFOP] WHERE [Nome CFOP] = 'TESTE I27 CFOP'").Rows.Count)
     End Sub
 
+    ' Cadastros ▸ CFOP opened in web mode: the NF-e purpose is offered, the normal one first, so a
+    ' code saved there keeps its purpose
+    <Fact>
+    Public Sub CfopModoWebOfereceFinalidade()
+        Dim finalidade As Object = Nothing
+        Dim web = Config.TemWEB
+        Config.TemWEB = True
+        Try
+            Tela.Abre(Of FRM_Cadastro_CFOP)(
+                Sub()
+                    Dim frm As New FRM_Cadastro_CFOP
+                    frm.ShowDialog()
+                End Sub,
+                Sub(t) finalidade = CType(Tela.Membro(t, "cBoxFinalidadeNFe"), ComboBox).SelectedValue)
+        Finally
+            Config.TemWEB = web
+        End Try
+        Assert.Equal(1, finalidade)
+    End Sub
+
     ' Cadastros ▸ Contas Financeiras: a new bank account of the store is saved with its limit
     <Fact>
     Public Sub ContaFinanceiraNovaGravada()
