@@ -127,17 +127,23 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
                     Exit Function
                 End If
                 If VerificaTransferencia = True Then
+                    ' The first insert leaves the Controle of the source entry in ComCLS.Retorno1.
+                    ' If its counterpart cannot be written, the source entry is deleted again, so
+                    ' the accounts stay matched and a retry writes no second source entry.
+                    Dim ControleOrigem As String = ComCLS.Retorno1
                     ' The balance of the destination account, read into ComCLS.Retorno1, becomes
                     ' the saldo of the matching entry, which swaps Entrada and Saida and writes
                     ' False where the first insert writes the transfer checkbox. For example, a
                     ' Saida of 200,00 here becomes an Entrada of 200,00 in the destination
                     ' account.
                     If Not ComCLS.FinanceiroProcuraSaldo(Config.ConexaoDados, ComCLS.VarContaDestino, ComCLS.VarLojaDestino, Config.TemWEB) Then
+                        ComCLS.LivroCaixaDelete(Config.ConexaoDados, ControleOrigem, Me.cbNomeConta.SelectedValue, Me.CodigoLojaSelecionada, True, Config.ConfigUsuarioNome, Now, Nothing, False)
                         BotaoInserir = False
                         Exit Function
                     End If
                     'INSERE EM TRONCO A OUTRA CONTA DO LIVRO DE CAIXA
                     If Not ComCLS.LivroCaixaInserir(Config.ConexaoDados, True, Nothing, Me.txtDataLancamento.Text, Me.txtDataEmissao.Text, Me.txtSaida.Text, Me.txtEntrada.Text, ComCLS.Retorno1, Nothing, Me.txtCheque.Text, Nothing, False, Config.ConfigUsuarioNome, ComCLS.VarContaDestino, Me.txtHistorico1.Text, Me.txtHistorico2.Text, Me.txtHistorico3.Text, Me.txtDocumento.Text, Nothing, Nothing, ComCLS.VarLojaDestino, Me.txtPlanoContas1.Text, Me.txtPlanoContas2.Text, txtCodigoBarras.Text, Me.chkCompensado.Checked, Me.txtValorOriginal.Text, Me.txtFornecedor_Credor.Text, False, Nothing, Nothing, Transferencia, False, Me.txtDataEmissaoNovo.Text, False) Then
+                        ComCLS.LivroCaixaDelete(Config.ConexaoDados, ControleOrigem, Me.cbNomeConta.SelectedValue, Me.CodigoLojaSelecionada, True, Config.ConfigUsuarioNome, Now, Nothing, False)
                         BotaoInserir = False
                         Exit Function
                     End If

@@ -216,9 +216,12 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
                 ' A second entry is written only when the transfer screen was confirmed for this
                 ' insert.
                 If Transferencia = True Then
-                    ' By this point the source entry is already inserted. Returning False here
-                    ' leaves it stored without its mirrored entry.
+                    ' By this point the source entry is already inserted, and its Controle is in
+                    ' UsarCLS.Retorno1. If its mirrored entry cannot be written, the source entry
+                    ' is deleted again, so the accounts stay matched.
+                    Dim ControleOrigem As String = UsarCLS.Retorno1
                     If UsarCLS.FinanceiroProcuraSaldo(UsarCLS.ConexaoDados, UsarCLS.VarContaDestino, UsarCLS.VarLojaDestino, UsarCLS.TemWEB) = False Then
+                        UsarCLS.LivroCaixaDelete(UsarCLS.ConexaoDados, ControleOrigem, cbNomeConta.SelectedValue, UsarCLS.ConfigLoja, True, UsarCLS.ConfigUsuarioNome, Now, Nothing)
                         BotaoInserir = False
                         Exit Function
                     End If
@@ -251,6 +254,7 @@ Partial Public Class FRM_Cadastro_Livro_Caixa
                                               txtValorOriginal.Text, _
                                               txtFornecedor_Credor.Text, False, Nothing, Nothing, _
                                               InsereCreditoDebido, False, txtDataEmissaoNovo.Text) = False Then
+                        UsarCLS.LivroCaixaDelete(UsarCLS.ConexaoDados, ControleOrigem, cbNomeConta.SelectedValue, UsarCLS.ConfigLoja, True, UsarCLS.ConfigUsuarioNome, Now, Nothing)
                         BotaoInserir = False
                         Exit Function
                     End If
