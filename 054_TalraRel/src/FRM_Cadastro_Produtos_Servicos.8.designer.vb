@@ -441,7 +441,7 @@ Partial Class FRM_Cadastro_Produtos_Servicos
         Me.txtCodigoHappyHour.Foco = Controles.TextoNumerico.TipoGotFocus.NumeroInteiro
         Me.txtCodigoHappyHour.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCodigoHappyHour.ForeColor = System.Drawing.Color.Navy
-        Me.txtCodigoHappyHour.Formatacao = Controles.TextoNumerico.TipoFormatacao.MacAddress
+        Me.txtCodigoHappyHour.Formatacao = Controles.TextoNumerico.TipoFormatacao.Inteiro
         Me.txtCodigoHappyHour.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.PadraoApp
         Me.txtCodigoHappyHour.Location = New System.Drawing.Point(112, 164)
         Me.txtCodigoHappyHour.MaxLength = 13
