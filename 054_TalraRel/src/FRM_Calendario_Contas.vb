@@ -42,11 +42,6 @@ Public Class FRM_Calendario_Contas
 
             '-- SELECIONOU PESQUISAR POR DATA VENCIMENTO -------------------------------------------------
             Me.cboPesquisa.SelectedIndex = 0
-            ' Setting this index raises SelectedIndexChanged, which runs
-            ' cbTodos_SelectionChangeCommitted. That handler refills the calendar and loads the
-            ' grid before the lines below set the dates to today, so this first load uses whatever
-            ' dates the editors hold at that moment.
-            Me.cboTodos.SelectedIndex = 0
             '---------------------------------------------------------------------------------------------
 
             '-- LIMPA FILTROS DATA -----------------------------------------------------------------------
@@ -55,6 +50,10 @@ Public Class FRM_Calendario_Contas
             ' back at midnight. At 14:35 both editors hold today at 00:00, so the range covers
             ' only today.
             Me.txtDataBusca2.DateTime = CDate(Now.ToShortDateString)
+            ' Setting this index raises SelectedIndexChanged, which runs
+            ' cbTodos_SelectionChangeCommitted. That handler refills the calendar and loads the
+            ' grid, so it comes after the dates above: the first load lists today's bills.
+            Me.cboTodos.SelectedIndex = 0
             ' This processes pending messages so the editors repaint. Timer1 is enabled from the
             ' designer, so a queued tick can also run here.
             Application.DoEvents()

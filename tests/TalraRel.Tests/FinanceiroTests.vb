@@ -121,6 +121,26 @@ Public Class FinanceiroTests
         Assert.Equal("CONTA DE LUZ", CStr(livro.Rows(0)("Histórico1")))
     End Sub
 
+    ' Financeiro ▸ Calendário Contas a Pagar: the screen opens on today's dates and lists the bill
+    ' due today without a filter being asked for
+    <Fact>
+    Public Sub CalendarioAbreComContasDeHoje()
+        Dim controle = ContaDeLuz()
+        Dim listadas As New List(Of Integer)
+        Tela.Abre(Of FRM_Calendario_Contas)(
+            Sub()
+                Dim frm As New FRM_Calendario_Contas
+                frm.ShowDialog()
+            End Sub,
+            Sub(t)
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                For i = 0 To grade.DataRowCount - 1
+                    listadas.Add(CInt(grade.GetRowCellValue(i, "N Controle")))
+                Next
+            End Sub)
+        Assert.Contains(controle, listadas)
+    End Sub
+
     ' A till of an earlier day not yet reconciled holds the payment back with the program's message
     <Fact>
     Public Sub CaixaPendenteDeConciliacaoImpedePagamento()
