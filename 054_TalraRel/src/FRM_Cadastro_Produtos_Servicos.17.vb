@@ -1101,18 +1101,15 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                     Dim mCST_ICMS_Entrada As String = Nothing
                     Dim mCSOSN_ICMS_Entrada As Boolean? = Nothing
 
-                    ' The entry CST and CSOSN come from the fiscal controls now shown on the
-                    ' form, not from the source row. Every copied product therefore gets the
-                    ' same entry values, and the same holds for the PIS and COFINS entry
-                    ' fields and txtFornecedor.Tag passed below. CST wins when both controls
-                    ' are filled. The flag is False for CST, True for CSOSN, and Nothing when
-                    ' both are blank.
-                    If Not String.IsNullOrWhiteSpace(UcDadosFiscais1.cbCST_DadosFiscais.Text) Then
-                        mCST_ICMS_Entrada = UcDadosFiscais1.cbCST_DadosFiscais.Text
-                        mCSOSN_ICMS_Entrada = False
-                    ElseIf Not String.IsNullOrWhiteSpace(UcDadosFiscais1.cbCSOSN_DadosFiscais.Text) Then
-                        mCST_ICMS_Entrada = UcDadosFiscais1.cbCSOSN_DadosFiscais.Text
-                        mCSOSN_ICMS_Entrada = True
+                    ' The CST or CSOSN, its flag (False for CST, True for CSOSN), the CFOP,
+                    ' the PIS and COFINS entry fields and the supplier code passed below come
+                    ' from the source row, so each copied product keeps its own values. A null
+                    ' stays Nothing.
+                    If Not IsDBNull(DsEstoque.Tables(0).Rows(n2).Item("CST_CSOSN_Venda")) Then
+                        mCST_ICMS_Entrada = DsEstoque.Tables(0).Rows(n2).Item("CST_CSOSN_Venda")
+                    End If
+                    If Not IsDBNull(DsEstoque.Tables(0).Rows(n2).Item("CSOSN")) Then
+                        mCSOSN_ICMS_Entrada = DsEstoque.Tables(0).Rows(n2).Item("CSOSN")
                     End If
 
                     'Codigo do Serviço Abrasf
@@ -1131,7 +1128,7 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
 
                     '=====================================  FIM CAMPOS NOVOS  =====================================
 
-                    If Not ComCLS.EstoqueInsertProduto(Config.ConexaoDados, mCodigo, mProduto, Config.ConfigUsuarioNome, 0, mQtdMin, mUnidade, mGrupo, mSubgrupo, mComposto, mNaoExibirNoCardapio, mVenda, mCompra, mFornecedor, mImpressao, mDivisor, mUnidadeCompra, mTeclaTerminal, mPesavel, mProcessado, mImposto, mCodReferencia, mAuditoria, mCobrarServico, mCobrarConsumacao, mPontos, mTributo, mSetor, mValidade1, mValidade2, mReceita, mCreditos, LojasEscolhidas(n1).CodigoLoja, mQtdPromo, mDescricao, mMargem, mTextoFiscal, mTextoBotaoTouch, mAparecePrincipal, mExibeOpcaoBoqueta, mTicket1a1, mComplemento, mDesconto, mCorBTouch1, mCorBTouch2, mCorBTouch3, mCFOP, mCST, mCSOSN, mIPI, mReducaoICMS, mExigeObservacao, mTributoCompra, mTempoAdicionalEntrega, mEstoqueOnline, mInventarioNoFechamento, mIntegracaoDigitot, mMedidorFluxo, mIntegracaoChoppControl, Config.TemWEB, mProdutoHappyHour, mAbateProdutoHappyHour, mCodHappyHour, mMenorIdade, mTextoBotaoPocket, mPontosTroca, mBloquearPreco, mAtualizaPreco, mNovoPreco, mIAT, mIPPT, mDataAlteraNaoExibir, mHoraAlteraNaoExibir, mPeriodicidadeInventario, mOrdemTouch, mMaisVendidos, mOrdemMaisVendidos, mPlanoConta, mPlanoConta2, mImprimirMonitor, txtFornecedor.Tag, mNaoVendavel, mPromoHabilitado, mPromoDataInicio, mPromoDataFim, mPromoHoraInicio, mPromoHoraFim, mPromoDomingo, mPromoSegunda, mPromoTerca, mPromoQuarta, mPromoQuinta, mPromoSexta, mPromoSabado, mPromoPreco, mPromoPerc, mVenderApenasPromo, mExibeAdicional, mExibeEmCascata, mApenasUmAdicional, mNaoVenderAdicional, mQtdMaximaAdicionais, mCODIGO_NCM, mcontabilizar_ticket_medio, mlinha_wisr, "", "", mQtdMiniAdicional, mTIPO_ITEM, mCST_PIS, mPIS_valor, mPIS_Tipo_Calculo, mCST_COFINS, mCOFINS_valor, mCOFINS_Tipo_Calculo, mPer_Reducao_Bc_Icms, UcDadosFiscais1.txtCFOP_Entrada.Text, mCST_ICMS_Entrada, mCSOSN_ICMS_Entrada, txtCSTPISEntrada.Text, txtAliquotaPISValorEntrada.Text, txtAliquotaPISPerEntrada.Text, cbTipoCalculoPisEntrada.Text, txtCSTCOFINSEntrada.Text, txtAliquotaCOFINSValorEntrada.Text, txtAliquotaCOFINSPerEntrada.Text, cbTipoCalculoCofinsEntrada.Text, False, mExibirComoAdicional, mCodigoExportacao, False, mExibirComoHappyHour, mCodigoNaturezaReceita, mCodServicoAbrasf, mIndicadorExigibilidadeISS, mIndicadorIncentivoFiscal, "") Then
+                    If Not ComCLS.EstoqueInsertProduto(Config.ConexaoDados, mCodigo, mProduto, Config.ConfigUsuarioNome, 0, mQtdMin, mUnidade, mGrupo, mSubgrupo, mComposto, mNaoExibirNoCardapio, mVenda, mCompra, mFornecedor, mImpressao, mDivisor, mUnidadeCompra, mTeclaTerminal, mPesavel, mProcessado, mImposto, mCodReferencia, mAuditoria, mCobrarServico, mCobrarConsumacao, mPontos, mTributo, mSetor, mValidade1, mValidade2, mReceita, mCreditos, LojasEscolhidas(n1).CodigoLoja, mQtdPromo, mDescricao, mMargem, mTextoFiscal, mTextoBotaoTouch, mAparecePrincipal, mExibeOpcaoBoqueta, mTicket1a1, mComplemento, mDesconto, mCorBTouch1, mCorBTouch2, mCorBTouch3, mCFOP, mCST, mCSOSN, mIPI, mReducaoICMS, mExigeObservacao, mTributoCompra, mTempoAdicionalEntrega, mEstoqueOnline, mInventarioNoFechamento, mIntegracaoDigitot, mMedidorFluxo, mIntegracaoChoppControl, Config.TemWEB, mProdutoHappyHour, mAbateProdutoHappyHour, mCodHappyHour, mMenorIdade, mTextoBotaoPocket, mPontosTroca, mBloquearPreco, mAtualizaPreco, mNovoPreco, mIAT, mIPPT, mDataAlteraNaoExibir, mHoraAlteraNaoExibir, mPeriodicidadeInventario, mOrdemTouch, mMaisVendidos, mOrdemMaisVendidos, mPlanoConta, mPlanoConta2, mImprimirMonitor, Convert.ToString(DsEstoque.Tables(0).Rows(n2).Item("Código Fornecedor")), mNaoVendavel, mPromoHabilitado, mPromoDataInicio, mPromoDataFim, mPromoHoraInicio, mPromoHoraFim, mPromoDomingo, mPromoSegunda, mPromoTerca, mPromoQuarta, mPromoQuinta, mPromoSexta, mPromoSabado, mPromoPreco, mPromoPerc, mVenderApenasPromo, mExibeAdicional, mExibeEmCascata, mApenasUmAdicional, mNaoVenderAdicional, mQtdMaximaAdicionais, mCODIGO_NCM, mcontabilizar_ticket_medio, mlinha_wisr, "", "", mQtdMiniAdicional, mTIPO_ITEM, mCST_PIS, mPIS_valor, mPIS_Tipo_Calculo, mCST_COFINS, mCOFINS_valor, mCOFINS_Tipo_Calculo, mPer_Reducao_Bc_Icms, Convert.ToString(DsEstoque.Tables(0).Rows(n2).Item("CFOP_Venda")), mCST_ICMS_Entrada, mCSOSN_ICMS_Entrada, Convert.ToString(DsEstoque.Tables(0).Rows(n2).Item("CST_PIS_Entrada")), Convert.ToString(DsEstoque.Tables(0).Rows(n2).Item("PIS_Valor_Entrada")), Convert.ToString(DsEstoque.Tables(0).Rows(n2).Item("PIS_Per_Entrada")), Convert.ToString(DsEstoque.Tables(0).Rows(n2).Item("PIS_Tipo_Calculo_Entrada")), Convert.ToString(DsEstoque.Tables(0).Rows(n2).Item("CST_COFINS_Entrada")), Convert.ToString(DsEstoque.Tables(0).Rows(n2).Item("COFINS_Valor_Entrada")), Convert.ToString(DsEstoque.Tables(0).Rows(n2).Item("COFINS_Per_Entrada")), Convert.ToString(DsEstoque.Tables(0).Rows(n2).Item("COFINS_Tipo_Calculo_Entrada")), False, mExibirComoAdicional, mCodigoExportacao, False, mExibirComoHappyHour, mCodigoNaturezaReceita, mCodServicoAbrasf, mIndicadorExigibilidadeISS, mIndicadorIncentivoFiscal, "") Then
                         FrmCloseProporção()
                         Return False
                     End If

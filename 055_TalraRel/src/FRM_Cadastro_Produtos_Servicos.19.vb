@@ -881,14 +881,11 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                                 Ordem_Touch, _
                                 MaisVendidos, _
                                 OrdemMaisVendidos, _
-                                PlanoDeContas, PlanoDeContasNome2, ImprimirMonitor, CStr(txtFornecedor.Tag), ControleInterno_str, PromoHabilitada, PromoDataInicio, PromoDataFim, PromoHoraInicio, PromoHoraFim, PromoDomingo, PromoSegunda, _
+                                PlanoDeContas, PlanoDeContasNome2, ImprimirMonitor, Convert.ToString(dsFxProdutos.Tables(0).Rows(iRepeteRegistro).Item("Código Fornecedor")), ControleInterno_str, PromoHabilitada, PromoDataInicio, PromoDataFim, PromoHoraInicio, PromoHoraFim, PromoDomingo, PromoSegunda, _
                                 PromoTerca, PromoQuarta, PromoQuinta, PromoSexta, PromoSabado, PromoPreco, PromoPercentual, VenderApenasPromo, ExibeEscolhas, ExibeAdicionalCascata, UnicoAdicional, bNaoVenderEscolhas, QuantidadeMaximaAdicionais, codigo_ncm, contabilizar_ticket_medio, linha_wisr) Then
                                     ' A failed product insert ends the run here. This target
                                     ' store's products were already deleted above, so it keeps
-                                    ' only the rows inserted before this one. The insert call
-                                    ' passes txtFornecedor.Tag from this form rather than from the
-                                    ' source row, so every copied product gets the same value for
-                                    ' it.
+                                    ' only the rows inserted before this one.
                                     FrmCloseProporção()
                                     Exit Function
                                 Else

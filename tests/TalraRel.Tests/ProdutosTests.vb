@@ -28,7 +28,12 @@ Public Class ProdutosTests
         Ambiente.Consulta("DELETE FROM [Unidades] WHERE [descricao] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [FidelidadeOferta] WHERE [DescricaoOferta] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [FidelidadeMensagemSaldo] WHERE [MensagemRodape] LIKE 'TESTE I27%'")
+        For Each tabela In {"[Estoque]|[Loja]", "[Grupo Subgrupo]|[Loja]", "[Composições]|[Loja]", "[Adicionais]|[Loja]", "[Produto Marketing]|[Loja]", "[ProdutoHappyHour]|[CodLoja]", "[Combo]|[CodigoLoja]", "[ComboEstoque]|[CodigoLoja]", "[ComboSubgrupo]|[CodigoLoja]", "[EstoqueFornecedores]|[CodigoLoja_FK]", "[FidelidadeOferta]|[CodigoLoja]", "[FidelidadeMensagemSaldo]|[CodigoLoja]", "[loja_usuario]|[Loja]", "[Lojas]|[Código Loja]"}
+            Ambiente.Consulta("DELETE FROM " & tabela.Split("|"c)(0) & " WHERE " & tabela.Split("|"c)(1) & " = " & OutraLoja)
+        Next
     End Sub
+
+    Private Const OutraLoja As String = "99127"
 
     Private Shared Sub Escreve(ByVal o As Object, ByVal nome As String, ByVal texto As String)
         CType(Tela.Membro(o, nome), Control).Text = texto
@@ -101,6 +106,37 @@ Public Class ProdutosTests
         Assert.Equal({"Deseja cadastrar mais fichas ?"}, mensagens)
         Dim linha = Ambiente.Consulta("SELECT [TIPO_ITEM], [COD_NCM] FROM [Estoque] WHERE [Código Produto] = " & Codigo & " AND [Loja] = 1")
         Assert.Equal("07", CStr(linha.Rows(0)("TIPO_ITEM")))
+    End Sub
+
+    ' Produtos ▸ Copiar estoque para outra loja: each product reaches the other store with its own
+    ' entry CFOP, PIS entry CST and supplier, not those of the product the screen shows
+    <Fact>
+    Public Sub CopiaEstoqueLevaOsDadosDeCadaProduto()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [CFOP_Venda], [CST_PIS_Entrada], [Código Fornecedor]) VALUES " &
+                          "(9581, 'TESTE I27 PAO', 10, 1, '1102', '50', 7), (9582, 'TESTE I27 BOLO', 20, 1, '1403', '70', 8)")
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja]) VALUES (" & OutraLoja & ", 'TESTE I27 LOJA')")
+        Ambiente.Consulta("INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (1, " & OutraLoja & ")")
+        Dim guardados = {Licenca_Multilojas, Licenca_Multilojas_QTDE}
+        Licenca_Multilojas = True : Licenca_Multilojas_QTDE = 5
+        Dim escolha As Timer = Nothing
+        Try
+            Tela.Abre(Of FRM_Cadastro_Produtos_Servicos)(
+                Sub() FuncoesDados.TelaCadastroProdutos(False, False, False, "", "", "", "", ""),
+                Sub(t)
+                    escolha = FinanceiroTests.Conduz(Of FRM_Escolhe_Lojas)(
+                        Sub(l)
+                            Dim lojas = CType(Tela.Membro(l, "GridView5"), DevExpress.XtraGrid.Views.Grid.GridView)
+                            lojas.SetRowCellValue(Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) lojas.GetRowCellDisplayText(i, "Código Loja") = OutraLoja), "Marcar", True)
+                            Tela.Clica(l, "btnMenuContinuar")
+                        End Sub)
+                    Tela.Clica(t, "btnMenuCopiarEstoqueLoja")
+                End Sub)
+        Finally
+            escolha?.Dispose()
+            Licenca_Multilojas = CBool(guardados(0)) : Licenca_Multilojas_QTDE = CInt(guardados(1))
+        End Try
+        Dim copiados = Ambiente.Consulta("SELECT [CFOP_Venda], [CST_PIS_Entrada], [Código Fornecedor] FROM [Estoque] WHERE [Loja] = " & OutraLoja & " AND [Código Produto] IN (9581, 9582) ORDER BY [Código Produto]")
+        Assert.Equal({"1102|50|7", "1403|70|8"}, copiados.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString() & "|" & r(1).ToString() & "|" & r(2).ToString()).ToArray())
     End Sub
 
     ''' <summary>Two products the scales take (on the menu, with a sector), the second without validity, reference or family.</summary>
