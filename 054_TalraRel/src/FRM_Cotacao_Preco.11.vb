@@ -115,11 +115,12 @@ Partial Public Class FRM_Cotacao_Preco
     End Sub
 
     ''' <summary>
-    ''' This copy runs before the post below, so it reads the Entrega value already stored in the
-    ''' row, not one still held in the editor.
+    ''' The editor is posted before the copy, so it copies the Entrega value just chosen in the
+    ''' calendar.
     ''' </summary>
     Private Sub Calendario_Leave(sender As Object, e As EventArgs) Handles Calendario.Leave
         Try
+            GridView2.PostEditor()
             If Not IsDBNull(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "Entrega")) Then
                 RevisaEntrega(CStr(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "Entrega")), GridView2.GetRowCellDisplayText(GridView2.FocusedRowHandle, "Fornecedor"))
             End If

@@ -157,7 +157,8 @@ Partial Public Class FRM_Cotacao_Preco
 
     Private Sub Calendario_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Calendario.Leave
         Try
-            ' The date is copied to the other rows before the editor is posted.
+            ' The editor is posted first, so the date just chosen is copied to the other rows.
+            GridView2.PostEditor()
             If Not IsDBNull(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "Entrega")) Then
                 RevisaEntrega(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "Entrega"), GridView2.GetRowCellDisplayText(GridView2.FocusedRowHandle, "Fornecedor"))
             End If

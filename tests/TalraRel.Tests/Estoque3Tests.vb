@@ -123,6 +123,40 @@ Public Class Estoque3Tests
         Assert.Equal(6D, sugestoes(Produto1))
     End Sub
 
+    ' Produtos ▸ Cotação e Pedidos de Compra: a delivery date chosen in the calendar of one row
+    ' is, on leaving it, the date of the supplier's other rows too
+    <Fact>
+    Public Sub CotacaoDataDeEntregaEscolhidaValeParaOFornecedor()
+        Dim entrega As Object = Nothing
+        Tela.Respostas("Deseja cancelar a cotação atual") = 0
+        Tela.Abre(Of FRM_Cotacao_Preco)(
+            Sub()
+                Dim frm As New FRM_Cotacao_Preco
+                frm.CotacaoSimples = False
+                frm.ShowDialog()
+            End Sub,
+            Sub(t)
+                CType(Tela.Membro(t, "txtGrupo"), Control).Text = Grupo
+                CType(Tela.Membro(t, "Botao_Adicionar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Dim grade = CType(Tela.Membro(t, "GridView2"), DevExpress.XtraGrid.Views.Grid.GridView)
+                For i = 0 To grade.DataRowCount - 1
+                    grade.SetRowCellValue(i, "Fornecedor", CInt(CodigoFornecedor))
+                    grade.SetRowCellValue(i, "Entrega", Today.AddDays(7))
+                Next
+                grade.FocusedRowHandle = 0
+                grade.FocusedColumn = grade.Columns("Entrega")
+                grade.ShowEditor()
+                grade.ActiveEditor.EditValue = Today.AddDays(10)
+                ' leaving the calendar for the group box
+                CType(Tela.Membro(t, "txtGrupo"), Control).Focus()
+                Application.DoEvents()
+                entrega = grade.GetRowCellValue(1, "Entrega")
+                Tela.Clica(t, "btnMenuOperacoesCancelamentoTotal")
+                Tela.Clica(t, "btnFim")
+            End Sub)
+        Assert.Equal(Today.AddDays(10), CDate(entrega))
+    End Sub
+
     ' Produtos ▸ Produção: three units of a processed composed product made raise its
     ' stock by three and lower its component's by the two a unit takes, and the entry is listed
     <Fact>
