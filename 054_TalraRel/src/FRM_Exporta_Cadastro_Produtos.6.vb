@@ -29,9 +29,15 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
 
 
             erro = "Erro ao importar informações do WebService"
-            ' The store's Estoque rows are deleted before anything is read, so the inserts below
-            ' don't duplicate them. If the copy then fails partway, the store keeps only the rows
-            ' inserted before the failure.
+            ' Rows are read in product-code order before anything is deleted, so a failed read
+            ' leaves the store's products as they were. If none come back, the loop is skipped and
+            ' the store ends with no products while the function still returns True.
+            ds = ComCLS.RetornaDataSet("", "Select * From Estoque Where Loja=" & crtNumero(Loja) & " ORDER BY [Código Produto]", True, True)
+            If ds Is Nothing Then GoTo saida
+
+            ' The store's Estoque rows are deleted next, so the inserts below don't duplicate
+            ' them. If an insert then fails partway, the store keeps only the rows inserted
+            ' before the failure.
             Dim strSql As String = "Delete Estoque " & _
                                     "Where Loja=" & crtNumero(Loja)
 
@@ -41,11 +47,6 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                 MsgBox(erro, MsgBoxStyle.Critical, paf_nome)
                 GoTo saida
             End If
-
-
-            ' Rows are read in product-code order. If none come back, the loop is skipped and the
-            ' store ends with no products while the function still returns True.
-            ds = ComCLS.RetornaDataSet("", "Select * From Estoque Where Loja=" & crtNumero(Loja) & " ORDER BY [Código Produto]", True, True)
 
             For m As Integer = 0 To ds.Tables(0).Rows.Count - 1
 

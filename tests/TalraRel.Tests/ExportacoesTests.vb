@@ -30,7 +30,7 @@ Public Class ExportacoesTests
 
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Código Produto] IN (99151101, 99151102)")
-        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (99151101, 99151102)")
+        Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (99151101, 99151102, 99151103)")
     End Sub
 
     ''' <summary>The menu item's job, with the period typed on its period screen as the user does.</summary>
@@ -76,6 +76,22 @@ Public Class ExportacoesTests
         Assert.StartsWith("0015104/03/201999151101       TESTE J151 CHOPP", linhas(0))
         Assert.Contains("12.50         000002.000", linhas(0))
         Assert.StartsWith("0015105/03/201999151102       TESTE J151 PORCAO", linhas(3))
+    End Sub
+
+    ' Exporta Cadastro de Produtos, copy through the web service: with the service not answering,
+    ' the store's products stay as they were
+    <Fact>
+    Public Sub ProdutosWSSemRespostaMantemProdutosDaLoja()
+        Ambiente.Consulta("INSERT INTO [Estoque] ([Loja], [Código Produto], [Nome Produto]) VALUES (151, 99151103, 'TESTE J151 LOJA 151')")
+        Dim copiou As Boolean = True
+        Tela.Abre(Of FRM_Exporta_Cadastro_Produtos)(
+            Sub() FuncoesDados.TelaExportaProduto(),
+            Sub(t)
+                copiou = CBool(GetType(FRM_Exporta_Cadastro_Produtos).GetMethod("CopiaProdutosWS", Tela.Flags).Invoke(t, {"151"}))
+                Tela.Clica(t, "btnFim")
+            End Sub)
+        Assert.False(copiou)
+        Assert.Equal(1, CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Estoque] WHERE [Loja] = 151 AND [Código Produto] = 99151103").Rows(0)(0)))
     End Sub
 
 End Class
