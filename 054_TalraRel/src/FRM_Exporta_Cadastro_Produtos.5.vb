@@ -285,16 +285,17 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
         Dim retorno As Boolean = False
         Try
             Dim msg As String = "Erro ao importar informações do WebService"
-            ' The store's rows are deleted before the new ones are read. If the read or an insert
-            ' fails later, the delete stays in place and the function returns False.
+            Dim ds As DataSet
+            ' seleciona as informações
+            ds = ComCLS.RetornaDataSet("", "Select * From [Grupo Subgrupo] Where Loja=" & crtNumero(Loja) & "ORDER BY [Grupo], [Descrição]", True, True)
+            If ds Is Nothing Then Exit Function
+
+            ' The store's rows are deleted after the new ones are read. If an insert fails later,
+            ' the delete stays in place and the function returns False.
             If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, "Delete [Grupo Subgrupo] Where Loja=" & crtNumero(Loja), False, True, False) Then
                 MsgBox(msg, MsgBoxStyle.Critical, Config.paf_nome)
                 Exit Function
             End If
-
-            Dim ds As DataSet
-            ' seleciona as informações
-            ds = ComCLS.RetornaDataSet("", "Select * From [Grupo Subgrupo] Where Loja=" & crtNumero(Loja) & "ORDER BY [Grupo], [Descrição]", True, True)
 
             ' With no rows returned nothing is inserted and the function returns True, leaving the
             ' store with an empty table.
@@ -330,16 +331,17 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
         Dim retorno As Boolean = False
         Try
             Dim msg As String = "Erro ao importar informações do WebService"
-            ' The delete runs before the read, so a later failure leaves the store's compositions
-            ' removed.
+            Dim ds As DataSet
+            ' seleciona as informações
+            ds = ComCLS.RetornaDataSet("", "Select * From Composições Where Loja=" & crtNumero(Loja) & "ORDER BY [Código Composto], [Código Composição]", True, True)
+            If ds Is Nothing Then Exit Function
+
+            ' The delete runs after the read, so only a failed insert leaves the store's
+            ' compositions removed.
             If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, "Delete Composições Where Loja=" & crtNumero(Loja), False, True, False) Then
                 MsgBox(msg, MsgBoxStyle.Critical, Config.paf_nome)
                 Exit Function
             End If
-
-            Dim ds As DataSet
-            ' seleciona as informações
-            ds = ComCLS.RetornaDataSet("", "Select * From Composições Where Loja=" & crtNumero(Loja) & "ORDER BY [Código Composto], [Código Composição]", True, True)
 
             ' Rows arrive ordered by composite code and then composition code, and they are
             ' inserted in that order.
@@ -373,16 +375,17 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
         Dim retorno As Boolean = False
         Try
             Dim msg As String = "Erro ao importar informações do WebService"
-            ' The delete runs before the read, so a later failure leaves the store's add-ons
+            Dim ds As DataSet
+            ' seleciona as informações
+            ds = ComCLS.RetornaDataSet("", "Select * From Adicionais Where Loja=" & crtNumero(loja) & " ORDER BY [Código Produto], [Código Adicional]", True, True)
+            If ds Is Nothing Then Exit Function
+
+            ' The delete runs after the read, so only a failed insert leaves the store's add-ons
             ' removed.
             If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, "Delete Adicionais Where Loja=" & crtNumero(loja), False, True, False) Then
                 MsgBox(msg, MsgBoxStyle.Critical, Config.paf_nome)
                 Exit Function
             End If
-
-            Dim ds As DataSet
-            ' seleciona as informações
-            ds = ComCLS.RetornaDataSet("", "Select * From Adicionais Where Loja=" & crtNumero(loja) & " ORDER BY [Código Produto], [Código Adicional]", True, True)
 
             ' Each add-on row is inserted through ProdutoEspecialInsert in product code and add-on
             ' code order.
@@ -414,16 +417,18 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
         Dim retorno As Boolean = False
         Try
             Dim msg As String = "Erro ao importar informações do WebService"
-            ' The delete runs before the read, so a later failure leaves the store's preparation
-            ' notes removed.
+            Dim ds As DataSet
+            ' seleciona as informações
+            ds = ComCLS.RetornaDataSet("", "Select * From [Modo Preparo] Where Loja=" & crtNumero(Loja), True, True)
+            If ds Is Nothing Then Exit Function
+
+            ' The delete runs after the read, so only a failed insert leaves the store's
+            ' preparation notes removed.
             If Not DBUtil.QueryExecuteBD(Config.ConexaoDados, "Delete [Modo Preparo] Where Loja=" & crtNumero(Loja), False, True, False) Then
                 MsgBox(msg, MsgBoxStyle.Critical, Config.paf_nome)
                 Exit Function
             End If
 
-            Dim ds As DataSet
-            ' seleciona as informações
-            ds = ComCLS.RetornaDataSet("", "Select * From [Modo Preparo] Where Loja=" & crtNumero(Loja), True, True)
             retorno = True
 
             For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
