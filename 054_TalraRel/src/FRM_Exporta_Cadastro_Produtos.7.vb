@@ -86,7 +86,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                         Case TypeCode.String, TypeCode.Char
                             dFields += crtTexto(CType(resSourceSql.Item(i), String)) & ", "
 
-                        Case TypeCode.Double, TypeCode.Decimal, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64
+                        Case TypeCode.Single, TypeCode.Double, TypeCode.Decimal, TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64
                             dFields += crtNumero(CType(resSourceSql.Item(i), String)) & ", "
                         ' A SQL NULL is read as DBNull.Value, whose type code lands here.
                         Case TypeCode.DBNull
@@ -99,9 +99,8 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                                 dFields += crtTexto(resSourceSql.Item(i).ToString()) & ", "
                             Else
                                 ' Any other type shows a message and is inserted as NULL, and the
-                                ' row is still written. For example, a tinyint column read as Byte
-                                ' shows "Campo Else: 6". The message appears once per such field
-                                ' on every row.
+                                ' row is still written. The message appears once per such field on
+                                ' every row.
                                 MsgBox("Campo Else: " & CInt(Type.GetTypeCode(resSourceSql.Item(i).GetType)))
                                 dFields += "NULL, "
                             End If
@@ -245,7 +244,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                         Case TypeCode.String, TypeCode.Char
                             dFields += crtTexto(CType(resSourceSql.Item(i), String)) & ", "
 
-                        Case TypeCode.Double, TypeCode.Decimal, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64
+                        Case TypeCode.Single, TypeCode.Double, TypeCode.Decimal, TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64
                             dFields += crtNumero(CType(resSourceSql.Item(i), String)) & ", "
                         Case TypeCode.DBNull
                             dFields += "NULL, "
@@ -388,7 +387,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                         Case TypeCode.String, TypeCode.Char
                             dFields += crtTexto(CType(resSourceSql.Item(i), String)) & ", "
 
-                        Case TypeCode.Double, TypeCode.Decimal, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64
+                        Case TypeCode.Single, TypeCode.Double, TypeCode.Decimal, TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64
                             dFields += crtNumero(CType(resSourceSql.Item(i), String)) & ", "
                         Case TypeCode.DBNull
                             dFields += "NULL, "
@@ -531,7 +530,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                         Case TypeCode.String, TypeCode.Char
                             dFields += crtTexto(CType(resSourceSql.Item(i), String)) & ", "
 
-                        Case TypeCode.Double, TypeCode.Decimal, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64
+                        Case TypeCode.Single, TypeCode.Double, TypeCode.Decimal, TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64
                             dFields += crtNumero(CType(resSourceSql.Item(i), String)) & ", "
                         Case TypeCode.DBNull
                             dFields += "NULL, "
