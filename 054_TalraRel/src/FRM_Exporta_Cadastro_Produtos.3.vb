@@ -101,8 +101,8 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
             Do While reader.Read()
                 For i = 0 To reader.FieldCount - 1
 
-                    ' A NULL column reports TypeCode.DBNull. Types not listed, such as Single or
-                    ' Byte, fall to Case Else and are written as NULL after a message box. Guid
+                    ' A NULL column reports TypeCode.DBNull. Types not listed fall to Case Else
+                    ' and are written as NULL after a message box. Guid
                     ' reports TypeCode.Object, so it is matched by name and written as text.
                     Select Case Type.GetTypeCode(reader(i).GetType())
                         Case TypeCode.Boolean
@@ -111,7 +111,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                             strvalues = strvalues & crtTexto(reader(i)) & ", "
                         Case TypeCode.DateTime
                             strvalues = strvalues & Util.Conversoes.Converters.crtOptionalData(reader(i)) & ", "
-                        Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Double, TypeCode.Decimal
+                        Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
                             strvalues = strvalues & crtNumero(reader(i)) & ", "
                         Case TypeCode.DBNull
                             strvalues = strvalues & "NULL, "
@@ -346,7 +346,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                             strvalues = strvalues & crtTexto(reader(i)) & ", "
                         Case TypeCode.DateTime
                             strvalues = strvalues & Util.Conversoes.Converters.crtOptionalData(reader(i)) & ", "
-                        Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Double, TypeCode.Decimal
+                        Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
                             strvalues = strvalues & crtNumero(reader(i)) & ", "
                         Case TypeCode.DBNull
                             strvalues = strvalues & "NULL, "

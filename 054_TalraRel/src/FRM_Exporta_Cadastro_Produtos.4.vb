@@ -57,7 +57,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                             Nulo = Nulo & crtTexto(dr(x)) & ", "
                         Case TypeCode.DateTime
                             Nulo = Nulo & crtOptionalData(dr(x)) & ", "
-                        Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Double, TypeCode.Decimal
+                        Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
                             Nulo = Nulo & crtNumero(dr(x)) & ", "
                         Case TypeCode.DBNull
                             Nulo = Nulo & "NULL, "
@@ -67,7 +67,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                             If dr(x).GetType.Name = "Guid" Then
                                 Nulo = Nulo & crtTexto(dr(x).ToString) & ", "
                             Else
-                                ' Any other type, such as Byte or Single, shows its TypeCode
+                                ' Any other type shows its TypeCode
                                 ' number and is written as NULL, so the row is still inserted.
                                 MsgBox("Campo Else: " & Type.GetTypeCode(dr(x).GetType))
                                 Nulo = Nulo & "NULL, "
@@ -174,7 +174,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                             Nulo = Nulo & crtTexto(dr(x)) & ", "
                         Case TypeCode.DateTime
                             Nulo = Nulo & crtOptionalData(dr(x)) & ", "
-                        Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Double, TypeCode.Decimal
+                        Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
                             Nulo = Nulo & crtNumero(dr(x)) & ", "
                         Case TypeCode.DBNull
                             Nulo = Nulo & "NULL, "
@@ -277,7 +277,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                             Nulo = Nulo & crtTexto(dr(x)) & ", "
                         Case TypeCode.DateTime
                             Nulo = Nulo & crtOptionalData(dr(x)) & ", "
-                        Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Double, TypeCode.Decimal
+                        Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
                             Nulo = Nulo & crtNumero(dr(x)) & ", "
                         Case TypeCode.DBNull
                             Nulo = Nulo & "NULL, "
@@ -382,7 +382,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                             Nulo = Nulo & crtTexto(dr(x)) & ", "
                         Case TypeCode.DateTime
                             Nulo = Nulo & crtOptionalData(dr(x)) & ", "
-                        Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Double, TypeCode.Decimal
+                        Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
                             Nulo = Nulo & crtNumero(dr(x)) & ", "
                         Case TypeCode.DBNull
                             Nulo = Nulo & "NULL, "

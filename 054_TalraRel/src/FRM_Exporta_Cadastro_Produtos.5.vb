@@ -79,7 +79,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                                         Sqlins = Sqlins & crtTexto(r.Item(i)) & ", "
                                     Case TypeCode.DateTime
                                         Sqlins = Sqlins & crtOptionalData(r.Item(i)) & ", "
-                                    Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Double, TypeCode.Decimal
+                                    Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
                                         Sqlins = Sqlins & crtNumero(r.Item(i)) & ", "
                                     Case TypeCode.DBNull
                                         Sqlins = Sqlins & "NULL" & ", "
@@ -210,7 +210,7 @@ Partial Public Class FRM_Exporta_Cadastro_Produtos
                                         Sqlins = Sqlins & crtTexto(r.Item(i)) & ", "
                                     Case TypeCode.DateTime
                                         Sqlins = Sqlins & crtOptionalData(r.Item(i)) & ", "
-                                    Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Double, TypeCode.Decimal
+                                    Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
                                         Sqlins = Sqlins & crtNumero(r.Item(i)) & ", "
                                     Case TypeCode.DBNull
                                         Sqlins = Sqlins & "NULL" & ", "

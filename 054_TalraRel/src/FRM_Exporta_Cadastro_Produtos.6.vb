@@ -331,7 +331,7 @@ saida:
                             Comando &= crtTexto(CStr(d_LojasSqlDataReader.Item(i))) & ", "
                         Case TypeCode.DateTime
                             Comando &= crtOptionalData(CStr(d_LojasSqlDataReader.Item(i))) & ", "
-                        Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Double, TypeCode.Decimal
+                        Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
                             Comando &= crtNumero(CStr(d_LojasSqlDataReader.Item(i))) & ", "
                         Case TypeCode.DBNull
                             Comando &= "NULL" & ", "
@@ -339,9 +339,8 @@ saida:
                             If d_LojasSqlDataReader.Item(i).GetType().Name = "Guid" Then
                                 Comando &= crtTexto(d_LojasSqlDataReader.Item(i).ToString()) & ", "
                             Else
-                                ' Types not listed, for example a tinyint column read as Byte or a
-                                ' real read as Single, show their TypeCode number and are inserted
-                                ' as NULL.
+                                ' Types not listed show their TypeCode number and are inserted as
+                                ' NULL.
                                 MsgBox("Campo Else: " & CStr(CInt(Type.GetTypeCode(d_LojasSqlDataReader.Item(i).GetType()))))
                                 Comando &= "NULL" & ", "
                             End If
