@@ -33,7 +33,7 @@ Public Class FRM_Relatorio_ComodatoConsignacao_EmAtraso
 
         DataTABLE_Terminais.TableName = "ProdutoIdentificacao"
 
-        AdicionaColuna(DataTABLE_Terminais, "Nome", 1)
+        AdicionaColuna(DataTABLE_Terminais, "Nome", 2)
         AdicionaColuna(DataTABLE_Terminais, "Pedido", 2)
         AdicionaColuna(DataTABLE_Terminais, "Dias", 2)
 
@@ -60,11 +60,7 @@ Public Class FRM_Relatorio_ComodatoConsignacao_EmAtraso
         Try
             Dim ContaLinhas As Integer
             For ContaLinhas = 0 To ClientesDatasetLocal.Tables(0).Rows.Count - 1
-                If IsDBNull(ClientesDatasetLocal.Tables(0).Rows(ContaLinhas).Item(0)) Then
-                    AdicionaValorColuna(DataSET_Terminais, True, CInt("0"))
-                Else
-                    AdicionaValorColuna(DataSET_Terminais, True, CInt(ClientesDatasetLocal.Tables(0).Rows(ContaLinhas).Item(0)))
-                End If
+                DataSET_Terminais.Tables(0).Rows.Add(ClientesDatasetLocal.Tables(0).Rows(ContaLinhas).ItemArray)
             Next
             Me.GridControl2.DataSource = DataSET_Terminais.Tables(0)
 

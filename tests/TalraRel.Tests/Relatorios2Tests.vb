@@ -747,6 +747,24 @@ Public Class Relatorios2Tests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 79: PreparaDataset lists the procedure's customers with late returns in the
+    ' screen's Nome, Pedido and Dias table
+    <Fact>
+    Public Sub Relatorio79PreparaDatasetListaOsAtrasos()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente]) VALUES (993292, 1, 'TESTE REL2 CLIENTE')")
+        Ambiente.Consulta("INSERT INTO [pedido] ([ID_PEDIDO], [ID_LOJA], [Código Loja], [Código Cliente], [STATUS], [DT_RETORNO_PREVISTO], [DT_RETORNO]) VALUES (993279, 1, 1, 993292, 1, '" & Dia & "', '2026-11-06')")
+        Ambiente.Consulta("INSERT INTO [pedido_item] ([ID_PEDIDO], [ID_LOJA], [Loja], [ID_TIPO_NOTA], [SEQ_ITEM_PEDIDO]) VALUES (993279, 1, 1, 2, 1)")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_ComodatoConsignacao_EmAtraso)("79",
+            Sub(t)
+                Assert.True(t.PreparaDataset())
+                Dim l = Linhas(t, "GridView1", "NOME", "TESTE REL2 CLIENTE")
+                Assert.Single(l)
+                Assert.Equal(993279, CInt(Valor(t, "GridView1", l(0), "PEDIDO")))
+                Assert.Equal(3, CInt(Valor(t, "GridView1", l(0), "DIAS")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 42, Transferência entre Lojas (listed with the multi-store licence): the stock
     ' the ticked store sent to another in the period, summed; not a move between its own stock rooms
     <Fact>
