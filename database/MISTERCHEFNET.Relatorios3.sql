@@ -214,15 +214,17 @@ GO
 CREATE PROCEDURE [Relatorio_Diferenca_Caixa]
 @DataInicio datetime = NULL,
 @DataFim datetime = NULL,
-@Loja int = NULL
+@Loja varchar(4000) = NULL
 AS
--- report 44: the store's register differences of the period by day, shift, till, operator, closing and payment
--- type, with what the system held and what was counted, as the screen's query in 055 joins them
+-- report 44: the register differences of the period in the stores of @Loja (codes separated by commas, e.g. 1,3) by
+-- day, shift, till, operator, closing and payment type, with what the system held and what was counted, as the screen's
+-- query in 055 joins them
 SELECT D.[Loja], D.[Data Caixa], D.[Período], D.[Nº Caixa], D.[Operador], D.[Nº Fechamento], D.[Tipo Pagamento],
 SUM(C.[Valor Banco Dados]) AS [VlrSistema], SUM(C.[Valor Apurado]) AS [VlrApurado], SUM(D.[Diferença]) AS [Diferença]
 FROM [Diferenças de Caixa] D INNER JOIN [Conciliação de Caixa] C ON C.[Loja] = D.[Loja] AND C.[Nº Caixa] = D.[Nº Caixa]
 AND C.[Tipo Pagamento] = D.[Tipo Pagamento] AND C.[Nº Fechamento] = D.[Nº Fechamento] AND C.[Período] = D.[Período]
-WHERE D.[Data Caixa] >= @DataInicio AND D.[Data Caixa] <= @DataFim AND D.[Loja] = @Loja
+WHERE D.[Data Caixa] >= @DataInicio AND D.[Data Caixa] <= @DataFim
+  AND CHARINDEX(',' + CONVERT(varchar(20), D.[Loja]) + ',', ',' + REPLACE(ISNULL(@Loja, ''), ' ', '') + ',') > 0
 GROUP BY D.[Loja], D.[Data Caixa], D.[Período], D.[Nº Caixa], D.[Operador], D.[Nº Fechamento], D.[Tipo Pagamento]
 ORDER BY D.[Data Caixa], D.[Período], D.[Nº Caixa]
 GO

@@ -141,7 +141,8 @@ Partial Public Class FRM_Relatorio_Diferencas_Caixa
                         If SelecaoLojasC = "" Then
 
                             SelecaoLojasC = GridView5.GetRowCellDisplayText(i, "Código Loja")
-
+                        Else
+                            SelecaoLojasC = SelecaoLojasC & "," & GridView5.GetRowCellDisplayText(i, "Código Loja")
                         End If
                     End If
                 Next
@@ -168,7 +169,7 @@ Partial Public Class FRM_Relatorio_Diferencas_Caixa
             arzDataUmRelatorio = Formata_DataHora_Dados_ST(txtDataInicio.Text & " 00:00:00.000", "-")
             arzDataDoisRelatorio = Formata_DataHora_Dados_ST(txtDataFim.Text & " 23:59:59.000", "-")
 
-            DataComandoRelatorio = "EXECUTE Relatorio_Diferenca_Caixa " & arzDataUmRelatorio & "," & arzDataDoisRelatorio & "," & SelecaoLojasC
+            DataComandoRelatorio = "EXECUTE Relatorio_Diferenca_Caixa " & arzDataUmRelatorio & "," & arzDataDoisRelatorio & ",'" & Replace(SelecaoLojasC, "'", "''") & "'"
 
             Grava_Arquivo_Texto("C:\Ms\Dravedex\Comando.txt", DataComandoRelatorio & QuebraLinha)
 

@@ -46,6 +46,8 @@ Public Class RelatoriosTests
         Ambiente.Consulta("DELETE FROM [Transferencia Mesa] WHERE [Nome Produto] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [Diferenças de Caixa] WHERE [Nº Caixa] = 9332")
         Ambiente.Consulta("DELETE FROM [Conciliação de Caixa] WHERE [Nº Caixa] = 9332")
+        Ambiente.Consulta("DELETE FROM [Lojas] WHERE [Código Loja] = 99344")
+        Ambiente.Consulta("DELETE FROM [loja_usuario] WHERE [Loja] = 99344")
         Ambiente.Consulta("DELETE FROM [Transferencia Estoques] WHERE [Operador] LIKE 'TESTE I32%'")
         Ambiente.Consulta("DELETE FROM [pedido] WHERE [ID_PEDIDO] BETWEEN 993280 AND 993282")
         Ambiente.Consulta("DELETE FROM [Inventario] WHERE [Nome Produto] LIKE 'TESTE I32%'")
@@ -902,6 +904,32 @@ Public Class RelatoriosTests
                 Assert.Equal(100D, CDec(vista.GetRowCellValue(linhas(0), "VlrSistema")))
                 Assert.Equal(95D, CDec(vista.GetRowCellValue(linhas(0), "VlrApurado")))
                 Assert.Equal(-5D, CDec(vista.GetRowCellValue(linhas(0), "Diferença")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
+    ' Report 44 with the multi-store licence: the differences of each ticked store, not only
+    ' of the first one ticked
+    <Fact>
+    Public Sub Relatorio44DiferencasDasLojasMarcadas()
+        Licenca_Multilojas = True
+        Licenca_Multilojas_QTDE = 10
+        Ambiente.Consulta("INSERT INTO [Lojas] ([Código Loja], [Nome Loja]) VALUES (99344, 'TESTE I32 LOJA')")
+        Ambiente.Consulta("INSERT INTO [loja_usuario] ([usuario], [Loja]) VALUES (" & Configuracoes.Config.ConfigUsuarioCodigo & ", 99344)")
+        For Each loja In {"1", "99344"}
+            Ambiente.Consulta("INSERT INTO [Conciliação de Caixa] ([Loja], [Período], [Nº Fechamento], [Nº Caixa], [Valor Banco Dados], [Valor Apurado], [Tipo Pagamento]) VALUES (" & loja & ", 'NOITE', 9344, 9332, 100, 95, '1')")
+            Ambiente.Consulta("INSERT INTO [Diferenças de Caixa] ([Loja], [Data Caixa], [Período], [Nº Caixa], [Operador], [Nº Fechamento], [Tipo Pagamento], [Diferença]) VALUES (" & loja & ", '" & Dia & "', 'NOITE', 9332, 'TESTE I32 CAIXA', 9344, 1, -5)")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Diferencas_Caixa)("44",
+            Sub(t)
+                Dim lojas = CType(Tela.Membro(t, "GridView5"), GridView)
+                For Each codigo In {"1", "99344"}
+                    lojas.SetRowCellValue(Enumerable.Range(0, lojas.DataRowCount).Single(Function(i) lojas.GetRowCellDisplayText(i, "Código Loja") = codigo), "Marcar", True)
+                Next
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView2"), GridView)
+                Dim linhas = Enumerable.Range(0, vista.DataRowCount).Where(Function(i) CInt(vista.GetRowCellValue(i, "Nº Caixa")) = 9332)
+                Assert.Equal({1, 99344}, linhas.Select(Function(i) CInt(vista.GetRowCellValue(i, "Loja"))).OrderBy(Function(l) l))
             End Sub)
         Assert.Empty(mensagens)
     End Sub
