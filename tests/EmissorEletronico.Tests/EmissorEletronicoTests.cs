@@ -245,6 +245,19 @@ namespace EmissorEletronico.Tests
             }
         }
 
+        // An event whose XML never reaches FiscalManager (no file, no service) ends in its time
+        // limit instead of waiting forever
+        [Fact]
+        public void EventoSemRetornoDoFiscalManagerTerminaNoTempoLimite()
+        {
+            var comunicador = new FiscalManagerCommunicator { DiretorioNFCE = Path.Combine(pasta, "NEW") + "/", DiretorioNFCeBackupRET = Path.Combine(pasta, "RET") + "/" };
+            comunicador.ConfigurarComunicaoFiscalManager();
+            var envio = System.Threading.Tasks.Task.Run(() => comunicador.EnviarNota(Path.Combine(pasta, "inut_sem_arquivo.XML")));
+            Assert.True(envio.Wait(120000));
+            Assert.False(envio.Result.Sucesso);
+            Assert.StartsWith("Tempo limite para resposta do FiscalManager esgotou.", envio.Result.MensagemErro);
+        }
+
         // The event and query XMLs (consSitNFe, downloadNFe, envEvento)
         [Fact]
         public void XmlsDeEventoEConsulta()

@@ -294,7 +294,7 @@ namespace EmissorEletronico.NFCeCommunicator
         public RetornoSefaz EnviarNota(string nomeArquivoXML)
         {
             // With no key the periodic service query skips its check, so only a .RET file or the
-            // 15 s rule can end the wait.
+            // time limits (15 s, then 60 s) can end the wait.
             return EnviarNota(nomeArquivoXML, string.Empty, true);
         }
 
@@ -450,12 +450,12 @@ namespace EmissorEletronico.NFCeCommunicator
                 using (Timer roDadosServidor = new Timer(m_MonitoraRetornoServico, chaveAcesso, 0, 8000))
                 {
                     // Waits 15 s. If nothing has arrived and no .XML is left in the folder, the
-                    // service has picked the file up, so the wait becomes unbounded until a .RET
-                    // or a positive poll arrives.
+                    // service has picked the file up, so the wait goes on for up to 60 s more
+                    // for a .RET or a positive poll; after that the send has timed out.
                     bool tempoEsgotado = !m_RetornoFiscalManager.WaitOne(15000);
                     if (tempoEsgotado && diretorioNFCe.GetFiles("*.XML").Count() == 0)
                     {
-                        m_RetornoFiscalManager.WaitOne(-1);
+                        m_RetornoFiscalManager.WaitOne(60000);
                     }
                 }
 
