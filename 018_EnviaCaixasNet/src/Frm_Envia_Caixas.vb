@@ -362,6 +362,7 @@ Public Class Frm_Envia_Caixas
             For Each ArquivoDayFile In ArquivoDayDir.GetFiles("LJ*.zip")
 
                 Tentativas = 0
+                Dim ArquivoValidado As Boolean = True
 
                 While True
 
@@ -382,6 +383,8 @@ Public Class Frm_Envia_Caixas
                         If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite, ArquivoDayFile.Name, Retorno, "") = False Then
 
                             If Tentativas > 3 Then
+
+                                ArquivoValidado = False
 
                                 Exit While
 
@@ -428,6 +431,8 @@ Public Class Frm_Envia_Caixas
                             If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/" & Config_Caixa_Subdiretorio_FTP, ArquivoDayFile.Name, Retorno, "") = False Then
 
                                 If Tentativas >= 3 Then
+
+                                    ArquivoValidado = False
 
                                     Exit While
 
@@ -476,6 +481,8 @@ Public Class Frm_Envia_Caixas
 
                                 If Tentativas >= 3 Then
 
+                                    ArquivoValidado = False
+
                                     Exit While
 
                                 End If
@@ -521,6 +528,8 @@ Public Class Frm_Envia_Caixas
                             If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/2FTP/" & Config_Caixa_Subdiretorio_FTP, ArquivoDayFile.Name, Retorno, "") = False Then
 
                                 If Tentativas >= 3 Then
+
+                                    ArquivoValidado = False
 
                                     Tentativas = 0
 
@@ -577,6 +586,8 @@ Public Class Frm_Envia_Caixas
 
                                 If Tentativas >= 3 Then
 
+                                    ArquivoValidado = False
+
                                     Exit While
 
                                 End If
@@ -622,6 +633,8 @@ Public Class Frm_Envia_Caixas
 
                                 If Tentativas >= 3 Then
 
+                                    ArquivoValidado = False
+
                                     Tentativas = 0
 
                                     Exit While
@@ -647,7 +660,7 @@ Public Class Frm_Envia_Caixas
                     End If
                 End While
 
-                If File.Exists(ArquivoDayOrigem & ArquivoDayFile.Name) Then
+                If ArquivoValidado AndAlso File.Exists(ArquivoDayOrigem & ArquivoDayFile.Name) Then
 
                     If File.Exists(ArquivoDayDestino & ArquivoDayFile.Name) Then
 
