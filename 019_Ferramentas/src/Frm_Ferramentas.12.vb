@@ -399,7 +399,7 @@ Partial Public Class Frm_Ferramentas
 
 
                     If Not (DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, Sqlinsert, False, True, False)) Then
-                        Return True
+                        Return False
                     End If
 
                     ' Linha is the sheet row just saved, so Linha - 1 is the number of products
@@ -698,7 +698,7 @@ Partial Public Class Frm_Ferramentas
             ' removed. The two loops below then refill it only from products of the configured
             ' store.
             If Not (DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, "DELETE FROM [Grupo Subgrupo]", False, True, False)) Then
-                Return True
+                Return False
             End If
 
 
@@ -793,7 +793,7 @@ Partial Public Class Frm_Ferramentas
                     Sqlinsert += "," & C_Texto("EXCEL_" & CStr(dr("Unidade")).Trim)
                 End If
                 If Not (DBUtil.QueryExecuteBD(Config.ConexaoDadosLocal, Sqlinsert, False, True, False)) Then
-                    Return True
+                    Return False
                 End If
                 Linha = Linha + 1
                 btnAguarde.Text = "Total de Unidades: " & Linha

@@ -94,6 +94,27 @@ Public Class FerramentasTests
         End Try
     End Sub
 
+    ' The earlier import routine (ImportaPlanilhaOld) answers False when the database refuses a
+    ' product row (the same product twice in the sheet), not True as if it had imported
+    <Fact>
+    Public Sub PlanilhaAntigaComProdutoRecusadoNaoImporta()
+        Dim arquivo = Path.Combine(Ambiente.Pasta, "Planilha Estoque.xlsx")
+        Planilha(arquivo, {"Código Produto", "Nome Produto", "Unidade", "Grupo", "SubGrupo", "Preço", "Local", "Tributo", "Imposto", "Loja"},
+                 {"990103", "PRODUTO REPETIDO", "UN", "GRUPO PLANILHA", "SUB PLANILHA", "5", "COZINHA", "T", "7", Loja}, vezes:=2)
+        Dim servidor = Config.ConexaoDadosLocal
+        Config.ConexaoDadosLocal = servidor.Replace("database=MISTERCHEFNET", "database=DRAVEDEX")
+        Try
+            Using tela = NovaTela()
+                Dim importou As Boolean = True
+                Dim mensagens = Respondendo(Sub() importou = CBool(Chama(tela, "ImportaPlanilhaOld", arquivo)))
+                Assert.False(importou, String.Join(" / ", mensagens))
+            End Using
+        Finally
+            Config.ConexaoDadosLocal = servidor
+            Consulta("DRAVEDEX", "DELETE FROM [Estoque] WHERE [Loja] = " & Loja)
+        End Try
+    End Sub
+
     ' A workbook without the [Estoque] sheet is refused before anything is imported
     <Fact>
     Public Sub PlanilhaSemAbaEstoqueRecusada()
@@ -400,9 +421,10 @@ Public Class FerramentasTests
     End Sub
 
     ''' <summary>
-    ''' A made-up .xlsx workbook with one sheet: a header row and one row of text cells.
+    ''' A made-up .xlsx workbook with one sheet: a header row and one row of text cells (vezes
+    ''' times over).
     ''' </summary>
-    Private Shared Sub Planilha(ByVal arquivo As String, ByVal cabecalho As String(), ByVal linha As String(), Optional ByVal aba As String = "Estoque")
+    Private Shared Sub Planilha(ByVal arquivo As String, ByVal cabecalho As String(), ByVal linha As String(), Optional ByVal aba As String = "Estoque", Optional ByVal vezes As Integer = 1)
         Dim celulas = Function(n As Integer, valores As String()) "<row r=""" & n & """>" &
             String.Concat(valores.Select(Function(v, i) "<c r=""" & ChrW(AscW("A"c) + i) & n & """ t=""inlineStr""><is><t>" & Security.SecurityElement.Escape(v) & "</t></is></c>")) & "</row>"
         Dim partes As New Dictionary(Of String, String) From {
@@ -410,7 +432,7 @@ Public Class FerramentasTests
             {"_rels/.rels", "<?xml version=""1.0"" encoding=""UTF-8""?><Relationships xmlns=""http://schemas.openxmlformats.org/package/2006/relationships""><Relationship Id=""rId1"" Type=""http://schemas.openxmlformats.org/officeDocument/2006/relationships/officeDocument"" Target=""xl/workbook.xml""/></Relationships>"},
             {"xl/workbook.xml", "<?xml version=""1.0"" encoding=""UTF-8""?><workbook xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main"" xmlns:r=""http://schemas.openxmlformats.org/officeDocument/2006/relationships""><sheets><sheet name=""" & aba & """ sheetId=""1"" r:id=""rId1""/></sheets></workbook>"},
             {"xl/_rels/workbook.xml.rels", "<?xml version=""1.0"" encoding=""UTF-8""?><Relationships xmlns=""http://schemas.openxmlformats.org/package/2006/relationships""><Relationship Id=""rId1"" Type=""http://schemas.openxmlformats.org/officeDocument/2006/relationships/worksheet"" Target=""worksheets/sheet1.xml""/></Relationships>"},
-            {"xl/worksheets/sheet1.xml", "<?xml version=""1.0"" encoding=""UTF-8""?><worksheet xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main""><sheetData>" & celulas(1, cabecalho) & celulas(2, linha) & "</sheetData></worksheet>"}}
+            {"xl/worksheets/sheet1.xml", "<?xml version=""1.0"" encoding=""UTF-8""?><worksheet xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main""><sheetData>" & celulas(1, cabecalho) & String.Concat(Enumerable.Range(2, vezes).Select(Function(n) celulas(n, linha))) & "</sheetData></worksheet>"}}
         File.Delete(arquivo)
         Using zip = ZipFile.Open(arquivo, ZipArchiveMode.Create)
             For Each parte In partes
