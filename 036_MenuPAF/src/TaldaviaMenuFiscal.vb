@@ -172,7 +172,7 @@ Public Class TaldaviaMenuFiscal
     ''' cboMenuFiscalLMFC is built with Visibility Never, so this item shows only if the host makes
     ''' that sub-menu visible.
     ''' </summary>
-    Private Sub btnMenuFiscalLMFCData_itemClick(sender As System.Object, e As System.EventArgs) Handles btnMenuFiscalLMFCData.ItemClick, btnMenuFiscalLMFCData.ItemClick
+    Private Sub btnMenuFiscalLMFCData_itemClick(sender As System.Object, e As System.EventArgs) Handles btnMenuFiscalLMFCData.ItemClick
         Try
             If Not ValidaRetaguarda(False) Then
                 Return
@@ -186,7 +186,7 @@ Public Class TaldaviaMenuFiscal
         End Try
     End Sub
 
-    Private Sub btnMenuFiscalLMFCCRZ_itemClick(sender As System.Object, e As System.EventArgs) Handles btnMenuFiscalLMFCCRZ.ItemClick, btnMenuFiscalLMFCCRZ.ItemClick
+    Private Sub btnMenuFiscalLMFCCRZ_itemClick(sender As System.Object, e As System.EventArgs) Handles btnMenuFiscalLMFCCRZ.ItemClick
         Try
             If Not ValidaRetaguarda(False) Then
                 Return
@@ -198,7 +198,7 @@ Public Class TaldaviaMenuFiscal
         End Try
     End Sub
 
-    Private Sub btnMenuFiscalLMFSData_itemClick(sender As System.Object, e As System.EventArgs) Handles btnMenuFiscalLMFSData.ItemClick, btnMenuFiscalLMFSData.ItemClick
+    Private Sub btnMenuFiscalLMFSData_itemClick(sender As System.Object, e As System.EventArgs) Handles btnMenuFiscalLMFSData.ItemClick
         Try
             If Not ValidaRetaguarda(False) Then
                 Return
@@ -519,7 +519,7 @@ Public Class TaldaviaMenuFiscal
 #End Region
 
 #Region "Arquivo/Relatorio DAV Emitidos"
-    Private Sub btnMenuFiscalDAVEmitidosArquivo_itemClick(sender As System.Object, e As System.EventArgs) Handles btnMenuFiscalDAVArquivo.ItemClick, btnMenuFiscalDAVArquivo.ItemClick
+    Private Sub btnMenuFiscalDAVEmitidosArquivo_itemClick(sender As System.Object, e As System.EventArgs) Handles btnMenuFiscalDAVArquivo.ItemClick
         Try
             ' The file item skips ValidaRetaguarda, but the report item below checks it.
             mAuxiliar.cItensMenuFiscal.ArquivoDAVEmitidos(Me)
@@ -528,7 +528,7 @@ Public Class TaldaviaMenuFiscal
         End Try
     End Sub
 
-    Private Sub btnMenuFiscalDAVEmitidosRelatorio_itemClick(sender As System.Object, e As System.EventArgs) Handles btnMenuFiscalDAVEmitidosRelatorio.ItemClick, btnMenuFiscalDAVEmitidosRelatorio.ItemClick
+    Private Sub btnMenuFiscalDAVEmitidosRelatorio_itemClick(sender As System.Object, e As System.EventArgs) Handles btnMenuFiscalDAVEmitidosRelatorio.ItemClick
         Try
             If Not ValidaRetaguarda(False) Then
                 Return

@@ -66,4 +66,29 @@ Public Class MenuFiscalCaixaTests
         Assert.StartsWith("R01BE091010100036000004", linhas.First())
     End Sub
 
+    ' One click on LMFC › Período de Data runs its item once: with the PAF-ECF not started,
+    ' its warning shows once
+    <Fact>
+    Public Sub LmfcPorDataRodaUmaVezPorClique()
+        Dim menu As New MenuPAF.TaldaviaMenuFiscal
+        menu.ComCLS = ComCLS
+        menu.ExibirItensECF = False
+        menu.EmetiuZ = False
+        Dim mensagens As New List(Of String)
+        Dim relogio As New Timer With {.Interval = 150}
+        AddHandler relogio.Tick, Sub()
+                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                         mensagens.Add(CStr(Membro(f, "msgbox_text")))
+                                         f.Close()
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Try
+            CType(Membro(menu, "btnMenuFiscalLMFCData"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+        Finally
+            relogio.Dispose()
+        End Try
+        Assert.Equal({"PAF-ECF NÃO INICIADO"}, mensagens)
+    End Sub
+
 End Class
