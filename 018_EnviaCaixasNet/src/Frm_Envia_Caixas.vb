@@ -380,7 +380,7 @@ Public Class Frm_Envia_Caixas
                             Retorno = FileLen(ArquivoDayOrigem & ArquivoDayFile.Name)
 
                         End If
-                        If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite, ArquivoDayFile.Name, Retorno, "") = False Then
+                        If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite, ArquivoDayFile.Name, Retorno, "", clsFTP.Porta) = False Then
 
                             If Tentativas > 3 Then
 
@@ -428,7 +428,7 @@ Public Class Frm_Envia_Caixas
 
                             End If
 
-                            If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/" & Config_Caixa_Subdiretorio_FTP, ArquivoDayFile.Name, Retorno, "") = False Then
+                            If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/" & Config_Caixa_Subdiretorio_FTP, ArquivoDayFile.Name, Retorno, "", clsFTP.Porta) = False Then
 
                                 If Tentativas >= 3 Then
 
@@ -477,7 +477,7 @@ Public Class Frm_Envia_Caixas
                                 Retorno = FileLen(ArquivoDayOrigem & ArquivoDayFile.Name)
 
                             End If
-                            If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/2FTP", ArquivoDayFile.Name, Retorno, "") = False Then
+                            If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/2FTP", ArquivoDayFile.Name, Retorno, "", clsFTP.Porta) = False Then
 
                                 If Tentativas >= 3 Then
 
@@ -525,7 +525,7 @@ Public Class Frm_Envia_Caixas
                                 Retorno = FileLen(ArquivoDayOrigem & ArquivoDayFile.Name)
 
                             End If
-                            If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/2FTP/" & Config_Caixa_Subdiretorio_FTP, ArquivoDayFile.Name, Retorno, "") = False Then
+                            If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/2FTP/" & Config_Caixa_Subdiretorio_FTP, ArquivoDayFile.Name, Retorno, "", clsFTP.Porta) = False Then
 
                                 If Tentativas >= 3 Then
 
@@ -582,7 +582,7 @@ Public Class Frm_Envia_Caixas
                                 Retorno = FileLen(ArquivoDayOrigem & ArquivoDayFile.Name)
 
                             End If
-                            If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/3FTP", ArquivoDayFile.Name, Retorno, "") = False Then
+                            If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/3FTP", ArquivoDayFile.Name, Retorno, "", clsFTP.Porta) = False Then
 
                                 If Tentativas >= 3 Then
 
@@ -629,7 +629,7 @@ Public Class Frm_Envia_Caixas
                                 Retorno = FileLen(ArquivoDayOrigem & ArquivoDayFile.Name)
 
                             End If
-                            If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/3FTP/" & Config_Caixa_Subdiretorio_FTP, ArquivoDayFile.Name, Retorno, "") = False Then
+                            If OpenInternet.ValidaFileOK(clsFTP.Dominio, clsFTP.Usuario, clsFTP.Senha, Licenca_DiretorioSite & "/3FTP/" & Config_Caixa_Subdiretorio_FTP, ArquivoDayFile.Name, Retorno, "", clsFTP.Porta) = False Then
 
                                 If Tentativas >= 3 Then
 

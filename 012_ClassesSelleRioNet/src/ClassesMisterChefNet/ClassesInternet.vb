@@ -336,7 +336,7 @@ Public Class ClassesInternet
                     ' ValidaFileOK opens its own connection and searches with the downloaded name
                     ' as the pattern. The name found there is compared against the local size read
                     ' above.
-                    If ValidaFileOK(ftpSite, ftpUsuario, ftpSenha, arqDiretorio, NomeArquivoServidor, strFileSize, arqDestino) Then
+                    If ValidaFileOK(ftpSite, ftpUsuario, ftpSenha, arqDiretorio, NomeArquivoServidor, strFileSize, arqDestino, FTPPorta) Then
                     Else
                         If tentativas >= 3 Then
                             InternetCloseHandle(hFTPSession)
@@ -758,7 +758,7 @@ Public Class ClassesInternet
     ''' <param name="Diretorio">Diretório do arquivo</param>
     ''' <param name="Extensao">Extensão do arquivo</param>
     ''' <param name="Tamanho_Arq_Original">Tamanho original do arquivo</param>
-    Public Function ValidaFileOK(ByVal Site As String, ByVal Usuario As String, ByVal Password As String, ByVal Diretorio As String, ByVal Extensao As String, ByVal Tamanho_Arq_Original As String, Optional ByVal DestinoPC As String = "") As Boolean
+    Public Function ValidaFileOK(ByVal Site As String, ByVal Usuario As String, ByVal Password As String, ByVal Diretorio As String, ByVal Extensao As String, ByVal Tamanho_Arq_Original As String, Optional ByVal DestinoPC As String = "", Optional ByVal FTPPorta As Integer = INTERNET_DEFAULT_FTP_PORT) As Boolean
         ValidaFileOK = False
         Try
             Dim hInternet As Long
@@ -778,7 +778,7 @@ Public Class ClassesInternet
             strBypass = Nothing
 
             hInternet = InternetOpen(strAgent, INTERNET_OPEN_TYPE_PRECONFIG, strProxy, strBypass, 0)
-            hFTPSession = InternetConnect(hInternet, Site, INTERNET_DEFAULT_FTP_PORT, Usuario, Password, INTERNET_SERVICE_FTP, IIf(True, INTERNET_FLAG_PASSIVE, 0), 0)
+            hFTPSession = InternetConnect(hInternet, Site, FTPPorta, Usuario, Password, INTERNET_SERVICE_FTP, IIf(True, INTERNET_FLAG_PASSIVE, 0), 0)
             If hFTPSession = 0 Then
                 InternetCloseHandle(hInternet)
                 ValidaFileOK = False
@@ -790,7 +790,9 @@ Public Class ClassesInternet
             Diretorio_Login = SeparaNomeDiretorio(Diretorio_Login)
             If Diretorio_Login.Length > 0 AndAlso Not Diretorio_Login.EndsWith("/") Then Diretorio_Login = Diretorio_Login & "/"
 
-            If Not FtpSetCurrentDirectory(hFTPSession, Diretorio_Login & "database/" & Diretorio) Then
+            ' An upload's check (no DestinoPC) looks first under "wwwroot/", where UploadArquivoFTP
+            ' writes when that folder exists; a download's check looks under "database/" only.
+            If Not (DestinoPC = "" AndAlso FtpSetCurrentDirectory(hFTPSession, Diretorio_Login & "wwwroot/" & Diretorio)) AndAlso Not FtpSetCurrentDirectory(hFTPSession, Diretorio_Login & "database/" & Diretorio) Then
                 ValidaFileOK = False
                 InternetCloseHandle(hFTPSession)
                 InternetCloseHandle(hInternet)
