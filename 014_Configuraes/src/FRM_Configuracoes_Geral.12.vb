@@ -359,7 +359,7 @@ Partial Public Class FRM_Configuracoes_Geral
         Me.txtSenhaFTPSocioTorcedor.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtSenhaFTPSocioTorcedor.ForeColor = System.Drawing.Color.Navy
         Me.txtSenhaFTPSocioTorcedor.Formatacao = Controles.TextoNumerico.TipoFormatacao.Nenhum
-        Me.txtSenhaFTPSocioTorcedor.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Todos
+        Me.txtSenhaFTPSocioTorcedor.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Nenhum
         Me.txtSenhaFTPSocioTorcedor.Location = New System.Drawing.Point(261, 251)
         Me.txtSenhaFTPSocioTorcedor.MaxLength = 20
         Me.txtSenhaFTPSocioTorcedor.MostrarMensagem = True

@@ -118,7 +118,7 @@ Partial Class FRM_Configuracoes_Geral
         Me.txtSenhaFTP.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtSenhaFTP.ForeColor = System.Drawing.Color.Navy
         Me.txtSenhaFTP.Formatacao = Controles.TextoNumerico.TipoFormatacao.Nenhuma
-        Me.txtSenhaFTP.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Helvetica
+        Me.txtSenhaFTP.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Nenhum
         Me.txtSenhaFTP.Location = New System.Drawing.Point(120, 90)
         Me.txtSenhaFTP.MaxLength = 100
         Me.txtSenhaFTP.MostrarMensagem = True

@@ -527,7 +527,7 @@ Partial Class FRM_Configuracoes_Geral
         Me.txtSenhaConecta.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtSenhaConecta.ForeColor = System.Drawing.Color.Navy
         Me.txtSenhaConecta.Formatacao = Controles.TextoNumerico.TipoFormatacao.Nenhum
-        Me.txtSenhaConecta.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Senha
+        Me.txtSenhaConecta.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Nenhum
         Me.txtSenhaConecta.Location = New System.Drawing.Point(120, 70)
         Me.txtSenhaConecta.MaxLength = 100
         Me.txtSenhaConecta.MostrarMensagem = True
@@ -635,7 +635,7 @@ Partial Class FRM_Configuracoes_Geral
         Me.txtSenhaConectaProxy.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtSenhaConectaProxy.ForeColor = System.Drawing.Color.Navy
         Me.txtSenhaConectaProxy.Formatacao = Controles.TextoNumerico.TipoFormatacao.Nenhum
-        Me.txtSenhaConectaProxy.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Senha
+        Me.txtSenhaConectaProxy.FormatacaoTexto = Controles.TextoNumerico.TipoFonteEscolhida.Nenhum
         Me.txtSenhaConectaProxy.Location = New System.Drawing.Point(120, 70)
         Me.txtSenhaConectaProxy.MaxLength = 100
         Me.txtSenhaConectaProxy.MostrarMensagem = True

@@ -64,12 +64,12 @@ Public Class GeralTests
         End Try
     End Sub
 
-    ' the SMTP passwords (the purchases' and the e-mail settings') stay as typed when their box is left
+    ' the SMTP, FTP and connection passwords stay as typed when their box is left
     <Fact>
-    Public Sub SenhaSmtpDeComprasComoDigitada()
+    Public Sub SenhasComoDigitadas()
         Dim f = Abre()
         Try
-            For Each nome In {"txtCompras_SMTPSenha", "txtSenhaEMail"}
+            For Each nome In {"txtCompras_SMTPSenha", "txtSenhaEMail", "txtSenhaFTP", "txtSenhaConecta", "txtSenhaConectaProxy", "txtSenhaFTPSocioTorcedor"}
                 Dim senha = CType(Tela.Campo(f, nome), Control)
                 senha.Text = "SenhaForte1"
                 Tela.Chama(senha, "OnLostFocus", EventArgs.Empty)
