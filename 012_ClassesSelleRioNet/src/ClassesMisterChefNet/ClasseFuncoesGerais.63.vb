@@ -327,7 +327,7 @@ Partial Public Class ClasseFuncoesGerais
             End If
         Next
         If Not strComandoSql = "" Then
-            If transacao Is Nothing Then InserirAtualizaRegistro(ConexaoSQL, strComandoSql) Else Call New SqlClient.SqlCommand(strComandoSql, transacao.Connection, transacao).ExecuteNonQuery()
+            ExecutaAtualizacao(ConexaoSQL, strComandoSql, transacao)
         End If
     End Sub
 
@@ -346,6 +346,11 @@ Partial Public Class ClasseFuncoesGerais
         End Using
     End Function
 
+    ' Runs the statement inside transacao when one is given, else on its own connection.
+    Private Sub ExecutaAtualizacao(ConexaoSQL As String, comandoSql As String, transacao As SqlClient.SqlTransaction)
+        If transacao Is Nothing Then InserirAtualizaRegistro(ConexaoSQL, comandoSql) Else Call New SqlClient.SqlCommand(comandoSql, transacao.Connection, transacao).ExecuteNonQuery()
+    End Sub
+
     Private Sub AtualizaPedidoVenda(dadosTabela As DataTable, ConexaoSQL As String, Optional transacao As SqlClient.SqlTransaction = Nothing)
         Dim strComandoSql As String = ""
         Dim strComandoSqlItem As String = ""
@@ -358,11 +363,11 @@ Partial Public Class ClasseFuncoesGerais
         Next
 
         If Not strComandoSqlItem = "" Then
-            If transacao Is Nothing Then InserirAtualizaRegistro(ConexaoSQL, strComandoSqlItem) Else Call New SqlClient.SqlCommand(strComandoSqlItem, transacao.Connection, transacao).ExecuteNonQuery()
+            ExecutaAtualizacao(ConexaoSQL, strComandoSqlItem, transacao)
         End If
 
         If Not strComandoSql = "" Then
-            If transacao Is Nothing Then InserirAtualizaRegistro(ConexaoSQL, strComandoSql) Else Call New SqlClient.SqlCommand(strComandoSql, transacao.Connection, transacao).ExecuteNonQuery()
+            ExecutaAtualizacao(ConexaoSQL, strComandoSql, transacao)
         End If
     End Sub
 
