@@ -66,7 +66,7 @@ Public Class Fiscal3Tests
     ''' The message boxes a screen shows that opens, works and closes itself within its Load (so
     ''' Tela.Abre never finds it shown): each is answered with its first button and its text kept.
     ''' </summary>
-    Private Shared Function Mensagens(ByVal abrir As Action) As List(Of String)
+    Friend Shared Function Mensagens(ByVal abrir As Action) As List(Of String)
         Dim textos As New List(Of String)
         Dim caixas As New Timer With {.Interval = 150}
         AddHandler caixas.Tick, Sub()

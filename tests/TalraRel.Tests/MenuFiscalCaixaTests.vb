@@ -74,20 +74,7 @@ Public Class MenuFiscalCaixaTests
         menu.ComCLS = ComCLS
         menu.ExibirItensECF = False
         menu.EmetiuZ = False
-        Dim mensagens As New List(Of String)
-        Dim relogio As New Timer With {.Interval = 150}
-        AddHandler relogio.Tick, Sub()
-                                     For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                         mensagens.Add(CStr(Membro(f, "msgbox_text")))
-                                         f.Close()
-                                     Next
-                                 End Sub
-        relogio.Start()
-        Try
-            CType(Membro(menu, "btnMenuFiscalLMFCData"), DevExpress.XtraBars.BarButtonItem).PerformClick()
-        Finally
-            relogio.Dispose()
-        End Try
+        Dim mensagens = Fiscal3Tests.Mensagens(Sub() CType(Membro(menu, "btnMenuFiscalLMFCData"), DevExpress.XtraBars.BarButtonItem).PerformClick())
         Assert.Equal({"PAF-ECF NÃO INICIADO"}, mensagens)
     End Sub
 
