@@ -28,8 +28,8 @@ Public Class FRM_Relatorio_ListageNumeroIDentificacao
     Dim ArmazenaLojaExporta As String
 
     ''' <summary>
-    ''' Builds an in-memory table and binds it to the grid. It returns True at the end even when the
-    ''' catch block ran.
+    ''' Builds an in-memory table and binds it to the grid. It returns False when the catch block
+    ''' ran.
     ''' </summary>
     Public Function PreparaDataset() As Boolean
         '/////////////////////////////////////////////////////////////
@@ -77,9 +77,9 @@ Public Class FRM_Relatorio_ListageNumeroIDentificacao
             For m = 0 To DT_TERMINAIS.Tables(0).Rows.Count - 1
                 ' A null status is passed on as "0".
                 If IsDBNull(DT_TERMINAIS.Tables(0).Rows(m).Item(0)) = True Then
-                    AdicionaValorColuna(DataSET_Terminais, True, "0")
+                    AdicionaValorColuna(DataSET_Terminais, DT_TERMINAIS.Tables(0).Rows(m), "0")
                 Else
-                    AdicionaValorColuna(DataSET_Terminais, True, DT_TERMINAIS.Tables(0).Rows(m).Item(0))
+                    AdicionaValorColuna(DataSET_Terminais, DT_TERMINAIS.Tables(0).Rows(m), DT_TERMINAIS.Tables(0).Rows(m).Item(0))
                 End If
             Next m
 
@@ -89,34 +89,28 @@ Public Class FRM_Relatorio_ListageNumeroIDentificacao
                 DT_TERMINAIS.Dispose()
             End If
 
+            PreparaDataset = True
         Catch EX As Exception
             ComCLS.cErro.GravaLogErro(EX, Me, "", False)
             GridControl2.DataSource = Nothing
         End Try
 
-        PreparaDataset = True
         lblAguarde.Visible = False
         Me.Cursor = Cursors.Default
         Application.DoEvents()
 
     End Function
     ''' <summary>
-    ''' Adds one row to the first table of the DataSet. Terminal numbers above 31 are named as a
-    ''' cashier: 32 gives "Caixa 1", 40 gives "Caixa 9", and 31 stays "Terminal 31".
+    ''' Adds one row to the first table of the DataSet: the query row's status, its text,
+    ''' identification number and update date, in that order, with the status given.
     ''' </summary>
-    Public Function AdicionaValorColuna(ByVal DataSet1 As DataSet, ByVal Marcar As Boolean, ByVal Terminal As Integer)
+    Public Function AdicionaValorColuna(ByVal DataSet1 As DataSet, ByVal Linha As DataRow, ByVal Status As Integer)
         '/////////////////////////////////////////////////////////
         '// Objetivo..: Adicona valores a coluna
         '/////////////////////////////////////////////////////////
         ItemDataRow = DataSet1.Tables(0).NewRow
-        ItemDataRow.Item("Marcar") = Marcar
-        ItemDataRow.Item("Terminal") = Terminal
-
-        If Terminal > 31 Then
-            ItemDataRow.Item("Nome Terminal") = "Caixa " & Terminal - 31
-        Else
-            ItemDataRow.Item("Nome Terminal") = "Terminal " & Terminal
-        End If
+        ItemDataRow.ItemArray = Linha.ItemArray
+        ItemDataRow.Item("Status") = Status
 
         DataSet1.Tables(0).Rows.Add(ItemDataRow)
 

@@ -167,6 +167,24 @@ Public Class Relatorios3Tests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 78: PreparaDataset lists the numbered items in the screen's Status, Descrição,
+    ' Nº Identificação and Dt. Atualização table
+    <Fact>
+    Public Sub Relatorio78PreparaDatasetListaOsItens()
+        Ambiente.Consulta("INSERT INTO [PRODUTO_NUMIDENT] ([Código Produto], [COD_STATUS], [Loja], [COD_IDENT], [DT_ATUALIZACAO]) VALUES (993378, 3, 1, 937802, '" & Dia & "')")
+        Dim mensagens = AbreRelatorio(Of FRM_Relatorio_ListageNumeroIDentificacao)("78",
+            Sub(t)
+                Assert.True(t.PreparaDataset())
+                Dim tabela = TryCast(CType(Tela.Membro(t, "GridControl2"), DevExpress.XtraGrid.GridControl).DataSource, DataTable)
+                Assert.NotNull(tabela)
+                Dim l = tabela.Select("[Nº Identificação] = '937802'")
+                Assert.Single(l)
+                Assert.Equal(3D, CDec(l(0)("Status")))
+                Assert.Equal("MANUTENÇÃO", CStr(l(0)("Descrição")))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ' Report 7, Venda de Produtos por Terminal: the quantity of a product sold in the period
     ' on the store's terminals, summed; not what a till (terminal 32 and above) rang up
     <Fact>
