@@ -39,10 +39,14 @@ Partial Public Class FRM_Transferencia_Estoques
                     Return False
                 End If
             Else
-                Dim strSQLDeleteTransferencia As String = "CotacaodePrecos_Delete " & Formata_Numerico_Dados(txtCodigoInventario.Text)
-                If Not InserirRegistro(strSQLDeleteTransferencia) Then
-                    Return False
-                End If
+                ' The lines an earlier save wrote under this code are deleted before they are written
+                ' again.
+                Using cn As New SqlClient.SqlConnection(ConexaoFuncoesDados)
+                    Dim cmd As New SqlClient.SqlCommand("DELETE FROM [Transferencia Estoques] WHERE [Código Transferencia] = @Codigo", cn)
+                    cmd.Parameters.AddWithValue("@Codigo", CInt(txtCodigoInventario.Text))
+                    cn.Open()
+                    cmd.ExecuteNonQuery()
+                End Using
             End If
 
             VerificaInventarioSPED()

@@ -299,6 +299,35 @@ Public Class EstoqueTests
         End Try
     End Sub
 
+    ' Produtos ▸ Transferência entre Estoques saved again under the code an earlier save left on
+    ' the screen (with a line written): that line is replaced by the lines saved now
+    <Fact>
+    Public Sub TransferenciaGravadaDeNovoSubstituiSuasLinhas()
+        Const Codigo As String = "99131"
+        Ambiente.Consulta("INSERT INTO [Estoque Cadastro] ([Código Estoque], [Nome Estoque], [Loja]) VALUES (" & EstoqueCozinha & ", 'TESTE I31 COZINHA', 1)")
+        Ambiente.Consulta("INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Loja], [Código Transferencia], [Código Estoque Origem], [Código Estoque Destino], [Transferência]) VALUES (" & Produto2 & ", 4, 1, " & Codigo & ", 0, " & EstoqueCozinha & ", 1)")
+        Dim visualizacoes = FechaVisualizacoes(New List(Of String))
+        Dim mensagens = Tela.Abre(Of FRM_Transferencia_Estoques)(
+            Sub()
+                Dim frm As New FRM_Transferencia_Estoques
+                frm.ShowDialog()
+            End Sub,
+            Sub(t)
+                CType(Tela.Membro(t, "cboEstoqueDestino"), DevExpress.XtraEditors.LookUpEdit).EditValue = CDec(EstoqueCozinha)
+                DigitaProduto(t, Produto1)
+                Escreve(t, "txtQtdeTransferencia", "2")
+                CType(Tela.Membro(t, "btnAdicionar"), Button).PerformClick()
+                Escreve(t, "txtCodigoInventario", Codigo)
+                Tela.Clica(t, "btnMenuOperacoesGravar")
+            End Sub)
+        visualizacoes.Dispose()
+        Assert.Equal({"Gravar esta transferência e atualizar o estoque ?"}, mensagens.ToArray())
+        Dim linhas = Ambiente.Consulta("SELECT [Código Produto], [Quantidade] FROM [Transferencia Estoques] WHERE [Código Transferencia] = " & Codigo)
+        Assert.Equal(1, linhas.Rows.Count)
+        Assert.Equal(CDec(Produto1), CDec(linhas.Rows(0)("Código Produto")))
+        Assert.Equal(2D, CDec(linhas.Rows(0)("Quantidade")))
+    End Sub
+
     ' A till's waste write-off (Desperdicio, as the till's Baixa de
     ' Desperdícios records it) waits for the back office; Produtos ▸ Almoxarifado lists it under
     ' DESPERDÍCIO, a further product is added, a quantity beyond its stock is refused, and saving
