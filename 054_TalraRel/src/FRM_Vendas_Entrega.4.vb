@@ -63,13 +63,14 @@ Partial Public Class FRM_Vendas_Entrega
                 If String.IsNullOrEmpty(BINAo) = False Then
 
                     ' The caller number is used only while the operation prompt reads "Telefone";
-                    ' in any other state the reading is dropped.
-                    Select Case lblOperacoes.Text
+                    ' in any other state the reading is dropped. This runs on TimerBina_Tick's
+                    ' thread, so the prompt is read and the number entered on the form's thread.
+                    Select Case CStr(Me.Invoke(New Func(Of String)(Function() lblOperacoes.Text)))
                         Case "Telefone"
                             ' PortaAberta stays True during the lookup, so the check above skips
                             ' further reads until it returns.
                             PortaAberta = True
-                            ValidaClientePorTelefoneBina(BINAo)
+                            Me.Invoke(New Action(Of String)(AddressOf ValidaClientePorTelefoneBina), BINAo)
 
                             PortaAberta = False
                             Exit Sub
