@@ -457,13 +457,13 @@ Partial Public Module FuncoesDados
             '************************************************************************
 
             If Zerado Then
-                ' Every row of [Contas Fechadas] is deleted before the password screen. A refused
-                ' password therefore returns False with the table already emptied.
-                If Not DBUtil.QueryExecuteBD(StringConnR, "DELETE FROM [Contas Fechadas]", False, True, False) Then
+                ' Every row of [Contas Fechadas] is deleted once the password screen has allowed
+                ' the zeroing, so a refused password leaves the table as it was.
+                If Not TelaPassword(False, "ZERAR NUMERO DE CUPOM", "Visualizar", True) Then
                     RETURN_VALUE = False
                     Exit Function
                 End If
-                If Not TelaPassword(False, "ZERAR NUMERO DE CUPOM", "Visualizar", True) Then
+                If Not DBUtil.QueryExecuteBD(StringConnR, "DELETE FROM [Contas Fechadas]", False, True, False) Then
                     RETURN_VALUE = False
                     Exit Function
                 End If

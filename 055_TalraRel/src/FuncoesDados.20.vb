@@ -466,13 +466,13 @@ Partial Module FuncoesDados
             End If
 
             If Zerado Then
-                '****** LIMPA A TABELA DE CONTAS FECHADAS AUXILIARES ******
-                If Not UsarCLS.QueryExecuteBD(StringConnR, "DELETE FROM [Contas Fechadas]", False) Then
+                '****** TELA PASSWORD ******
+                If Not TelaPassword(False, "ZERAR NUMERO DE CUPOM", "Visualizar", True) Then
                     Return False
                 End If
 
-                '****** TELA PASSWORD ******
-                If Not TelaPassword(False, "ZERAR NUMERO DE CUPOM", "Visualizar", True) Then
+                '****** LIMPA A TABELA DE CONTAS FECHADAS AUXILIARES ******
+                If Not UsarCLS.QueryExecuteBD(StringConnR, "DELETE FROM [Contas Fechadas]", False) Then
                     Return False
                 End If
             End If

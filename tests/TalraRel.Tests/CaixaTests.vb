@@ -28,7 +28,7 @@ Public Class CaixaTests
     End Sub
 
     Private Shared Sub Limpa()
-        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9; DELETE FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA'; DELETE FROM [Caixas em Uso] WHERE [Numero Caixa] = 9; DELETE FROM [Caixa Local] WHERE [Nº Cupom] = 99909")
+        Ambiente.Consulta("DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Abertura Controle]; DELETE FROM [Fechamento de Caixa] WHERE [Nº Caixa] = 9; DELETE FROM [Nº Cupons Zerados] WHERE [Nº Caixa] = 9; DELETE FROM [Recebimentos] WHERE [Operador] = 'TESTE CAIXA'; DELETE FROM [Caixas em Uso] WHERE [Numero Caixa] = 9; DELETE FROM [Caixa Local] WHERE [Nº Cupom] = 99909; DELETE FROM [Contas Fechadas] WHERE [Nº Cupom] = 99909")
     End Sub
 
     ' The register opens with the float typed on its screen
@@ -246,6 +246,20 @@ Public Class CaixaTests
             Config.Config_Perifericos_Serie_ECF = serie
             Config.Config_Perifericos_EmitirZ_Fechamento_Caixa = emiteZ
         End Try
+    End Sub
+
+    ' Zerar Cupom (the opening's button) refused at its password screen: the count is not zeroed,
+    ' and the closed accounts ([Contas Fechadas]) are kept
+    <Fact>
+    Public Sub ZerarCupomRecusadoNaSenhaGuardaContasFechadas()
+        ' no reading or zeroing today and no register open, so the zeroing reaches its password
+        Ambiente.Consulta("DELETE FROM [Nº Cupons Zerados] WHERE [Data Zeramento] >= CONVERT(date, GETDATE()); DELETE FROM [Caixas em Uso]")
+        Ambiente.Consulta("INSERT INTO [Contas Fechadas] ([Nº Cupom], [Mesa]) VALUES (99909, 0)")
+        Dim zerado As Boolean = True
+        ' the password screen is closed unanswered
+        Dim mensagens = Tela.Abre(Of FRM_Senha)(Sub() zerado = ZerarNumeroCupom(Config.ConexaoDados, True), Sub(t) Return)
+        Assert.False(zerado, String.Join(" / ", mensagens))
+        Assert.Equal(1, Ambiente.Consulta("SELECT 1 FROM [Contas Fechadas] WHERE [Nº Cupom] = 99909").Rows.Count)
     End Sub
 
     ' opens the closing and finalises it as its confirm button does, answering its messages
