@@ -132,7 +132,7 @@ Partial Public Module FuncoesDados
                 vlrDiferencaFracionamento = ComCLS.C_decCampo(Quantidade) * ComCLS.C_decCampo(Preco) - descontoSocioTorcedor - (VlrDesconto)
             End If
 
-            Linha.SubItems.Add(New ListViewItem.ListViewSubItem With {.Name = ColunasLista.Col_DiferencaFracionado, .Text = FormataPreco(vlrDiferencaFracionamento.ToString)})
+            Linha.SubItems.Add(New ListViewItem.ListViewSubItem With {.Name = ColunasLista.Col_Valor, .Text = FormataPreco(vlrDiferencaFracionamento.ToString)})
 
             Linha.SubItems.Add(New ListViewItem.ListViewSubItem With {.Name = ColunasLista.Col_Atendente, .Text = Atendente})
 
@@ -340,7 +340,7 @@ Fim:
             ' multiplied by the quantity.
             vlrDiferencaFracionamento = ComCLS.C_decCampo(Quantidade) * ComCLS.C_decCampo(Preco) - descontoSocioTorcedor - (ComCLS.C_decCampo(Quantidade) * VlrDesconto)
 
-            Linha.SubItems.Add(New ListViewItem.ListViewSubItem With {.Name = ColunasLista.Col_DiferencaFracionado, .Text = FormataPreco(vlrDiferencaFracionamento.ToString)})
+            Linha.SubItems.Add(New ListViewItem.ListViewSubItem With {.Name = ColunasLista.Col_Valor, .Text = FormataPreco(vlrDiferencaFracionamento.ToString)})
 
             Linha.SubItems.Add(New ListViewItem.ListViewSubItem With {.Name = ColunasLista.Col_Atendente, .Text = Atendente})
 

@@ -229,6 +229,20 @@ Public Class VendasTests
         Assert.Equal(2, CInt(conta.Rows(0)(0)))
     End Sub
 
+    ' An item's row on a sale screen without touch (both builders): its line total is found by the
+    ' value column's name, and the fraction difference's name finds the difference (none here)
+    <Fact>
+    Public Sub LinhaDaListaTotalEDiferencaPorNome()
+        ComCLS.UsandoTouch = False
+        Dim lista As New ListView
+        Assert.True(FuncoesDados.ProdutoListaADD(lista, CStr(Produto1), "TESTE PRODUTO", "2", "10", "ADMINISTRADOR", "1", "", "", "", 0, False, 0, "", False, "UN"))
+        Dim linha = FuncoesDados.ProdutoListaADD(CStr(Produto1), "TESTE PRODUTO", "2", "10", "ADMINISTRADOR", "1", "", "", "", 0, False, 0, "", False, "UN")
+        For Each item In {lista.Items(0), linha}
+            Assert.Equal(FuncoesDados.FormataPreco("20"), item.SubItems(ColunasLista.Col_Valor)?.Text)
+            Assert.Equal("", item.SubItems(ColunasLista.Col_DiferencaFracionado).Text)
+        Next
+    End Sub
+
     ' The table map (Vendas ▸ Mapa de Vendas) lists an open table with the open icon,
     ' and the open amount counts its items
     <Fact>
