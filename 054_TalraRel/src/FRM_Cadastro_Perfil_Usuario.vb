@@ -450,21 +450,20 @@ Public Class FRM_Cadastro_Perfil_Usuario
                     ' 6 is the Yes answer. Where 7 is checked elsewhere, it is No.
                     If FuncoesDados.MontaMsgBox("Alterar o valor da taxa de entrega para todos os clientes residentes nesta rua ?", 5, ClassesMisterChefNet.Configuracoes.Config.paf_nome) = 6 Then
 
-                        ' Every customer whose ENDEREÇO contains the street name anywhere gets the
-                        ' new fee, whatever the bairro, city or CEP; "FLORES" also matches "RUA
-                        ' DAS FLORESTAS". Single quotes are doubled so a name like D'ÁVILA stays
-                        ' inside the SQL literal.
-                        sSQL = "UPDATE CLIENTES SET [TAXA ENTREGA] = " & FuncoesDados.Formata_Numerico_Dados(txtTaxaEntrega.Text) & " WHERE [ENDEREÇO] LIKE '%" & Replace(txtNomeRua.Text, "'", "''") & "%'"
+                        ' Only the customers of this street's CEP and bairro, as shown on screen,
+                        ' get the new fee.
+                        sSQL = "UPDATE CLIENTES SET [TAXA ENTREGA] = @Taxa WHERE [CEP] = @CEP AND [BAIRRO] = @Bairro"
 
                         ' The street record is already saved at this point, so a failure here
-                        ' returns False while the new street data stays stored.
-                        If ClassesMisterChefNet.ClasseFuncoesGerais.InserirAtualizaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, sSQL, ClassesMisterChefNet.Configuracoes.Config.TemWEB) = False Then
-
-                            UpdateRegistro = False
-
-                            Exit Function
-
-                        End If
+                        ' goes to the Catch and returns False while the new street data stays
+                        ' stored.
+                        Using cn As New SqlClient.SqlConnection(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados), cmd As New SqlClient.SqlCommand(sSQL, cn)
+                            cmd.Parameters.AddWithValue("@Taxa", FuncoesDados.CDblMister(txtTaxaEntrega.Text))
+                            cmd.Parameters.AddWithValue("@CEP", txtCEP.Text)
+                            cmd.Parameters.AddWithValue("@Bairro", txtBairro.Text)
+                            cn.Open()
+                            cmd.ExecuteNonQuery()
+                        End Using
 
                         FuncoesDados.MontaMsgBox("Taxa de entrega alterada com sucesso !", 1, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
 

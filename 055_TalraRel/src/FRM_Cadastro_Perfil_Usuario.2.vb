@@ -347,14 +347,17 @@ Partial Public Class FRM_Cadastro_Perfil_Usuario
                 If CDblMister(txtTaxaEntrega.Text) <> CDblMister(Taxa_Entrega_Original) Then
                     If MontaMsgBox("Alterar o valor da taxa de entrega para todos os clientes residentes nesta rua ?", 5, paf_nome) = vbYes Then
 
-                        ' This updates every customer whose address contains the street name text
-                        ' anywhere. Apostrophes are doubled so the name stays inside the SQL
-                        ' literal.
-                        SQL = "UPDATE CLIENTES SET [TAXA ENTREGA] = " & Formata_Numerico_Dados(txtTaxaEntrega.Text) & " WHERE [ENDEREÇO] LIKE '%" & Replace(txtNomeRua.Text, "'", "''") & "%'"
+                        ' This updates only the customers of this street's CEP and bairro, as
+                        ' shown on screen. A failure goes to the Catch and returns False.
+                        SQL = "UPDATE CLIENTES SET [TAXA ENTREGA] = @Taxa WHERE [CEP] = @CEP AND [BAIRRO] = @Bairro"
 
-                        If Not InserirAtualizaRegistro(ConexaoDados, SQL, TemWEB) Then
-                            Return False
-                        End If
+                        Using cn As New SqlConnection(ConexaoDados), cmd As New SqlCommand(SQL, cn)
+                            cmd.Parameters.AddWithValue("@Taxa", CDblMister(txtTaxaEntrega.Text))
+                            cmd.Parameters.AddWithValue("@CEP", txtCEP.Text)
+                            cmd.Parameters.AddWithValue("@Bairro", txtBairro.Text)
+                            cn.Open()
+                            cmd.ExecuteNonQuery()
+                        End Using
 
                         MontaMsgBox("Taxa de entrega alterada com sucesso !", 1, paf_nome)
 

@@ -467,6 +467,37 @@ Public Class CadastrosTests
         Assert.Equal(7.5D, CDec(linha.Rows(0)("Taxa de Entrega")))
     End Sub
 
+    ' The street register's older screen: a street's new delivery fee, passed on to its
+    ' residents when asked, reaches the customers of its CEP and bairro only, not those of
+    ' another bairro on a street of the same name nor those of a street whose name holds it
+    <Fact>
+    Public Sub RuaComTaxaNovaAtualizaSoOsClientesDaRua()
+        Ambiente.Consulta("INSERT INTO [Cadastro Ruas] ([TIPO], [NOME_RUA], [BAIRRO], [CEP], [CIDADE], [UF], [Taxa de Entrega]) VALUES ('RUA', 'DAS FLORES', 'TESTE I27 CENTRO', '40000000', 'SALVADOR', 'BA', 5)")
+        Dim rua = CStr(Ambiente.Consulta("SELECT [Contador] FROM [Cadastro Ruas] WHERE [BAIRRO] = 'TESTE I27 CENTRO'").Rows(0)(0))
+        For Each cliente In {"'TESTE I27 MORADOR', 'RUA DAS FLORES', 'TESTE I27 CENTRO', '40000-000'",
+                             "'TESTE I27 OUTRO BAIRRO', 'RUA DAS FLORES', 'TESTE I27 PRAIA', '40100-000'",
+                             "'TESTE I27 FLORESTAS', 'RUA DAS FLORESTAS', 'TESTE I27 CENTRO', '40000-100'"}
+            Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Loja], [Nome Cliente], [Endereço], [Bairro], [CEP], [Taxa Entrega]) VALUES (9127, 1, " & cliente & ", 5)")
+        Next
+        Tela.Respostas("Gravar esta ficha?") = 0
+        Tela.Respostas("Alterar o valor da taxa de entrega") = 0
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Perfil_Usuario)(
+            Sub()
+                Dim frm As New FRM_Cadastro_Perfil_Usuario With {.Gravar = True}
+                frm.ShowDialog()
+            End Sub,
+            Sub(t)
+                t.GetType().GetMethod("SelecionaRegistro", Tela.Flags).Invoke(t, {rua, False})
+                CType(Tela.Membro(t, "txtTaxaEntrega"), Control).Text = "8,00"
+                Tela.Clica(t, "btnMenuGravar")
+            End Sub)
+        Assert.Contains("Taxa de entrega alterada com sucesso !", mensagens)
+        Dim taxas = Ambiente.Consulta("SELECT [Nome Cliente], [Taxa Entrega] FROM [Clientes] WHERE [Nome Cliente] LIKE 'TESTE I27%'").Rows.Cast(Of Data.DataRow)().ToDictionary(Function(r) CStr(r(0)), Function(r) CDec(r(1)))
+        Assert.Equal(8D, taxas("TESTE I27 MORADOR"))
+        Assert.Equal(5D, taxas("TESTE I27 OUTRO BAIRRO"))
+        Assert.Equal(5D, taxas("TESTE I27 FLORESTAS"))
+    End Sub
+
     ' Cadastros ▸ Contabilistas: a new accountant is saved with CRC and CPF; a wrong CPF
     ' is refused with the screen's message
     <Fact>
