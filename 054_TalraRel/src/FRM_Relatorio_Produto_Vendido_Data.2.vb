@@ -215,6 +215,8 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
 
                 arzDataUmRelatorio = txtDataInicio.Text
                 arzDataDoisRelatorio = txtDataFim.Text
+                arzDataUmFiltro = txtDataInicio.Text
+                arzDataDoisFiltro = txtDataFim.Text
 
                 ArmazenaDataExporta = "DT" & Replace(txtDataInicio.Text, "/", "") & "a" & Replace(txtDataFim.Text, "/", "")
 
@@ -376,6 +378,8 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
 
                 arzDataUmRelatorio = txtDataInicio.Text
                 arzDataDoisRelatorio = txtDataFim.Text
+                arzDataUmFiltro = txtDataInicio.Text
+                arzDataDoisFiltro = txtDataFim.Text
 
                 ' Slashes are removed from both date texts, giving "DT" + start + "a" + end.
                 ArmazenaDataExporta = "DT" & Replace(txtDataInicio.Text, "/", "") & "a" & Replace(txtDataFim.Text, "/", "")
@@ -510,8 +514,8 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
             End If
             ' Title, dates and Figura are assigned before CreateDocument, the call that raises
             ' CreateMarginalHeaderArea.
-            arzDataUmRelatorio = txtDataInicio.Text
-            arzDataDoisRelatorio = txtDataFim.Text
+            arzDataUmRelatorio = arzDataUmFiltro
+            arzDataDoisRelatorio = arzDataDoisFiltro
             AddHandler printLink1.CreateMarginalHeaderArea, AddressOf Link_CreateInnerPageHeaderArea
             Dim footerArea As New PageFooterArea()
             ' XtraPrinting fills [Page #] with the page number and [Pages #] with the page count.

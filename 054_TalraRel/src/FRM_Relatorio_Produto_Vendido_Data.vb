@@ -17,6 +17,11 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
     ''' </summary>
     Private ArmazenaLojaExporta As String
     Private ArmazenaDataExporta As String
+    ''' <summary>
+    ''' The period of the last filter, which the print puts in the header.
+    ''' </summary>
+    Private arzDataUmFiltro As String
+    Private arzDataDoisFiltro As String
 
 #End Region
 

@@ -172,6 +172,8 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
 
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
+            arzDataUmFiltro = txtDataInicio.Text
+            arzDataDoisFiltro = txtDataFim.Text
 
             ArmazenaDataExporta = "DT" & Replace(txtDataInicio.Text, "/", "") & "a" & Replace(txtDataFim.Text, "/", "")
 
@@ -342,6 +344,8 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
 
             arzDataUmRelatorio = txtDataInicio.Text
             arzDataDoisRelatorio = txtDataFim.Text
+            arzDataUmFiltro = txtDataInicio.Text
+            arzDataDoisFiltro = txtDataFim.Text
 
             ' Slashes are dropped so the dates fit in a file name: a dd/mm/yyyy range becomes
             ' DTddmmyyyyaddmmyyyy.
@@ -517,10 +521,10 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
                 TituloRelatorio = "Total Refeicao Empregado por Data" & Replace(ArmazenaLojaExporta, "LJ", " Loja:")
             End If
 
-            ' The header dates come from the date boxes as they read at print time, not as they
-            ' read when the grid was filled.
-            arzDataUmRelatorio = txtDataInicio.Text
-            arzDataDoisRelatorio = txtDataFim.Text
+            ' The header dates are the period the grid was filled for, not the date boxes as
+            ' they read at print time.
+            arzDataUmRelatorio = arzDataUmFiltro
+            arzDataDoisRelatorio = arzDataDoisFiltro
 
             ' CreatePageHeaderArea fires during CreateDocument, so the title, dates and Figura are
             ' all assigned before CreateDocument is called.

@@ -32,6 +32,11 @@ Partial Public Class FRM_Relatorio_Produto_Vendido_Data
     ''' </summary>
     Dim ArmazenaDataExporta As String
     Dim ArmazenaLojaExporta As String
+    ''' <summary>
+    ''' The period of the last filter, which the print puts in the header.
+    ''' </summary>
+    Dim arzDataUmFiltro As String
+    Dim arzDataDoisFiltro As String
 
     ''' <summary>
     ''' VB runs the field initializers above before this body, so those defaults are already set

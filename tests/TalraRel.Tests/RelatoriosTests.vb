@@ -1023,6 +1023,38 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 61 again: date boxes changed after Filtrar leave the printed header on the
+    ' period the grid was filled for
+    <Fact>
+    Public Sub Relatorio61ImpressoComOPeriodoFiltrado()
+        Ambiente.Consulta("INSERT INTO [Produto] ([Código Produto], [Nome Produto], [Quantidade], [Preço], [Loja], [Data Caixa], [Composição], [Data/Hora Venda]) VALUES (993261, 'TESTE I32 REFEICAO', 2, 20, 1, '" & Dia & "', 0, '" & Dia & " 12:10:00')")
+        Config.Config_Geral_Sodexho = True
+        Dim periodo As String = Nothing
+        Dim impresso As String = Nothing
+        Using relogio As New Timer With {.Interval = 150}
+            AddHandler relogio.Tick, Sub()
+                                         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "PreviewForm" AndAlso x.Visible).ToList()
+                                             impresso = FuncoesDados.arzDataUmRelatorio & " a " & FuncoesDados.arzDataDoisRelatorio
+                                             f.Close()
+                                         Next
+                                     End Sub
+            relogio.Start()
+            Dim mensagens = AbreRelatorio(Of FRM_Relatorio_Produto_Vendido_Data)("61",
+                Sub(t)
+                    CType(Tela.Membro(t, "txtHoraInicio"), DevExpress.XtraEditors.TimeEdit).DateTime = CDate(Dia)
+                    CType(Tela.Membro(t, "txtHoraFim"), DevExpress.XtraEditors.TimeEdit).DateTime = CDate(Dia).AddSeconds(86399)
+                    Filtra(t, CDate(Dia), CDate(Dia))
+                    Assert.True(CType(Tela.Membro(t, "GridView2"), GridView).DataRowCount > 0)
+                    periodo = CType(Tela.Membro(t, "txtDataInicio"), Control).Text & " a " & CType(Tela.Membro(t, "txtDataFim"), Control).Text
+                    CType(Tela.Membro(t, "txtDataInicio"), DevExpress.XtraEditors.DateEdit).DateTime = CDate("2026-10-01")
+                    CType(Tela.Membro(t, "txtDataFim"), DevExpress.XtraEditors.DateEdit).DateTime = CDate("2026-10-31")
+                    Tela.Clica(t, "btnMenuImprime")
+                End Sub)
+            Assert.Empty(mensagens)
+        End Using
+        Assert.Equal(periodo, impresso)
+    End Sub
+
     ' Report 71, Produtos por Cliente: what each customer consumed in the period, with his
     ' phone; not the parts of products, nor other days
     <Fact>
