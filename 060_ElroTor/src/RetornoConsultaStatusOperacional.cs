@@ -228,15 +228,15 @@ namespace ElroTor
         {
             var campos = SatExceptionHelper.ValidarRetorno(retorno, 5);
 
-            // With only the five header fields, even those are not assigned and every property
-            // keeps its default.
+            NumeroSessao = campos[0];
+            CodigoRetorno = campos[1];
+            DescricaoMensagem = campos[2];
+            CodigoReferenciaSefaz = campos[3];
+            DescricaoMensagemSefaz = campos[4];
+            // An error reply holds only the five header fields; the device data keeps its
+            // defaults then.
             if (campos.Length > 5)
             {
-                NumeroSessao = campos[0];
-                CodigoRetorno = campos[1];
-                DescricaoMensagem = campos[2];
-                CodigoReferenciaSefaz = campos[3];
-                DescricaoMensagemSefaz = campos[4];
                 NumeroSerieSat = campos[5];
                 // Newlines are stripped from this field only.
                 TipoLan = campos[6].Replace("\n", "");

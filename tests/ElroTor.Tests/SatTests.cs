@@ -185,12 +185,16 @@ namespace ElroTor.Tests
                 CnpjDesenvolvedoraECliente = "1671611400017211222333000181", AssinaturaCnpj = "assinatura" });
             var log = sat.ExtrairLogs(new ExtracaoLog { CodigoAtivacao = "87654321", NumeroSessao = _configuracao.ObterNumeroSessao(AmbienteSat.Conexao) });
             var teste = sat.TesteFimAFim(new TesteEnvioDadosVenda { CodigoAtivacao = "87654321", NumeroSessao = _configuracao.ObterNumeroSessao(AmbienteSat.Conexao), DadosVendaXML = "" });
+            var status = sat.ConsultarStatusOperacional(new ConsultaStatusOperacional { CodigoAtivacao = "87654321", NumeroSessao = _configuracao.ObterNumeroSessao(AmbienteSat.Conexao) });
 
             Assert.Equal("13001", associacao.CodigoRetorno);
             Assert.Equal("15001", log.CodigoRetorno);
             Assert.Null(log.ArquivoRegistroOperacaoSat);
             Assert.Equal("09001", teste.CodigoRetorno);
             Assert.Null(teste.Chave);
+            Assert.Equal("10001", status.CodigoRetorno);
+            Assert.Equal("Código de ativação inválido.", status.DescricaoMensagem);
+            Assert.Null(status.NumeroSerieSat);
         }
     }
 }
