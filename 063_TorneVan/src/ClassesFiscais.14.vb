@@ -629,12 +629,12 @@ Partial Public Class ClassesFiscais
                 ' models.
                 Case Else
                     Me.RetornoErro = "MODELO NAO EXISTENTE"
-                    resultado = False
+                    Return False
             End Select
 
 
-            ' Every branch that does not return reaches this line, Case Else and the empty model
-            ' cases included, so they return True. RetornoTexto is unchanged on these paths.
+            ' The empty model cases reach this line and return True. RetornoTexto is unchanged on
+            ' these paths.
             resultado = True
 
 
@@ -716,12 +716,11 @@ Partial Public Class ClassesFiscais
 
                 Case Else
                     Me.RetornoErro = "MODELO NAO EXISTENTE"
-                    resultado = False
+                    Return False
             End Select
 
 
-            ' Every branch that does not return reaches this line, Case Else included, so the
-            ' result is True even when RetornoErro was just set.
+            ' The empty model cases reach this line and return True.
             resultado = True
 
 

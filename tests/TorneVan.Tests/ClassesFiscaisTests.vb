@@ -255,6 +255,8 @@ Public Class ClassesFiscaisTests
         Assert.False(ecf.ChecaCERECF(Outro, "X", True))
         Assert.False(ecf.RetornaDadosUltimaZ(Outro, "1"))
         Assert.Equal("", ecf.FormaAliquotaECF(Outro, "18,00", "T"))
+        Assert.False(ecf.LeituraDataHoraGravacaoUsuarioSWBasicoMFAdicional(Outro))
+        Assert.False(ecf.LeituraVersaoFirmwareMFD(Outro))
     End Sub
 
     ' Without the till's log (comTempECF off) a printed receipt is reported done
