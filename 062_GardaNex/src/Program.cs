@@ -18,6 +18,7 @@ namespace GardaNex
             // Catches exceptions on Windows Forms UI threads, which the handler above does not
             // see.
             System.Windows.Forms.Application.ThreadException += Application_ThreadException;
+            m_claErro = new claErro();
 
             if (Environment.UserInteractive)
             {
@@ -44,7 +45,6 @@ namespace GardaNex
             }
             else
             {
-                m_claErro = new claErro();
                 // Every ServiceBase subclass in this assembly runs in this one process. Each needs
                 // a public parameterless constructor, or Activator.CreateInstance throws.
                 var servicesToRun = Assembly.GetExecutingAssembly().GetTypes().Where(a => a.IsSubclassOf(typeof(ServiceBase))).Select(a => Activator.CreateInstance(a) as ServiceBase).ToArray();
