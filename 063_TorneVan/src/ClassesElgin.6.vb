@@ -237,7 +237,7 @@ Partial Public Class ClassesElgin
                 ' the function stops with False after a successful Z.
                 If ElginRetornaUltimaZ(NumeroCaixa, NumeroLoja, StringConnR, StringConnL, Now, 0, True, False, ModoBackGround) Then
                     CRZ = ComCLS.Retorno1
-                    CXA = ComCLS.Retorno1
+                    CXA = NumeroCaixa
                     nNumReducao2 = ComCLS.Retorno3
                 Else
                     MsgBox("Erro ao gravar os dados da redução Z", MsgBoxStyle.Critical, "ECF")

@@ -83,7 +83,7 @@ Partial Module ClassesSweda
                     ' Arquivo is tested right after InvokeAsync, so this relies on the call having
                     ' run GeraArquivoPafEcf to the end. An empty or whitespace name is reported as not
                     ' enough data.
-                    Gerador.InvokeAsync(Sub() Arquivo = GeraArquivoPafEcf(Retorno2, Retorno1, StringConnR, SerieECF, ModeloECF, UF, True), True)
+                    Gerador.InvokeAsync(Sub() Arquivo = GeraArquivoPafEcf(Retorno1, NumeroCaixa, StringConnR, SerieECF, ModeloECF, UF, True), True)
                     If Not String.IsNullOrWhiteSpace(Arquivo) Then
                         MsgBox("Arquivo PafEcf gerado com sucesso " + Arquivo + "!", MsgBoxStyle.Information, Configuracoes.Config.paf_nome)
                     Else
