@@ -126,6 +126,12 @@ AS
 -- higher price of the fraction being added
 UPDATE [Movimentação] SET [Preço] = @Preço WHERE [MESA] = @Mesa AND [Contador Inteiros] = @Contador_Inteiros
 GO
+CREATE PROCEDURE [TransferenciaEstoques_Delete]
+@Codigo_Transferencia int = NULL
+AS
+-- the lines a stock transfer wrote under its code, before they are written again
+DELETE FROM [Transferencia Estoques] WHERE [Código Transferencia] = @Codigo_Transferencia
+GO
 CREATE PROCEDURE [GeraCancelamentoRoyalty]
 @NumeroDocumento int = NULL
 AS

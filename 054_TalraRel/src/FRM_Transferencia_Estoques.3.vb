@@ -39,14 +39,10 @@ Partial Public Class FRM_Transferencia_Estoques
                     Return False
                 End If
             Else
-                ' The lines an earlier save wrote under this code are deleted before they are written
-                ' again.
-                Using cn As New SqlClient.SqlConnection(ConexaoFuncoesDados)
-                    Dim cmd As New SqlClient.SqlCommand("DELETE FROM [Transferencia Estoques] WHERE [Código Transferencia] = @Codigo", cn)
-                    cmd.Parameters.AddWithValue("@Codigo", CInt(txtCodigoInventario.Text))
-                    cn.Open()
-                    cmd.ExecuteNonQuery()
-                End Using
+                Dim strSQLDeleteTransferencia As String = "TransferenciaEstoques_Delete " & Formata_Numerico_Dados(txtCodigoInventario.Text)
+                If Not InserirRegistro(strSQLDeleteTransferencia) Then
+                    Return False
+                End If
             End If
 
             VerificaInventarioSPED()

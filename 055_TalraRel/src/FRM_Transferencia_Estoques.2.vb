@@ -110,8 +110,8 @@ Partial Public Class FRM_Transferencia_Estoques
             End If
             ' The Finally block restores the cursor on every exit, including the early returns.
             Cursor = Cursors.WaitCursor
-            ' An empty code means a new transfer, so a number is generated. Otherwise the lines
-            ' already written under the existing code are deleted before they are written again.
+            ' An empty code means a new transfer, so a number is generated. Otherwise the delete
+            ' procedure runs for the existing code before the lines are written again.
             If txtCodigoInventario.Text = "" Then
                 '' --> Gera o número do movimento
                 If Not GeraCodigoTransferencia() Then
@@ -119,12 +119,9 @@ Partial Public Class FRM_Transferencia_Estoques
                 End If
             Else
                 ' If this fails, the method returns False without writing any lines.
-                Using cn As New SqlClient.SqlConnection(ConexaoFuncoesDados)
-                    Dim cmd As New SqlClient.SqlCommand("DELETE FROM [Transferencia Estoques] WHERE [Código Transferencia] = @Codigo", cn)
-                    cmd.Parameters.AddWithValue("@Codigo", CInt(txtCodigoInventario.Text))
-                    cn.Open()
-                    cmd.ExecuteNonQuery()
-                End Using
+                If Not InserirRegistro("TransferenciaEstoques_Delete " & Formata_Numerico_Dados(txtCodigoInventario.Text)) Then
+                    Return False
+                End If
             End If
             If Not GravaProdutosTransferencia(Exibir) Then
                 GravarTransferencia = False
