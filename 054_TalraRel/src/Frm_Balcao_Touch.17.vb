@@ -230,18 +230,20 @@ Partial Public Class Frm_Balcao_Touch
 
                     'Careca de saber que isso vai gerar gambi na impressão !
 
-                    arzMaiorPreco = 0
-                    arzParteFracao = 0
+                    ' Removes the last fractional entry. The fraction state is cleared and the
+                    ' buttons shown only when the deletion succeeds.
+                    If ItemPedidoDeleta(True, False, True, False, False, False, False, True) Then
 
-                    btnGrupo7.Visible = True
-                    btnGrupo8.Visible = True
-                    btnGrupo9.Visible = True
-                    btnGrupo10.Visible = True
-                    btnGrupo11.Visible = True
-                    btnGrupo12.Visible = True
+                        arzMaiorPreco = 0
+                        arzParteFracao = 0
 
-                    ' Removes the last fractional entry.
-                    ItemPedidoDeleta(True, False, True, False, False, False, False, True)
+                        btnGrupo7.Visible = True
+                        btnGrupo8.Visible = True
+                        btnGrupo9.Visible = True
+                        btnGrupo10.Visible = True
+                        btnGrupo11.Visible = True
+                        btnGrupo12.Visible = True
+                    End If
                 End If
 
             End If
@@ -252,8 +254,8 @@ Partial Public Class Frm_Balcao_Touch
     End Sub
 
     ''' <summary>
-    ''' Mouse-click twin of btnGrupo12_Click, reading TextoBotao. Here the fraction reset waits for
-    ''' the deletion result.
+    ''' Mouse-click twin of btnGrupo12_Click, reading TextoBotao. As there, the fraction reset waits
+    ''' for the deletion result.
     ''' </summary>
     Private Sub btnGrupo12_OnCliqueDoMouse(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnGrupo12.OnCliqueDoMouse
 

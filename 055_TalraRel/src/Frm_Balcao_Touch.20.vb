@@ -446,26 +446,27 @@ Partial Public Class Frm_Balcao_Touch
                         CarregaProduto(txtSubgrupoSelect.Text)
                     End If
                 Else
-                    ' A fraction part is pending. The quantity goes back to its starting value,
-                    ' the pending state is cleared and the last order item is deleted, using the
-                    ' same call that PbCancelaUltimo makes.
+                    ' A fraction part is pending. The quantity goes back to its starting value
+                    ' and the last order item is deleted, using the same call that
+                    ' PbCancelaUltimo makes; only when that deletion succeeds is the pending state
+                    ' cleared.
                     If UsarCLS.Config_Balcao_Digitacao_Codigo_Touch = False Then
                         lblQtde.Text = "1/2"
                     Else
                         lblQtde.Text = "1"
                     End If
-                    arzMaiorPreco = CStr(0)
-                    arzParteFracao = 0
+                    If ItemPedidoDeleta(True, False, True, False) Then
+                        arzMaiorPreco = CStr(0)
+                        arzParteFracao = 0
 
-                    ' All six keypad buttons are shown again for the next fraction entry.
-                    PWBtGrupo7.Visible = True
-                    PWBtGrupo8.Visible = True
-                    PWBtGrupo9.Visible = True
-                    PWBtGrupo10.Visible = True
-                    PWBtGrupo11.Visible = True
-                    PWBtGrupo12.Visible = True
-
-                    ItemPedidoDeleta(True, False, True, False)
+                        ' All six keypad buttons are shown again for the next fraction entry.
+                        PWBtGrupo7.Visible = True
+                        PWBtGrupo8.Visible = True
+                        PWBtGrupo9.Visible = True
+                        PWBtGrupo10.Visible = True
+                        PWBtGrupo11.Visible = True
+                        PWBtGrupo12.Visible = True
+                    End If
                 End If
             End If
         Catch ex As Exception

@@ -71,6 +71,55 @@ Public Class Vendas5Tests
         Assert.Equal({CDbl(Produto1), CDbl(Produto2)}, linhas.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(0))))
     End Sub
 
+    ' In fraction mode, with half a product sold, the keypad's Cancela (btnGrupo12's Click)
+    ' deletes the last fractional entry; when its cancellation password is refused (the
+    ' password screen closed) the half stays on the order and so does the fraction in progress
+    <Fact>
+    Public Sub BalcaoTouchCancelaFracaoRecusadaMantemFracao()
+        Ambiente.Consulta("UPDATE [Estoque] SET [Permitir Venda Fracionada] = 1 WHERE [Código Produto] = " & Produto1)
+        Tela.Pdv(Caixa)
+        ComCLS.FrmVenda = "Balcão Touch"
+        ComCLS.UsandoTouch = True
+        Dim parte As Double = -1, itens As Integer = -1, senhaVista As Boolean = False
+        ' the cancellation's password screen, closed by the operator
+        Dim senhas As New Timer With {.Interval = 200}
+        AddHandler senhas.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of FRM_Senha)().Where(Function(x) x.Visible).ToList()
+                                        senhaVista = True
+                                        f.Close()
+                                    Next
+                                End Sub
+        Dim mensagens As List(Of String)
+        Try
+            mensagens = Tela.Abre(Of Frm_Balcao_Touch)(Sub() FuncoesDados.FrmVendaScreen(Nothing),
+                Sub(t)
+                    Try
+                        CType(Membro(t, "txtSubgrupoSelect"), Control).Text = "TESTE SUB57"
+                        t.GetType().GetMethod("btnMais2_Click", Flags).Invoke(t, {Nothing, EventArgs.Empty})
+                        Dim botao = CType(Membro(t, "btnProduto1"), Control)
+                        botao.Tag = CStr(Produto1)
+                        t.GetType().GetMethod("btnProduto1_Click", Flags).Invoke(t, {botao, EventArgs.Empty})
+                        Application.DoEvents()
+                        Config.Config_Balcao_Pedir_Senha_Cancelamento_F9 = True
+                        senhas.Start()
+                        t.GetType().GetMethod("btnGrupo12_Click", Flags).Invoke(t, {Membro(t, "btnGrupo12"), EventArgs.Empty})
+                        Application.DoEvents()
+                        parte = CDbl(Membro(t, "arzParteFracao"))
+                        itens = CType(Membro(t, "lstProduto"), ListView).Items.Count
+                    Finally
+                        senhas.Stop()
+                        Config.Config_Balcao_Pedir_Senha_Cancelamento_F9 = False
+                        t.GetType().GetField("AllowClose2", Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+        Finally
+            senhas.Dispose()
+        End Try
+        Dim diag = String.Join(" / ", mensagens)
+        Assert.True(senhaVista AndAlso itens = 1, itens & ": " & diag)
+        Assert.True(parte = 0.5, parte & ": " & diag)
+    End Sub
+
     ' Laid out for an 800x600 display, the touch screen's keypad reads 7, 8, 9 from left to right
     <Fact>
     Public Sub BalcaoTouchTeclado800x600()
