@@ -341,6 +341,7 @@ Nopers:
                             End If
 
                             If Not UsarECF.ValidaGECF(True, aNFCE) Then
+                                Call apagaConta()
                                 Exit Function
                             End If
 

@@ -171,4 +171,42 @@ Public Class GECFTests
         Assert.Empty(Ambiente.Consulta("SELECT 1 FROM [G-ECF Comandos]").Rows)
     End Sub
 
+    ' with the manager's settings blank, the touch screen's bill closure (Fecha Conta) of a card
+    ' on a till whose G-ECF issues NFC-e records the closure, then its G-ECF check refuses: the
+    ' closure is undone, so the card is not left closed in [Contas Fechadas] with nothing issued
+    <Fact>
+    Public Sub ContaTouchSemGECFNaoFicaFechada()
+        Ambiente.Consulta("UPDATE [G-ECF Configurações] SET [Modelo ECF] = NULL")
+        Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa & "; DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa & "; " &
+                          "INSERT INTO [Movimentação] ([Mesa], [Código Produto], [Nome Produto], [Preço Original], [Preço], [Imposto], [Tributo], [Quantidade], [Contador Inteiros], [1/3], [Impresso Fiscal], [Data/Hora], [Loja], [Encerrado]) VALUES " &
+                          "(" & Mesa & ", 992831, 'TESTE NFCE 992831', 8, 8, 18, 'T', 1, 1, 0, 0, GETDATE(), 1, 1)")
+        ComCLS.UsandoECF = False
+        ComCLS.FrmVenda = "Cartão"
+        ComCLS.UsandoTouch = True
+        Dim fechou As Boolean = True, fechadas As Integer = -1
+        Dim mensagens As List(Of String)
+        Try
+            mensagens = Tela.Abre(Of Frm_Balcao_Touch)(Sub() FuncoesDados.FrmVendaScreen(Nothing),
+                Sub(t)
+                    Try
+                        CType(Membro(t, "txtMesa"), Control).Text = CStr(Mesa)
+                        t.GetType().GetMethod("EntraNaMesa", Flags).Invoke(t, {False, False})
+                        ' the NFC-e flag a passed licence check leaves (the screen's load reads the record again)
+                        Config.Licenca_NFCe = True
+                        fechou = CBool(t.GetType().GetMethod("FrmConferencia", Flags).Invoke(t, Nothing))
+                    Finally
+                        t.GetType().GetField("AllowClose2", Flags).SetValue(t, True)
+                    End Try
+                End Sub)
+            fechadas = Ambiente.Consulta("SELECT 1 FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa).Rows.Count
+        Finally
+            ComCLS.UsandoTouch = False
+            Config.Licenca_NFCe = False
+            Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa & "; DELETE FROM [Contas Canceladas] WHERE [Mesa] = " & Mesa)
+        End Try
+        Dim diag = String.Join(" / ", mensagens)
+        Assert.False(fechou, diag)
+        Assert.True(fechadas = 0, fechadas & ": " & diag)
+    End Sub
+
 End Class
