@@ -177,6 +177,8 @@ Public Class GECFTests
     <Fact>
     Public Sub ContaTouchSemGECFNaoFicaFechada()
         Ambiente.Consulta("UPDATE [G-ECF Configurações] SET [Modelo ECF] = NULL")
+        ' the service product (999) the card screen needs, where the store lacks it
+        Ambiente.Consulta("IF NOT EXISTS (SELECT 1 FROM [Estoque] WHERE [Código Produto] = 999 AND [Loja] = 1) INSERT INTO [Estoque] ([Código Produto], [Nome Produto], [Preço Venda], [Loja], [Tributo], [Unidade]) VALUES (999, 'TESTE GECF SERVICO', 10, 1, 'F', 'UN')")
         Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa & "; DELETE FROM [Movimentação] WHERE [Mesa] = " & Mesa & "; " &
                           "INSERT INTO [Movimentação] ([Mesa], [Código Produto], [Nome Produto], [Preço Original], [Preço], [Imposto], [Tributo], [Quantidade], [Contador Inteiros], [1/3], [Impresso Fiscal], [Data/Hora], [Loja], [Encerrado]) VALUES " &
                           "(" & Mesa & ", 992831, 'TESTE NFCE 992831', 8, 8, 18, 'T', 1, 1, 0, 0, GETDATE(), 1, 1)")
@@ -202,7 +204,8 @@ Public Class GECFTests
         Finally
             ComCLS.UsandoTouch = False
             Config.Licenca_NFCe = False
-            Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa & "; DELETE FROM [Contas Canceladas] WHERE [Mesa] = " & Mesa)
+            Ambiente.Consulta("DELETE FROM [Contas Fechadas] WHERE [Mesa] = " & Mesa & "; DELETE FROM [Contas Canceladas] WHERE [Mesa] = " & Mesa & "; " &
+                              "DELETE FROM [Estoque] WHERE [Código Produto] = 999 AND [Nome Produto] = 'TESTE GECF SERVICO'")
         End Try
         Dim diag = String.Join(" / ", mensagens)
         Assert.False(fechou, diag)
