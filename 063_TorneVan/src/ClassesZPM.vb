@@ -371,15 +371,16 @@ Rpt:
         Dim COOECFChar As String
         ZPMAbreCrEditoDebitoECF = False
         iRET = 0
-        DLLG2_LimpaParams(PegaPorta)
-        DLLG2_AdicionaParam(PegaPorta, "CodMeioPagamento", "03", 9)
         ZPMChecaCOOECF()
         ' ZPMChecaCOOECF and ZPMChecaValorCupomAnteriorECF both leave their answer in
         ' ZPMRetornoTexto, so the COO has to be copied here before the second call overwrites it.
         ' Val keeps only the leading digits. The amount is sent exactly as the driver returned it.
+        ' Both readings clear the driver's parameters, so the command's own are added after them.
         COOECFChar = Val(ZPMRetornoTexto)
-        DLLG2_AdicionaParam(PegaPorta, "COO", COOECFChar, 10)
         ZPMChecaValorCupomAnteriorECF("03")
+        DLLG2_LimpaParams(PegaPorta)
+        DLLG2_AdicionaParam(PegaPorta, "CodMeioPagamento", "03", 9)
+        DLLG2_AdicionaParam(PegaPorta, "COO", COOECFChar, 10)
         DLLG2_AdicionaParam(PegaPorta, "Valor", ZPMRetornoTexto, 6)
         iRET = DLLG2_ExecutaComando(PegaPorta, "AbreCreditoDebito")
 
