@@ -548,7 +548,7 @@ ok:
         iRET = 0
 
         DLLG2_LimpaParams(PegaPorta)
-        DLLG2_AdicionaParam(Porta, "NomeTexto", "DadosUltimaReducaoZ", 7)
+        DLLG2_AdicionaParam(PegaPorta, "NomeTexto", "DadosUltimaReducaoZ", 7)
         If DLLG2_ExecutaComando(PegaPorta, "LeTexto") > 0 Then
             arzRetorno = DLLG2_ObtemRetornos(PegaPorta, arzRetorno, 5000)
         Else
@@ -1766,7 +1766,7 @@ AbreADM:
             DLLG2_AdicionaParam(PegaPorta, "Destino", "I", 7)
         End If
 
-        DLLG2_AdicionaParam(Porta, "LeituraSimplificada", True, 0)
+        DLLG2_AdicionaParam(PegaPorta, "LeituraSimplificada", True, 0)
 
         If DLLG2_ExecutaComando(PegaPorta, "EmiteLeituraMF") < 0 Then
             ZPMNomeErro = DLLG2_ObtemNomeErro(PegaPorta, ZPMNomeErro, 0)
@@ -1808,7 +1808,7 @@ AbreADM:
         End If
         DLLG2_AdicionaParam(PegaPorta, "ReducaoInicial", Reducao1ECF, 9)
         DLLG2_AdicionaParam(PegaPorta, "ReducaoFinal", Reducao2ECF, 9)
-        DLLG2_AdicionaParam(Porta, "LeituraSimplificada", True, 0)
+        DLLG2_AdicionaParam(PegaPorta, "LeituraSimplificada", True, 0)
 
         If DLLG2_ExecutaComando(PegaPorta, "EmiteLeituraMF") < 0 Then
             ZPMNomeErro = DLLG2_ObtemNomeErro(PegaPorta, ZPMNomeErro, 0)
