@@ -1065,7 +1065,7 @@ pulaValidacao:
     End Function
 
     ''' <summary>
-    ''' Calls DLLG2_IniciaDriver with the saved port and returns True when the result is not
+    ''' Calls DLLG2_EncerraDriver with the saved port and returns True when the result is not
     ''' negative.
     ''' </summary>
     Public Function ZPMFechaDriverECF() As Boolean
@@ -1076,7 +1076,7 @@ pulaValidacao:
         ZPMRetornoTexto = ZPMRetornoTextoFixo
         ZPMFechaDriverECF = False
 
-        iRET = DLLG2_IniciaDriver(PegaPorta)
+        iRET = DLLG2_EncerraDriver(PegaPorta)
         If iRET < 0 Then
         Else
             ZPMFechaDriverECF = True
