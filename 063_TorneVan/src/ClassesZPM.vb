@@ -2093,6 +2093,8 @@ Repetir:
         If ZPMAbreCupomNaoFiscalECF() = False Then Exit Function
         If ZPMImprimeTextoNaoFiscalECF("00", ValorECF) = False Then Exit Function
         If ZPMFechaCupomECF("") = False Then
+        Else
+            ZPMImprimeSangriaECF = True
         End If
         Exit Function
 
@@ -2112,6 +2114,8 @@ Repetir:
         If ZPMImprimeTextoNaoFiscalECF("01", ValorECF) = False Then Exit Function
         If ZPMFormaPagamentoECF("Dinheiro", ValorECF) = False Then Exit Function
         If ZPMFechaCupomECF("") = False Then
+        Else
+            ZPMImprimeSuprimentoECF = True
         End If
         Exit Function
     End Function
