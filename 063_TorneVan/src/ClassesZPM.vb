@@ -777,7 +777,7 @@ ok:
             MD5tmp = MD5tmp + "," + Util.Conversoes.Converters.crtBooleano(Manual)
             ' The row is sent in one statement at the very end. A failed CRZ read above returns
             ' before this point, so no partial row is written.
-            ClassesMisterChefNet.ClasseFuncoesGerais.InserirAtualizaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, MD5tmp, False)
+            ZPMChecaDadosUltimaReducao = ClassesMisterChefNet.ClasseFuncoesGerais.InserirAtualizaRegistro(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, MD5tmp, False)
 
         End If
 
