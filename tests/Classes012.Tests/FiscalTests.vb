@@ -29,4 +29,21 @@ Public Class FiscalTests
         Assert.Equal(0, CInt(Ambiente.Consulta("SELECT [Código] FROM [Log ECF]").Rows(0)(0)))
     End Sub
 
+    <Fact>
+    Public Sub CorrecaoDosDescontosFechaSuasConexoes()
+        Ambiente.Prepara()
+        Dim sessoes As Func(Of Integer) = Function() CInt(Ambiente.Consulta("SELECT COUNT(*) FROM master..sysprocesses").Rows(0)(0))
+        Dim cls As New ClasseFuncoesGerais
+        Dim antes As Integer = sessoes()
+        For i As Integer = 1 To 3
+            cls.ExecutaProcDesconto(#12/1/2026#, #12/14/2026#, "1")
+        Next
+        ' the server ends a session shortly after its client closes it
+        For i As Integer = 1 To 50
+            If sessoes() <= antes Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal(antes, sessoes())
+    End Sub
+
 End Class

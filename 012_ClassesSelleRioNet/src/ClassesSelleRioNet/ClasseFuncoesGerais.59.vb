@@ -39,6 +39,8 @@ Partial Public Class ClasseFuncoesGerais
         Catch exc As SqlClient.SqlException
             MontaMsgBox("Ocorreu o seguinte erro ao corrigir os Descontos:: " & exc.Message, MsgBoxStyle.YesNoCancel, Configuracoes.Config.paf_nome)
             cErro.GravaLogErro(exc, Me, "", False)
+        Finally
+            sqlCon.Close()
         End Try
 
     End Function
@@ -375,6 +377,8 @@ Partial Public Class ClasseFuncoesGerais
         Catch exc As SqlClient.SqlException
             MontaMsgBox("Ocorreu o seguinte erro ao corrigir os Acrescimos:: " & exc.Message, MsgBoxStyle.YesNoCancel, Configuracoes.Config.paf_nome)
             cErro.GravaLogErro(exc, Me, "", False)
+        Finally
+            sqlCon.Close()
         End Try
 
     End Function
