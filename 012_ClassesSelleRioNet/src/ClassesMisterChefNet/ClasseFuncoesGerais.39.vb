@@ -607,7 +607,7 @@ Partial Public Class ClasseFuncoesGerais
 
 
                 TextoCaixaECF = ExpandidoECF(Config.Config_Perifericos_Modelo_ECF, textoImpressao, _
-                Expandido, Normal, "C:\ms\misterchefnet\misterchefnet.ini", "BARREA DO SOL")
+                Expandido, Normal, ArquivoINI, Config.TerminalNumero)
 
             Else
 
