@@ -232,7 +232,7 @@ Partial Public Class FRM_Saida_Almoxarifado
             Else
                 ' An existing code has its previous records deleted before they are written again;
                 ' if the delete fails the save stops with False.
-                If Not InserirRegistro("CotacaodePrecos_Delete " & FuncoesDados.crtNumero(txtCodigoTransferencia.Text)) Then
+                If Not InserirRegistro("TransferenciaEstoques_Delete " & FuncoesDados.crtNumero(txtCodigoTransferencia.Text)) Then
                     Exit Function
                 End If
             End If

@@ -103,7 +103,7 @@ Partial Public Class FRM_Saida_Almoxarifado
                 End If
             Else
                 'Se já tem um número de Transferência, então limpa os itens para poder regravar
-                If InserirRegistro("CotacaodePrecos_Delete " & crtNumero(txtCodigoTransferencia.Text)) = False Then
+                If InserirRegistro("TransferenciaEstoques_Delete " & crtNumero(txtCodigoTransferencia.Text)) = False Then
                     Return False
                 End If
             End If

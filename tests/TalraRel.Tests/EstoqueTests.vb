@@ -367,6 +367,34 @@ Public Class EstoqueTests
         Assert.True(saidas.Rows.Cast(Of DataRow)().All(Function(r) CBool(r("Almoxarifado")) AndAlso CStr(r("Motivo")) = "DESPERDÍCIO"))
     End Sub
 
+    ' Produtos ▸ Almoxarifado saved again under the code an earlier save left on the screen
+    ' (with a line written): that line is replaced by the lines saved now
+    <Fact>
+    Public Sub SaidaAlmoxarifadoGravadaDeNovoSubstituiSuasLinhas()
+        Const Codigo As String = "99131"
+        Ambiente.Consulta("INSERT INTO [Transferencia Estoques] ([Código Produto], [Quantidade], [Loja], [Código Transferencia], [Almoxarifado], [Motivo]) VALUES (" & Produto2 & ", 4, 1, " & Codigo & ", 1, 'DESPERDÍCIO')")
+        Dim visualizacoes = FechaVisualizacoes(New List(Of String))
+        Dim mensagens = Tela.Abre(Of FRM_Saida_Almoxarifado)(
+            Sub() FuncoesDados.TelaSaidaAlmoxarifado(False, False),
+            Sub(t)
+                Try
+                    DigitaProduto(t, Produto1)
+                    Escreve(t, "txtQtdeTransferencia", "2")
+                    CType(Tela.Membro(t, "btnAdicionar"), Button).PerformClick()
+                    Escreve(t, "txtCodigoTransferencia", Codigo)
+                    Tela.Clica(t, "btnMenuOperacoesGravar")
+                Finally
+                    GetType(FRM_Saida_Almoxarifado).GetMethod("FrmClose", Tela.Flags).Invoke(t, Nothing)
+                End Try
+            End Sub)
+        visualizacoes.Dispose()
+        Assert.Equal({"Confirma a gravação ?", "Confirma a data em que foi feito este lançamento (" & Today.ToShortDateString() & ") ?"}, mensagens.ToArray())
+        Dim linhas = Ambiente.Consulta("SELECT [Código Produto], [Quantidade] FROM [Transferencia Estoques] WHERE [Código Transferencia] = " & Codigo)
+        Assert.Equal(1, linhas.Rows.Count)
+        Assert.Equal(CDec(Produto1), CDec(linhas.Rows(0)("Código Produto")))
+        Assert.Equal(2D, CDec(linhas.Rows(0)("Quantidade")))
+    End Sub
+
     ' Produtos ▸ Reajuste de Preço: a 10% rise for a group raises its products' sale
     ' prices, and only theirs
     <Fact>
