@@ -605,6 +605,7 @@ Partial Module FuncoesDados
                     ' This is set before any authorization, so the caller sees True even if
                     ' authorization is later refused.
                     flgZerouDesconto = True
+                    Validacao = "APLICAR DESCONTO CADASTRADO"
                 Case "X1"
                     Validacao = "APLICAR DESCONTO PADRÃO"
                 Case "X2"

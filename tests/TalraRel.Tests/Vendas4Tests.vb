@@ -155,6 +155,36 @@ Public Class Vendas4Tests
         Assert.Equal(0.8D, CDec(ComCLS.DescontoObtido))
     End Sub
 
+    ' The discount dialog's "zero the discount" chosen by an operator whose only right is
+    ' another screen's: the right to zero it is not his, so the password screen is asked for
+    <Fact>
+    Public Sub ZeraDescontoSemODireitoPedeSenha()
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Código Funcionário], [Nome Funcionário], [Loja]) VALUES (9948, 'TESTE VENDAS4 GARCOM', 1); " &
+                          "INSERT INTO [Funcionários Acesso] ([Código Funcionário], [Tela], [Modulo], [Loja], [Incluir], [Gravar], [Excluir], [Visualizar]) VALUES (9948, 'BAIRROS', 'RETAGUARDA', 1, 1, 1, 1, 1)")
+        Config.ConfigUsuarioCodigo = "9948"
+        Dim senha As Boolean
+        Dim fecha As New Timer With {.Interval = 150}
+        AddHandler fecha.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso (TypeOf x Is FRM_Senha OrElse TypeOf x Is frmTecladoCodigo)).ToList()
+                                       senha = True
+                                       f.Close()
+                                   Next
+                               End Sub
+        Dim aceito As Boolean
+        Try
+            fecha.Start()
+            Dim mensagens = Tela.Abre(Of FRM_Desconto_Seleciona_Tipo)(Sub() aceito = FuncoesDados.TelaEscolheDesconto("25,00", False),
+                Sub(t) CType(Membro(t, "btnZeraDesconto"), DevExpress.XtraEditors.SimpleButton).PerformClick())
+            Assert.Empty(mensagens)
+        Finally
+            fecha.Dispose()
+            Config.ConfigUsuarioCodigo = "1"
+            Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Código Funcionário] = 9948; DELETE FROM [Funcionários] WHERE [Código Funcionário] = 9948")
+        End Try
+        Assert.True(senha)
+        Assert.False(aceito)
+    End Sub
+
     ' The counter sale's "−" (cancel the last item) with no row chosen on the list: the
     ' last item leaves the sale, the first stays
     <Fact>
