@@ -71,7 +71,7 @@ CREATE PROCEDURE [Proc_Rel_36_TempoEntrega]
 @SelecaoLojas varchar(4000) = NULL
 AS
 -- the average delivery times (total, trip, preparation, agreed) by the customers' district, of the delivered orders of the period;
--- @SelecaoLojas: the screen's store condition on Comissões (e.g. (Comissões.[Loja] = 1))
+-- @SelecaoLojas: the screen's delivery-type and store condition on Comissões (e.g. Comissões.Entrega=1 and (Comissões.[Loja] = 1))
 DECLARE @Comando nvarchar(4000)
 SET @Comando = N'SELECT Clientes.[Bairro] AS [Bairro],
 AVG(Comissões.[Tempo Total Entrega]) AS [Entrega Total], AVG(Comissões.[Tempo Entrega]) AS [Entrega Viagem],

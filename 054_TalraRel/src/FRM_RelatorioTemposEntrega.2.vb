@@ -177,9 +177,9 @@ Partial Public Class FRM_RelatorioTemposEntrega
 
 
             ' The procedure must return Bairro and the seven averages, in minutes, under the
-            ' column names read below. The store filter goes in as one quoted string with the
-            ' Comissões prefix.
-            SQL = "EXEC [Proc_Rel_36_TempoEntrega] " & FuncoesDados.arzDataUmRelatorio & "," & FuncoesDados.arzDataDoisRelatorio & ",'" & Replace(SelecaoLojasC, "C.", "Comissões.") & "'"
+            ' column names read below. The delivery-type and store filters go in as one quoted
+            ' string with the Comissões prefix.
+            SQL = "EXEC [Proc_Rel_36_TempoEntrega] " & FuncoesDados.arzDataUmRelatorio & "," & FuncoesDados.arzDataDoisRelatorio & ",'" & Replace(SelecaoTipoEntreC & SelecaoLojasC, "C.", "Comissões.") & "'"
             FuncoesDados.Grava_Arquivo_Texto("c:\ms\misterchefnet\comando.txt", SQL)
 
             Dim dr As DataRow
@@ -272,7 +272,7 @@ Partial Public Class FRM_RelatorioTemposEntrega
             SQL &= " ON C.[Código Vendedor]=[Funcionários].[Código Funcionário] and "
             SQL &= " C.[Loja]=[Funcionários].[Loja] INNER JOIN  Clientes ON C.[Código Cliente] = Clientes.[Código Cliente] AND C.Loja = Clientes.Loja"
 
-            SQL &= " Where C.Entrega=1 and  C.[Tempo Total Entrega]>0 and C.Repique=0 "
+            SQL &= " Where " & SelecaoTipoEntreC & "C.Entrega=1 and  C.[Tempo Total Entrega]>0 and C.Repique=0 "
             SQL &= " and C.[Data Caixa]>= (convert(DATETIME," & FuncoesDados.arzDataUmRelatorio & ",102)) AND C.[Data Caixa]<= (convert(DATETIME," & FuncoesDados.arzDataDoisRelatorio & ",102)) and " & SelecaoLojasC
 
             ' Grouping is by neighbourhood and salesperson, so a salesperson gets one row per

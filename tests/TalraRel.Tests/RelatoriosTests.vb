@@ -354,6 +354,25 @@ Public Class RelatoriosTests
         Assert.Empty(mensagens)
     End Sub
 
+    ' Report 36 with "Apenas Entrega" ticked: a dine-in order of the district is left out of
+    ' its averages
+    <Fact>
+    Public Sub Relatorio36ApenasEntregaDeixaForaOSalao()
+        Ambiente.Consulta("INSERT INTO [Clientes] ([Código Cliente], [Nome Cliente], [Bairro], [Loja]) VALUES (993236, 'TESTE I32 CLIENTE', 'TESTE I32 BAIRRO', 1)")
+        For Each venda In {"1, 20", "0, 60"}
+            Ambiente.Consulta("INSERT INTO [Comissões] ([Código Cliente], [Loja], [Data Caixa], [Código Vendedor], [Balcão], [Repique], [Retirada Balcão], [Tempo Total Entrega], [Tempo Preparo], [Tempo Combinado], [Entrega], [Tempo Entrega]) VALUES (993236, 1, '" & Dia & "', 1, '0', 0, 0, 40, 10, 30, " & venda & ")")
+        Next
+        Dim mensagens = AbreRelatorio(Of FRM_RelatorioTemposEntrega)("36",
+            Sub(t)
+                CType(Tela.Membro(t, "ChkEntrega"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                Filtra(t, CDate(Dia), CDate(Dia))
+                Dim vista = CType(Tela.Membro(t, "GridView1"), GridView)
+                Dim linha = Enumerable.Range(0, vista.DataRowCount).Single(Function(i) CStr(vista.GetRowCellValue(i, "Bairro")) = "TESTE I32 BAIRRO")
+                Assert.Equal(TimeSpan.FromMinutes(20), vista.GetRowCellValue(linha, "Entrega Viagem"))
+            End Sub)
+        Assert.Empty(mensagens)
+    End Sub
+
     ''' <summary>Opens a listing (no period) and presses its Filtrar where it has one.</summary>
     Private Shared Function Listagem(Of T As Form)(ByVal numero As String, ByVal campo As String) As List(Of String)
         Dim valores As New List(Of String)
