@@ -94,6 +94,21 @@ namespace NFe.Tests
             Assert.Equal(3550308, form.ClienteSelecionado.Endereco.MunicipioNumeroIBGE);
         }
 
+        // Without the local NF-e settings row there are no issuing settings, though the store has its certificate row.
+        [Fact]
+        public void ConfiguracaoEmissaoSemLinhaDeConfiguracoes()
+        {
+            var linhas = new System.Data.DataTable();
+            using (var cn = Conexao()) new SqlDataAdapter("SELECT * FROM [NFe]", cn).Fill(linhas);
+            Ambiente.Consulta("DELETE FROM [NFe]");
+            try { Assert.Null(new NFe.Business.Cadastro().ObterConfiguracaoEmissaoNFe(1)); }
+            finally
+            {
+                using (var cn = Conexao())
+                using (var copia = new SqlBulkCopy(cn) { DestinationTableName = "[NFe]" }) copia.WriteToServer(linhas);
+            }
+        }
+
         // A note of the seeded type for the seeded client and product,
         // issued from the screen: its items are saved, its XML signed in the outgoing folder, and
         // the store's number advanced.

@@ -471,7 +471,7 @@ namespace NFe.Data
             cmd.Parameters.Add(param);
             ds = cn.RetornaDataSet(cmd);
 
-            if (ds.Tables[0].Rows.Count > 0)
+            if (config != null && ds.Tables[0].Rows.Count > 0)
             {
                 config.NomeCertificado = ds.Tables[0].Rows[0]["NomeCertificado"].ToString();
             }
