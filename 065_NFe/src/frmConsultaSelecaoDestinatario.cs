@@ -128,7 +128,7 @@ namespace NFe
 
         /// <summary>
         /// Sets the input mask to suit the chosen criterion: CPF and CNPJ get their own formats,
-        /// and every other criterion, name included, gets the integer format.
+        /// the name takes free text, and every other criterion gets the integer format.
         /// </summary>
         private void configurarMascara()
         {
@@ -144,6 +144,9 @@ namespace NFe
                     break;
                 case CriterioPesquisaDestinatarioEnum.CNPJ:
                     this.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.CNPJ;
+                    break;
+                case CriterioPesquisaDestinatarioEnum.Nome:
+                    this.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.Nenhum;
                     break;
                 default:
                     this.txtBuscaRapida.Formatacao = Controles.TextoNumerico.TipoFormatacao.Inteiro;

@@ -94,6 +94,24 @@ namespace NFe.Tests
             Assert.Equal(3550308, form.ClienteSelecionado.Endereco.MunicipioNumeroIBGE);
         }
 
+        // Under the default name criterion the recipient's name is typed in the search box and found.
+        [Fact]
+        public void SelecionarDestinatarioDigitandoONome()
+        {
+            var form = new frmConsultaSelecaoDestinatario();
+            var mensagens = Ambiente.Mostrar(form, () =>
+            {
+                var busca = Ambiente.Campo<Controles.TextoNumerico>(form, "txtBuscaRapida");
+                var wndProc = typeof(Control).GetMethod("WndProc", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+                foreach (char c in "MERCEARIA NFE") wndProc.Invoke(busca, new object[] { Message.Create(busca.Handle, 0x102, new IntPtr(c), IntPtr.Zero) });
+                Ambiente.Campo<Button>(form, "btFiltrar").PerformClick();
+                Ambiente.Campo<DevExpress.XtraBars.BarButtonItem>(form, "btnMenuSelecionar").PerformClick();
+            });
+            Assert.Equal("MERCEARIA NFE", Ambiente.Campo<Controles.TextoNumerico>(form, "txtBuscaRapida").Text);
+            Assert.True(form.ClienteSelecionado != null, string.Join("; ", mensagens));
+            Assert.Equal(Cliente, form.ClienteSelecionado.Codigo);
+        }
+
         // Without the local NF-e settings row there are no issuing settings, though the store has its certificate row.
         [Fact]
         public void ConfiguracaoEmissaoSemLinhaDeConfiguracoes()
