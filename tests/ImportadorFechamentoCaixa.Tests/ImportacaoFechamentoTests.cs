@@ -59,5 +59,39 @@ namespace ImportadorFechamentoCaixa.Tests
                 ftp.StopAsync(System.Threading.CancellationToken.None).Wait();
             }
         }
+
+        // With the inventory sheet kept and its updater running (it holds UpdateFLI.txt), the
+        // import waits for the updater to pause (UpdateFLI_Parado.txt) before it goes on
+        [Fact]
+        public void ImportacaoAguardaPausaDaFolhaInventario()
+        {
+            string pasta = SolicitacaoTests.Pasta();
+            Directory.CreateDirectory(Path.Combine(pasta, "C:/Ms/MisterChefNet/Uteis"));
+            string anterior = Environment.CurrentDirectory;
+            Environment.CurrentDirectory = pasta;
+            int atualizador = 0;
+            var aguardando = new System.Threading.ManualResetEventSlim();
+            var importacao = new ImportacaoFechamento(DadosGerais.ComCls);
+            importacao.ProgressChanged += (status, porcentagem) => { if (status.StartsWith("Aguardando")) aguardando.Set(); };
+            var inventario = new System.Threading.Thread(() =>
+            {
+                try { typeof(ImportacaoFechamento).GetMethod("fazerInventario", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(importacao, null); }
+                catch (System.Reflection.TargetInvocationException) { }
+            }) { IsBackground = true };
+            try
+            {
+                DadosGerais.Inventario = true;
+                Assert.True(Util.File.tranca("c:\\ms\\misterchefnet\\Uteis\\UpdateFLI.txt", ref atualizador));
+                inventario.Start();
+                Assert.True(aguardando.Wait(30000));
+                Assert.False(inventario.Join(2000));
+            }
+            finally
+            {
+                inventario.Interrupt();
+                Util.File.destranca(atualizador);
+                Environment.CurrentDirectory = anterior;
+            }
+        }
     }
 }

@@ -368,11 +368,11 @@ namespace ImportadorFechamentoCaixa
                 {
                     progressChanged("Aguardando atualização da folha inventário...");
 
-                    if (Util.File.trancado("c:\\ms\\misterchefnet\\Uteis\\UpdateFLI.txt"))
+                    if (!Util.File.trancado("c:\\ms\\misterchefnet\\Uteis\\UpdateFLI.txt"))
                         break;
 
                     // Checks every 120000 ms, which is 2 minutes, and blocks the calling thread
-                    // until the inventory update stops or UpdateFLI.txt is held again.
+                    // until the inventory update pauses or no longer holds UpdateFLI.txt.
                     System.Threading.Thread.Sleep(120000);
                 }
             }
