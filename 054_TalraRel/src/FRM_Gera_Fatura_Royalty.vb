@@ -215,9 +215,11 @@ Public Class FRM_Gera_Fatura_Royalty
 
             If MsgFatura.Length > 0 Then
                 If MessageBox.Show(MsgFatura.ToString(), Config.paf_nome, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
-                    ' ID 0 becomes NULL, so the deletion covers the whole period for the chosen
-                    ' stores. No rate type is passed.
-                    DeletaFaturaParaGerarNovamente(0)
+                    ' Only the invoices listed, of the checked rates, are deleted by their ID, so
+                    ' those of an unchecked rate stay as they are.
+                    For Each row As DataRow In Dtst.Tables(0).Rows
+                        DeletaFaturaParaGerarNovamente(row("ID"))
+                    Next
                     Return True
                 Else
                     Return False

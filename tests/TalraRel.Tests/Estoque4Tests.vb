@@ -142,7 +142,7 @@ Public Class Estoque4Tests
     End Sub
 
     ''' <summary>Opens the royalty invoice screen as the remittance screen's Gerar Fatura Royalty does, with the seeded store chosen for last month, and presses Incluir.</summary>
-    Private Shared Function GeraFaturas(ByVal linhas As List(Of Integer)) As List(Of String)
+    Private Shared Function GeraFaturas(ByVal linhas As List(Of Integer), Optional ByVal propaganda As Boolean = True) As List(Of String)
         Dim inicio = New Date(Today.Year, Today.Month, 1).AddMonths(-1)
         Return Tela.Abre(Of FRM_Gera_Fatura_Royalty)(
             Sub() FuncoesDados.TelaFinanceiroGeraFaturaRoyalty(False, False),
@@ -151,7 +151,7 @@ Public Class Estoque4Tests
                 FuncoesDados.TextoSelecaoLojas = "([Loja] = " & Loja & ")"
                 t.GetType().GetMethod("PreencheLojaSelecionada", Tela.Flags).Invoke(t, Nothing)
                 CType(Tela.Membro(t, "chkTaxaFranquia"), DevExpress.XtraEditors.CheckEdit).Checked = True
-                CType(Tela.Membro(t, "chkTaxaPropaganda"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                CType(Tela.Membro(t, "chkTaxaPropaganda"), DevExpress.XtraEditors.CheckEdit).Checked = propaganda
                 CType(Tela.Membro(t, "dteDataInicio"), DevExpress.XtraEditors.DateEdit).EditValue = inicio
                 CType(Tela.Membro(t, "dteDataFim"), DevExpress.XtraEditors.DateEdit).EditValue = inicio.AddMonths(1).AddDays(-1)
                 Tela.Clica(t, "btnMenuIncluirRegistro")
@@ -182,6 +182,18 @@ Public Class Estoque4Tests
         mensagens = GeraFaturas(linhas)
         Assert.StartsWith("Existem lojas com faturas geradas para esse período.", mensagens.Single())
         Assert.Equal(2, Faturas().Rows.Count)
+    End Sub
+
+    ' generated again for the franchise fee alone: the period's advertising fee invoice stays
+    <Fact>
+    Public Sub FaturaRoyaltyDeUmaTaxaMantemAOutra()
+        Dim dia = New Date(Today.Year, Today.Month, 10).AddMonths(-1).ToString("yyyy-MM-dd")
+        Ambiente.Consulta("INSERT INTO [Produto] ([Loja], [Data Caixa], [Quantidade], [Preço], [Composição]) VALUES (" & Loja & ", '" & dia & "', 2, 100, 0)")
+        Dim linhas As New List(Of Integer)
+        GeraFaturas(linhas)
+        Dim mensagens = GeraFaturas(linhas, False)
+        Assert.StartsWith("Existem lojas com faturas geradas para esse período.", mensagens.Single())
+        Assert.Equal({10D, 5D}, Faturas().Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("ValorTaxa"))).ToArray())
     End Sub
 
     ' invoices already sent in a remittance are not generated again: refused with the message
