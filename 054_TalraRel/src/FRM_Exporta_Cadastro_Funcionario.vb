@@ -885,14 +885,16 @@ Public Class FRM_Exporta_Cadastro_Funcionario
         Try
             StrERRO = "Erro ao importar informações do WebService"
 
+            'PEGANDO OS REGISTROS DA TABELA DE FUNCIONARIOS
+            ' Read before the delete, so a failed read leaves the store's employees in place.
+            DS = ComCLS.RetornaDataSet("", "Select * From Funcionários Where Loja=" & FuncoesDados.crtNumero(Loja) & " ORDER BY [Código Funcionário]", True, True)
+            If DS Is Nothing Then Exit Function
+
             'DELETANDO OS REGISTROS
             If Not ClassesMisterChefNet.BancoDados.Util.DBUtil.QueryExecuteBD(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "Delete Funcionários Where Loja=" & FuncoesDados.crtNumero(Loja), False, True, False) Then
                 MsgBox(StrERRO, MsgBoxStyle.Critical, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
                 Exit Function
             End If
-
-            'PEGANDO OS REGISTROS DA TABELA DE FUNCIONARIOS
-            DS = ComCLS.RetornaDataSet("", "Select * From Funcionários Where Loja=" & FuncoesDados.crtNumero(Loja) & " ORDER BY [Código Funcionário]", True, True)
 
             For IntLINHA = 0 To DS.Tables(0).Rows.Count - 1
                 'INSERINDO OS REGISTROS
@@ -947,14 +949,16 @@ Public Class FRM_Exporta_Cadastro_Funcionario
         Try
             StrERRO = "Erro ao importar informações do WebService"
 
+            'PEGANDO OS REGISTROS DA TABELA DE ACESSOS
+            ' Read before the delete, so a failed read leaves the store's accesses in place.
+            DS = ComCLS.RetornaDataSet("", "Select * From [Funcionários Acesso] Where Loja=" & FuncoesDados.crtNumero(Loja) & " ORDER BY [Código Funcionário]", True, True)
+            If DS Is Nothing Then Exit Function
+
             'DELETANDO OS REGISTROS
             If Not ClassesMisterChefNet.BancoDados.Util.DBUtil.QueryExecuteBD(ClassesMisterChefNet.Configuracoes.Config.ConexaoDados, "Delete [Funcionários Acesso] Where Loja=" & FuncoesDados.crtNumero(Loja), False, True, False) Then
                 MsgBox(StrERRO, MsgBoxStyle.Critical, ClassesMisterChefNet.Configuracoes.Config.paf_nome)
                 Exit Function
             End If
-
-            'PEGANDO OS REGISTROS DA TABELA DE ACESSOS
-            DS = ComCLS.RetornaDataSet("", "Select * From [Funcionários Acesso] Where Loja=" & FuncoesDados.crtNumero(Loja) & " ORDER BY [Código Funcionário]", True, True)
 
             For IntLINHA = 0 To DS.Tables(0).Rows.Count - 1
                 'INSERINDO OS REGISTROS

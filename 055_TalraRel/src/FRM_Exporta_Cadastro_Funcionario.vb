@@ -596,14 +596,17 @@ Public Class FRM_Exporta_Cadastro_Funcionario
 
             Msg = ("Erro ao importar informações do WebService")
 
-            ' The store's rows are deleted before the web service data is read. If a later step
-            ' fails, the local table is left without this store's rows, or with only part of them.
+            ' The web service data is read before the store's rows are deleted, so a failed read
+            ' leaves them in place. If an insert then fails, the local table is left with only part
+            ' of this store's rows.
+            ds = UsarCLS.RetornaDataSet("", "Select * From Funcionários Where Loja=" & crtNumero(Loja) & " ORDER BY [Código Funcionário]", True)
+            If ds Is Nothing Then Exit Function
+
             If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "Delete Funcionários Where Loja=" & crtNumero(Loja), False) = False Then
                 MsgBox(Msg, MsgBoxStyle.Critical, UsarCLS.paf_nome)
                 Exit Function
             End If
 
-            ds = UsarCLS.RetornaDataSet("", "Select * From Funcionários Where Loja=" & crtNumero(Loja) & " ORDER BY [Código Funcionário]", True)
             For IFCount = 0 To ds.Tables(0).Rows.Count - 1
                 UsarCLS.FuncionarioInsert(UsarCLS.ConexaoDados, False,
                                             C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Código Funcionário", False, ""),
@@ -656,12 +659,14 @@ Public Class FRM_Exporta_Cadastro_Funcionario
 
             Msg = ("Erro ao importar informações do WebService")
 
+            ds = UsarCLS.RetornaDataSet("", "Select * From [Funcionários Acesso] Where Loja=" & crtNumero(Loja) & " ORDER BY [Código Funcionário]", True)
+            If ds Is Nothing Then Exit Function
+
             If UsarCLS.QueryExecuteBD(UsarCLS.ConexaoDados, "Delete [Funcionários Acesso] Where Loja=" & crtNumero(Loja), False) = False Then
                 MsgBox(Msg, MsgBoxStyle.Critical, UsarCLS.paf_nome)
                 Exit Function
             End If
 
-            ds = UsarCLS.RetornaDataSet("", "Select * From [Funcionários Acesso] Where Loja=" & crtNumero(Loja) & " ORDER BY [Código Funcionário]", True)
             For IFCount = 0 To ds.Tables(0).Rows.Count - 1
                 UsarCLS.FuncionarioAcessoInsert(UsarCLS.ConexaoDados, False,
                         C_dsNullCampo(ds.Tables(0).Rows(IFCount), "Código Funcionário", False, ""),

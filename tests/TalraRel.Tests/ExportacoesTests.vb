@@ -31,6 +31,8 @@ Public Class ExportacoesTests
     Private Shared Sub Limpa()
         Ambiente.Consulta("DELETE FROM [Produto] WHERE [Código Produto] IN (99151101, 99151102)")
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (99151101, 99151102, 99151103)")
+        Ambiente.Consulta("DELETE FROM [Funcionários] WHERE [Loja] = 151 AND [Código Funcionário] = 99151104")
+        Ambiente.Consulta("DELETE FROM [Funcionários Acesso] WHERE [Loja] = 151 AND [Código Funcionário] = 99151104")
     End Sub
 
     ''' <summary>The menu item's job, with the period typed on its period screen as the user does.</summary>
@@ -92,6 +94,26 @@ Public Class ExportacoesTests
             End Sub)
         Assert.False(copiou)
         Assert.Equal(1, CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Estoque] WHERE [Loja] = 151 AND [Código Produto] = 99151103").Rows(0)(0)))
+    End Sub
+
+    ' Exporta Cadastro de Funcionários, copy through the web service: with the service not
+    ' answering, the store's employees and their accesses stay as they were
+    <Fact>
+    Public Sub FuncionariosWSSemRespostaMantemFuncionariosDaLoja()
+        Ambiente.Consulta("INSERT INTO [Funcionários] ([Loja], [Código Funcionário], [Nome Funcionário]) VALUES (151, 99151104, 'TESTE J151 GARCOM')")
+        Ambiente.Consulta("INSERT INTO [Funcionários Acesso] ([Loja], [Código Funcionário], [Tela]) VALUES (151, 99151104, 'TESTE J151')")
+        Dim copiou As New List(Of Boolean)
+        Tela.Abre(Of FRM_Exporta_Cadastro_Funcionario)(
+            Sub() FuncoesDados.TelaExportaFuncionario(),
+            Sub(t)
+                For Each copia In {"CopiaFuncionariosWS", "CopiaFuncionariosAcessosWS"}
+                    copiou.Add(CBool(GetType(FRM_Exporta_Cadastro_Funcionario).GetMethod(copia, Tela.Flags).Invoke(t, {"151"})))
+                Next
+                Tela.Clica(t, "btnFim")
+            End Sub)
+        Assert.Equal({False, False}, copiou.ToArray())
+        Assert.Equal(1, CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Funcionários] WHERE [Loja] = 151 AND [Código Funcionário] = 99151104").Rows(0)(0)))
+        Assert.Equal(1, CInt(Ambiente.Consulta("SELECT COUNT(*) FROM [Funcionários Acesso] WHERE [Loja] = 151 AND [Código Funcionário] = 99151104").Rows(0)(0)))
     End Sub
 
 End Class
