@@ -527,10 +527,10 @@ Partial Public Class FRM_Cadastro_Produtos_Servicos
                 ' The grid must be bound to a ListOfGridRowsSetorPreco. Any other source makes
                 ' CType throw.
                 Dim ListSetorPreco As ListOfGridRowsSetorPreco = CType(GridPrecoSetores.DataSource, ListOfGridRowsSetorPreco)
-                ' Refuses the save when any sector row's price is below the product's sale price;
-                ' for example, a product at 10.00 with a sector at 9.50 fails. CDec throws on a
+                ' Refuses the save when any sector row's price is above the product's sale price;
+                ' for example, a product at 9.50 with a sector at 10.00 fails. CDec throws on a
                 ' blank or non-numeric price, and the catch refuses the save.
-                If ListSetorPreco.Any(Function(sp) sp.PrecoVenda < CDec(txtPrecoVenda.Text)) Then
+                If ListSetorPreco.Any(Function(sp) sp.PrecoVenda > CDec(txtPrecoVenda.Text)) Then
                     MsgBox("O preço de venda do produto não pode ser menor que o preço de venda informado para o setor!", MsgBoxStyle.Information, Config.paf_nome)
                     panelCollapsed()
                     OutlookPanelEstoque.Collapsed = False

@@ -26,6 +26,8 @@ Public Class ProdutosTests
         Ambiente.Consulta("DELETE FROM [Estoque] WHERE [Código Produto] IN (9581, 9582)")
         Ambiente.Consulta("DELETE FROM [Grupo Subgrupo] WHERE [Descrição] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [Unidades] WHERE [descricao] LIKE 'TESTE I27%'")
+        Ambiente.Consulta("DELETE FROM [SetoresPreco] WHERE [CodigoEstoque] = " & Codigo)
+        Ambiente.Consulta("DELETE FROM [SetoresVenda] WHERE [Setor] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [FidelidadeOferta] WHERE [DescricaoOferta] LIKE 'TESTE I27%'")
         Ambiente.Consulta("DELETE FROM [FidelidadeMensagemSaldo] WHERE [MensagemRodape] LIKE 'TESTE I27%'")
         For Each tabela In {"[Estoque]|[Loja]", "[Grupo Subgrupo]|[Loja]", "[Composições]|[Loja]", "[Adicionais]|[Loja]", "[Produto Marketing]|[Loja]", "[ProdutoHappyHour]|[CodLoja]", "[Combo]|[CodigoLoja]", "[ComboEstoque]|[CodigoLoja]", "[ComboSubgrupo]|[CodigoLoja]", "[EstoqueFornecedores]|[CodigoLoja_FK]", "[FidelidadeOferta]|[CodigoLoja]", "[FidelidadeMensagemSaldo]|[CodigoLoja]", "[loja_usuario]|[Loja]", "[Lojas]|[Código Loja]"}
@@ -106,6 +108,42 @@ Public Class ProdutosTests
         Assert.Equal({"Deseja cadastrar mais fichas ?"}, mensagens)
         Dim linha = Ambiente.Consulta("SELECT [TIPO_ITEM], [COD_NCM] FROM [Estoque] WHERE [Código Produto] = " & Codigo & " AND [Loja] = 1")
         Assert.Equal("07", CStr(linha.Rows(0)("TIPO_ITEM")))
+    End Sub
+
+    ' Produtos ▸ Produtos: a new product whose sector price is below its sale price, as the
+    ' sector price box requires, is saved
+    <Fact>
+    Public Sub ProdutoComPrecoDeSetorMenorGravado()
+        Ambiente.Consulta("INSERT INTO [SetoresVenda] ([Setor], [CorTela], [IDTIPOTELA], [Ativo], [Tela], [DataCriacao], [DataModificacao]) VALUES ('TESTE I27 SALAO', '255;255;255', 1, 1, '', GETDATE(), GETDATE())")
+        Dim mensagens = Tela.Abre(Of FRM_Cadastro_Produtos_Servicos)(
+            Sub() FuncoesDados.TelaCadastroProdutos(False, False, False, "", "", "", "", ""),
+            Sub(t)
+                If Not CBool(Tela.Membro(t, "gravando")) Then Tela.Clica(t, "btnMenuNovo")
+                Escreve(t, "txtCodigoProduto", Codigo)
+                Escreve(t, "txtNomeProduto", "TESTE I27 PRODUTO")
+                Escreve(t, "txtGrupo", "TESTE I27 GRUPO")
+                Escreve(t, "txtSubgrupo", "TESTE I27 SUBGRUPO")
+                Escreve(t, "txtUnidadeVenda", "UN")
+                Escreve(t, "txtUnidadeCompra", "UN")
+                Escreve(t, "txtFator", "1")
+                Escreve(t, "txtPrecoVenda", "12,50")
+                Dim fiscais = Tela.Membro(t, "UcDadosFiscais1")
+                Escreve(fiscais, "cbTributo", "T")
+                Escreve(fiscais, "txtImposto", "18,00")
+                Escreve(fiscais, "cbIAT", "A")
+                Escreve(fiscais, "cbIPPT", "T")
+                Escreve(fiscais, "txtNCM", "21069090")
+                Escreve(fiscais, "txtCstPIS", "07")
+                Escreve(fiscais, "txtCstCOFINS", "07")
+                Dim setor = CType(Tela.Membro(t, "cbSetor"), ComboBox)
+                setor.SelectedIndex = Enumerable.Range(0, setor.Items.Count).Single(Function(i) setor.GetItemText(setor.Items(i)) = "TESTE I27 SALAO")
+                Escreve(t, "txtPrecoSetor", "10,00")
+                CType(Tela.Membro(t, "btInserirPrecoSetor"), Button).PerformClick()
+                Assert.Equal(1, CType(Tela.Membro(t, "GridPrecoSetores"), DataGridView).RowCount)
+                Tela.Clica(t, "btnMenuNovo")
+            End Sub)
+        Assert.Contains("Deseja cadastrar mais fichas ?", mensagens)
+        Assert.Equal(1, Ambiente.Consulta("SELECT [Código Produto] FROM [Estoque] WHERE [Código Produto] = " & Codigo & " AND [Loja] = 1").Rows.Count)
     End Sub
 
     ' Produtos ▸ Copiar estoque para outra loja: each product reaches the other store with its own
