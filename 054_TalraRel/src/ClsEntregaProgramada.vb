@@ -544,8 +544,12 @@ Public Class ClsEntregaProgramada
             Dim x As Int16
             For x = 0 To ds.Tables(0).Rows.Count - 1
                 If Not IsDBNull(ds.Tables(0).Rows(x)("Caixa")) And Not IsDBNull(ds.Tables(0).Rows(x)("Nº Cupom")) And Not IsDBNull(ds.Tables(0).Rows(x)("Nº Caixa")) Then
-                    _ret = True
-                    Exit For
+                    ' Without a COO, an order's deposits are told apart by their payment type and amount.
+                    If (Config.MODO_SISTEMA <> ModoSistema.WallCenter And Config.MODO_SISTEMA <> ModoSistema.WallCenterComDistribuidor) OrElse
+                            (String.Compare(ds.Tables(0).Rows(x)("Tipo Pagamento").ToString, formaPagamento, True) = 0 AndAlso C_decCampo(ds.Tables(0).Rows(x)("Valor Total").ToString) = C_decCampo(valorLiquido)) Then
+                        _ret = True
+                        Exit For
+                    End If
                 End If
             Next
             If _ret = False Then
@@ -565,7 +569,7 @@ Public Class ClsEntregaProgramada
                 End If
 
                 If ComCLS.CaixaInsertPagamento(ConexaoDadosLocal, ConexaoDados, ComCLS.FrmVenda, Now, valorLiquido, formaPagamento, nrPedido, Now.ToString, , valorLiquido, Config.CupomPeople, , , , , mesa,
-                                               comCartao, comTicket, , , , , , cooUsado,,,,,, ModuloClienteLoja, , ComCLS.NumeroBNF, ComCLS.SerieBNF, ComCLS.SubserieBNF, False, False, Config.Config_Data_Movimento_ECF, ClassesDraveDex.Configuracoes.Config.ConfigUsuarioNome, GuidVenda:=auxGuidStr, GUIDNFe:=auxGuid.ToString) Then
+                                               comCartao, comTicket, , , , , , cooUsado,,, codigoCartaoTicket,,,, ModuloClienteLoja, , ComCLS.NumeroBNF, ComCLS.SerieBNF, ComCLS.SubserieBNF, False, False, Config.Config_Data_Movimento_ECF, ClassesDraveDex.Configuracoes.Config.ConfigUsuarioNome, GuidVenda:=auxGuidStr, GUIDNFe:=auxGuid.ToString) Then
                     marcarCaixaLocal(nrPedido, True)
                 End If
             End If
@@ -596,7 +600,7 @@ Public Class ClsEntregaProgramada
             'não está filtrando o idtopdv , pois isso poderá permitir inclusão de caixas muito antigos
             'para evitar que isso ocorra está sendo utilizado o cólumn sinalcaixafechado, que dentro do sistema verifica se o
             'registro já foi jogado dentro de um caixa.
-            LineAux = "Select distinct [Codigo], [Forma de Pagamento], (IsNull([Valor],0)) [Total], IsNull(COOSinal,'') COOSinal, [Nº Pedido] , b.Mesa " &
+            LineAux = "Select distinct [Codigo], [Forma de Pagamento], (IsNull(a.[Valor],0)) [Total], IsNull(COOSinal,'') COOSinal, [Nº Pedido] , b.Mesa " &
                         " From [Entrega Pagamento] a " &
                         " Inner Join [Movimentação] b " &
                         " On a.[Nº Pedido] = b.[Nº Cupom Entrega] " &

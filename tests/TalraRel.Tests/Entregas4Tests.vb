@@ -38,7 +38,8 @@ Public Class Entregas4Tests
         Ambiente.Consulta("DELETE FROM [Clientes] WHERE [Código Cliente] = 99481; DELETE FROM [Abertura Caixa] WHERE [Nº Caixa] = 48; " &
                           "DELETE FROM [Entrega Pagamento] WHERE [Nº Pedido] IN (SELECT [Nº Cupom] FROM [Contas Fechadas] WHERE [Código Cliente] = 99481); DELETE FROM [Contas Fechadas] WHERE [Código Cliente] = 99481; " &
                           "DELETE FROM [Entrega Ultimo Pedido] WHERE [Código Cliente] = 99481; DELETE FROM [Controle Acesso] WHERE [Terminal] = " & Config.TerminalNumero & "; " &
-                          "DELETE FROM [Movimentação] WHERE [Código Cliente] = 99481 OR [Nº Cupom Entrega] IN (99482, 99483); DELETE FROM [Estoque] WHERE [Código Produto] = 994811 OR [Nome Produto] = 'TESTE TAXA EP'; " &
+                          "DELETE FROM [Movimentação] WHERE [Código Cliente] = 99481 OR [Nº Cupom Entrega] IN (99482, 99483, 99484); DELETE FROM [Entrega Pagamento] WHERE [Nº Pedido] = 99484; " &
+                          "DELETE FROM [Caixa Local] WHERE [Nº Caixa] = '9484'; DELETE FROM [Recebimentos] WHERE [Nº Caixa] = 9484; DELETE FROM [Estoque] WHERE [Código Produto] = 994811 OR [Nome Produto] = 'TESTE TAXA EP'; " &
                           "DELETE FROM [Caixa] WHERE [Nº Caixa] = 9492; DELETE FROM [Produto] WHERE [Nº Caixa] = 9492; DELETE FROM [ECF LOG] WHERE [nº caixa] = '9492'; DELETE FROM [IntegracaoPedidosOnline] WHERE [CodigoIntegracao] = 9492")
     End Sub
 
@@ -113,6 +114,26 @@ Public Class Entregas4Tests
         Assert.Equal(1, CInt(pedido.Rows(0)("Nº Entrega Programada")))
         Assert.Equal(combinado, CDate(pedido.Rows(0)("Horario Previsto")))
         Assert.Equal("BOLO DE ANIVERSARIO", CStr(pedido.Rows(0)("Informacao")))
+    End Sub
+
+    ' the distributor mode's register closing takes in the deposits of a scheduled order: with
+    ' its cash deposit already in the register, its cheque deposit is taken in too
+    <Fact>
+    Public Sub FechamentoDistribuidorRegistraCadaSinalDoPedido()
+        Dim guardados = {CObj(Config.msMODO_SISTEMA), Config.CaixaNumero}
+        Config.msMODO_SISTEMA = ModoSistema.WallCenterComDistribuidor
+        Config.CaixaNumero = "9484"
+        Try
+            Ambiente.Consulta("INSERT INTO [Movimentação] ([Nº Cupom Entrega], [Terminal], [Mesa], [Data/Hora]) VALUES (99484, " & Config.TerminalNumero & ", 9484, GETDATE())")
+            Ambiente.Consulta("INSERT INTO [Entrega Pagamento] ([Nº Pedido], [Ordenador], [Forma de Pagamento], [Codigo], [Valor], [SinalCaixaFechado]) VALUES (99484, '1', 'DINHEIRO (SINAL)', 1, 20, 0), (99484, '2', 'CHEQUE (SINAL)', 1, 48.73, 0)")
+            Ambiente.Consulta("INSERT INTO [Caixa Local] ([Nº Cupom], [Nº Caixa], [Caixa], [Tipo Pagamento], [Valor Total]) VALUES (99484, '9484', 1, 'DINHEIRO', 20)")
+            ' (the boxes it shows answered, as the closing's operator does)
+            Fiscal3Tests.Mensagens(Sub() objEP.PreparaSinalFechamentoCaixaEP("Incluir"))
+        Finally
+            Config.msMODO_SISTEMA = CType(guardados(0), ModoSistema) : Config.CaixaNumero = CStr(guardados(1))
+        End Try
+        Dim recebidos = Ambiente.Consulta("SELECT [Tipo Pagamento], [Valor Total] FROM [Recebimentos] WHERE [Nº Caixa] = 9484")
+        Assert.Equal({"CHEQUE|48.73"}, recebidos.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString() & "|" & CDec(r(1)).ToString("0.00", Globalization.CultureInfo.InvariantCulture)).ToArray())
     End Sub
 
     ' the scheduling screen's rules: a deposit under the store's minimum (30% of the order) is
